@@ -1,0 +1,6 @@
+Partial Public Class DataSetPhieuthu
+    Partial Class PhieuthuDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmInbound
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmCongno
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents smnuDisplayCold As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayCustomsLiquiDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayVentilation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayDestination As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayLeavingDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayPortOfUnLoading As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayClosingTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayVessel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayTranship As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayEmptyConatinerPlace As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuDisplaySpencialEquipment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayPackingWay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayApprove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayRemarks As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayUserId As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuDisplayUpdateTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuExportExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintOneOnlyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintVesselToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtContainerOutboundNotify As System.Windows.Forms.TextBox
+    Friend WithEvents dgdContianerOutboundNotify As System.Windows.Forms.DataGridView
+    Friend WithEvents cboFind As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdFind As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cxtmnuFreight As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cxtAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmactualfreight As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AddFreightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtsotienTraHT As System.Windows.Forms.TextBox
+    Friend WithEvents txtsotienNoHT As System.Windows.Forms.TextBox
+    Friend WithEvents dgdCongNohangTau As System.Windows.Forms.DataGridView
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtBillNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+End Class

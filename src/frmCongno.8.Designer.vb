@@ -1,0 +1,64 @@
+Partial Class frmCongno
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtThanhtien As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtnguoitt As System.Windows.Forms.TextBox
+    Friend WithEvents dgdCongnoKhachHang As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtnguoittKH As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtThanhtienKH As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtloaitienKH As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtsotienkh As System.Windows.Forms.TextBox
+    Friend WithEvents cmdexitkh As System.Windows.Forms.Button
+    Friend WithEvents cmdcancelkh As System.Windows.Forms.Button
+    Friend WithEvents cmdOkKH As System.Windows.Forms.Button
+
+    Friend WithEvents txtsotienKHNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtsotienKHTra As System.Windows.Forms.TextBox
+    Friend WithEvents ctxHangtau As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ctxKhachhang As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AddToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtHDHT As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtHDKH As System.Windows.Forms.TextBox
+    Friend WithEvents chkDathanhtoanKH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkdathanhtoanHT As System.Windows.Forms.CheckBox
+    Friend WithEvents ThToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BáoCáoCôngNợKháchHàngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrapaidToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CollectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BáoCáoCôngNợKháchHàngToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrepaidToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CollectToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProfitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkCollectKH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCollectHT As System.Windows.Forms.CheckBox
+    Friend WithEvents FreightSale_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContainerOutBoundNotifyIDF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ChargeCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FileNoFreight As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Charge As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Unit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Kind As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Freight As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PayTerm As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FreightSale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PayTermSale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FreightSpecial As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PaytermSpecial As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmCongnoHandling
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmContainerOutBoundNotify
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents txtgioBD As System.Windows.Forms.TextBox
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents smnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCancel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookingReviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeDetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportdaily As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportManagement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookingSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DailyOutboundBookingReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboEmptyContainerPlace As System.Windows.Forms.ComboBox
+    Friend WithEvents txtAMPM2 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtAMPM1 As System.Windows.Forms.ComboBox
+    Friend WithEvents DelayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpDelayBooking As System.Windows.Forms.GroupBox
+    Friend WithEvents cboNextVessel As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdOkDelay As System.Windows.Forms.Button
+    Friend WithEvents cmdCancelDelay As System.Windows.Forms.Button
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents mnuReportBookingSummaryFeeder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportBookingSummaryMother As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDailyBookingReportFeeder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDailyBookingReportMother As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtFeederSlot As System.Windows.Forms.TextBox
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents txtFeederCapacity As System.Windows.Forms.TextBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents txtMotherSlot As System.Windows.Forms.TextBox
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents txtMotherCapacity As System.Windows.Forms.TextBox
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents smnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBoxBookingCancelLog As System.Windows.Forms.GroupBox
+    Friend WithEvents txtBookingCancelLog As System.Windows.Forms.TextBox
+    Friend WithEvents cmdBookingCancelLog As System.Windows.Forms.Button
+    Friend WithEvents cmdCancelBookingcancellog As System.Windows.Forms.Button
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents dtpBookingCancelDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtBookingCancelCustomer As System.Windows.Forms.TextBox
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents txtBookingOnlineNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents cboMarket As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chkBookingOnlineInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents grpBookingOnline As System.Windows.Forms.GroupBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+End Class

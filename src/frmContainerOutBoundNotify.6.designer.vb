@@ -1,0 +1,54 @@
+Partial Class frmContainerOutBoundNotify
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents cmdFind As System.Windows.Forms.Button
+    Friend WithEvents txtContainerOutboundNotify As System.Windows.Forms.TextBox
+    Friend WithEvents cboFind As System.Windows.Forms.ComboBox
+    Friend WithEvents tbcGhiChu As System.Windows.Forms.TabPage
+    Friend WithEvents lblRemarks As System.Windows.Forms.Label
+    Friend WithEvents txtRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents lblCumtomsLiquidate As System.Windows.Forms.Label
+    Friend WithEvents txtCustomsLiquidate As System.Windows.Forms.TextBox
+    Friend WithEvents dtpBookingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblBookingDate As System.Windows.Forms.Label
+    Friend WithEvents lblBookingPerson As System.Windows.Forms.Label
+    Friend WithEvents tbcContainer As System.Windows.Forms.TabPage
+    Friend WithEvents lblPackingWay As System.Windows.Forms.Label
+    Friend WithEvents txtPackingWay As System.Windows.Forms.TextBox
+    Friend WithEvents txtVentilation As System.Windows.Forms.TextBox
+    Friend WithEvents lblVentilation As System.Windows.Forms.Label
+    Friend WithEvents SpencialEquipment As System.Windows.Forms.Label
+    Friend WithEvents txtSpencialEquipment As System.Windows.Forms.TextBox
+    Friend WithEvents lblCold As System.Windows.Forms.Label
+    Friend WithEvents txtCold As System.Windows.Forms.TextBox
+    Friend WithEvents tbcCongTy As System.Windows.Forms.TabPage
+    Friend WithEvents txtBookingNo As System.Windows.Forms.TextBox
+    Friend WithEvents lblBookingNo As System.Windows.Forms.Label
+    Friend WithEvents lblcompany As System.Windows.Forms.Label
+    Friend WithEvents lblEmptyContainerPlace As System.Windows.Forms.Label
+    Friend WithEvents fraUpdate As System.Windows.Forms.TabControl
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdOK As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtServiceContract As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents smnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuSupply As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtServiceFeeder As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents mnuDataSupplyMTCntainer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSupplyContainerOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSupplyContainerOderData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuExportExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtCompany As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents smnuComPany As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtTranship As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents smnuTranship As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtPortUploading As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cxtsmnuPortUploading As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cxtDestination As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cxtsmnuDestination As System.Windows.Forms.ToolStripMenuItem
+End Class

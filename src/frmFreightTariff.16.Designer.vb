@@ -1,0 +1,83 @@
+Imports System.Data.SqlClient
+
+Partial Class frmFreightTariff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MIDPOD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDTariffREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDDateREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDGP20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDGP40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDHC40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDHC45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDRF20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDRF40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDRH40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDUserID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDUpdateTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MIDApprove As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents SCAFreightTariffID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAMarketCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCADate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCADateExp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAPOL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAPOD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCATariffREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCADateREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAGP20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAGP40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAHC40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAHC45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCARF20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCARF40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCARH40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAUserID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAUpdateTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SCAApprove As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents WUSFreightTariffID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSMarketCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSDateExp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSPOL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSPOD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSTariffREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSDateREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSGP20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSGP40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSHC40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSHC45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSRF20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSRF40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSRH40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSUserID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSUpdateTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents WUSApprove As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgdAUS As System.Windows.Forms.DataGridView
+    Friend WithEvents AUSFreightTariffID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSMarketCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSDateExp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSTariffREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSDateREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSPOL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSPOD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSGP20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSGP40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSHC40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSHC45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSRF20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSRF40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSRH40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSUserID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSUpdateTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AUSApprove As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents EURFreightTariffID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURMarketCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURDateExp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURPOL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURPOD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURTariffREF As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EURDateREF As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Public WithEvents MainMenu1 As MenuStrip
+    Public WithEvents mnuSystem As ToolStripMenuItem
+    Public WithEvents mnuSystemLogin As ToolStripMenuItem
+    Public WithEvents mnuSystemExit As ToolStripMenuItem
+    Public WithEvents mnuInput As ToolStripMenuItem
+    Public WithEvents mnuList As ToolStripMenuItem
+    Public WithEvents mnuTool As ToolStripMenuItem
+    Public WithEvents mnuToolPermission As ToolStripMenuItem
+    Public WithEvents mnuToolPermissionForm As ToolStripMenuItem
+    Public WithEvents mnuToolPermissionData As ToolStripMenuItem
+    Public WithEvents mnuToolPassword As ToolStripMenuItem
+    Public WithEvents mnuQuery As ToolStripMenuItem
+    Public WithEvents mnuReport As ToolStripMenuItem
+    Public WithEvents mnuReportOrientation As ToolStripMenuItem
+    Public WithEvents mnuReportOrientationPortrait As ToolStripMenuItem
+    Public WithEvents mnuReportOrientationLandscape As ToolStripMenuItem
+    Public WithEvents mnuHelp As ToolStripMenuItem
+    Public WithEvents mnuHelpAbout As ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolTripMenuLogin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTripMenuExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripmenuHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents BottomToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents TopToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents RightToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents LeftToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents ContentPanel As System.Windows.Forms.ToolStripContentPanel
+    Friend WithEvents frmClient As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMonitorUserOnline As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMoreAdvanceSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUserList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportMargins As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents frmApplyItemsToSuppliers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents frmContract As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents frmService As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGridFormat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuListTerminal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCurrency As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents mnuOption As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuRegLicense As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuOther As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaxInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCarrier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhiếuThuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhiếuChiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,205 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmRPTAir
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ReportViewer = New CrystalDecisions.Windows.Forms.CrystalReportViewer
+        Me.cmdViewCBM = New System.Windows.Forms.CheckBox
+        Me.chkViewMArks = New System.Windows.Forms.CheckBox
+        Me.cmdrefresh = New System.Windows.Forms.Button
+        Me.chkViewPC = New System.Windows.Forms.CheckBox
+        Me.chkviewfreight = New System.Windows.Forms.CheckBox
+        Me.chkviewnote = New System.Windows.Forms.CheckBox
+        Me.chkViewTotal = New System.Windows.Forms.CheckBox
+        Me.chkPrintAttachList = New System.Windows.Forms.CheckBox
+        Me.cboAttach = New System.Windows.Forms.ComboBox
+        Me.cboBillType = New System.Windows.Forms.ComboBox
+        Me.chkKGs = New System.Windows.Forms.CheckBox
+        Me.SuspendLayout()
+        '
+        'ReportViewer
+        '
+        Me.ReportViewer.ActiveViewIndex = -1
+        Me.ReportViewer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ReportViewer.DisplayGroupTree = False
+        Me.ReportViewer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ReportViewer.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer.Name = "ReportViewer"
+        Me.ReportViewer.SelectionFormula = ""
+        Me.ReportViewer.ShowGroupTreeButton = False
+        Me.ReportViewer.ShowRefreshButton = False
+        Me.ReportViewer.Size = New System.Drawing.Size(903, 489)
+        Me.ReportViewer.TabIndex = 1
+        Me.ReportViewer.ViewTimeSelectionFormula = ""
+        '
+        'cmdViewCBM
+        '
+        Me.cmdViewCBM.AutoSize = True
+        Me.cmdViewCBM.Location = New System.Drawing.Point(564, 27)
+        Me.cmdViewCBM.Name = "cmdViewCBM"
+        Me.cmdViewCBM.Size = New System.Drawing.Size(75, 17)
+        Me.cmdViewCBM.TabIndex = 25
+        Me.cmdViewCBM.Text = "View CBM"
+        Me.cmdViewCBM.UseVisualStyleBackColor = True
+        '
+        'chkViewMArks
+        '
+        Me.chkViewMArks.AutoSize = True
+        Me.chkViewMArks.Location = New System.Drawing.Point(718, 29)
+        Me.chkViewMArks.Name = "chkViewMArks"
+        Me.chkViewMArks.Size = New System.Drawing.Size(68, 17)
+        Me.chkViewMArks.TabIndex = 24
+        Me.chkViewMArks.Text = "V. Marks"
+        Me.chkViewMArks.UseVisualStyleBackColor = True
+        '
+        'cmdrefresh
+        '
+        Me.cmdrefresh.Location = New System.Drawing.Point(392, 27)
+        Me.cmdrefresh.Name = "cmdrefresh"
+        Me.cmdrefresh.Size = New System.Drawing.Size(60, 25)
+        Me.cmdrefresh.TabIndex = 23
+        Me.cmdrefresh.Text = "Refresh"
+        Me.cmdrefresh.UseVisualStyleBackColor = True
+        '
+        'chkViewPC
+        '
+        Me.chkViewPC.AutoSize = True
+        Me.chkViewPC.Checked = True
+        Me.chkViewPC.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkViewPC.Location = New System.Drawing.Point(645, 27)
+        Me.chkViewPC.Name = "chkViewPC"
+        Me.chkViewPC.Size = New System.Drawing.Size(71, 17)
+        Me.chkViewPC.TabIndex = 22
+        Me.chkViewPC.Text = "View P/C"
+        Me.chkViewPC.UseVisualStyleBackColor = True
+        '
+        'chkviewfreight
+        '
+        Me.chkviewfreight.AutoSize = True
+        Me.chkviewfreight.Location = New System.Drawing.Point(796, 5)
+        Me.chkviewfreight.Name = "chkviewfreight"
+        Me.chkviewfreight.Size = New System.Drawing.Size(84, 17)
+        Me.chkviewfreight.TabIndex = 21
+        Me.chkviewfreight.Text = "View Freight"
+        Me.chkviewfreight.UseVisualStyleBackColor = True
+        '
+        'chkviewnote
+        '
+        Me.chkviewnote.AutoSize = True
+        Me.chkviewnote.Checked = True
+        Me.chkviewnote.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkviewnote.Location = New System.Drawing.Point(718, 5)
+        Me.chkviewnote.Name = "chkviewnote"
+        Me.chkviewnote.Size = New System.Drawing.Size(75, 17)
+        Me.chkviewnote.TabIndex = 20
+        Me.chkviewnote.Text = "View Note"
+        Me.chkviewnote.UseVisualStyleBackColor = True
+        '
+        'chkViewTotal
+        '
+        Me.chkViewTotal.AutoSize = True
+        Me.chkViewTotal.Location = New System.Drawing.Point(645, 4)
+        Me.chkViewTotal.Name = "chkViewTotal"
+        Me.chkViewTotal.Size = New System.Drawing.Size(72, 17)
+        Me.chkViewTotal.TabIndex = 19
+        Me.chkViewTotal.Text = "View total"
+        Me.chkViewTotal.UseVisualStyleBackColor = True
+        '
+        'chkPrintAttachList
+        '
+        Me.chkPrintAttachList.AutoSize = True
+        Me.chkPrintAttachList.BackColor = System.Drawing.SystemColors.InactiveBorder
+        Me.chkPrintAttachList.Location = New System.Drawing.Point(299, 4)
+        Me.chkPrintAttachList.Name = "chkPrintAttachList"
+        Me.chkPrintAttachList.Size = New System.Drawing.Size(100, 17)
+        Me.chkPrintAttachList.TabIndex = 18
+        Me.chkPrintAttachList.Text = "Print Attach List"
+        Me.chkPrintAttachList.UseVisualStyleBackColor = False
+        Me.chkPrintAttachList.Visible = False
+        '
+        'cboAttach
+        '
+        Me.cboAttach.Enabled = False
+        Me.cboAttach.FormattingEnabled = True
+        Me.cboAttach.Items.AddRange(New Object() {"ALL"})
+        Me.cboAttach.Location = New System.Drawing.Point(405, 1)
+        Me.cboAttach.Name = "cboAttach"
+        Me.cboAttach.Size = New System.Drawing.Size(109, 21)
+        Me.cboAttach.TabIndex = 16
+        Me.cboAttach.Text = "All"
+        '
+        'cboBillType
+        '
+        Me.cboBillType.Enabled = False
+        Me.cboBillType.FormattingEnabled = True
+        Me.cboBillType.Items.AddRange(New Object() {"BILL OF LADING"})
+        Me.cboBillType.Location = New System.Drawing.Point(523, 1)
+        Me.cboBillType.Name = "cboBillType"
+        Me.cboBillType.Size = New System.Drawing.Size(116, 21)
+        Me.cboBillType.TabIndex = 17
+        Me.cboBillType.Text = "BILL OF LADING"
+        '
+        'chkKGs
+        '
+        Me.chkKGs.AutoSize = True
+        Me.chkKGs.Checked = True
+        Me.chkKGs.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkKGs.Location = New System.Drawing.Point(796, 27)
+        Me.chkKGs.Name = "chkKGs"
+        Me.chkKGs.Size = New System.Drawing.Size(57, 17)
+        Me.chkKGs.TabIndex = 26
+        Me.chkKGs.Text = "V. Kgs"
+        Me.chkKGs.UseVisualStyleBackColor = True
+        '
+        'frmRPTAir
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(903, 489)
+        Me.Controls.Add(Me.chkKGs)
+        Me.Controls.Add(Me.cmdViewCBM)
+        Me.Controls.Add(Me.chkViewMArks)
+        Me.Controls.Add(Me.cmdrefresh)
+        Me.Controls.Add(Me.chkViewPC)
+        Me.Controls.Add(Me.chkviewfreight)
+        Me.Controls.Add(Me.chkviewnote)
+        Me.Controls.Add(Me.chkViewTotal)
+        Me.Controls.Add(Me.chkPrintAttachList)
+        Me.Controls.Add(Me.cboAttach)
+        Me.Controls.Add(Me.cboBillType)
+        Me.Controls.Add(Me.ReportViewer)
+        Me.Name = "frmRPTAir"
+        Me.Text = "Bill Air"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ReportViewer As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents cmdViewCBM As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewMArks As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdrefresh As System.Windows.Forms.Button
+    Friend WithEvents chkViewPC As System.Windows.Forms.CheckBox
+    Friend WithEvents chkviewfreight As System.Windows.Forms.CheckBox
+    Friend WithEvents chkviewnote As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewTotal As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintAttachList As System.Windows.Forms.CheckBox
+    Friend WithEvents cboAttach As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBillType As System.Windows.Forms.ComboBox
+    Friend WithEvents chkKGs As System.Windows.Forms.CheckBox
+End Class
