@@ -104,7 +104,7 @@ Err:
     ''' ignoring case. If there are rows but none match, the first row is returned.
     ''' </summary>
     Function FindBetter_new(ByVal argField As String, ByRef strSQL As String, ByRef Key As String) As String
-        Dim ad As OleDb.OleDbDataAdapter
+        Dim ad As SqlClient.SqlDataAdapter
         Dim tb As New DataTable
         Dim strValue As String
         Dim irow As Integer
@@ -114,7 +114,7 @@ Err:
         wKey = Trim(Key)
         FindBetter_new = ""
         Try
-            ad = New OleDb.OleDbDataAdapter(strSQL, strconn)
+            ad = New SqlClient.SqlDataAdapter(strSQL, strconnDG)
             ad.Fill(tb)
             If (tb.Rows.Count > 0) Then
                 Dim i As Integer
@@ -145,7 +145,7 @@ Err:
     'Input: field cần trả ra, input vào, query
     'Output: giá trị = field cần return
     Function FindBetter_new_reTurnID(ByVal argFieldFind As String, ByVal argFieldReturn As String, ByRef strSQL As String, ByRef Key As String) As String
-        Dim ad As OleDb.OleDbDataAdapter
+        Dim ad As SqlClient.SqlDataAdapter
         Dim tb As New DataTable
         Dim strValue As String
         Dim irow As Integer
@@ -155,7 +155,7 @@ Err:
         wKey = Trim(Key)
         FindBetter_new_reTurnID = ""
         Try
-            ad = New OleDb.OleDbDataAdapter(strSQL, strconn)
+            ad = New SqlClient.SqlDataAdapter(strSQL, strconnDG)
             ad.Fill(tb)
             Dim i As Integer
             For i = 0 To tb.Rows.Count - 1

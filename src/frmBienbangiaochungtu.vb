@@ -1,6 +1,6 @@
 Imports System.Data
 Imports System.Data.SqlClient
-Imports Excel
+Imports Microsoft.Office.Interop.Excel
 Imports System.Environment
 
 Public Class frmBienbangiaochungtu

@@ -27,7 +27,7 @@ Partial Public Class frmExpress_Rate_Express
          Exit Sub
       End If
 
-      Dim cnnxl As New OleDb.OleDbConnection
+      Dim cnnxl As OleDb.OleDbConnection ' never opened; New OleDbConnection throws on Mono
       Dim xlApp As Excel.Application
       Dim xlWorkBook As Excel._Workbook
       Dim xlWorkSheet As Excel._Worksheet
@@ -2139,7 +2139,7 @@ Partial Public Class frmExpress_Rate_Express
          If ps.Length > 0 Then
             ps(0).Kill()
          End If
-         cnnxl.Close()
+         cnnxl?.Close()
          cnnxl = Nothing
 
       End Try

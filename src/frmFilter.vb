@@ -896,13 +896,13 @@ Err_Renamed:
     ''' so the caller continues with whatever was loaded.
     ''' </summary>
     Public Sub loadDataToObjectFilter(ByVal obj As Object, ByVal strSQL As String)
-        Dim objAdapter As System.Data.OleDb.OleDbDataAdapter
+        Dim objAdapter As System.Data.SqlClient.SqlDataAdapter
         Dim objData As New DataTable
         Dim objItem As PDSAListItemString
 
         objData.Reset()
         Try
-            objAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, strconn)
+            objAdapter = New System.Data.SqlClient.SqlDataAdapter(strSQL, strconnDG)
             objAdapter.Fill(objData)
 
             ' Clearing first lets the same combo be reloaded without duplicate entries.
@@ -927,9 +927,9 @@ Err_Renamed:
     ''' first, so every call appends another full set.
     ''' </summary>
     Public Sub loadDataToObjectBalance(ByVal obj As Object, ByVal strSQL As String)
-        Dim objAdapter As System.Data.OleDb.OleDbDataAdapter, objData As New DataTable, objItem As PDSAListItemString
+        Dim objAdapter As System.Data.SqlClient.SqlDataAdapter, objData As New DataTable, objItem As PDSAListItemString
         Try
-            objAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, strconn)
+            objAdapter = New System.Data.SqlClient.SqlDataAdapter(strSQL, strconnDG)
             objAdapter.Fill(objData)
 
             For i As Integer = 0 To objData.Rows.Count - 1

@@ -317,9 +317,9 @@ ErrHandler:
     End Sub
     Public Sub loadDataToObject(ByVal obj As Object, ByVal strSQL As String)
         Dim dtblList As DataTable = New DataTable
-        Dim dadList As OleDbDataAdapter
+        Dim dadList As SqlClient.SqlDataAdapter
         Try
-            dadList = New OleDbDataAdapter(strSQL, strconn)
+            dadList = New SqlClient.SqlDataAdapter(strSQL, strconnDG)
             dadList.Fill(dtblList)
             Dim i As Integer
             For i = 0 To dtblList.Rows.Count - 1
@@ -341,9 +341,9 @@ ErrHandler:
     ''' </summary>
     Public Sub loadDataToObjectBalance(ByVal obj As Object, ByVal strSQL As String)
         Dim dtblList As DataTable = New DataTable
-        Dim dadList As OleDbDataAdapter
+        Dim dadList As SqlClient.SqlDataAdapter
         Try
-            dadList = New OleDbDataAdapter(strSQL, strconn)
+            dadList = New SqlClient.SqlDataAdapter(strSQL, strconnDG)
             dadList.Fill(dtblList)
             Dim i As Integer
             For i = 0 To dtblList.Rows.Count - 1

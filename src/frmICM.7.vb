@@ -98,7 +98,7 @@ errHandle:
             n = dgdCustomer.Rows.GetRowCount(DataGridViewElementStates.Selected)
 
             If n > 0 Then
-                Dim str As New Text.StringBuilder
+                Dim str As New System.Text.StringBuilder
                 Dim i As Integer
                 ' Rows are deleted only in the database here, and the grid is reloaded after the
                 ' loop, so each selected index still points at the row the user picked.

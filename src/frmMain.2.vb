@@ -228,7 +228,7 @@ Partial Friend Class frmMain
         Me.reportsoluongkhach.Name = "reportsoluongkhach"
         Me.reportsoluongkhach.Size = New System.Drawing.Size(199, 22)
         Me.reportsoluongkhach.Text = "Số lượng khách (Visa)"
-        Me.reportsoluongkhach.Visible = False
+        Me.reportsoluongkhach.Visible = True
         '
         'LợiNhuậnToolStripMenuItem
         '
@@ -389,7 +389,7 @@ Partial Friend Class frmMain
         Me.mnuPayment.Name = "mnuPayment"
         Me.mnuPayment.Size = New System.Drawing.Size(86, 24)
         Me.mnuPayment.Text = "Payment"
-        Me.mnuPayment.Visible = False
+        Me.mnuPayment.Visible = True
         '
         'smnuOther
         '
@@ -574,7 +574,7 @@ Partial Friend Class frmMain
         Me.QContainerToolStripMenuItem.Name = "QContainerToolStripMenuItem"
         Me.QContainerToolStripMenuItem.Size = New System.Drawing.Size(193, 26)
         Me.QContainerToolStripMenuItem.Text = "Q. Container"
-        Me.QContainerToolStripMenuItem.Visible = False
+        Me.QContainerToolStripMenuItem.Visible = True
         '
         'mnuReport
         '
@@ -780,7 +780,7 @@ Partial Friend Class frmMain
         Me.ToolStripContainer1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
-
+        Me.InitializeMenuItems()
     End Sub
 #End Region
 End Class

@@ -14,7 +14,7 @@ Partial Friend Class frmMain
         Dim argOptions As String
         Dim argCharacter As String
 
-        argOptions = Trim(Command())
+        argOptions = Trim(Interaction.Command())
 
         strServer = ""
 
@@ -275,7 +275,7 @@ ErrorHandler:
         If InStr(1, RawString, SepChar) = 0 Then
             ValueSepR = RawString
         Else
-            ValueSepR = Right(RawString, Len(RawString) - InStr(1, RawString, SepChar))
+            ValueSepR = VB.Right(RawString, Len(RawString) - InStr(1, RawString, SepChar))
         End If
     End Function
 
@@ -382,7 +382,7 @@ ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Public Sub mnuListConsignee_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuListConsignee_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuListConsignee.Click
         On Error GoTo ErrorHandler
         If LoginSucceeded = True Then
             ShowForm(frmListConsignee, 0, Me)
@@ -401,7 +401,7 @@ ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Public Sub mnuListShipper_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuListShipper_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuListShipper.Click
         On Error GoTo ErrorHandler
         If LoginSucceeded = True Then
             ShowForm(frmListShipper, 0, Me)
@@ -574,7 +574,7 @@ ErrorHandler:
         Call DisplayMessage(True, Err.Description, "frmMain:LoadTransaction", 48)
     End Sub
 
-    Private Sub mnuListNotify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListNotify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListNotify.Click
         If LoginSucceeded = True Then
             ShowForm(frmListNotify, 0, Me)
         End If

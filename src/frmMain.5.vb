@@ -36,7 +36,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub mnuListPreVessel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListPreVessel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListPreVessel.Click
 
         On Error GoTo ErrHandler
 
@@ -141,7 +141,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub mnuListCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListTerminal.Click
 
         On Error GoTo ErrHandler
 
@@ -614,7 +614,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub mnuListShipperIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListShipperIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListShipperIB.Click
 
         On Error GoTo ErrHandler
 
@@ -632,7 +632,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub mnuListConsigneeIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListConsigneeIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListConsigneeIB.Click
 
         On Error GoTo ErrHandler
 
@@ -646,7 +646,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub mnuListNotifyIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListNotifyIB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListNotifyIB.Click
 
         ' This handler has no On Error trap, so an exception from ShowForm is not turned into a
         ' msgErr box.
@@ -661,7 +661,7 @@ ErrHandler:
             ' The help file name is assigned on every click just before ShowHelp reads it back
             ' from HelpProvider1.
             Me.HelpProvider1.HelpNamespace = "Huong dan su dung DALNOREL.chm"
-            Help.ShowHelp(Me, Me.HelpProvider1.HelpNamespace)
+            System.Windows.Forms.Help.ShowHelp(Me, Me.HelpProvider1.HelpNamespace)
         Catch ex As Exception
             ' Err.Description holds the message of the exception caught by this Catch block.
             DisplayMessage(True, Err.Description, "", vbExclamation)

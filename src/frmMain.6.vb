@@ -25,7 +25,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub BookingOrderToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BookingOrderToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BookingOrderToolStripMenuItem.Click
         On Error GoTo ErrHandle
         ' Before login the click is ignored without any message.
         If LoginSucceeded Then
@@ -72,7 +72,7 @@ ErrHandle:
         End If
     End Sub
 
-    Private Sub HandlingFeeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandlingFeeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HandlingFeeToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmHandlingOutbound_new, 0, Me)
         Exit Sub
@@ -81,7 +81,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub HandlingFeeToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandlingFeeToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HandlingFeeToolStripMenuItem1.Click
         On Error GoTo ErrHandle
 
         Support.ShowForm(frmhandlingInbound, 0, Me)
@@ -95,7 +95,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub HandlingComToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandlingComToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HandlingComToolStripMenuItem.Click
 
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongnoHandling, 0, Me)
@@ -104,7 +104,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub FreightToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FreightToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FreightToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongno, 0, Me)
         Exit Sub
@@ -128,7 +128,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub CommissionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CommissionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CommissionToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCommissionInbound, 0, Me)
         Exit Sub
@@ -137,7 +137,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub CommissionToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CommissionToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CommissionToolStripMenuItem1.Click
 
         On Error GoTo ErrHandle
         Support.ShowForm(frmCommissionOutbound, 0, Me)
@@ -147,7 +147,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub giayUyQuyenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub giayUyQuyenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles giayUyQuyenToolStripMenuItem.Click
 
         On Error GoTo ErrHandle
         Support.ShowForm(frmGiayUyQuyen, 0, Me)
@@ -157,7 +157,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchChưaThuTiềnUSDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchChưaThuTiềnUSDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchChưaThuTiềnUSDToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(FrmCongnoManagement, 0, Me)
         Exit Sub
@@ -165,7 +165,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub DanhSáchĐãThuTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchĐãThuTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchĐãThuTiềnToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongnoManagementDaTra, 0, Me)
         Exit Sub
@@ -174,7 +174,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchChưaTrảTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchChưaTrảTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchChưaTrảTiềnToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongnoManagementKHchuaTraTien, 0, Me)
         Exit Sub
@@ -183,7 +183,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchĐãTrảTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchĐãTrảTiềnToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchĐãTrảTiềnToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongnoManagementCongTyDaTraTien, 0, Me)
         Exit Sub
@@ -192,7 +192,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchKháchHàngChưaThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchKháchHàngChưaThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchKháchHàngChưaThanhToánToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(FrmCongnoIBKháchHangChuaThanhToanChoCongTy, 0, Me)
         Exit Sub
@@ -201,7 +201,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchKháchHàngĐãThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchKháchHàngĐãThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchKháchHàngĐãThanhToánToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(FrmCongnoIBKháchHangDaThanhToanChoCongTy, 0, Me)
         Exit Sub
@@ -210,7 +210,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(FrmCongnoIBCongtyChuaThanhToanChoKhachHang, 0, Me)
         Exit Sub
@@ -219,7 +219,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(FrmCongnoIBCongtyDaThanhToanChoKhachHang, 0, Me)
         Exit Sub
@@ -267,7 +267,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub CấnTrừCôngNợNhậpXuấtToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CấnTrừCôngNợNhậpXuấtToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CấnTrừCôngNợNhậpXuấtToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCantruCongnoNhapXuat, 0, Me)
         Exit Sub
@@ -389,7 +389,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DocumentToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DocumentToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentToolStripMenuItem.Click
         On Error GoTo ErrHandle
         ' Inbound documents open only after login; otherwise the click is ignored.
         If LoginSucceeded = True Then
@@ -419,7 +419,7 @@ ErrHandle:
         DisplayMessage(True, Err.Description, "frmMain:LoadTransaction", MsgBoxStyle.Exclamation)
     End Sub
 
-    Private Sub DocumentToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DocumentToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DocumentToolStripMenuItem1.Click
         On Error GoTo ErrHandle
         ' Outbound documents open only after login; otherwise the click is ignored.
         If LoginSucceeded = True Then
@@ -495,7 +495,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub RateDetailsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RateDetailsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RateDetailsToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmRateDetail, 0, Me)
         Exit Sub
@@ -519,7 +519,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub DocumentToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DocumentToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DocumentToolStripMenuItem2.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmLogistics, 0, Me)
         Exit Sub
@@ -552,7 +552,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub CôngNợLogisticsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CôngNợLogisticsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CôngNợLogisticsToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmCongnoLogistics, 0, Me)
         Exit Sub

@@ -8,7 +8,7 @@ Partial Friend Class frmMain
     ''' while the screen stays above this window and closes with it. Any exception while opening is
     ''' swallowed here, so a screen that fails to load gives no message.
     ''' </summary>
-    Private Sub ShipmentFollowUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShipmentFollowUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShipmentFollowUpToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmShipmentFollowUp, 0, Me)
         Catch x As Exception
@@ -47,7 +47,7 @@ Partial Friend Class frmMain
         End Try
     End Sub
 
-    Private Sub TheoDõiThuChiLôHàngALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TheoDõiThuChiLôHàngALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheoDõiThuChiLôHàngALVARAToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmTheoDoiThuChiLoHang, 0, Me)
         Catch x As Exception
@@ -66,7 +66,7 @@ Partial Friend Class frmMain
     Private Sub WeeklyReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmtheodoithuchilohangOutbound, 0, Me)
         Catch x As Exception
@@ -108,7 +108,7 @@ Partial Friend Class frmMain
     End Sub
 
 #Region "New Project Modulo"
-    Private Sub InboundToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InboundToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InboundToolStripMenuItem2.Click
         ' Quotation screens open only after a successful login. When LoginSucceeded is False the
         ' click is ignored and no message is shown, so the user gets no hint why nothing opened.
         If LoginSucceeded = True Then
@@ -122,7 +122,7 @@ Partial Friend Class frmMain
         End If
     End Sub
 
-    Private Sub OutboundToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OutboundToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutboundToolStripMenuItem2.Click
         ' Same login gate as the inbound quotation screen; keep the three quotation handlers
         ' consistent.
         If LoginSucceeded = True Then
@@ -134,7 +134,7 @@ Partial Friend Class frmMain
         End If
     End Sub
 
-    Private Sub LogisticsToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LogisticsToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogisticsToolStripMenuItem4.Click
         If LoginSucceeded = True Then
             Try
                 VB6.ShowForm(frmQuotationLogistics, 0, Me)
@@ -192,7 +192,7 @@ Partial Friend Class frmMain
         End Try
     End Sub
 
-    Private Sub OutboundToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OutboundToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutboundToolStripMenuItem4.Click
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHO, 0, Me)
         Catch ex As Exception
@@ -200,7 +200,7 @@ Partial Friend Class frmMain
         End Try
     End Sub
 
-    Private Sub LogisticsToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LogisticsToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogisticsToolStripMenuItem6.Click
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHOlogistics, 0, Me)
         Catch ex As Exception
@@ -213,7 +213,7 @@ Partial Friend Class frmMain
     ''' Unlike the other rate screens in this region, a failure here is swallowed rather than
     ''' reported.
     ''' </summary>
-    Private Sub ImportRatesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportRatesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportRatesToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmExpress_Rate_Express, 0, Me)
         Catch ex As Exception
@@ -265,7 +265,7 @@ err_:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
     End Sub
 
-    Private Sub DocumentToolStripMenuItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DocumentToolStripMenuItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentToolStripMenuItem3.Click
         On Error GoTo err_
         VB6.ShowForm(frmCourierDocumnet, 0, Me)
         Exit Sub
@@ -335,6 +335,7 @@ err_:
 
     Private Sub LợiNhuậnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LợiNhuậnToolStripMenuItem.Click
         Try
+            VB6.ShowForm(frmBaocaoloinhuan, 0, Me)
 
         Catch ex As Exception
 

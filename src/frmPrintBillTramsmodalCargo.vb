@@ -756,13 +756,11 @@ ErrorHandler:
 
                 Dim sPortOfDischarge As String
                 Dim sShipmark As String
-                Dim delims() As String
 
                 sPortOfDischarge = oTableBillOfLading.Rows(0).Item("DESCRIPTION").ToString()
                 sShipmark = oTableBillOfLading.Rows(0).Item("ShippingMarks").ToString()
 
                 Dim si As String
-                delims = Split(sPortOfDischarge, vbCr, -1)
                 ' Two With blocks are nested here. Inside the inner one the dot refers to
                 ' ShippingMarks; after it, the dot refers to Description1 again. Description1 is
                 ' written three times, and only the padded text from the Try block is kept.
@@ -799,7 +797,7 @@ ErrorHandler:
 
                         Dim s As String = ""
 
-                        delims = Split(sPortOfDischarge, vbCr)
+                        Dim delims() As String = Split(sPortOfDischarge, vbCr)
 
                         For x As Integer = 0 To delims.Length - 1
                             s = s & delims(x).Replace(vbLf, " ")

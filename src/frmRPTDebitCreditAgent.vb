@@ -36,7 +36,7 @@ Public Class frmRPTDebitCreditAgent
 
         mySQL = "Select Currency,UnitPrice,DebitPrice,Quantity,Charge_Code,Type='' From PriceBillMaster "
         mySQL = mySQL & " LEFT JOIN Charge On Charge.Charge_ID=PriceBillMaster.Charge_ID "
-        mySQL = mySQL & "Where PriceBillMaster.BL_ID='" & Replace([Option].gBillOfLadingRpt, "'", "''") & "' AND POP LIKE 'VNSGN' And PriceBillMaster.Continued=1 " & _
+        mySQL = mySQL & "Where PriceBillMaster.BL_ID='" & Replace(Option_Renamed.gBillOfLadingRpt, "'", "''") & "' AND POP LIKE 'VNSGN' And PriceBillMaster.Continued=1 " & _
                         "And PriceBillMaster.PrePaid_Collect='PREPAID'"
         mysqlcommand = New SqlCommand(mySQL, cnn)
         myadapter = New SqlDataAdapter(mysqlcommand)
@@ -51,16 +51,16 @@ Public Class frmRPTDebitCreditAgent
         ' FreightNoteOther rows are appended to the same table, so their columns are aliased to
         ' match PriceBillMaster (Fee becomes debitPrice). The flag is cleared afterwards, so only
         ' the next call includes them.
-        If [Option].FreightnoteotherFN = True Then
+        If Option_Renamed.FreightnoteotherFN = True Then
             mySQL = " Select Currency,Fee as debitPrice,Quantity,Charge_Code,Type "
             mySQL = mySQL & " From FreightNoteOther "
-            mySQL = mySQL & " where Continued=1 And BL_NO='" & Replace([Option].gBillNoRpt, "'", "''") & "' Order By Type DESC"
+            mySQL = mySQL & " where Continued=1 And BL_NO='" & Replace(Option_Renamed.gBillNoRpt, "'", "''") & "' Order By Type DESC"
             mysqlcommand = New SqlCommand(mySQL, cnn)
 
             myadapter = New SqlDataAdapter(mysqlcommand)
             myadapter.Fill(OtablePrice)
         End If
-        [Option].FreightnoteotherFN = False
+        Option_Renamed.FreightnoteotherFN = False
 
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -171,7 +171,7 @@ Err_Handler:
             Dim SQL1 As String
             ' Count queries always return one row, so i stays 0 and reads that row.
             SQL1 = "select count (*) as slh from billoflading_house "
-            SQL1 = SQL1 & " where BL_ID='" & Replace([Option].gBillOfLadingRpt, "'", "''") & "' and continued=1 "
+            SQL1 = SQL1 & " where BL_ID='" & Replace(Option_Renamed.gBillOfLadingRpt, "'", "''") & "' and continued=1 "
             Dim da As New DataTable
             da = ReadTable(SQL1)
             If da.Rows.Count = 0 Then
@@ -207,7 +207,7 @@ Err_Handler:
         ' Uses only the latest rate per currency, via the MAX(UPDATETIME) subquery, and leaves out
         ' OF and ODB. Example: Quantity 2, unitpricesale 50, EXCHANGE 2 gives Amount 100 and Total
         ' 200.
-        mySQL = mySQL & " where Freight_Charge_Master.Continued=1 And upper(PrePaid_Collect)='" & UCase(IIf([Option].chkPrepaidFN, "Prepaid", "Collect")) & "' And port_code like 'VNSGN' and  BL_ID='" & Replace([Option].gBillOfLadingRpt, "'", "''") & "' And Charge.Charge_Code <> 'OF' and  Charge.Charge_Code <> 'ODB' AND CURRENCY.UPDATETIME=(SELECT MAX(CURRENCY.UPDATETIME)FROM CURRENCY WHERE CURRENCY =Freight_Charge_Master.CURRENCY ) "
+        mySQL = mySQL & " where Freight_Charge_Master.Continued=1 And upper(PrePaid_Collect)='" & UCase(IIf(Option_Renamed.chkPrepaidFN, "Prepaid", "Collect")) & "' And port_code like 'VNSGN' and  BL_ID='" & Replace(Option_Renamed.gBillOfLadingRpt, "'", "''") & "' And Charge.Charge_Code <> 'OF' and  Charge.Charge_Code <> 'ODB' AND CURRENCY.UPDATETIME=(SELECT MAX(CURRENCY.UPDATETIME)FROM CURRENCY WHERE CURRENCY =Freight_Charge_Master.CURRENCY ) "
 
         mySQL = mySQL & "Group by Container_Type,Freight_Charge_Master.CURRENCY,Quantity,Charge_Code,EXCHANGE "
 

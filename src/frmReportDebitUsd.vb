@@ -327,7 +327,7 @@ ErrorHandler:
             ' viewer keeps what it showed before, and the SOA fields stay at their reset values.
             Dim sFilePath As String = Application.StartupPath & "\" & sFileName & ".rpt"
             If Not System.IO.File.Exists(sFilePath) Then
-                DisplayMessage(, "Không có file Report:" & vbCrLf & sFilePath)
+                DisplayMessage(False, "Không có file Report:" & vbCrLf & sFilePath)
                 Exit Sub
             End If
            
@@ -963,7 +963,7 @@ ErrorHandler:
         Dim sFileName As String = "ReportDebit"
         Dim sFilePath As String = Application.StartupPath & "\" & sFileName & ".rpt"
         If Not System.IO.File.Exists(sFilePath) Then
-            DisplayMessage(, "Không có file Report:" & vbCrLf & sFilePath)
+            DisplayMessage(False, "Không có file Report:" & vbCrLf & sFilePath)
             Exit Sub
         End If
         oReport.Load(sFilePath)
@@ -1877,7 +1877,7 @@ ErrorHandler:
             End With
            
             ADO.Close()
-            DisplayMessage(, "Complete.!(SOA)")
+            DisplayMessage(False, "Complete.!(SOA)")
 
 
         Catch ex As Exception

@@ -629,13 +629,13 @@ ErrorHandler:
             REFH = crReportDocument.ReportDefinition.ReportObjects("ShipperREFH")
             ' Drops the last two characters of the accumulated text. The Length check keeps Left
             ' from getting a negative length when the text is empty.
-            If Shipper_H.Length > 0 Then Shipper_H = Left(Shipper_H, Shipper_H.Length - 2)
+            If Shipper_H.Length > 0 Then Shipper_H = Strings.Left(Shipper_H, Shipper_H.Length - 2)
             REFH.Text = Shipper_H
 
 
             Dim REFC As TextObject
             REFC = crReportDocument.ReportDefinition.ReportObjects("ShipperREFC")
-            If Shipper_C.Length > 0 Then Shipper_C = Left(Shipper_C, Shipper_C.Length - 2)
+            If Shipper_C.Length > 0 Then Shipper_C = Strings.Left(Shipper_C, Shipper_C.Length - 2)
             REFC.Text = Shipper_C
 
 

@@ -12,7 +12,6 @@ Partial Public Class frmService
     Sub importfrom()
 
         Dim cn As System.Data.OleDb.OleDbConnection
-        cn = New System.Data.OleDb.OleDbConnection
         Dim i, TDong As Integer
         Dim xls_da As System.Data.OleDb.OleDbDataAdapter
         Dim MyExcel As Excel.Application
@@ -50,7 +49,6 @@ Partial Public Class frmService
                 Exit Sub
             End If
             dt = New DataTable
-            Cmd1 = New System.Data.OleDb.OleDbCommand
 
 
             tenexcel = FileName
@@ -64,24 +62,6 @@ Partial Public Class frmService
             ' is why the loop starts at row 2 and ends at numtotal.
             strcon = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source= " & tenexcel & "; Extended Properties=""Excel 8.0;HDR=no;"""
 
-            cn = New System.Data.OleDb.OleDbConnection(strcon)
-            cn.Open()
-            ' The OLE DB query is used only to size the loop. The cell values themselves are read
-            ' through Excel Interop.
-            Cmd = New System.Data.OleDb.OleDbCommand("Select count(*) as Num from [" & sheet & "$] ", cn)
-            xls_da = New System.Data.OleDb.OleDbDataAdapter(Cmd)
-            Dim xls_ds1 As DataTable
-            xls_ds1 = New DataTable
-            xls_da.Fill(xls_ds1)
-
-            If Not IsNothing(xls_ds1) Then
-
-                count = xls_ds1.Rows(0).Item("Num")
-            End If
-
-
-            numtotal = CInt(count)
-            cn.Close()
 
 
             'cách1
@@ -92,6 +72,7 @@ Partial Public Class frmService
             ' The worksheet is looked up by the tab name "sheet1", so a workbook whose first tab
             ' has another name fails here.
             xlsheet = sheets.Item(Tableality)
+            numtotal = xlsheet.UsedRange.Rows.Count ' Jet (OLE DB) is not on Mono: the used range's rows, as its count(*) of [sheet1$] counted them
 
 
             k = 1

@@ -346,7 +346,7 @@ err:
                 hbl = dgdCus("hbl", index).Value
                 kh = dgdCus("CustomerIDdebit", index).Value
                 item = dgdCus("itemsdebit", index).Value
-                str = " select * from inboundfreight where inboundfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from inboundfreight where inboundfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 ' rsx is reused for each table, so every Open must be matched by a Close before
                 ' the next Open, or the next Open fails.
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
@@ -361,7 +361,7 @@ err:
                     rsx.Update()
                 End If
                 rsx.Close()
-                str = " select * from outboundfreight where outboundfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from outboundfreight where outboundfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If rsx.EOF = False Then
                     rsx.Fields("PayCheck").Value = True
@@ -370,7 +370,7 @@ err:
                     rsx.Update()
                 End If
                 rsx.Close()
-                str = " select * from logisticsfreight where logisticsfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from logisticsfreight where logisticsfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If rsx.EOF = False Then
                     rsx.Fields("PayCheck").Value = True
@@ -387,7 +387,7 @@ err:
                 hbl = dgdCus("hbl", index).Value
                 kh = dgdCus("CustomerIDdebit", index).Value
                 item = dgdCus("itemsdebit", index).Value
-                str = " select * from inboundfreight where inboundfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from inboundfreight where inboundfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If rsx.EOF = False Then
                     ' Unchecking clears the paid flag and empties both the date and the invoice
@@ -398,7 +398,7 @@ err:
                     rsx.Update()
                 End If
                 rsx.Close()
-                str = " select * from outboundfreight where outboundfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from outboundfreight where outboundfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If rsx.EOF = False Then
                     rsx.Fields("PayCheck").Value = False
@@ -407,7 +407,7 @@ err:
                     rsx.Update()
                 End If
                 rsx.Close()
-                str = " select * from logisticsfreight where logisticsfreightid='" & Replace(Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
+                str = " select * from logisticsfreight where logisticsfreightid='" & Replace(System.Convert.ToString(dgdCus("freightid", index).Value), "'", "''") & "'"
                 rsx.Open(str, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If rsx.EOF = False Then
                     rsx.Fields("PayCheck").Value = False

@@ -1,0 +1,14 @@
+Option Strict Off
+Option Explicit On
+' Báo cáo Crystal ReportDischargeList.rpt (typed report class; the .rpt itself is not in the sources).
+Public Class ReportDischargeList
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "ReportDischargeList.rpt"
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+End Class

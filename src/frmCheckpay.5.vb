@@ -1,0 +1,41 @@
+Partial Public Class frmCheckpay
+
+    ''' <summary>
+    ''' Loads the customer list and syncs the date pickers with the (From...To...) box once, as
+    ''' CheckedChanged does not fire for the initial state.
+    ''' </summary>
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        dtpFrom.Enabled = chkFromTo.Checked
+        dtpto.Enabled = chkFromTo.Checked
+        QueryAgency()
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A click on a paid tick box commits it at once; a grid otherwise keeps the tick pending until
+    ''' the cell is left.
+    ''' </summary>
+    Private Sub dgData_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgData.CellContentClick, dgData2.CellContentClick, dgData4.CellContentClick, dgData6.CellContentClick
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
+            grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Selects the clicked row whole, so the charge line being checked stands out.
+    ''' </summary>
+    Private Sub dgData_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgData.CellClick
+        If e.RowIndex >= 0 Then dgData.Rows(e.RowIndex).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' Nothing to do: the grid's own cell events do the work.
+    ''' </summary>
+    Private Sub dgData6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgData6.Click
+    End Sub
+
+End Class

@@ -1,0 +1,28 @@
+Partial Public Class frmListPreVessel
+
+    ''' <summary>
+    ''' Opens the edit panel on the current vessel: its fields go to the boxes and OK updates that
+    ''' row. The code box stays locked, as a code is set only when a vessel is added.
+    ''' </summary>
+    Private Sub smnuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuEdit.Click
+        On Error GoTo ErrorHandler
+        If dgdPreVessel.CurrentRow Is Nothing Then Exit Sub
+        If mStatus = "Normal" And UserRightForm.UserRight("frmListPreVessel", "Edit") Then
+            Dim index As Integer = dgdPreVessel.CurrentRow.Index
+            mPreVesselId = dgdPreVessel.Item("PRE_VESSEL_ID", index).Value.ToString
+            RefreshData(index)
+            txtPreVesselCode.Enabled = False
+            fraUpdate.Visible = True
+            ReFormat()
+            SetMenu(False)
+            mStatus = "Edit"
+            reText(mStatus)
+        Else
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+        End If
+        Exit Sub
+ErrorHandler:
+        MsgBox(msgErr(Me, Err.Description, ""))
+    End Sub
+
+End Class

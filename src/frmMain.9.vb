@@ -1,0 +1,236 @@
+Option Strict Off
+Option Explicit On
+' frmMain's menu items that the designer part lost, the handlers of its unjoined items, and one item
+' for each screen that nothing else opens (issue 15: reach every part from the program's start).
+Partial Friend Class frmMain
+    Friend WithEvents mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, RateDetailsToolStripMenuItem, OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FreightToolStripMenuItem, HandlingComToolStripMenuItem, CôngNợLogisticsToolStripMenuItem, CấnTrừCôngNợNhậpXuấtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DanhSáchChưaThuTiềnUSDToolStripMenuItem, DanhSáchĐãThuTiềnToolStripMenuItem, DanhSáchChưaTrảTiềnToolStripMenuItem, DanhSáchĐãTrảTiềnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DanhSáchKháchHàngChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngĐãThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' Called at the end of InitializeComponent. Each group hangs directly under a top menu, so SetMenu
+    ''' shows or hides it by the user's rights on its name (the names are the rights the screens ask for:
+    ''' mnuInbound, mnuLogistics, mnuQuotation, mnuPricing, mnuMarketingSale, smnuOther).
+    ''' </summary>
+    Private Sub InitializeMenuItems()
+        mnuListShipper = NewItem("mnuListShipper", "List Of Shippers") : mnuListConsignee = NewItem("mnuListConsignee", "List Of Consignees")
+        mnuListNotify = NewItem("mnuListNotify", "List Of Notifies") : mnuListPreVessel = NewItem("mnuListPreVessel", "List Of Pre-Vessel")
+        mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel, _
+            FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, 0, Me))})
+
+        DocumentToolStripMenuItem = NewItem("DocumentToolStripMenuItem", "Inbound")
+        HandlingFeeToolStripMenuItem1 = NewItem("HandlingFeeToolStripMenuItem1", "Freight & Charges (Inbound)")
+        CommissionToolStripMenuItem = NewItem("CommissionToolStripMenuItem", "Commission Inbound")
+        giayUyQuyenToolStripMenuItem = NewItem("giayUyQuyenToolStripMenuItem", "Danh sách giấy ủy quyền Hàng không")
+        TheoDõiThuChiLôHàngALVARAToolStripMenuItem = NewItem("TheoDõiThuChiLôHàngALVARAToolStripMenuItem", "Payment")
+        mnuListShipperIB = NewItem("mnuListShipperIB", "List Of Shippers") : mnuListConsigneeIB = NewItem("mnuListConsigneeIB", "List Of Consignees")
+        mnuListNotifyIB = NewItem("mnuListNotifyIB", "List Of Notifies")
+        Dim mnuInbound As ToolStripMenuItem = NewItem("mnuInbound", "Inbound")
+        mnuInbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, _
+            TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB, _
+            FormItem("frmChargeDetailsIn", "Charge Details In", Sub() ShowForm(frmChargeDetailsIn, 0, Me)), _
+            FormItem("frmFormLableIB", "Form Lable InBound", Sub() ShowForm(frmFormLableIB, 0, Me)), _
+            FormItem("frmReportDEMDET", "Report DEM & DET", Sub() ShowForm(frmReportDEMDET, 0, Me)), _
+            FormItem("frmReportDetailQuantityInbound", "Report (Detail Quantity Inbound)", Sub() ShowForm(frmReportDetailQuantityInbound, 0, Me)), _
+            FormItem("frmRptDischargeList", "Discharged list", Sub() ShowForm(frmRptDischargeList, 0, Me))})
+
+        DocumentToolStripMenuItem1 = NewItem("DocumentToolStripMenuItem1", "Service_Client")
+        BookingOrderToolStripMenuItem = NewItem("BookingOrderToolStripMenuItem", "Booking - Ship Order Number")
+        HandlingFeeToolStripMenuItem = NewItem("HandlingFeeToolStripMenuItem", "Freight Charges Outbound")
+        CommissionToolStripMenuItem1 = NewItem("CommissionToolStripMenuItem1", "Commission Outbound")
+        TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem = NewItem("TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem", "Payment Outbound")
+        Dim mnuOutbound As ToolStripMenuItem = NewItem("mnuOutbound", "Outbound")
+        mnuOutbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, _
+            TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem, _
+            FormItem("frmHandlingOutbound", "Freight & Charges (Outbound)", Sub() ShowForm(frmHandlingOutbound, 0, Me)), _
+            FormItem("frmChargeDetailsOut", "Charge Details Out", Sub() ShowForm(frmChargeDetailsOut, 0, Me)), _
+            FormItem("frmSupplyContainerOrder", "Supply Container Order", Sub() ShowForm(frmSupplyContainerOrder, 0, Me)), _
+            FormItem("frmPrintBookingALVARA", "Print Booking ALVARA", Sub() ShowForm(frmPrintBookingALVARA, 0, Me)), _
+            FormItem("frmtracking", "Tracking", Sub() ShowForm(frmtracking, 0, Me)), _
+            FormItem("frmGraphOutbound", "Graph Outbound", Sub() ShowForm(frmGraphOutbound, 0, Me)), _
+            FormItem("frmreportOutbound", "Report Outbound", Sub() ShowForm(frmreportOutbound, 0, Me)), _
+            FormItem("frmReportDebitOut", "Report Debit Out", Sub() ShowForm(frmReportDebitOut, 0, Me)), _
+            FormItem("frmReportCanTru", "Report Cấn trừ", Sub() ShowForm(frmReportCanTru, 0, Me)), _
+            FormItem("frmPrintOutboundJobprofit", "Job profit", Sub() ShowForm(frmPrintOutboundJobprofit, 0, Me))})
+        Dim mnuBillOfLading As ToolStripMenuItem = NewItem("mnuBillOfLading", "Bill of Lading")
+        mnuBillOfLading.DropDownItems.AddRange(New ToolStripItem() { _
+            FormItem("frmBillDALBEREN", "Bill DALBEREN", Sub() ShowForm(frmBillDALBEREN, 0, Me)), _
+            FormItem("frmBillLORLALIX", "Bill LORLALIX", Sub() ShowForm(frmBillLORLALIX, 0, Me)), _
+            FormItem("frmBillUnited", "Bill United", Sub() ShowForm(frmBillUnited, 0, Me)), _
+            FormItem("frmBillZircon", "Bill Zircon", Sub() ShowForm(frmBillZircon, 0, Me)), _
+            FormItem("frmPrintBillTramsmodal", "Print Bill Tramsmodal", Sub() ShowForm(frmPrintBillTramsmodal, 0, Me)), _
+            FormItem("frmPrintBillTramsmodalCargo", "Print Bill Tramsmodal Cargo", Sub() ShowForm(frmPrintBillTramsmodalCargo, 0, Me)), _
+            FormItem("frmPrintBillUS", "Print Bill US", Sub() ShowForm(frmPrintBillUS, 0, Me)), _
+            FormItem("frmRPTAir", "Bill Air", Sub() ShowForm(frmRPTAir, 0, Me)), _
+            FormItem("frmRptBillAlsazoOriginal", "Bill Alsazo Original", Sub() ShowForm(frmRptBillAlsazoOriginal, 0, Me)), _
+            FormItem("frmRptLORLALIX", "LORLALIX GLOBAL LOG", Sub() ShowForm(frmRptLORLALIX, 0, Me)), _
+            FormItem("frmRptInstructionAMS", "Instruction (AMS)", Sub() ShowForm(frmRptInstructionAMS, 0, Me)), _
+            FormItem("frmRptInstructionDetails", "Instruction (Details)", Sub() ShowForm(frmRptInstructionDetails, 0, Me)), _
+            FormItem("frmRptFreightNoteOutbound_House", "Freight Note", Sub() ShowForm(frmRptFreightNoteOutbound_House, 0, Me)), _
+            FormItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
+            FormItem("frmRptCargoManifest", "Rpt Cargo Manifest", Sub() ShowForm(frmRptCargoManifest, 0, Me)), _
+            FormItem("frmRptExportCargoManiFest", "Report Manifest Outbound", Sub() ShowForm(frmRptExportCargoManiFest, 0, Me)), _
+            FormItem("MANIFEST", "MANIFEST", Sub() ShowForm(MANIFEST, 0, Me))})
+        mnuOutbound.DropDownItems.Add(mnuBillOfLading)
+
+        DocumentToolStripMenuItem2 = NewItem("DocumentToolStripMenuItem2", "Logistics")
+        ShipmentFollowUpToolStripMenuItem = NewItem("ShipmentFollowUpToolStripMenuItem", "Shipment Follow Up")
+        Dim mnuLogistics As ToolStripMenuItem = NewItem("mnuLogistics", "Logistics")
+        mnuLogistics.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, _
+            FormItem("frmPhieuyeucauxe", "Phiếu yêu cầu xe", Sub() ShowForm(frmPhieuyeucauxe, 0, Me)), _
+            FormItem("frmReportBaocaoChiPhiLamHang", "Báo cáo chi phí làm hàng và lợi nhuận", Sub() ShowForm(frmReportBaocaoChiPhiLamHang, 0, Me))})
+
+        DocumentToolStripMenuItem3 = NewItem("DocumentToolStripMenuItem3", "Courier Documnet")
+        ImportRatesToolStripMenuItem = NewItem("ImportRatesToolStripMenuItem", "Economy Rates")
+        Dim mnuCourier As ToolStripMenuItem = NewItem("mnuCourier", "Courier")
+        mnuCourier.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem})
+
+        OutboundToolStripMenuItem2 = NewItem("OutboundToolStripMenuItem2", "Quotation")
+        InboundToolStripMenuItem2 = NewItem("InboundToolStripMenuItem2", "Quotation Inbound")
+        LogisticsToolStripMenuItem4 = NewItem("LogisticsToolStripMenuItem4", "Quotation Logistics")
+        Dim mnuQuotation As ToolStripMenuItem = NewItem("mnuQuotation", "Quotation")
+        mnuQuotation.DropDownItems.AddRange(New ToolStripItem() {OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, _
+            FormItem("frmProposalFCL", "Proposal FCL", Sub() ShowForm(frmProposalFCL, 0, Me)), _
+            FormItem("frmProposalLCL", "Proposal LCL", Sub() ShowForm(frmProposalLCL, 0, Me)), _
+            FormItem("frmProposalOther", "Proposal Other", Sub() ShowForm(frmProposalOther, 0, Me))})
+
+        RateDetailsToolStripMenuItem = NewItem("RateDetailsToolStripMenuItem", "Rate Details")
+        Dim mnuPricing As ToolStripMenuItem = NewItem("mnuPricing", "Pricing")
+        mnuPricing.DropDownItems.AddRange(New ToolStripItem() {RateDetailsToolStripMenuItem, _
+            FormItem("mnuShippingService", "Shipping Service", Sub() ShowForm(My.Forms.frmService, 0, Me)), _
+            FormItem("frmFreightTariff", "Freight Tariff", Sub() ShowForm(frmFreightTariff, 0, Me))})
+
+        Dim mnuMarketingSale As ToolStripMenuItem = NewItem("mnuMarketingSale", "Marketing - Sale")
+        mnuMarketingSale.DropDownItems.AddRange(New ToolStripItem() { _
+            FormItem("frmDALNOREL_Quotation", "DALNOREL_Quotation", Sub() ShowForm(frmDALNOREL_Quotation, 0, Me)), _
+            FormItem("frmICM", "ICM", Sub() ShowForm(frmICM, 0, Me))})
+        mnuInput.DropDownItems.AddRange(New ToolStripItem() {mnuInbound, mnuOutbound, mnuLogistics, mnuCourier, mnuQuotation, mnuPricing, mnuMarketingSale})
+
+        OutboundToolStripMenuItem4 = NewItem("OutboundToolStripMenuItem4", "Weekly report Outbound To HO")
+        LogisticsToolStripMenuItem6 = NewItem("LogisticsToolStripMenuItem6", "Weekly Report Logistics")
+        Dim WeeklyReportToHOToolStripMenuItem As ToolStripMenuItem = NewItem("WeeklyReportToHOToolStripMenuItem", "Weekly Report To HO")
+        WeeklyReportToHOToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6})
+        frmAdmin.DropDownItems.AddRange(New ToolStripItem() {WeeklyReportToHOToolStripMenuItem, _
+            FormItem("frmBaocaoDebitCreditStatementLog", "Statement Log", Sub() ShowForm(frmBaocaoDebitCreditStatementLog, 0, Me)), _
+            FormItem("frmVisaReportgeneral", "Report General", Sub() ShowForm(frmVisaReportgeneral, 0, Me)), _
+            FormItem("frmReportCusMarket", "Report Cus. Market", Sub() ShowForm(frmReportCusMarket, 0, Me)), _
+            FormItem("frmReportCusPIC", "Report Cus. PIC", Sub() ShowForm(frmReportCusPIC, 0, Me)), _
+            FormItem("frmBienbangiaochungtu", "Biên bản bàn giao chứng từ", Sub() ShowForm(frmBienbangiaochungtu, 0, Me))})
+        smnuCongvan.DropDownItems.Add(FormItem("frmPrintNhatky", "Print Công văn", Sub() ShowForm(frmPrintNhatky, 0, Me)))
+
+        FreightToolStripMenuItem = NewItem("FreightToolStripMenuItem", "Công nợ Freight-Handling-Commission")
+        HandlingComToolStripMenuItem = NewItem("HandlingComToolStripMenuItem", "Công nợ Handling-Commission")
+        CôngNợLogisticsToolStripMenuItem = NewItem("CôngNợLogisticsToolStripMenuItem", "Công nợ Logistics")
+        CấnTrừCôngNợNhậpXuấtToolStripMenuItem = NewItem("CấnTrừCôngNợNhậpXuấtToolStripMenuItem", "Cấn trừ công nợ khách hàng (Import-Export)")
+        DanhSáchChưaThuTiềnUSDToolStripMenuItem = NewItem("DanhSáchChưaThuTiềnUSDToolStripMenuItem", "Danh sách chưa thu tiền (USD)")
+        DanhSáchĐãThuTiềnToolStripMenuItem = NewItem("DanhSáchĐãThuTiềnToolStripMenuItem", "Danh sách đã thu tiền")
+        DanhSáchChưaTrảTiềnToolStripMenuItem = NewItem("DanhSáchChưaTrảTiềnToolStripMenuItem", "Danh sách chưa trả tiền")
+        DanhSáchĐãTrảTiềnToolStripMenuItem = NewItem("DanhSáchĐãTrảTiềnToolStripMenuItem", "Danh sách đã trả tiền")
+        Dim CôngNợHàngXuấtToolStripMenuItem As ToolStripMenuItem = NewItem("CôngNợHàngXuấtToolStripMenuItem", "Công nợ hàng xuất")
+        CôngNợHàngXuấtToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {DanhSáchChưaThuTiềnUSDToolStripMenuItem, DanhSáchĐãThuTiềnToolStripMenuItem, DanhSáchChưaTrảTiềnToolStripMenuItem, DanhSáchĐãTrảTiềnToolStripMenuItem})
+        DanhSáchKháchHàngChưaThanhToánToolStripMenuItem = NewItem("DanhSáchKháchHàngChưaThanhToánToolStripMenuItem", "Danh sách khách hàng chưa thanh toán")
+        DanhSáchKháchHàngĐãThanhToánToolStripMenuItem = NewItem("DanhSáchKháchHàngĐãThanhToánToolStripMenuItem", "Danh sách khách hàng đã thanh toán")
+        DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem = NewItem("DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem", "Danh sách công ty chưa thanh toán cho khách hàng")
+        DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem = NewItem("DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem", "Danh sách công ty đã thanh toán cho khách hàng")
+        Dim CôngNợHàngNhậpToolStripMenuItem As ToolStripMenuItem = NewItem("CôngNợHàngNhậpToolStripMenuItem", "Công nợ hàng nhập")
+        CôngNợHàngNhậpToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {DanhSáchKháchHàngChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngĐãThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem})
+        mnuPayment.DropDownItems.AddRange(New ToolStripItem() {FreightToolStripMenuItem, HandlingComToolStripMenuItem, CôngNợLogisticsToolStripMenuItem, CấnTrừCôngNợNhậpXuấtToolStripMenuItem, _
+            CôngNợHàngXuấtToolStripMenuItem, CôngNợHàngNhậpToolStripMenuItem, _
+            FormItem("frmCongnoPhieuthu", "Công nợ phải thu", Sub() ShowForm(frmCongnoPhieuthu, 0, Me)), _
+            FormItem("frmDoichieuCongNoHoadon", "Đối chiếu công nợ - Hóa đơn", Sub() ShowForm(frmDoichieuCongNoHoadon, 0, Me)), _
+            FormItem("frmThongbaocongno", "Thông báo công nợ Out/In", Sub() ShowForm(frmThongbaocongno, 0, Me)), _
+            FormItem("frmThongbaocongnoCourier", "Công nợ Courier", Sub() ShowForm(frmThongbaocongnoCourier, 0, Me)), _
+            FormItem("frmCheckpay", "Check pay", Sub() ShowForm(frmCheckpay, 0, Me)), _
+            FormItem("frmCheckPayLog", "Check Pay Logistics", Sub() ShowForm(frmCheckPayLog, 0, Me)), _
+            FormItem("frmSOA", "Statement Of Accounts", Sub() ShowForm(frmSOA, 0, Me))})
+        smnuOther.DropDownItems.AddRange(New ToolStripItem() { _
+            FormItem("frmHoadonvaora", "Hóa đơn (vào/ra)", Sub() ShowForm(frmHoadonvaora, 0, Me)), _
+            FormItem("frmCustomerTax", "Customer Tax", Sub() ShowForm(frmCustomerTax, 0, Me)), _
+            FormItem("frmPrintPhieuchiALVARA", "Cash Loan ALVARA", Sub() ShowForm(frmPrintPhieuchiALVARA, 0, Me)), _
+            FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, 0, Me))})
+
+        mnuToolPermission.DropDownItems.Add(FormItem("frmListNamePermission", "List Name Permission", Sub() ShowForm(frmListNamePermission, 0, Me)))
+        mnuTool.DropDownItems.Add(FormItem("frm", "Form4", Sub() ShowForm(My.Forms.frm, 0, Me)))
+        mnuQuery.DropDownItems.Add(FormItem("frmFilterBaseMaster", "Filter Base Master", Sub() ShowForm(frmFilterBaseMaster, 0, Me)))
+        mnuHelp.DropDownItems.Add(FormItem("help", "Help", Sub() ShowForm(My.Forms.help, 0, Me)))
+    End Sub
+
+    Private Function NewItem(ByVal name As String, ByVal text As String) As ToolStripMenuItem
+        NewItem = New ToolStripMenuItem(text)
+        NewItem.Name = name
+        NewItem.ForeColor = System.Drawing.Color.Blue
+    End Function
+
+    ''' <summary>An item that opens a screen after login; an error while opening is shown, as in the other handlers.</summary>
+    Private Function FormItem(ByVal name As String, ByVal text As String, ByVal open As Action) As ToolStripMenuItem
+        FormItem = NewItem(name, text)
+        AddHandler FormItem.Click, Sub() OpenForm(open)
+    End Function
+
+    Private Sub OpenForm(ByVal open As Action)
+        Try
+            If LoginSucceeded Then open()
+        Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+        End Try
+    End Sub
+
+    ''' <summary>Unlock: frees the records this user left marked as being edited (billonline), e.g. after a crash.</summary>
+    Private Sub DeleteModifyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteModifyToolStripMenuItem.Click
+        OpenForm(Sub() MsgBox(ExecParams("DELETE FROM billonline WHERE userupdate = @p0", strUserId) & " record(s) unlocked."))
+    End Sub
+
+    ''' <summary>Show List (thông báo): shows or hides the notification list that Timer1 fills.</summary>
+    Private Sub ShowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ShowToolStripMenuItem.Click
+        ShowToolStripMenuItem.Checked = Not ShowToolStripMenuItem.Checked
+        ListThongbao.Visible = ShowToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub TaxInvoiceToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TaxInvoiceToolStripMenuItem.Click
+        OpenForm(Sub() ShowForm(frmTaxInvoice, 0, Me))
+    End Sub
+
+    Private Sub frmApplyItemsToSuppliers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles frmApplyItemsToSuppliers.Click
+        OpenForm(Sub() ShowForm(frmApplyItemstoSupplier, 0, Me))
+    End Sub
+
+    Private Sub mnuCurrency_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCurrency.Click
+        OpenForm(Sub() ShowForm(frmCurrency, 0, Me))
+    End Sub
+
+    Private Sub mnuOption_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOption.Click
+        OpenForm(Sub() ShowForm(frmOption, 0, Me))
+    End Sub
+
+    Private Sub smnuRegLicense_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuRegLicense.Click
+        OpenForm(Sub() ShowForm(frmRegLicense, 0, Me))
+    End Sub
+
+    ''' <summary>List › Service: the suppliers of services (carriers, table ShippingLine).</summary>
+    Private Sub smnuCarrier_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuCarrier.Click
+        OpenForm(Sub() ShowForm(frmCarrier, 0, Me))
+    End Sub
+
+    ''' <summary>
+    ''' Grid Format: keeps the column widths of the grids on the open screens as this user's layout,
+    ''' which each screen gets back through objProfile.Profile(…, "Get") when it opens.
+    ''' </summary>
+    Private Sub mnuGridFormat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuGridFormat.Click
+        OpenForm(Sub()
+                     For Each f As Form In My.Application.OpenForms
+                         SaveGridFormat(f, f.Name)
+                     Next
+                 End Sub)
+    End Sub
+
+    Private Sub SaveGridFormat(ByVal parent As Control, ByVal formName As String)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is DataGridView Then objUserSetting.SaveDataGridColumnWidth(c.Name, formName) Else SaveGridFormat(c, formName)
+        Next
+    End Sub
+End Class

@@ -1,0 +1,74 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+Imports DALNOREL
+
+''' <summary>Logs in through the program's own frmLogin, against the SQL Server stand-in that tests/run starts.</summary>
+Public Module TestHost
+    Public Port As Integer
+    ''' <summary>Texts of the message boxes that Answer closed, newest last.</summary>
+    Public Messages As New List(Of String)
+
+    ''' <summary>tests/run starts the SQL Server stand-in and names its port in DALNOREL_SQL_PORT.</summary>
+    Public Sub StartServer()
+        Port = CInt(Environment.GetEnvironmentVariable("DALNOREL_SQL_PORT"))
+        For i = 1 To 300
+            Try
+                Using c As New TcpClient("127.0.0.1", Port)
+                End Using
+                Exit Sub
+            Catch ex As SocketException
+                Thread.Sleep(100)
+            End Try
+        Next
+        Throw New TimeoutException("the SQL Server stand-in does not answer")
+    End Sub
+
+    ''' <summary>Runs the program's login form for user/password; True when it logged in.</summary>
+    Public Function Login(Optional user As String = "dbo", Optional password As String = "dalnorel") As Boolean
+        StartServer()
+        strServer = "127.0.0.1," & Port
+        strDatabase = "DALNOREL"
+        strUserId = user
+        gLang = "E"
+        Dim f As New frmLogin
+        f.Show()
+        f.txtPassword.Text = password
+        Answer(Sub() f.cmdOK.PerformClick())
+        If Not f.IsDisposed Then f.Close()
+        If LoginSucceeded Then CreateObjects()
+        Return LoginSucceeded
+    End Function
+
+    ''' <summary>
+    ''' Calls action while a timer closes each message box it opens (with OK or its default button)
+    ''' and records its text in Messages; modal forms other than message boxes are closed too.
+    ''' </summary>
+    Public Sub Answer(Optional action As Action = Nothing)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.Modal Then
+                                       Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       Messages.Add(f.Text & ": " & If(text IsNot Nothing, text.GetValue(f), ""))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            If action IsNot Nothing Then action()
+            Application.DoEvents()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    Public Function Scalar(sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(strconnDG)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+End Module
