@@ -11,13 +11,13 @@ Partial Public Class frmInbound
                 ' overwritten.
                 If mStatusContainer = "Normal" And UserRightForm.UserRight("mnuInbound", "Edit") = True Then
                     Me.Button49.Enabled = True
-                    Me.txtContainerNo1.Enabled = True
-                    Me.txtType1.Enabled = True
-                    Me.txtSeal1.Enabled = True
-                    Me.txtsoKien1.Enabled = True
-                    Me.txtPackages.Enabled = True
-                    Me.txtsoKg1.Enabled = True
-                    Me.txtCBM1.Enabled = True
+                    Me.txtContainerNo.Enabled = True
+                    Me.txtType.Enabled = True
+                    Me.txttype_.Enabled = True
+                    Me.txtSeal.Enabled = True
+                    Me.txtsoKien.Enabled = True
+                    Me.txtsoKg.Enabled = True
+                    Me.txtCBM.Enabled = True
 
                     mInboundContainerID = "{00000000-0000-0000-0000-000000000000}"
                     mStatusContainer = "Add"

@@ -265,7 +265,7 @@ Err_Handler:
     End Sub
 
 
-    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem5.Click
         Dim Retval As Boolean
         Dim rsTemp As ADODB.Recordset
         Dim PortData, log As DataSet
@@ -285,7 +285,7 @@ Err_Handler:
             index = dgdHBL.CurrentRow.Index
             vitri = index
             If index >= 0 Then
-                If mStatus = "Normal" And Not Retval And Checkreuslt And UserRightForm.UserRight("frmService", "View") Then
+                If mStatus = "Normal" And UserRightForm.UserRight("frmService", "View") Then
                     mServiceClientID = dgdHBL.Item("ServiceClientID", index).Value.ToString
 
 

@@ -1,0 +1,25 @@
+Imports System.Reflection
+Imports DALNOREL
+
+''' <summary>Every form of the program can be created and shown, as the program does when it opens one.</summary>
+Public Class FormsTests
+    <Fact>
+    Public Sub EveryFormOpens()
+        Assert.True(Login())
+        Dim failed As New List(Of String)
+        For Each t In GetType(frmMain).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso Not x.IsAbstract).OrderBy(Function(x) x.Name)
+            If t Is GetType(frmMain) Then Continue For
+            Try
+                Dim f As Form = Nothing
+                Answer(Sub()
+                           f = CType(Activator.CreateInstance(t), Form)
+                           f.Show()
+                       End Sub)
+                Answer(Sub() f.Close())
+            Catch ex As Exception
+                failed.Add(t.Name & ": " & If(ex.InnerException, ex).Message)
+            End Try
+        Next
+        Assert.Empty(failed)
+    End Sub
+End Class
