@@ -45,7 +45,7 @@ CREATE TABLE billofladingib (
   VoyAge nvarchar(255), shippingline nvarchar(255))
 GO
 CREATE TABLE billonline (
-  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), editid uniqueidentifier, userupdate nvarchar(128))
+  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), editid uniqueidentifier, userupdate nvarchar(128) DEFAULT (USER_NAME()))
 GO
 CREATE TABLE BL_Clause (
   BL_ClauseID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()))
@@ -166,7 +166,7 @@ CREATE TABLE Consignee (
   Consignee_Id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, ATTN nvarchar(255),
   Consignee_1 nvarchar(max), Consignee_2 nvarchar(max), Consignee_3 nvarchar(max), Consignee_4 nvarchar(max),
   Consignee_5 nvarchar(max), Consignee_6 nvarchar(max), Consignee_Code nvarchar(255), continued bit DEFAULT 1,
-  Editable bit DEFAULT 1, Email nvarchar(255), remarks nvarchar(max), tax float,
+  Editable bit DEFAULT 1, Email nvarchar(255), remarks nvarchar(max), tax nvarchar(255),
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), Website nvarchar(255))
 GO
 CREATE TABLE Container (
@@ -322,7 +322,7 @@ CREATE TABLE DEMBILL (
   blib_no nvarchar(255), continued bit DEFAULT 1, DeMurrageDate nvarchar(255))
 GO
 CREATE TABLE Department (
-  DepartmentId nvarchar(50) NOT NULL PRIMARY KEY, Name nvarchar(255))
+  Code nvarchar(50) NOT NULL PRIMARY KEY, Name nvarchar(255))
 GO
 CREATE TABLE ETASchedule (
   continued bit DEFAULT 1, portid uniqueidentifier, SailingScehduleID uniqueidentifier)
@@ -870,7 +870,7 @@ CREATE TABLE Notify (
   cl7 nvarchar(255), cl8 nvarchar(255), cl9 nvarchar(255), continued bit DEFAULT 1, Editable bit DEFAULT 1,
   Email nvarchar(255), notify_1 nvarchar(max), Notify_2 nvarchar(max), Notify_3 nvarchar(max),
   Notify_4 nvarchar(max), Notify_5 nvarchar(max), Notify_6 nvarchar(max), Notify_Code nvarchar(255),
-  remarks nvarchar(max), tax float, updatetime datetime DEFAULT (GETDATE()),
+  remarks nvarchar(max), tax nvarchar(255), updatetime datetime DEFAULT (GETDATE()),
   userid nvarchar(128) DEFAULT (USER_NAME()), Website nvarchar(255))
 GO
 CREATE TABLE [Option] (
@@ -1159,7 +1159,7 @@ CREATE TABLE Shipper (
   Shipper_Id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, ATTN nvarchar(255),
   cnt nvarchar(255), continued bit DEFAULT 1, Editable bit DEFAULT 1, Email nvarchar(255), remarks nvarchar(max),
   shipper_1 nvarchar(max), Shipper_2 nvarchar(max), Shipper_3 nvarchar(max), Shipper_4 nvarchar(max),
-  Shipper_5 nvarchar(max), Shipper_6 nvarchar(max), SHIPPER_Code nvarchar(255), tax float,
+  Shipper_5 nvarchar(max), Shipper_6 nvarchar(max), SHIPPER_Code nvarchar(255), tax nvarchar(255),
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), Website nvarchar(255))
 GO
 CREATE TABLE shippingline (

@@ -1,5 +1,5 @@
 -- DALNOREL first-login rows: administrator dbo with every right, its department and settings, start-up options, currencies.
-INSERT INTO Department (DepartmentId, Name) VALUES (N'Management', N'Management')
+INSERT INTO Department (Code, Name) VALUES (N'Management', N'Management')
 GO
 INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (N'dbo', N'dbo', N'Administrator', N'Management', 0)
 GO
@@ -79,6 +79,24 @@ INSERT INTO FormList (FormId, Name) VALUES (N'mnuQuotation', N'mnuQuotation')
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'smnuOther', N'smnuOther')
 GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmOption', N'frmOption')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmListCustomer', N'frmListCustomer')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmlistQuoctich', N'frmlistQuoctich')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmlistCoquanphathanhthithuc', N'frmlistCoquanphathanhthithuc')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmlistMucdichnhapcanh', N'frmlistMucdichnhapcanh')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightDepartment', N'frmUserRightDepartment')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmUserList', N'frmUserList')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmModify', N'frmModify')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmInputDataEmptyContainerIB', N'frmInputDataEmptyContainerIB')
+GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmchicilonnhanvien', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmCommissionInbound', 1, 1, 1, 1, 1, 1, 1, 0, 1)
@@ -153,6 +171,24 @@ INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecu
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'smnuOther', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmOption', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmListCustomer', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmlistQuoctich', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmlistCoquanphathanhthithuc', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmlistMucdichnhapcanh', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserRightDepartment', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserList', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmModify', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmInputDataEmptyContainerIB', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
 INSERT INTO UserSetting (UserId, ParmId, CParm) VALUES (N'DALNOREL', N'GlobalOption.gRequiredVersion', N'')
 GO
 INSERT INTO [Option] (frmName, Department, OptionCode, optionname, optionvalue, continued) VALUES (N'frmthongbao', N'OB', N'time-thongbao', N'time-thongbao', N'900000', 1)
@@ -164,4 +200,11 @@ GO
 INSERT INTO CURRENCY (currency, exchange, Approve, continued) VALUES (N'USD', 25000, 0, 1)
 GO
 INSERT INTO CURRENCY (currency, exchange, Approve, continued) VALUES (N'VND', 1, 0, 1)
+GO
+-- The list forms keep their last code in a row whose id is all zeros.
+INSERT INTO Shipper (Shipper_Id, SHIPPER_Code, continued) VALUES ('00000000-0000-0000-0000-000000000000', N'0', 0)
+GO
+INSERT INTO Consignee (Consignee_Id, Consignee_Code, continued) VALUES ('00000000-0000-0000-0000-000000000000', N'0', 0)
+GO
+INSERT INTO Notify (Notify_Id, Notify_Code, continued) VALUES ('00000000-0000-0000-0000-000000000000', N'0', 0)
 GO

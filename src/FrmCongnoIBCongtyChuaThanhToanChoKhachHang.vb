@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng nhập › Danh sách công ty chưa thanh toán cho khách hàng),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách công ty chưa thanh toán cho khách hàng (frmMain Payment › Công nợ hàng nhập): the debt list of frmCongnoDanhSach for
+' inbound lines the company owes the customer and has not paid (pricecredit, thanhtoan = 0); its rows open frmViewChitietCongtyChuaThanhToanChoKhachhangVND.
 Public Class FrmCongnoIBCongtyChuaThanhToanChoKhachHang
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet).</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        ShowForm(frmViewChitietCongtyChuaThanhToanChoKhachhangVND, 0, Me)
+    Public Sub New()
+        MyBase.New(True, False, False, Nothing, Function() frmViewChitietCongtyChuaThanhToanChoKhachhangVND)
+        Me.Text = "Danh sách công ty chưa thanh toán cho khách hàng"
     End Sub
 End Class

@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng nhập › Danh sách công ty đã thanh toán cho khách hàng),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách công ty đã thanh toán cho khách hàng (frmMain Payment › Công nợ hàng nhập): the debt list of frmCongnoDanhSach for
+' inbound lines the company owed the customer and has paid (pricecredit, thanhtoan = 1); its rows open frmViewChitietCongtyDaThanhToanChoKhachhang (USD) / frmViewChitietCongtyDaThanhToanChoKhachhangVND (VND).
 Public Class FrmCongnoIBCongtyDaThanhToanChoKhachHang
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet), in VND or USD.</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String, ByVal vnd As Boolean)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        If vnd Then ShowForm(frmViewChitietCongtyDaThanhToanChoKhachhangVND, 0, Me) Else ShowForm(frmViewChitietCongtyDaThanhToanChoKhachhang, 0, Me)
+    Public Sub New()
+        MyBase.New(True, False, True, Function() frmViewChitietCongtyDaThanhToanChoKhachhang, Function() frmViewChitietCongtyDaThanhToanChoKhachhangVND)
+        Me.Text = "Danh sách công ty đã thanh toán cho khách hàng"
     End Sub
 End Class

@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng nhập › Danh sách khách hàng chưa thanh toán),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách khách hàng chưa thanh toán (frmMain Payment › Công nợ hàng nhập): the debt list of frmCongnoDanhSach for
+' inbound lines the customer owes and has not paid (pricedebit, thanhtoan = 0); its rows open frmViewChitietKhachhangChuaThanhToanChoCty.
 Public Class FrmCongnoIBKháchHangChuaThanhToanChoCongTy
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet).</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        ShowForm(frmViewChitietKhachhangChuaThanhToanChoCty, 0, Me)
+    Public Sub New()
+        MyBase.New(True, True, False, Function() frmViewChitietKhachhangChuaThanhToanChoCty, Nothing)
+        Me.Text = "Danh sách khách hàng chưa thanh toán"
     End Sub
 End Class

@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng nhập › Danh sách khách hàng đã thanh toán),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách khách hàng đã thanh toán (frmMain Payment › Công nợ hàng nhập): the debt list of frmCongnoDanhSach for
+' inbound lines the customer owed and has paid (pricedebit, thanhtoan = 1); its rows open frmViewChitietKhachhangDaThanhToanChoCtyVND.
 Public Class FrmCongnoIBKháchHangDaThanhToanChoCongTy
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet).</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        ShowForm(frmViewChitietKhachhangDaThanhToanChoCtyVND, 0, Me)
+    Public Sub New()
+        MyBase.New(True, True, True, Nothing, Function() frmViewChitietKhachhangDaThanhToanChoCtyVND)
+        Me.Text = "Danh sách khách hàng đã thanh toán"
     End Sub
 End Class

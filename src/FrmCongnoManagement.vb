@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng xuất › Danh sách chưa thu tiền (USD)),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách chưa thu tiền (frmMain Payment › Công nợ hàng xuất): the debt list of frmCongnoDanhSach for
+' outbound lines the customer owes and has not paid (pricedebit, thanhtoan = 0); its rows open frmViewChitietKHCTT (USD) / frmViewChitietKHCTTVND (VND).
 Public Class FrmCongnoManagement
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet), in VND or USD.</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String, ByVal vnd As Boolean)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        If vnd Then ShowForm(frmViewChitietKHCTTVND, 0, Me) Else ShowForm(frmViewChitietKHCTT, 0, Me)
+    Public Sub New()
+        MyBase.New(False, True, False, Function() frmViewChitietKHCTT, Function() frmViewChitietKHCTTVND)
+        Me.Text = "Danh sách chưa thu tiền"
     End Sub
 End Class

@@ -538,7 +538,7 @@ ErrorHandler:
         cbosohopdong.Text = dgdterminal.Item("sohopdong", index).Value.ToString
         cbotenphi.Text = dgdterminal.Item("tenphi", index).Value.ToString
         txtgiatienVND.Text = dgdterminal.Item("currencyVND", index).Value.ToString
-        txtgiatienUSD.Text = dgdterminal.Item("currencyuSD", index).Value.ToString
+        txtgiatienUSD.Text = dgdterminal.Item("currencyUSD", index).Value.ToString
         txttigia.Text = dgdterminal.Item("exchange", index).Value.ToString
         txtthoigiandichvu.Text = dgdterminal.Item("timeForService", index).Value.ToString
         Exit Sub

@@ -1,5 +1,13 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Booking Summary Month: frmBookingSummaryExcel for the month of the chosen day.
 Public Class frmBookingSummaryExcelMonth
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "M"
+        Me.Text = "Booking Summary Month"
+        Me.Name = "frmBookingSummaryExcelMonth"
+    End Sub
 End Class

@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Booking Summary Week China: frmBookingSummaryExcel for the days and market chosen (e.g. China), summed by market and customer.
 Public Class frmBookingSummaryExcel_Customize
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "C"
+        GroupKeys = New String() {"Market", "Company"}
+        Me.Text = "Booking Summary Week China"
+        Me.Name = "frmBookingSummaryExcel_Customize"
+    End Sub
 End Class

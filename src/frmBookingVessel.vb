@@ -1,5 +1,15 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Real Container(Vessel): frmRealMTContainer summed by feeder vessel and voyage.
 Public Class frmBookingVessel
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "C"
+        Supplied = True
+        GroupKeys = New String() {"Vessel", "Voyage"}
+        Me.Text = "Real Container(Vessel)"
+        Me.Name = "frmBookingVessel"
+    End Sub
 End Class

@@ -785,7 +785,7 @@ Partial Class frmCongno
         Me.smnuPrint.Name = "smnuPrint"
         Me.smnuPrint.Size = New System.Drawing.Size(41, 20)
         Me.smnuPrint.Text = "Print"
-        Me.smnuPrint.Visible = False
+        Me.smnuPrint.Visible = True
         '
         'PrintOneOnlyToolStripMenuItem
         '
@@ -811,7 +811,7 @@ Partial Class frmCongno
         Me.CreditToolStripMenuItem1.Name = "CreditToolStripMenuItem1"
         Me.CreditToolStripMenuItem1.Size = New System.Drawing.Size(183, 22)
         Me.CreditToolStripMenuItem1.Text = "Debit/Credit (Agent)"
-        Me.CreditToolStripMenuItem1.Visible = False
+        Me.CreditToolStripMenuItem1.Visible = True
         '
         'RefreshToolStripMenuItem
         '

@@ -343,7 +343,7 @@ Err_:
             End If
             Dim doRowCurrent As Integer = Me.dgdContianerOutboundNotify.CurrentRow.Index
             ' The booking ID is stored on this form before the print dialog opens.
-            mContainerOutboundNotifyId = Me.dgdContianerOutboundNotify.Item("ContainerOutBoundNotifyID", doRowCurrent).Value.ToString
+            mContainerOutboundNotifyId = Me.dgdContianerOutboundNotify.Item("ContainerOutBoundNotifyId", doRowCurrent).Value.ToString
             Dim frm As New FrmPrintALLSaleSurcharge()
             frm.ShowDialog()
         Catch ex As Exception

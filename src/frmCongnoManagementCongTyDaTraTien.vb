@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng xuất › Danh sách đã trả tiền),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách đã trả tiền (frmMain Payment › Công nợ hàng xuất): the debt list of frmCongnoDanhSach for
+' outbound lines the company owed and has paid (pricecredit, thanhtoan = 1); its rows open frmViewChitietCongTyDaTraTien (USD) / frmViewChitietCongTyDaTraTienVND (VND).
 Public Class frmCongnoManagementCongTyDaTraTien
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet), in VND or USD.</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String, ByVal vnd As Boolean)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        If vnd Then ShowForm(frmViewChitietCongTyDaTraTienVND, 0, Me) Else ShowForm(frmViewChitietCongTyDaTraTien, 0, Me)
+    Public Sub New()
+        MyBase.New(False, False, True, Function() frmViewChitietCongTyDaTraTien, Function() frmViewChitietCongTyDaTraTienVND)
+        Me.Text = "Danh sách đã trả tiền"
     End Sub
 End Class

@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng xuất › Danh sách đã thu tiền),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách đã thu tiền (frmMain Payment › Công nợ hàng xuất): the debt list of frmCongnoDanhSach for
+' outbound lines the customer owed and has paid (pricedebit, thanhtoan = 1); its rows open frmViewChitietKHDTT (USD) / FrmviewChitietKHDTTvnd (VND).
 Public Class frmCongnoManagementDaTra
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet), in VND or USD.</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String, ByVal vnd As Boolean)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        If vnd Then ShowForm(FrmviewChitietKHDTTvnd, 0, Me) Else ShowForm(frmViewChitietKHDTT, 0, Me)
+    Public Sub New()
+        MyBase.New(False, True, True, Function() frmViewChitietKHDTT, Function() FrmviewChitietKHDTTvnd)
+        Me.Text = "Danh sách đã thu tiền"
     End Sub
 End Class

@@ -1,12 +1,12 @@
-' A form that the code opens or reads and the sources don't hold. A menu reaches it (frmMain Payment › Công nợ hàng xuất › Danh sách chưa trả tiền),
-' so another issue writes it in full; its rows open their detail view through ViewChitiet.
+Option Strict Off
+Option Explicit On
+' Danh sách chưa trả tiền (frmMain Payment › Công nợ hàng xuất): the debt list of frmCongnoDanhSach for
+' outbound lines the company owes and has not paid (pricecredit, thanhtoan = 0); its rows open frmViewChitietCongTyChuaTraTien.
 Public Class frmCongnoManagementKHchuaTraTien
-    Inherits System.Windows.Forms.Form
+    Inherits frmCongnoDanhSach
 
-    ''' <summary>Shows the detail of debt line blId (gBl_IdChitiet) of agencyName (gAgencyNameChitiet).</summary>
-    Friend Sub ViewChitiet(ByVal blId As String, ByVal agencyName As String)
-        gBl_IdChitiet = blId
-        gAgencyNameChitiet = agencyName
-        ShowForm(frmViewChitietCongTyChuaTraTien, 0, Me)
+    Public Sub New()
+        MyBase.New(False, False, False, Function() frmViewChitietCongTyChuaTraTien, Nothing)
+        Me.Text = "Danh sách chưa trả tiền"
     End Sub
 End Class

@@ -1233,6 +1233,8 @@ Partial Class frmContainerOutBoundNotify
         Me.dgdSplitContainer.Columns.Add(Me.UpdatetimeOrder)
         Me.dgdSplitContainer.Location = New System.Drawing.Point(10, 285)
         Me.dgdSplitContainer.Name = "dgdSplitContainer"
+        Me.dgdSplitContainer.AllowUserToAddRows = False
+        Me.dgdSplitContainer.AllowUserToDeleteRows = False
         Me.dgdSplitContainer.Size = New System.Drawing.Size(920, 150)
         '
         'BookingNoOrder

@@ -17,7 +17,7 @@ Partial Class frmContainerOutBoundNotify
         Me.mnubookingwaiting.Name = "mnubookingwaiting"
         Me.mnubookingwaiting.Size = New System.Drawing.Size(232, 22)
         Me.mnubookingwaiting.Text = "Booking Waiting"
-        Me.mnubookingwaiting.Visible = False
+        Me.mnubookingwaiting.Visible = True
         '
         'smnuBookingEDIFormat
         '
@@ -25,7 +25,7 @@ Partial Class frmContainerOutBoundNotify
         Me.smnuBookingEDIFormat.Name = "smnuBookingEDIFormat"
         Me.smnuBookingEDIFormat.Size = New System.Drawing.Size(232, 22)
         Me.smnuBookingEDIFormat.Text = "Booking EDI Format"
-        Me.smnuBookingEDIFormat.Visible = False
+        Me.smnuBookingEDIFormat.Visible = True
         '
         'smnuExportExcel
         '
@@ -70,7 +70,7 @@ Partial Class frmContainerOutBoundNotify
         Me.RealMTContToolStripMenuItem.Name = "RealMTContToolStripMenuItem"
         Me.RealMTContToolStripMenuItem.Size = New System.Drawing.Size(94, 20)
         Me.RealMTContToolStripMenuItem.Text = "Real MT Cont."
-        Me.RealMTContToolStripMenuItem.Visible = False
+        Me.RealMTContToolStripMenuItem.Visible = True
         '
         'smnuRefesh
         '
@@ -92,7 +92,7 @@ Partial Class frmContainerOutBoundNotify
         Me.mnuRealContainerVessel.Name = "mnuRealContainerVessel"
         Me.mnuRealContainerVessel.Size = New System.Drawing.Size(136, 20)
         Me.mnuRealContainerVessel.Text = "Real Container(Vessel)"
-        Me.mnuRealContainerVessel.Visible = False
+        Me.mnuRealContainerVessel.Visible = True
         '
         'cmdFind
         '

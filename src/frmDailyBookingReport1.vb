@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Booking Daily List Of Containers: frmBookingSummaryExcel listing each booking of the chosen day with its containers.
 Public Class frmDailyBookingReport1
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "D"
+        GroupKeys = New String() {}
+        Me.Text = "Booking Daily List Of Containers"
+        Me.Name = "frmDailyBookingReport1"
+    End Sub
 End Class

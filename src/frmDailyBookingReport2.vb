@@ -1,5 +1,13 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Booking Market Daily: frmBookingSummaryExcel for the chosen day, summed by market.
 Public Class frmDailyBookingReport2
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "D"
+        Me.Text = "Booking Market Daily"
+        Me.Name = "frmDailyBookingReport2"
+    End Sub
 End Class

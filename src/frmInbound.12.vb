@@ -89,7 +89,7 @@ Partial Public Class frmInbound
                 If DrSelect >= 0 Then
                     ' The id reaches the history form through gViewHistory, so it must be set
                     ' before Show.
-                    gViewHistory = dgdHBL.Item("BLoB_ID", DrSelect).Value.ToString
+                    gViewHistory = dgdHBL.Item("BLIB_ID", DrSelect).Value.ToString
                     Call frmViewHistory.Show()
                 End If
 

@@ -404,7 +404,7 @@ Partial Public Class frmInbound
 
     Private Sub PICHinh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PICHinh.Click
         Try
-            gHinh = dgdHinh.Item("file_path", dgdHinh.CurrentRow.Index).Value.ToString()
+            gHinh = dgdHinh.Item("File_path", dgdHinh.CurrentRow.Index).Value.ToString()
             frmHinh.Show()
         Catch ex As Exception ' no current picture row: nothing to show
         End Try

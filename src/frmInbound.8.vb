@@ -235,7 +235,7 @@ Partial Public Class frmInbound
             Dim iRowIndex As Integer = dgdHBL.CurrentRow.Index()
 
 
-            gInboundID = dgdHBL("BLib_ID", iRowIndex).Value.ToString()
+            gInboundID = dgdHBL("BLIB_ID", iRowIndex).Value.ToString()
 
             Dim ds As DataSet
             ds = New DataSet
@@ -275,7 +275,7 @@ PROC_ERR:
             Dim iRowIndex As Integer = dgdHBL.CurrentRow.Index()
 
 
-            gInboundID = dgdHBL("BLib_ID", iRowIndex).Value.ToString()
+            gInboundID = dgdHBL("BLIB_ID", iRowIndex).Value.ToString()
             Dim ds As DataSet
             ds = New DataSet
             Dim strSQL As String

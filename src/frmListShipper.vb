@@ -489,7 +489,7 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
         If oTable.Rows.Count > 0 Then
-            dgdShipper.Columns("Shipper_Code").ToolTipText = "Hiện có:" & dgdShipper.RowCount & " shippers."
+            dgdShipper.Columns("SHIPPER_Code").ToolTipText = "Hiện có:" & dgdShipper.RowCount & " shippers."
         End If
         If dgdShipper.RowCount = 0 Then
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)

@@ -236,7 +236,7 @@ Partial Public Class frmLogistics
             QueryHinhanh()
             dgdThemhinh.Enabled = True
             cmdOKHinh.Enabled = False
-            ButtonX2.Enabled = False
+            ButtonX1.Enabled = False
             mStatusHinh = "Normal"
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
@@ -263,7 +263,7 @@ Partial Public Class frmLogistics
 
     Private Sub PICHinh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PICHinh.Click
         Try
-            gHinh = dgdHinh.Item("file_path", dgdHinh.CurrentRow.Index).Value.ToString()
+            gHinh = dgdHinh.Item("File_path", dgdHinh.CurrentRow.Index).Value.ToString()
             frmHinh.Show()
         Catch ex As Exception ' no current picture row: nothing to show
         End Try

@@ -656,7 +656,7 @@ Partial Class frmLogistics
         Me.DOToolStripMenuItem.Name = "DOToolStripMenuItem"
         Me.DOToolStripMenuItem.Size = New System.Drawing.Size(186, 22)
         Me.DOToolStripMenuItem.Text = "Bill AIR Original"
-        Me.DOToolStripMenuItem.Visible = False
+        Me.DOToolStripMenuItem.Visible = True
         '
         'BillContructionToolStripMenuItem
         '

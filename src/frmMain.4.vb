@@ -147,7 +147,7 @@ ErrorHandler:
 
             ' Every other open form is closed before the session row is updated and the globals
             ' are cleared.
-            For Each f As Form In My.Application.OpenForms
+            For Each f As Form In My.Application.OpenForms.Cast(Of Form).ToList()
                 If f.Name <> "frmMain" Then
                     f.Close()
                 End If

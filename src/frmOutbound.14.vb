@@ -46,7 +46,10 @@ Partial Public Class frmOutbound
             Next
             sql &= ", GETDATE())"
         Else
-            copyHistory("visa_debitcredit", "debitcreditid", id, "history")
+            Try
+                copyHistory("visa_debitcredit", "debitcreditid", id, "history")
+            Catch ex As Exception ' a failed history copy does not stop the save
+            End Try
             sql = "update visa_debitcredit set dateupdate = GETDATE()"
             For i As Integer = 0 To cols.Length - 1
                 sql &= ", " & cols(i) & " = @p" & (i + 3)
@@ -195,7 +198,7 @@ Partial Public Class frmOutbound
             Exit Sub
         End If
         Try
-            ExecParams("update visa_debitcredit set approve = case when approve = 1 then 0 else 1 end where debitcreditid = @p0", dgdCreditGrid.Item("debitcreditid_credit", e.RowIndex).Value.ToString)
+            ExecParams("update visa_debitcredit set approve = case when approve = 1 then 0 else 1 end where debitcreditid = @p0", GuidOrNull(dgdCreditGrid.Item("debitcreditid_credit", e.RowIndex).Value.ToString))
             QueryCredit()
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
@@ -393,7 +396,7 @@ Partial Public Class frmOutbound
             For Each row As DataGridViewRow In dgdtheodoi.SelectedRows
                 If ConfirmMessage(True, "Delete the Theo dõi : " & row.Cells("items").Value.ToString) = 1 Then
                     copyHistory("theodoilohang", "theodoilohangid", row.Cells("theodoilohangID").Value.ToString, "history")
-                    ExecParams("delete from theodoilohang where theodoilohangid = @p0", row.Cells("theodoilohangID").Value.ToString)
+                    ExecParams("delete from theodoilohang where theodoilohangid = @p0", GuidOrNull(row.Cells("theodoilohangID").Value.ToString))
                 End If
             Next
             Querytheodoi()
@@ -405,14 +408,17 @@ Partial Public Class frmOutbound
     ''' <summary>Saves the follow-up line of the current service (theodoilohang.outboundid holds the service id).</summary>
     Private Sub cmdoktheodoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdoktheodoi.Click
         Try
-            Dim vals() As Object = {cboitems.Text, txtRemarks_theodoi.Text, txtTimer.Text, txtValidUser.Text, txtngaychungtu.Text, txtbangoc.Text, chkinTheodoi.Checked, strUserId}
+            Dim vals() As Object = {cboitems.Text, txtRemarks_theodoi.Text, txtTimer.Text, txtValidUser.Text, txtngaychungtu.Text, txtbangoc.Text, chkinTheodoi.Checked.ToString, strUserId}
             If mStatusTheodoi = "Add" Then
                 ExecParams("insert into theodoilohang (theodoilohangid, outboundid, items, remarks, timer, validUser, ngaychungtu, bangoc, intheodoi, userupdate, dateupdate) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, GETDATE())", _
-                    Guid.NewGuid, mServiceClientID, vals(0), vals(1), vals(2), vals(3), vals(4), vals(5), vals(6), vals(7))
+                    Guid.NewGuid, GuidOrNull(mServiceClientID), vals(0), vals(1), vals(2), vals(3), vals(4), vals(5), vals(6), vals(7))
             ElseIf mStatusTheodoi = "Edit" Then
-                copyHistory("theodoilohang", "theodoilohangid", mTheodoiid, "history")
+                Try
+                    copyHistory("theodoilohang", "theodoilohangid", mTheodoiid, "history")
+                Catch ex As Exception
+                End Try
                 ExecParams("update theodoilohang set items = @p1, remarks = @p2, timer = @p3, validUser = @p4, ngaychungtu = @p5, bangoc = @p6, intheodoi = @p7, userupdate = @p8, dateupdate = GETDATE() where theodoilohangid = @p0", _
-                    mTheodoiid, vals(0), vals(1), vals(2), vals(3), vals(4), vals(5), vals(6), vals(7))
+                    GuidOrNull(mTheodoiid), vals(0), vals(1), vals(2), vals(3), vals(4), vals(5), vals(6), vals(7))
             End If
             cmdcanceltheodoi_Click(sender, e)
             Querytheodoi()

@@ -1157,7 +1157,7 @@ Partial Class frmOutbound
         Me.PICHinh.Size = New System.Drawing.Size(33, 333)
         Me.PICHinh.TabIndex = 25
         Me.PICHinh.TabStop = False
-        Me.PICHinh.Visible = False
+        Me.PICHinh.Visible = True
         '
         'dgdHinh
         '

@@ -10,7 +10,7 @@ Partial Public Class frmOutbound
             Dim i As Integer = dgdHinh.CurrentRow.Index
             ' gHinh must hold the path before frmHinh is shown. If no row is current, the error is
             ' swallowed and no form opens.
-            gHinh = dgdHinh.Item("file_path", i).Value.ToString()
+            gHinh = dgdHinh.Item("File_path", i).Value.ToString()
 
             frmHinh.Show()
 

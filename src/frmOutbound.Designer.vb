@@ -970,7 +970,7 @@ Partial Class frmOutbound
         '
         Me.serviceClientID.DataPropertyName = "serviceClientID"
         Me.serviceClientID.HeaderText = "serviceClientID"
-        Me.serviceClientID.Name = "serviceClientID"
+        Me.serviceClientID.Name = "ServiceClientID"
         Me.serviceClientID.Visible = False
         '
         'clientID
@@ -984,7 +984,7 @@ Partial Class frmOutbound
         '
         Me.serviceID.DataPropertyName = "serviceID"
         Me.serviceID.HeaderText = "serviceID"
-        Me.serviceID.Name = "serviceID"
+        Me.serviceID.Name = "ServiceID"
         Me.serviceID.Visible = False
         '
         'contractid

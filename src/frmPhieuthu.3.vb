@@ -529,9 +529,9 @@ ErrorHandler:
         InsertAutoNumberToGrid(Me.dgdTaxInvoice)
         If Me.dgdTaxInvoice.RowCount > 0 Then
             For i = 0 To Me.dgdTaxInvoice.RowCount - 1
-                If UCase(Me.dgdTaxInvoice.Item("currency", i).Value.ToString) = "VND" Then
+                If UCase(Me.dgdTaxInvoice.Item("Currency", i).Value.ToString) = "VND" Then
                     vnd = vnd + CDbl(Me.dgdTaxInvoice.Item("sotien", i).Value)
-                ElseIf UCase(Me.dgdTaxInvoice.Item("currency", i).Value.ToString) = "USD" Then
+                ElseIf UCase(Me.dgdTaxInvoice.Item("Currency", i).Value.ToString) = "USD" Then
                     kn = kn + CDbl(Me.dgdTaxInvoice.Item("sotien", i).Value)
                 End If
             Next

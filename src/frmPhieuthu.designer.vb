@@ -1133,7 +1133,7 @@ Partial Class frmPhieuthu
         Me.ReviewToolStripMenuItem.Name = "ReviewToolStripMenuItem"
         Me.ReviewToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
         Me.ReviewToolStripMenuItem.Text = "Review"
-        Me.ReviewToolStripMenuItem.Visible = False
+        Me.ReviewToolStripMenuItem.Visible = True
         '
         'StaticiToolStripMenuItem
         '

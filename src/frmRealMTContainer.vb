@@ -1,5 +1,15 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Real MT Cont.: the empty containers really supplied, i.e. the supply orders ([Order]) of the days chosen, summed by booking.
 Public Class frmRealMTContainer
-    Inherits System.Windows.Forms.Form
+    Inherits frmBookingSummaryExcel
+
+    Public Sub New()
+        MyBase.New()
+        Period = "C"
+        Supplied = True
+        GroupKeys = New String() {"BookingNo", "Company"}
+        Me.Text = "Real MT Cont."
+        Me.Name = "frmRealMTContainer"
+    End Sub
 End Class

@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Report Booking Summary Feeder: the bookings of frmReportDailyBookingReport summed by feeder vessel and voyage.
 Public Class frmReportBookingSummary
-    Inherits System.Windows.Forms.Form
+    Inherits frmReportDailyBookingReport
+
+    Public Sub New()
+        MyBase.New()
+        GroupKeys = New String() {"Vessel", "Voyage"}
+        RptName = "ReportBookingSummary"
+        Me.Text = "Report Booking Summary Feeder"
+        Me.Name = "frmReportBookingSummary"
+    End Sub
 End Class

@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Report Booking Summary Mother: frmReportBookingSummary by mother vessel (MotherSailingSchedule) and voyage.
 Public Class frmReportBookingSummary_Mother
-    Inherits System.Windows.Forms.Form
+    Inherits frmReportBookingSummary
+
+    Public Sub New()
+        MyBase.New()
+        Mother = True
+        RptName = "ReportBookingSummary_Mother"
+        Me.Text = "Report Booking Summary Mother"
+        Me.Name = "frmReportBookingSummary_Mother"
+    End Sub
 End Class

@@ -5,7 +5,7 @@ Option Explicit On
 ' chosen), in VND, printed through ReportCredit.rpt like frmReportDebitOut; Save to SOA keeps the total
 ' in soa as a credit.
 Public Class frmReportCreditOut
-    ''' <summary>When 1, the report uses the global margins gTopM, gBottomM, gLeftM and gRightM.</summary>
+    ''' <summary>When 1, the report uses the global margins gTopM, gBottomM, gLeftM and gRightM; so it does once Format > Page Format > Margins has set any of them.</summary>
     Public flag As Integer
     ''' <summary>Values carried from the last report build to the SOA save.</summary>
     Private sochungtu, ngay, customerid, CUR As String
@@ -75,7 +75,7 @@ Public Class frmReportCreditOut
             ' Bank account text chosen in cbotk.
             SetText(cryRpt, "txttaikhoan", getOptionValue("debit", "debit", "debit", cbotk.Text, "C"))
 
-            If flag = 1 Then
+            If flag = 1 Or gTopM <> 0 Or gBottomM <> 0 Or gLeftM <> 0 Or gRightM <> 0 Then
                 Dim objPageMargins As Object = cryRpt.PrintOptions.PageMargins
                 objPageMargins.topMargin = gTopM
                 objPageMargins.bottomMargin = gBottomM

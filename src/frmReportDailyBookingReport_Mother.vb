@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Daily Booking Report Mother: frmReportDailyBookingReport with the mother vessel (MotherSailingSchedule) of each booking.
 Public Class frmReportDailyBookingReport_Mother
-    Inherits System.Windows.Forms.Form
+    Inherits frmReportDailyBookingReport
+
+    Public Sub New()
+        MyBase.New()
+        Mother = True
+        RptName = "ReportDailyBookingReport_Mother"
+        Me.Text = "Daily Booking Report Mother"
+        Me.Name = "frmReportDailyBookingReport_Mother"
+    End Sub
 End Class

@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Report Daily (any user logged in): the bookings of frmReportDailyBookingReport summed by customer.
 Public Class frmRptBooking
-    Inherits System.Windows.Forms.Form
+    Inherits frmReportDailyBookingReport
+
+    Public Sub New()
+        MyBase.New()
+        GroupKeys = New String() {"Company"}
+        RptName = "ReportBookingDaily"
+        Me.Text = "Report Daily"
+        Me.Name = "frmRptBooking"
+    End Sub
 End Class

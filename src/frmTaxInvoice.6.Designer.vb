@@ -391,6 +391,8 @@ Partial Class frmTaxInvoice
         Me.dgdTaxInvoice.Columns.Add(Me.UpdateTime)
         Me.dgdTaxInvoice.Location = New System.Drawing.Point(10, 60)
         Me.dgdTaxInvoice.Name = "dgdTaxInvoice"
+        Me.dgdTaxInvoice.AllowUserToAddRows = False
+        Me.dgdTaxInvoice.AllowUserToDeleteRows = False
         Me.dgdTaxInvoice.Size = New System.Drawing.Size(1080, 250)
         Me.dgdTaxInvoice.ContextMenuStrip = Me.ContextMenuStrip1
         '
@@ -452,7 +454,7 @@ Partial Class frmTaxInvoice
         '
         Me.Details.HeaderText = "Details"
         Me.Details.DataPropertyName = "Details"
-        Me.Details.Name = "Details"
+        Me.Details.Name = "details"
         '
         'Exchange
         '
@@ -524,7 +526,7 @@ Partial Class frmTaxInvoice
         '
         Me.Huy.HeaderText = "Huy"
         Me.Huy.DataPropertyName = "Huy"
-        Me.Huy.Name = "Huy"
+        Me.Huy.Name = "huy"
         '
         'Lydohuy
         '
@@ -1178,6 +1180,8 @@ Partial Class frmTaxInvoice
         Me.dgdCus.Columns.Add(Me.Notedebit)
         Me.dgdCus.Location = New System.Drawing.Point(10, 384)
         Me.dgdCus.Name = "dgdCus"
+        Me.dgdCus.AllowUserToAddRows = False
+        Me.dgdCus.AllowUserToDeleteRows = False
         Me.dgdCus.Size = New System.Drawing.Size(1260, 150)
         '
         'CheckPrint
@@ -1421,6 +1425,8 @@ Partial Class frmTaxInvoice
         Me.dgdCus1.Columns.Add(Me.Notedebit1)
         Me.dgdCus1.Location = New System.Drawing.Point(10, 137)
         Me.dgdCus1.Name = "dgdCus1"
+        Me.dgdCus1.AllowUserToAddRows = False
+        Me.dgdCus1.AllowUserToDeleteRows = False
         Me.dgdCus1.Size = New System.Drawing.Size(600, 150)
         '
         'sohoadon

@@ -1,5 +1,10 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Báo cáo công nợ hãng tàu (Prepaid) (frmCongno › Thống kê (Excel) › Báo cáo Công nợ Hãng tàu › Prepaid): the debts of CongnoHT (the company to the shipping line) that are not collect, through frmThongkeExcel.
 Public Class frmThongkeCongNo
-    Inherits System.Windows.Forms.Form
+    Inherits frmThongkeExcel
+
+    Public Sub New()
+        MyBase.New("Báo cáo công nợ hãng tàu (Prepaid)", "CongnoHT", False)
+    End Sub
 End Class

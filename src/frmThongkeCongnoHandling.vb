@@ -1,5 +1,10 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Báo cáo công nợ Handling (frmCongno › Thống kê (Excel) › Báo cáo Công nợ Handling): the debts of congnohandling (handling fees), through frmThongkeExcel.
 Public Class frmThongkeCongnoHandling
-    Inherits System.Windows.Forms.Form
+    Inherits frmThongkeExcel
+
+    Public Sub New()
+        MyBase.New("Báo cáo công nợ Handling", "congnohandling", Nothing)
+    End Sub
 End Class

@@ -16,7 +16,7 @@ Public Class frmUserList
         SetDefaultGrid(dgdList, mbkColor, mcbkColor, mcfrColor, msbkColor, msfrColor, mAlign, mFont)
         LoadComboFind(cboFind, dgdList)
         cboFind.SelectedIndex = 0
-        loadDataToObject(cboDepartment, "SELECT DepartmentId, Name FROM Department ORDER BY Name", "DepartmentId", "Name")
+        loadDataToObject(cboDepartment, "SELECT Code, Name FROM Department ORDER BY Name", "Code", "Name")
         QueryList()
         Exit Sub
 ErrHandler:
@@ -91,7 +91,7 @@ ErrHandler:
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         On Error GoTo ErrHandler
         Dim location As Integer = 0
-        ' The department code (Department.DepartmentId); a code typed that is not in the list is kept as typed.
+        ' The department code (Department.Code); a code typed that is not in the list is kept as typed.
         Dim department As String = FindValueID(cboDepartment, cboDepartment.Text)
         If department = "" Then department = cboDepartment.Text.Trim
         If txtUsr.Text.Trim = "" Then

@@ -20,7 +20,7 @@ Public Class frmUserRightDepartment
         LoadComboFind(cboFind, dgdList)
         cboFind.SelectedIndex = 0
         loadDataToObject(cboUser, "SELECT Usr, Usr + ' - ' + ISNULL(Name, '') AS UsrName FROM UserList ORDER BY Usr", "Usr", "UsrName")
-        loadDataToObject(cboDepartment, "SELECT DepartmentId, Name FROM Department ORDER BY Name", "DepartmentId", "Name")
+        loadDataToObject(cboDepartment, "SELECT Code, Name FROM Department ORDER BY Name", "Code", "Name")
         QueryList()
         Exit Sub
 ErrHandler:

@@ -1,5 +1,14 @@
-' A form that the code opens or reads and the sources don't hold. Only code that no menu reaches names it
-' (README: Parts left out), so it holds only the members its callers use.
+Option Strict Off
+Option Explicit On
+' Booking (US): frmReportDailyBookingReport for the bookings of market US (name or code; another market can be chosen).
 Public Class frmbookingEWDailyReport
-    Inherits System.Windows.Forms.Form
+    Inherits frmReportDailyBookingReport
+
+    Public Sub New()
+        MyBase.New()
+        MarketPreset = "US"
+        RptName = "ReportBookingEWDaily"
+        Me.Text = "Booking (US)"
+        Me.Name = "frmbookingEWDailyReport"
+    End Sub
 End Class

@@ -125,6 +125,7 @@ Partial Class frmreportOutbound
         '
         Me.dtpFromETD.Location = New System.Drawing.Point(75, 42)
         Me.dtpFromETD.Name = "dtpFromETD"
+        Me.dtpFromETD.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtpFromETD.Size = New System.Drawing.Size(110, 20)
         '
         'Label4
@@ -138,6 +139,7 @@ Partial Class frmreportOutbound
         '
         Me.dtpToETD.Location = New System.Drawing.Point(250, 42)
         Me.dtpToETD.Name = "dtpToETD"
+        Me.dtpToETD.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtpToETD.Size = New System.Drawing.Size(110, 20)
         '
         'cmdOk

@@ -11,6 +11,8 @@ Public Module TestHost
 
     ''' <summary>tests/run starts the SQL Server stand-in and names its port in DALNOREL_SQL_PORT.</summary>
     Public Sub StartServer()
+        ' As the program does at start (My.Application's Startup).
+        MatchColumnNamesInAnyCase()
         Port = CInt(Environment.GetEnvironmentVariable("DALNOREL_SQL_PORT"))
         For i = 1 To 300
             Try
@@ -42,13 +44,14 @@ Public Module TestHost
 
     ''' <summary>
     ''' Calls action while a timer closes each message box it opens (with OK or its default button)
-    ''' and records its text in Messages; modal forms other than message boxes are closed too.
+    ''' and records its text in Messages; modal forms other than message boxes are closed too,
+    ''' unless reply, given, answers the form itself and returns True.
     ''' </summary>
-    Public Sub Answer(Optional action As Action = Nothing)
+    Public Sub Answer(Optional action As Action = Nothing, Optional reply As Func(Of Form, Boolean) = Nothing)
         Dim t As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.Modal Then
+                                   If f.Modal AndAlso Not (reply IsNot Nothing AndAlso reply(f)) Then
                                        Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                        Messages.Add(f.Text & ": " & If(text IsNot Nothing, text.GetValue(f), ""))
                                        f.Close()

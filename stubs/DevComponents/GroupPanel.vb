@@ -1,5 +1,6 @@
 ' Stand-in for DevComponents.DotNetBar.Controls.GroupPanel (DotNetBar's titled group panel): a Panel that
-' draws its Text as a title and a border; CanvasColor, ColorSchemeStyle and Style are kept.
+' draws its Text as a title and a border; CanvasColor, ColorSchemeStyle and Style are kept. The designers
+' place the children from the top of the area below the title, so they are moved down by its height.
 Namespace DevComponents.DotNetBar.Controls
     Public Class GroupPanel
         Inherits Panel
@@ -8,8 +9,20 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property CanvasColor As Color = SystemColors.Control
         Public Property ColorSchemeStyle As eDotNetBarStyle
 
+        Private mTitleShown As Boolean
+
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw, True)
+        End Sub
+
+        ' Once, when the form is first shown (its designer has placed every child by then).
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If mTitleShown OrElse Text = "" Then Return
+            mTitleShown = True
+            For Each c As Control In Controls
+                c.Top += Font.Height + 2
+            Next
         End Sub
 
         Public Overrides Property Text As String
