@@ -256,10 +256,10 @@ Public Class MenuScreenTests
     <Fact>
     Public Sub MarginsSetAreTheOnesTheCreditNotePrintUses()
         Dim u = Unique()
-        Dim o = OpenJob(u)
         Dim mg = OpenByMenu(Of frmReportMargins)(Function(m) m.mnuReportMargins)
         mg.nudTop.Value = 300 : mg.nudBottom.Value = 200 : mg.nudLeft.Value = 150 : mg.nudRight.Value = 100
         Click(mg.cmdOK)
+        Dim o = OpenJob(u)
         Click(o.CreditToolStripMenuItem1)
         Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         OnModal(Of frmReportCreditOut)(o.Button12, Sub(f) r = f.CrystalReportViewer1.ReportSource)

@@ -38,11 +38,10 @@ Public Class ScreenTests
 
     ''' <summary>A customer and a booking of it with its bill of lading, as frmCongno's list joins them.</summary>
     Private Shared Sub AddBooking(u As String)
-        Dim customer = Guid.NewGuid, booking = Guid.NewGuid
-        Dim sql = "INSERT INTO customer (customer_id, company, address, continued) VALUES ('" & customer.ToString & "', 'Company " & u & "', 'Street " & u & "', 1);" &
-                  "INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, fileno, Customer_ID, Continued, Editable, Approve) VALUES ('" & booking.ToString & "', 'F" & u & "', '" & customer.ToString & "', 1, 1, 0);" &
-                  "INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId, continued) VALUES (NEWID(), 'BL" & u & "', '" & booking.ToString & "', 1)"
-        Scalar(sql)
+        Dim customer = Guid.NewGuid.ToString, booking = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, address, continued) VALUES (@p0, @p1, @p2, 1)", customer, "Company " & u, "Street " & u)
+        ExecParams("INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, fileno, Customer_ID, Continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", booking, "F" & u, customer)
+        ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "BL" & u, booking)
     End Sub
 
     <Fact>
@@ -82,7 +81,7 @@ Public Class ScreenTests
     Public Sub TaxInvoiceListsAnInvoiceAndOpensItsPrintForms()
         Dim u = Unique()
         Login()
-        Scalar("INSERT INTO taxinvoice (taxinvoiceid, serialno, invoiceno, billnumber, dateinvoice, continued, huy) VALUES (NEWID(), 'S" & u & "', 'I" & u & "', 'B" & u & "', '12/14/2026', 1, 0)")
+        ExecParams("INSERT INTO taxinvoice (taxinvoiceid, serialno, invoiceno, billnumber, dateinvoice, continued, huy) VALUES (@p0, @p1, @p2, @p3, '12/14/2026', 1, 0)", Guid.NewGuid.ToString, "S" & u, "I" & u, "B" & u)
         Dim f = OpenByMenu(Of frmTaxInvoice)("TaxInvoiceToolStripMenuItem")
         Assert.True(f.MenuStrip.Items.Count > 10)
         Messages.Clear()
@@ -106,10 +105,11 @@ Public Class ScreenTests
     <Fact>
     Public Sub BookingAndReportOutboundOpenWithTheirMenus()
         Dim f = OpenByMenu(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
-        Assert.True(f.MenuStrip.Visible)
-        Assert.True(f.smnuNew.Visible AndAlso f.smnuPrint.Visible AndAlso f.smnuExit.Visible)
+        Dim shown = {f.smnuNew, f.smnuOpen, f.smnuPrint, f.smnuExit}.Where(Function(i) i.Available AndAlso i.Owner Is f.MenuStrip).Select(Function(i) i.Text)
+        Assert.Equal({"New", "Open", "Print", "Exit"}, shown.Select(Function(t) t.Replace("&", "")))
         f.Close()
         Dim r = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        Assert.True(r.Visible)
         Assert.True(r.dgddata.Visible)
         r.Close()
     End Sub

@@ -29,6 +29,12 @@ Public Module TestHost
     ''' <summary>Runs the program's login form for user/password; True when it logged in.</summary>
     Public Function Login(Optional user As String = "dbo", Optional password As String = "dalnorel") As Boolean
         StartServer()
+        ' Each test starts as the program does, with no screen left open by an earlier one.
+        Answer(Sub()
+                   For Each open In Application.OpenForms.Cast(Of Form).ToList
+                       open.Close()
+                   Next
+               End Sub)
         strServer = "127.0.0.1," & Port
         strDatabase = "DALNOREL"
         strUserId = user

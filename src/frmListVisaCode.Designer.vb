@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmlistCoquanphathanhthithuc
+Partial Class frmListVisaCode
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -29,9 +29,9 @@ Partial Class frmlistCoquanphathanhthithuc
         Me.txtFind = New System.Windows.Forms.TextBox
         Me.cmdFind = New System.Windows.Forms.Button
         Me.dgdList = New System.Windows.Forms.DataGridView
-        Me.colvisa_coquanphathanhthithuc = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colId = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colma = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.coltencoquanphathanhthithuc = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colTen = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.fraUpdate = New System.Windows.Forms.GroupBox
         Me.lblMa = New System.Windows.Forms.Label
         Me.txtMa = New System.Windows.Forms.TextBox
@@ -109,7 +109,7 @@ Partial Class frmlistCoquanphathanhthithuc
         '
         'dgdList
         '
-        Me.dgdList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colvisa_coquanphathanhthithuc, Me.colma, Me.coltencoquanphathanhthithuc})
+        Me.dgdList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colId, Me.colma, Me.colTen})
         Me.dgdList.AllowUserToAddRows = False
         Me.dgdList.AllowUserToDeleteRows = False
         Me.dgdList.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -121,24 +121,16 @@ Partial Class frmlistCoquanphathanhthithuc
         Me.dgdList.Name = "dgdList"
         Me.dgdList.TabIndex = 3
         '
-        'colvisa_coquanphathanhthithuc
+        'colId
         '
-        Me.colvisa_coquanphathanhthithuc.DataPropertyName = "visa_coquanphathanhthithuc"
-        Me.colvisa_coquanphathanhthithuc.HeaderText = "Id"
-        Me.colvisa_coquanphathanhthithuc.Visible = False
-        Me.colvisa_coquanphathanhthithuc.Name = "visa_coquanphathanhthithuc"
+        Me.colId.HeaderText = "Id"
+        Me.colId.Visible = False
         '
         'colma
         '
         Me.colma.DataPropertyName = "ma"
         Me.colma.HeaderText = "Mã"
         Me.colma.Name = "ma"
-        '
-        'coltencoquanphathanhthithuc
-        '
-        Me.coltencoquanphathanhthithuc.DataPropertyName = "tencoquanphathanhthithuc"
-        Me.coltencoquanphathanhthithuc.HeaderText = "Tên cơ quan"
-        Me.coltencoquanphathanhthithuc.Name = "tencoquanphathanhthithuc"
         '
         'fraUpdate
         '
@@ -176,7 +168,6 @@ Partial Class frmlistCoquanphathanhthithuc
         '
         Me.lblTen.AutoSize = True
         Me.lblTen.Location = New System.Drawing.Point(348, 24)
-        Me.lblTen.Text = "Tên cơ quan"
         Me.lblTen.Name = "lblTen"
         Me.lblTen.TabIndex = 7
         '
@@ -207,7 +198,7 @@ Partial Class frmlistCoquanphathanhthithuc
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.TabIndex = 10
         '
-        'frmlistCoquanphathanhthithuc
+        'frmListVisaCode
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -219,8 +210,7 @@ Partial Class frmlistCoquanphathanhthithuc
         Me.Controls.Add(Me.cboFind)
         Me.Controls.Add(Me.MenuStrip)
         Me.MainMenuStrip = Me.MenuStrip
-        Me.Name = "frmlistCoquanphathanhthithuc"
-        Me.Text = "Cơ quan phát hành thị thực"
+        Me.Name = "frmListVisaCode"
         CType(Me.dgdList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuStrip.ResumeLayout(False)
         Me.MenuStrip.PerformLayout()
@@ -240,9 +230,9 @@ Partial Class frmlistCoquanphathanhthithuc
     Friend WithEvents txtFind As System.Windows.Forms.TextBox
     Friend WithEvents cmdFind As System.Windows.Forms.Button
     Friend WithEvents dgdList As System.Windows.Forms.DataGridView
-    Friend WithEvents colvisa_coquanphathanhthithuc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colId As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colma As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents coltencoquanphathanhthithuc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colTen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents fraUpdate As System.Windows.Forms.GroupBox
     Friend WithEvents lblMa As System.Windows.Forms.Label
     Friend WithEvents txtMa As System.Windows.Forms.TextBox
