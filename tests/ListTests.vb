@@ -84,9 +84,10 @@ Public Class ListTests
             Next
 
             Dim dir = Path.Combine(Path.GetTempPath(), "Excel")
-            Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir), {})
+            Dim started = Date.Now.AddSeconds(-1)
             Answer(Sub() f.smnuExportExcel.PerformClick())
-            Dim file = Directory.GetFiles(dir).Except(before).Single()
+            ' The stand-in names the shown workbook by the second, so an earlier export may share its name.
+            Dim file = Directory.GetFiles(dir).Where(Function(x) IO.File.GetLastWriteTime(x) >= started).OrderByDescending(Function(x) IO.File.GetLastWriteTime(x)).First()
             Using s = IO.File.OpenRead(file)
                 Dim sheet = NPOI.SS.UserModel.WorkbookFactory.Create(s).GetSheetAt(0)
                 Assert.Equal("Suppliers", sheet.GetRow(0).GetCell(0).StringCellValue)
