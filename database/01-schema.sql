@@ -212,7 +212,7 @@ CREATE TABLE ContainerOutboundNotify (
   notShowDes nvarchar(255), Othertermsconditions nvarchar(255), PackingWay nvarchar(255), Payable_At nvarchar(255),
   payer nvarchar(255), PaymentTerm nvarchar(255), pkgs nvarchar(255), PLACE_OF_BL_ISSUE_NAME nvarchar(255),
   Place_Of_Delivery_CODE nvarchar(255), Place_Of_Delivery_Name nvarchar(255),
-  PLACE_OF_DESTINATION_CODE nvarchar(255), PLACE_OF_DESTINATION_NAME nvarchar(255),
+  PLACE_OF_DESTINATION_CODE nvarchar(255), PLACE_OF_DESTINATION_NAME nvarchar(255) DEFAULT (''),
   PLACE_OF_RECEIPT_CODE nvarchar(255), Place_Of_Receipt_Name nvarchar(255), PlaceOfReceipt nvarchar(255),
   Port_Of_Discharge_CODE nvarchar(255), Port_Of_Discharge_Name nvarchar(255), Port_Of_Loading_Code nvarchar(255),
   PORT_OF_LOADING_ID uniqueidentifier, Port_Of_Loading_Name nvarchar(255), PortOfLoading nvarchar(255),

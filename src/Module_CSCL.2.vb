@@ -9,8 +9,9 @@ Partial Module Module_CSCL
         loadDataToObjectNoClear(combo, strSQL, valueField, displayField)
     End Sub
 
+    ''' <summary>As loadDataToObjectNoClear: its callers clear the list themselves, and some load it twice.</summary>
     Public Sub loadDataToObject_(ByVal combo As Object, ByVal strSQL As String, ByVal valueField As String, ByVal displayField As String)
-        loadDataToObject(combo, strSQL, valueField, displayField)
+        loadDataToObjectNoClear(combo, strSQL, valueField, displayField)
     End Sub
 
     ''' <summary>As loadDataToObject, appending to the items already there.</summary>

@@ -87,6 +87,17 @@ Err:
 Err:
     End Sub
 
+    ''' <summary>Report > Booking ALVARA: prints the current booking in the ALVARA workbook.</summary>
+    Private Sub BookingALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BookingALVARAToolStripMenuItem.Click
+        On Error GoTo Err
+        If dgdContianerOutboundNotify.CurrentRow Is Nothing Then Exit Sub
+        gPrintBookingID = dgdContianerOutboundNotify.Item("ContainerOutBoundNotifyId", dgdContianerOutboundNotify.CurrentRow.Index).Value.ToString
+        VB6.ShowForm(frmPrintBookingALVARA, 0, Me)
+        Exit Sub
+Err:
+        MsgBox(msgErr(Me, Err.Description))
+    End Sub
+
     Private Sub cbosale_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbosale.SelectedIndexChanged
         Try
             If cbosale.Text = "" Then

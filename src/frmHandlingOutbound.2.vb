@@ -198,7 +198,7 @@ ErrorHandler:
     End Sub
     Public Sub QueryBooking()
         On Error GoTo ErrorHandler
-        cbobillmaster.Items.Clear()
+        cboBooking.Items.Clear()
         Dim strValueMember As String
         Dim strDisplayMember As String
         Dim strSQL As String

@@ -348,7 +348,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub InputBillNumberToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InputBillNumberToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InputBillNumberToolStripMenuItem1.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmInputOutbound, 0, Me)
         Exit Sub

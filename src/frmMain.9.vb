@@ -6,6 +6,7 @@ Partial Friend Class frmMain
     Friend WithEvents mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputBillNumberToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, RateDetailsToolStripMenuItem, OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FreightToolStripMenuItem, HandlingComToolStripMenuItem, CôngNợLogisticsToolStripMenuItem, CấnTrừCôngNợNhậpXuấtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -40,41 +41,41 @@ Partial Friend Class frmMain
             FormItem("frmRptDischargeList", "Discharged list", Sub() ShowForm(frmRptDischargeList, 0, Me))})
 
         DocumentToolStripMenuItem1 = NewItem("DocumentToolStripMenuItem1", "Service_Client")
+        InputBillNumberToolStripMenuItem1 = NewItem("InputBillNumberToolStripMenuItem1", "Input Bill Number")
         BookingOrderToolStripMenuItem = NewItem("BookingOrderToolStripMenuItem", "Booking - Ship Order Number")
         HandlingFeeToolStripMenuItem = NewItem("HandlingFeeToolStripMenuItem", "Freight Charges Outbound")
         CommissionToolStripMenuItem1 = NewItem("CommissionToolStripMenuItem1", "Commission Outbound")
         TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem = NewItem("TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem", "Payment Outbound")
         Dim mnuOutbound As ToolStripMenuItem = NewItem("mnuOutbound", "Outbound")
-        mnuOutbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, _
+        mnuOutbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem1, InputBillNumberToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, _
             TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem, _
             FormItem("frmHandlingOutbound", "Freight & Charges (Outbound)", Sub() ShowForm(frmHandlingOutbound, 0, Me)), _
             FormItem("frmChargeDetailsOut", "Charge Details Out", Sub() ShowForm(frmChargeDetailsOut, 0, Me)), _
             FormItem("frmSupplyContainerOrder", "Supply Container Order", Sub() ShowForm(frmSupplyContainerOrder, 0, Me)), _
-            FormItem("frmPrintBookingALVARA", "Print Booking ALVARA", Sub() ShowForm(frmPrintBookingALVARA, 0, Me)), _
             FormItem("frmtracking", "Tracking", Sub() ShowForm(frmtracking, 0, Me)), _
             FormItem("frmGraphOutbound", "Graph Outbound", Sub() ShowForm(frmGraphOutbound, 0, Me)), _
             FormItem("frmreportOutbound", "Report Outbound", Sub() ShowForm(frmreportOutbound, 0, Me)), _
-            FormItem("frmReportDebitOut", "Report Debit Out", Sub() ShowForm(frmReportDebitOut, 0, Me)), _
-            FormItem("frmReportCanTru", "Report Cấn trừ", Sub() ShowForm(frmReportCanTru, 0, Me)), _
-            FormItem("frmPrintOutboundJobprofit", "Job profit", Sub() ShowForm(frmPrintOutboundJobprofit, 0, Me))})
+            BillItem("frmReportDebitOut", "Report Debit Out", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportDebitOut, 0, Me)), _
+            BillItem("frmReportCanTru", "Report Cấn trừ", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportCanTru, 0, Me)), _
+            BillItem("frmPrintOutboundJobprofit", "Job profit", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmPrintOutboundJobprofit, 0, Me))})
         Dim mnuBillOfLading As ToolStripMenuItem = NewItem("mnuBillOfLading", "Bill of Lading")
         mnuBillOfLading.DropDownItems.AddRange(New ToolStripItem() { _
-            FormItem("frmBillDALBEREN", "Bill DALBEREN", Sub() ShowForm(frmBillDALBEREN, 0, Me)), _
-            FormItem("frmBillLORLALIX", "Bill LORLALIX", Sub() ShowForm(frmBillLORLALIX, 0, Me)), _
-            FormItem("frmBillUnited", "Bill United", Sub() ShowForm(frmBillUnited, 0, Me)), _
-            FormItem("frmBillZircon", "Bill Zircon", Sub() ShowForm(frmBillZircon, 0, Me)), _
-            FormItem("frmPrintBillTramsmodal", "Print Bill Tramsmodal", Sub() ShowForm(frmPrintBillTramsmodal, 0, Me)), _
-            FormItem("frmPrintBillTramsmodalCargo", "Print Bill Tramsmodal Cargo", Sub() ShowForm(frmPrintBillTramsmodalCargo, 0, Me)), _
-            FormItem("frmPrintBillUS", "Print Bill US", Sub() ShowForm(frmPrintBillUS, 0, Me)), _
-            FormItem("frmRPTAir", "Bill Air", Sub() ShowForm(frmRPTAir, 0, Me)), _
+            BillItem("frmBillDALBEREN", "Bill DALBEREN", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillDALBEREN, 0, Me)), _
+            BillItem("frmBillLORLALIX", "Bill LORLALIX", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillLORLALIX, 0, Me)), _
+            BillItem("frmBillUnited", "Bill United", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillUnited, 0, Me)), _
+            BillItem("frmBillZircon", "Bill Zircon", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillZircon, 0, Me)), _
+            BillItem("frmPrintBillTramsmodal", "Print Bill Tramsmodal", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodal, 0, Me)), _
+            BillItem("frmPrintBillTramsmodalCargo", "Print Bill Tramsmodal Cargo", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodalCargo, 0, Me)), _
+            BillItem("frmPrintBillUS", "Print Bill US", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillUS, 0, Me)), _
+            BillItem("frmRPTAir", "Bill Air", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRPTAir, 0, Me)), _
             FormItem("frmRptBillAlsazoOriginal", "Bill Alsazo Original", Sub() ShowForm(frmRptBillAlsazoOriginal, 0, Me)), _
-            FormItem("frmRptLORLALIX", "LORLALIX GLOBAL LOG", Sub() ShowForm(frmRptLORLALIX, 0, Me)), _
-            FormItem("frmRptInstructionAMS", "Instruction (AMS)", Sub() ShowForm(frmRptInstructionAMS, 0, Me)), _
-            FormItem("frmRptInstructionDetails", "Instruction (Details)", Sub() ShowForm(frmRptInstructionDetails, 0, Me)), _
-            FormItem("frmRptFreightNoteOutbound_House", "Freight Note", Sub() ShowForm(frmRptFreightNoteOutbound_House, 0, Me)), _
-            FormItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
-            FormItem("frmRptCargoManifest", "Rpt Cargo Manifest", Sub() ShowForm(frmRptCargoManifest, 0, Me)), _
-            FormItem("frmRptExportCargoManiFest", "Report Manifest Outbound", Sub() ShowForm(frmRptExportCargoManiFest, 0, Me)), _
+            BillItem("frmRptLORLALIX", "LORLALIX GLOBAL LOG", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptLORLALIX, 0, Me)), _
+            BillItem("frmRptInstructionAMS", "Instruction (AMS)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionAMS, 0, Me)), _
+            BillItem("frmRptInstructionDetails", "Instruction (Details)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionDetails, 0, Me)), _
+            BillItem("frmRptFreightNoteOutbound_House", "Freight Note", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptFreightNoteOutbound_House, 0, Me)), _
+            BillItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
+            BillItem("frmRptCargoManifest", "Rpt Cargo Manifest", HouseBillSql, AddressOf ChooseManifestBill, Sub() ShowForm(frmRptCargoManifest, 0, Me)), _
+            BillItem("frmRptExportCargoManiFest", "Report Manifest Outbound", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRptExportCargoManiFest, 0, Me)), _
             FormItem("MANIFEST", "MANIFEST", Sub() ShowForm(MANIFEST, 0, Me))})
         mnuOutbound.DropDownItems.Add(mnuBillOfLading)
 
@@ -170,6 +171,66 @@ Partial Friend Class frmMain
     Private Function FormItem(ByVal name As String, ByVal text As String, ByVal open As Action) As ToolStripMenuItem
         FormItem = NewItem(name, text)
         AddHandler FormItem.Click, Sub() OpenForm(open)
+    End Function
+
+    ' The rows a bill print is chosen by, its bill number as @p0: the outbound shipment, the house bill, the master bill.
+    Private Const ShipmentSql As String = "SELECT blob_id FROM outbound WHERE (hblhawb = @p0 OR mblmawb = @p0) AND continued = 1"
+    Private Const HouseBillSql As String = "SELECT blh_id, blh_no FROM billoflading_house WHERE blh_no = @p0 AND continued = 1"
+    Private Const MasterBillSql As String = "SELECT bl_id, BL_NO FROM BillOfLading WHERE BL_NO = @p0 AND continued = 1"
+
+    ''' <summary>
+    ''' A bill print (issue 26): asks for the bill number (the current bill proposed), finds its row by sql,
+    ''' lets choose set the globals the print reads from it and opens the print. A number that matches
+    ''' nothing gets a message; an empty answer (Cancel) does nothing.
+    ''' </summary>
+    Private Function BillItem(ByVal name As String, ByVal text As String, ByVal sql As String, ByVal choose As Func(Of DataRow, Boolean), ByVal open As Action) As ToolStripMenuItem
+        Return FormItem(name, text, Sub()
+                                        Dim billNo As String = UCase(Trim(InputBox("Bill No.", text, gBillOfLadingNumber)))
+                                        If billNo = "" Then Exit Sub
+                                        Dim rows As DataTable = ReadParams(sql, billNo)
+                                        If rows.Rows.Count = 0 Then
+                                            DisplayMessage(True, "Bill No. " & billNo & " not found.", "", MsgBoxStyle.Exclamation)
+                                        ElseIf choose(rows.Rows(0)) Then
+                                            open()
+                                        End If
+                                    End Sub)
+    End Function
+
+    Private Function ChooseShipment(ByVal r As DataRow) As Boolean
+        gOutboundID = r("blob_id").ToString
+        Return True
+    End Function
+
+    Private Function ChooseHouseBill(ByVal r As DataRow) As Boolean
+        gBillOfLadingHouseRpt = r("blh_id").ToString : gBillHouseNoRpt = r("blh_no").ToString
+        Return True
+    End Function
+
+    Private Function ChooseManifestBill(ByVal r As DataRow) As Boolean
+        gBillNoManifestid = r("blh_id").ToString : gBillNoManifest = r("blh_no").ToString
+        Return True
+    End Function
+
+    Private Function ChooseMasterBill(ByVal r As DataRow) As Boolean
+        gBillOfLadingRpt = r("bl_id").ToString : gBillNoRpt = r("BL_NO").ToString
+        Return True
+    End Function
+
+    ''' <summary>The shipment and one customer of its charge lines (outboundfreight), asked by code (a debit customer proposed).</summary>
+    Private Function ChooseShipmentCustomer(ByVal r As DataRow) As Boolean
+        gOutboundID = r("blob_id").ToString
+        Dim customers As DataTable = ReadParams("SELECT customer.customer_id, customer.Customer_Code FROM outboundfreight INNER JOIN customer ON outboundfreight.customerid = customer.customer_id " & _
+            "WHERE outboundfreight.outboundid = @p0 ORDER BY outboundfreight.debitcredit DESC", gOutboundID)
+        Dim code As String = Trim(InputBox("Customer code", "", If(customers.Rows.Count > 0, customers.Rows(0)("Customer_Code").ToString, "")))
+        If code = "" Then Return False
+        For Each c As DataRow In customers.Rows
+            If String.Compare(c("Customer_Code").ToString, code, True) = 0 Then
+                gOutboundCusID = c("customer_id").ToString
+                Return True
+            End If
+        Next
+        DisplayMessage(True, "Customer " & code & " has no charge on this bill.", "", MsgBoxStyle.Exclamation)
+        Return False
     End Function
 
     Private Sub OpenForm(ByVal open As Action)

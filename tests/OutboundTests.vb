@@ -1,0 +1,189 @@
+Imports DALNOREL
+
+''' <summary>
+''' Processing > Outbound: freight charge lines and their debit note, the tracking list, the booking's ALVARA
+''' print, Input Bill Number (frmInputOutbound) and the bill prints that ask for the bill they print.
+''' </summary>
+Public Class OutboundTests
+    Public Sub New()
+        Assert.True(Login())
+        ctrFrmMain = Main
+        Messages.Clear()
+    End Sub
+
+    Private Shared ReadOnly Property Main As frmMain
+        Get
+            Return DALNOREL.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Private Shared Function Item(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
+        For Each i In items.OfType(Of ToolStripMenuItem)()
+            If i.Name = name Then Return i
+            Dim found = Item(i.DropDownItems, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Clicks frmMain's item and gives back the form of type T it opened, new.</summary>
+    Private Shared Function Open(Of T As Form)(itemName As String) As T
+        For Each old In Application.OpenForms.OfType(Of T)().ToList()
+            old.Close()
+        Next
+        Answer(Sub() Item(Main.MainMenu1.Items, itemName).PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>Clicks item while each input box it asks is answered with the next of answers.</summary>
+    Private Shared Sub Ask(itemName As String, ParamArray answers As String())
+        Dim n = 0
+        Answer(Sub() Item(Main.MainMenu1.Items, itemName).PerformClick(),
+               Function(f)
+                   Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
+                   If box Is Nothing OrElse n >= answers.Length OrElse Not f.Visible Then Return False
+                   box.Text = answers(n) : n += 1
+                   f.Controls.OfType(Of Button)().Single(Function(b) b.Text = "OK").PerformClick()
+                   Return True
+               End Function)
+    End Sub
+
+    Private Shared Sub Pick(combo As ComboBox, text As String)
+        combo.SelectedIndex = combo.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString = text)
+    End Sub
+
+    Private Shared Function ViewerText(f As Form) As String
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+        Return all(f).OfType(Of TextBox)().First(Function(t) t.Multiline AndAlso t.ReadOnly).Text
+    End Function
+
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    Private Shared Function Customer(u As String) As String
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, Customer_Code, Tel, continued) VALUES (@p0, @p1, @p2, '111', 1)", id, "Cus " & u, "C" & u)
+        Return id
+    End Function
+
+    Private Shared Function Booking(u As String, cus As String) As String
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, BookingNo, fileno, BookingDate, customer_id, carrier, VoyNo, etd, fcllcl, BC, Wait, continued, Editable, Approve) " &
+                   "VALUES (@p0, @p1, '1', @p2, @p3, 'EVER ALPHA', 'V101', @p2, 'FCL', 'OK', '0', 1, 1, 0)", id, "BK" & u, Today, cus)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub FreightChargeLineIsSavedOnTheChosenHouseBill()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", Guid.NewGuid.ToString, "F" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", bill, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
+        f.txtPriceDebitTruocthue.Text = "120" : f.txtPrice.Text = "120" : f.txtpricecredit.Text = "0"
+        Answer(Sub() f.cmdOK.PerformClick())
+        Assert.Equal(120.0, CDbl(ScalarParams("SELECT h.pricedebit FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DebitNotePrintsForABookingWithNoDestination()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        Dim bk = Booking(u, cus)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, bk)
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        f.dgdPort.CurrentCell = f.dgdPort.Rows(0).Cells("BL_No") : f.dgdPort.Rows(0).Selected = True
+        Answer(Sub() f.DebitToolStripMenuItem.PerformClick())
+        Dim text As String = ""
+        Answer(Sub() f.cmdInDebit.PerformClick(), Function(d)
+                                                      If TypeOf d Is frmRPTDebitCreditcus Then text = ViewerText(d) : d.Close()
+                                                      Return text <> ""
+                                                  End Function)
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("DBNull"))
+        Assert.Contains("MESSRS: Cus " & u, text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrackingListsOutboundAndInboundContainers()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, ib = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, continued) VALUES (@p0, @p1, 1)", ob, "HB" & u)
+        ExecParams("INSERT INTO containertype (outboundid, containerno) VALUES (@p0, @p1)", ob, "OUT" & u)
+        ExecParams("INSERT INTO inbound (blib_id) VALUES (@p0)", ib)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno) VALUES (@p0, @p1)", ib, "IN" & u)
+        Dim f = Open(Of frmtracking)("frmtracking")
+        Dim items = f.textbox1.Items.Cast(Of Object).Select(Function(i) i.ToString).ToList
+        Assert.Contains("OUT" & u, items)
+        Assert.Contains("IN" & u, items)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BookingAlvaraPrintsTheCurrentBooking()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        Dim f = Open(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
+        Answer(Sub() f.smnuRefesh.PerformClick())
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = bk)
+        f.dgdContianerOutboundNotify.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Answer(Sub() f.BookingALVARAToolStripMenuItem.PerformClick())
+        Assert.Equal(bk, gPrintBookingID)
+        Assert.Single(Application.OpenForms.OfType(Of frmPrintBookingALVARA)())
+        Application.OpenForms.OfType(Of frmPrintBookingALVARA)().Single().Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InputBillNumberStartsAnOutboundShipmentOnce()
+        Dim u = Unique()
+        For i = 1 To 2
+            Dim f = Open(Of frmInputOutbound)("InputBillNumberToolStripMenuItem1")
+            f.txtBillNumber.Text = "hb" & u : f.txtMasterBill.Text = "MB" & u : f.txtShipper.Text = "Ship " & u
+            Answer(Sub() f.cmdOK.PerformClick())
+        Next
+        Assert.Equal(1, CInt(ScalarParams("SELECT COUNT(*) FROM outbound WHERE hblhawb = @p0 AND mblmawb = @p1 AND shipper = @p2", "HB" & u, "MB" & u, "Ship " & u)))
+        Assert.Equal(1, CInt(ScalarParams("SELECT COUNT(*) FROM billoflading_house h INNER JOIN BillOfLading b ON b.bl_id = h.bl_id WHERE h.blh_no = @p0 AND b.BL_NO = @p1", "HB" & u, "MB" & u)))
+        Assert.Equal("HB" & u, gBillOfLadingNumber)
+    End Sub
+
+    <Fact>
+    Public Sub BillPrintShowsTheBillAskedFor()
+        Dim u = Unique()
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, 'EURO IMPORTS', 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmRPTAir)().ToList()
+            old.Close()
+        Next
+        Ask("frmRPTAir", "HB" & u)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmRPTAir)().Single())
+        Assert.Contains("HB" & u, text)
+        Assert.Contains("Ship " & u, text)
+        Application.OpenForms.OfType(Of frmRPTAir)().Single().Close()
+        ' A number that matches no bill: a message, and no print.
+        Messages.Clear()
+        Ask("frmRPTAir", "NO" & u)
+        Assert.Contains(Messages, Function(m) m.Contains("NO" & u & " not found"))
+        Assert.Empty(Application.OpenForms.OfType(Of frmRPTAir)())
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentReportTakesTheShipmentAndItsCustomer()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, continued) VALUES (@p0, @p1, 1)", ob, "HB" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price) VALUES (@p0, @p1, 'Debit', 'USD', 100)", ob, cus)
+        Ask("frmReportCanTru", "HB" & u, "C" & u)
+        Assert.Equal(ob, gOutboundID)
+        Assert.Equal(cus, gOutboundCusID)
+        For Each f In Application.OpenForms.OfType(Of frmReportCanTru)().ToList()
+            f.Close()
+        Next
+        ' A customer with no charge on the bill: a message.
+        Ask("frmReportCanTru", "HB" & u, "X" & u)
+        Assert.Contains(Messages, Function(m) m.Contains("X" & u & " has no charge"))
+    End Sub
+End Class
