@@ -13,6 +13,7 @@ Public Module TestHost
     Public Sub StartServer()
         ' As the program does at start (My.Application's Startup).
         MatchColumnNamesInAnyCase()
+        ParseDatePickerTextInAnyFormat()
         Port = CInt(Environment.GetEnvironmentVariable("DALNOREL_SQL_PORT"))
         For i = 1 To 300
             Try
