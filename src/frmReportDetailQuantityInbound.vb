@@ -176,8 +176,8 @@ ErrLine:
                 WS.Range(Alpha(col + MaxContainer + 2) & ii).Value2 = bt.Rows.Item(i).Item("DESCRIPTIONofgoods").ToString
                 ii = ii + 1
             Next
-            ' Colons are replaced because Windows file names cannot contain them.
-            Path = "c:\Inbound " & cboshipper.Text & " " & dtpFrom.Value.Date & "   " & dtpTo.Value.Date & "  " & Now.ToString.Replace(":", " ") & ".xls"
+            ' Colons and the dates' slashes are replaced because Windows file names cannot contain them.
+            Path = "c:\Inbound " & (cboshipper.Text & " " & dtpFrom.Value.Date & "   " & dtpTo.Value.Date & "  " & Now.ToString.Replace(":", " ")).Replace("/", "-") & ".xls"
 
             WB.SaveAs(Path, , , , , , Excel.XlSaveAsAccessMode.xlShared)
         Catch ex As Exception

@@ -52,7 +52,7 @@ Namespace Microsoft.Office.Interop.Excel
                 If wb.WasShown Then Continue For
                 wb.WasShown = True
                 If Not wb.Saved OrElse wb.FullName = "" Then
-                    Dim dir = Path.Combine(Path.GetTempPath(), "Excel")
+                    Dim dir = Folder
                     Directory.CreateDirectory(dir)
                     Dim name = Path.GetFileNameWithoutExtension(wb.Name) & "-" & Now.ToString("yyyyMMdd-HHmmss") & If(wb.IsXlsx, ".xlsx", ".xls")
                     wb.WriteFile(Path.Combine(dir, name), wb.IsXlsx)
@@ -62,6 +62,13 @@ Namespace Microsoft.Office.Interop.Excel
                 End If
             Next
         End Sub
+
+        ' Where shown workbooks are written: the temp folder's Excel.
+        Friend Shared ReadOnly Property Folder As String
+            Get
+                Return Path.Combine(Path.GetTempPath(), "Excel")
+            End Get
+        End Property
 
         Friend Sub Shown(file As String)
             ShownFile = file

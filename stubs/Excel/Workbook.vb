@@ -70,6 +70,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ' FileFormat 51 (xlOpenXMLWorkbook) writes .xlsx, 56 (xlExcel8) .xls; otherwise the name's extension decides.
+        ' With no Excel window to see it in, where the file went is told on the console.
         Public Sub SaveAs(Optional Filename As Object = Nothing, Optional FileFormat As Object = Nothing, Optional Password As Object = Nothing,
                           Optional WriteResPassword As Object = Nothing, Optional ReadOnlyRecommended As Object = Nothing,
                           Optional CreateBackup As Object = Nothing, Optional AccessMode As XlSaveAsAccessMode = XlSaveAsAccessMode.xlNoChange)
@@ -83,6 +84,7 @@ Namespace Microsoft.Office.Interop.Excel
                 xlsx = Path.GetExtension(file).ToLowerInvariant().StartsWith(".xlsx")
             End If
             WriteFile(file, xlsx)
+            Console.WriteLine("Excel: saved as " & file)
             FullName = file
             Name = Path.GetFileName(file)
             Saved = True
@@ -234,8 +236,13 @@ Namespace Microsoft.Office.Interop.Excel
 
         ' The program builds Windows paths (StartupPath & "\SOA.xls"); on Linux "\" becomes "/" and a name that
         ' is not there as written is looked up in its folder without regard to case, as Windows would find it.
+        ' A drive path (c:\thuchi 42.xls) has no drive here: it goes under the folder where shown workbooks go.
         Friend Shared Function LocalPath(file As String) As String
             If Path.DirectorySeparatorChar = "\"c Then Return file
+            If file Like "[A-Za-z]:[\/]*" Then
+                Directory.CreateDirectory(Application.Folder)
+                file = Path.Combine(Application.Folder, file.Substring(3))
+            End If
             file = file.Replace("\"c, "/"c)
             Dim dir = Path.GetDirectoryName(Path.GetFullPath(file))
             If System.IO.File.Exists(file) OrElse Not Directory.Exists(dir) Then Return file

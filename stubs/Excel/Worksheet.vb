@@ -328,7 +328,19 @@ Namespace Microsoft.Office.Interop.Excel
             Ws.Book.Saved = False
         End Sub
 
-        ' As Excel takes an entry: "=..." is a formula, text that reads as a number is a number, "'..." stays text.
+        ' The current culture's numbers with "$" as the currency sign.
+        Private Shared ReadOnly Property Dollars As NumberFormatInfo
+            Get
+                Dim n = DirectCast(CultureInfo.CurrentCulture.NumberFormat.Clone(), NumberFormatInfo)
+                n.CurrencySymbol = "$"
+                n.CurrencyDecimalSeparator = n.NumberDecimalSeparator
+                n.CurrencyGroupSeparator = n.NumberGroupSeparator
+                Return n
+            End Get
+        End Property
+
+        ' As Excel takes an entry: "=..." is a formula (or refused), text that reads as a number is a number ("$1,500"
+        ' one shown as dollars), "'..." stays text.
         Private Sub WriteCell(cell As ICell, v As Object)
             If v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then
                 cell.SetBlank()
@@ -339,12 +351,18 @@ Namespace Microsoft.Office.Interop.Excel
                         cell.SetCellFormula(s.Substring(1))
                         Return
                     Catch ex As Exception
+                        ' Excel refuses a formula it can't read (a table the workbook lacks), and the cell stays as it was.
+                        Throw New System.Runtime.InteropServices.COMException("Exception from HRESULT: 0x800A03EC", &H800A03EC)
                     End Try
                 End If
                 If s.StartsWith("'") Then
                     cell.SetCellValue(s.Substring(1))
                 ElseIf s.Any(AddressOf Char.IsDigit) AndAlso Double.TryParse(s, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, d) Then
                     cell.SetCellValue(d)
+                ElseIf s.Contains("$") AndAlso s.Any(AddressOf Char.IsDigit) AndAlso Double.TryParse(s, NumberStyles.Currency, Dollars, d) Then
+                    cell.SetCellValue(d)
+                    Dim f = If(s.Contains(Dollars.CurrencyDecimalSeparator), "$#,##0.00", "$#,##0")
+                    Ws.Restyle(cell, "n:" & f, Sub(st, wb) st.DataFormat = wb.CreateDataFormat().GetFormat(f))
                 Else
                     cell.SetCellValue(s)
                 End If
