@@ -100,6 +100,7 @@ Public Class FrmPhieutamungALVARA
 
             ' 51 is the Excel xlsx workbook format. The file name ends in the current second, 0 to
             ' 59, so saving at 10:15:07 gives "PaymentApproval-7.xlsx".
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ALVARA")
             xlWBk.SaveAs(strPath, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
 
             Dim strflfile As String

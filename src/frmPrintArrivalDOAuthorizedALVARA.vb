@@ -248,6 +248,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
 
             tmpStr = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\ArrivalDOAuthorized-" & tmpDS.Tables(0).Rows(0).Item("ref").ToString & "_" & CStr(Now.Second) & ".xlsx"
 
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA")
             xlsWB.SaveAs(tmpStr, 51)
             Dim tmpMsg As String
             tmpMsg = "File name : " & tmpStr & " saved. .Email.?"

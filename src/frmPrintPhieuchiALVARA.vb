@@ -95,6 +95,7 @@ Public Class frmPrintPhieuchiALVARA
             Dim FileName As String
             FileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\CashLoan-" & Now.Second & ".xlsx"
             ' Format 51 is the .xlsx workbook format, matching the file extension.
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA")
             xlsBook.SaveAs(FileName, 51)
 
             ' Export file excel to pdf 
