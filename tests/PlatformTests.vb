@@ -1,0 +1,195 @@
+Imports System.IO
+Imports DALNOREL
+
+''' <summary>
+''' What fails only under Mono and the stand-ins: date pickers given stored dates as text, and the files that
+''' the prints save (dollar amounts in workbooks, Windows drive paths, the My Documents\ALVARA folder).
+''' </summary>
+Public Class PlatformTests
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Clicks the frmMain menu item of that name and gives back the form of type T it opened.</summary>
+    Private Shared Function OpenByMenu(Of T As Form)(name As String) As T
+        Assert.True(Login())
+        Dim m As New frmMain
+        ctrFrmMain = m : Option_Renamed.StartupPath = CurDir() ' as frmMain_Load does
+        Answer(Sub() Item(m.MainMenu1.Items, name).PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Item(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
+        For Each i In items.OfType(Of ToolStripMenuItem)()
+            Dim found = If(i.Name = name, i, Item(i.DropDownItems, name))
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+        grid.ClearSelection()
+        grid.CurrentCell = row.Cells(column)
+        row.Selected = True
+    End Sub
+
+    ''' <summary>Runs action (closing its message boxes, and modal forms but keep) and gives back the files the Excel stand-in says it saved.</summary>
+    Private Shared Function Saved(action As Action, Optional keep As Form = Nothing) As List(Of String)
+        Dim said As New StringWriter, out = Console.Out
+        Messages.Clear()
+        Console.SetOut(said)
+        Try
+            Answer(action, Function(f) f Is keep)
+        Finally
+            Console.SetOut(out)
+        End Try
+        Return said.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.StartsWith("Excel: saved as ")).Select(Function(l) l.Substring(16).Trim).ToList
+    End Function
+
+    Private Shared Function FirstSheet(file As String) As Object
+        Return New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(file).Worksheets(1)
+    End Function
+
+    <Fact>
+    Public Sub FreightTariffEditShowsTheStoredDatesAndSavesThemBack()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim market = Scalar("SELECT Market_ID FROM Market WHERE MarketCode = 'AFR'")
+        If market Is Nothing Then
+            market = Guid.NewGuid
+            ExecParams("INSERT INTO Market (Market_ID, Market, MarketCode, continued) VALUES (@p0, 'Africa', 'AFR', 1)", market)
+        End If
+        ExecParams("INSERT INTO FreightTariff (FreightTariffID, Market_ID, [Date], DateExp, DateREF, TariffREF, POL, POD, GP20, GP40, HC40, HC45, RF20, RF40, RH40, continued, Approve) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'VNSGN', 'DEHAM', '1500', '', '', '', '', '', '', 1, 0)",
+                   Guid.NewGuid, market, #1/5/2031#, #12/20/2031#, #1/2/2031#, "TR" & u)
+        Dim f = OpenByMenu(Of frmFreightTariff)("frmFreightTariff")
+        f.TabControl1.SelectedTab = f.TabAFR
+        SelectRow(f.dgdAFR, "AFRTariffREF", "TR" & u)
+        Messages.Clear()
+        Answer(Sub() f.EditToolStripMenuItem.PerformClick())
+        Assert.Empty(Messages)
+        Assert.Equal(#1/5/2031#, f.AFRdtpDate.Value.Date)
+        Assert.Equal(#12/20/2031#, f.AFRdtpDateExp.Value.Date)
+        Assert.Equal(#1/2/2031#, f.AFRdtpDateREF.Value.Date)
+        Assert.Equal("1500", f.AFRtxt20GP.Text)
+        f.AFRtxt20GP.Text = "1550"
+        Answer(Sub() f.cmdAFROk.PerformClick())
+        Dim saved = ReadParams("SELECT DateExp, GP20 FROM FreightTariff WHERE TariffREF = @p0", "TR" & u).Rows(0)
+        Assert.Equal(#12/20/2031#, CDate(saved("DateExp")))
+        Assert.Equal("1550", saved("GP20"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportOutboundWritesDollarAmountsAsNumbersAndSumsThem()
+        Dim u = Unique(), day = New Date(2000 + New Random().Next(40, 90), 5, 7)
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, sailingdate, customerIDDebit1, pricedebit1, pricedebit2, pricecredit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 300, 350, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u, day.ToString("MM/dd/yyyy"), cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.dtpFromETD.Value = day : f.dtpToETD.Value = day
+        Dim files = Saved(Sub() f.cmdOk.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Assert.Equal("Shipper " & u, sheet.Range("e2").Value)
+        Assert.Equal("$1,500", sheet.Range("i2").Text)
+        Assert.Equal(1500.0, sheet.Range("i2").Value)
+        Assert.Equal("Sum", sheet.Range("h3").Value)
+        Assert.Equal(1500.0, sheet.Range("i3").Value)
+        Assert.Equal(350.0, sheet.Range("m3").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Payer " & u)
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, customer_id, ngay, noidung, sotien, tigia, currency, continued) VALUES (@p0, @p1, @p2, @p3, '2031-03-04', 'Thu', 2500000, 1, 'VND', 1)",
+                   Guid.NewGuid, "PT" & u, "BANK" & u, cus)
+        Dim f = OpenByMenu(Of frmTonghopThuchi)("ToToolStripMenuItem")
+        f.cboBank.Text = "BANK" & u
+        Messages.Clear()
+        Answer(Sub() f.Button1.PerformClick())
+        Assert.Empty(Messages)
+        Dim files = Saved(Sub() f.cmdBaocao.PerformClick())
+        Assert.Empty(Messages)
+        Dim file = files.Single()
+        Assert.Matches("^thuchi \d+\.xls$", Path.GetFileName(file))
+        Assert.Equal(Path.Combine(Path.GetTempPath(), "Excel"), Path.GetDirectoryName(file))
+        Dim sheet = FirstSheet(file)
+        Assert.Equal("PT" & u, sheet.Range("f3").Value)
+        Assert.Equal(2500000.0, sheet.Range("k3").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DetailQuantityInboundSavesUnderADatedNameInTheExcelFolder()
+        Dim u = Unique(), eta = New Date(2000 + New Random().Next(40, 90), 3, 11)
+        Assert.True(Login())
+        ExecParams("INSERT INTO billofladingib (blib_id, blib_no, consignee, pol, pod, dest, eta, continued) VALUES (@p0, @p1, @p2, 'SHANGHAI', 'HO CHI MINH', 'HCM', @p3, 1)",
+                   Guid.NewGuid, "BL" & u, "CONSIGNEE " & u, eta.ToString("MM/dd/yyyy"))
+        Dim f = OpenByMenu(Of frmReportDetailQuantityInbound)("frmReportDetailQuantityInbound")
+        f.cboshipper.Text = "CONSIGNEE " & u
+        f.dtpFrom.Value = eta : f.dtpTo.Value = eta
+        Dim files = Saved(Sub() f.cmdOk.PerformClick())
+        Assert.Empty(Messages)
+        Dim file = files.Single()
+        ' c:\Inbound <consignee> <from> <to> <now>.xls, the dates' slashes made dashes.
+        Dim d = eta.ToString("MM-dd-yyyy")
+        Assert.StartsWith(Path.Combine(Path.GetTempPath(), "Excel", "Inbound CONSIGNEE " & u & " " & d & "   " & d & "  "), file)
+        Assert.Equal("BL" & u, FirstSheet(file).Range("a2").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ArrivalNoticeALVARASavesIntoTheALVARAFolder()
+        Dim u = Unique()
+        Assert.True(Login())
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, mbl, shipper, consignee, eta, closefile, continued) VALUES (@p0, @p1, @p2, 'M1', 'Shipper Ltd', 'Consignee Co', '2031-06-03', 'True', 1)",
+                   Guid.NewGuid, "R" & u, "H" & u)
+        Dim f = OpenByMenu(Of frmInbound)("DocumentToolStripMenuItem")
+        SelectRow(f.dgdHBL, "REF", "R" & u)
+        Dim files As List(Of String) = Nothing, done = False
+        Answer(Sub() f.ArrivalDOToolStripMenuItem.PerformClick(), Function(p As Form)
+                                                                     If Not TypeOf p Is frmPrintArrivalDOAuthorizedALVARA Then Return False
+                                                                     If done Then Return True
+                                                                     done = True
+                                                                     Dim print = CType(p, frmPrintArrivalDOAuthorizedALVARA)
+                                                                     print.chkHCM.Checked = True
+                                                                     files = Saved(Sub() print.Button1.PerformClick(), print)
+                                                                     print.Close()
+                                                                     Return True
+                                                                 End Function)
+        Dim documents = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Assert.StartsWith("DALNOREL: File name : " & documents & "\ALVARA\ArrivalDOAuthorized-R" & u & "_", Messages.Single())
+        Dim file = files.Single()
+        Assert.StartsWith(Path.Combine(documents, "ALVARA", "ArrivalDOAuthorized-R" & u & "_"), file)
+        Assert.Equal("R" & u, FirstSheet(file).Range("f9").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PaymentApprovalALVARASavesIntoTheALVARAFolder()
+        Dim u = Unique()
+        Assert.True(Login())
+        ExecParams("INSERT INTO phieuchi (phieuchiid, sophieuchi, noidung, currency, sotien, tigia, ngay, continued) VALUES (@p0, @p1, 'Chi tam ung', 'VND', 3000000, 1, '2031-03-04', 1)",
+                   Guid.NewGuid, "PC" & u)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Answer(Sub() f.RefreshToolStripMenuItem.PerformClick())
+        SelectRow(f.dgdTaxInvoice, "Sophieuchi", "PC" & u)
+        Answer(Sub() f.ALVARAToolStripMenuItem.PerformClick())
+        Dim print = Application.OpenForms.OfType(Of FrmPhieutamungALVARA)().Last()
+        Dim files = Saved(Sub() print.Button1.PerformClick())
+        Assert.Empty(Messages)
+        Dim file = files.Single()
+        Assert.StartsWith(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "ALVARA", "PaymentApproval-"), file)
+        Assert.Equal("PC" & u, FirstSheet(file).Range("a10").Value)
+        Assert.True(IO.File.Exists(Path.ChangeExtension(file, ".pdf")))
+        print.Close()
+        f.Close()
+    End Sub
+End Class
