@@ -437,7 +437,7 @@ Public Class frmCongvan
         msg = "Xóa khách hàng: " & DataGridView1.Item("hovaten", index).Value.ToString
         ' The row is removed from visa_chitietcongvan only after the user confirms. Any error
         ' jumps to L0 and is shown.
-        If ConfirmMessage(True, msg) = MsgBoxResult.Yes Then
+        If ConfirmMessage(True, msg) = MsgBoxResult.Ok Then
             cm.let_ActiveConnection(strconn)
             cm.CommandText = "delete from visa_chitietcongvan where chitietcongvanid= '" & DataGridView1.Item("chitietcongvanid", index).Value.ToString & "' "
             cm.Execute()

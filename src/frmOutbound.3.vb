@@ -300,6 +300,7 @@ Err_Handler:
                     End If
 
                     TabControl1.Enabled = True
+                    TabControl1.Visible = True
 
                     ' This writes the edit marker for this order before the form switches to Edit.
                     rsTemp = New Recordset
@@ -322,14 +323,17 @@ Err_Handler:
                     cmdOK.Enabled = True
                     dgdHBL.Enabled = False
                     Call reText(mStatus)
-                    ' The order header is loaded first, then the images, debit, credit and
-                    ' tracking lists for the same order.
+                    ' The order header is loaded first, then the charges of its service, the
+                    ' images, debit, credit, tracking, applicant and cash loan lists for the same order.
                     Call RefreshData(index)
+                    Call QueryItem()
                     Call QueryHinhanh(0)
                     Call Querythemhinh(0)
                     Call Querydebit(0)
                     Call QueryCredit(0)
                     Call Querytheodoi(0)
+                    Call Queryvisa(0)
+                    Call QueryCashloan(0)
                 Else
                     DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
                 End If

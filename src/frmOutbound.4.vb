@@ -551,7 +551,7 @@ ErrHandler:
         Dim adoRes As New Recordset
         Dim strMsg As String
         strMsg = "Bạn muốn xóa hình : " & Me.dgdThemhinh.Item("path", index).Value.ToString
-        If General.ConfirmMessage(True, strMsg) = MsgBoxResult.Yes Then
+        If General.ConfirmMessage(True, strMsg) = MsgBoxResult.Ok Then
             With adcmd
                 .ActiveConnection = strconn
                 .CommandText = "delete from dalnorel_hinh where hinhID= '" & Replace(dgdThemhinh.Item("hinhid", index).Value.ToString, "'", "''") & "' "

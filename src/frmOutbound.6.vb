@@ -8,7 +8,8 @@ Partial Public Class frmOutbound
     Private Sub InsertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem.Click
         Try
             ' Add mode opens only from the Normal state and with the "Add" right on frmService.
-            ' QueryCombo below runs either way.
+            ' QueryCombo runs either way, before QueryItem fills the charge lists that it clears.
+            QueryCombo()
             If mStatus = "Normal" And UserRightForm.UserRight("frmService", "Add") Then
                 TabControl1.Enabled = True
                 TabControl1.Visible = True
@@ -33,7 +34,6 @@ Partial Public Class frmOutbound
                 shownhanvien()
                 Queryvisa(0)
             End If
-            QueryCombo()
         Catch ex As Exception
 
         End Try
