@@ -89,6 +89,10 @@ INSERT INTO FormList (FormId, Name) VALUES (N'frmlistCoquanphathanhthithuc', N'f
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'frmlistMucdichnhapcanh', N'frmlistMucdichnhapcanh')
 GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmListVisaCharges', N'frmListVisaCharges')
+GO
+INSERT INTO FormList (FormId, Name) VALUES (N'frmListVisaService', N'frmListVisaService')
+GO
 INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightDepartment', N'frmUserRightDepartment')
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'frmUserList', N'frmUserList')
@@ -180,6 +184,10 @@ GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmlistCoquanphathanhthithuc', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmlistMucdichnhapcanh', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmListVisaCharges', 1, 1, 1, 1, 1, 1, 1, 0, 1)
+GO
+INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmListVisaService', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserRightDepartment', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO

@@ -1,25 +1,32 @@
 Option Strict Off
 Option Explicit On
 ' Danh mục mã của thị thực (visa code list): the rows (key, ma, name) of one visa table; find, add, edit, delete.
-' Its lists (frmlistQuoctich, frmlistCoquanphathanhthithuc, frmlistMucdichnhapcanh) differ only by the table,
-' its key and name columns, the name's caption, the form's caption and its id for UserRight.
+' Its lists (frmlistQuoctich, frmlistCoquanphathanhthithuc, frmlistMucdichnhapcanh, frmListVisaCharges,
+' frmListVisaService) differ only by the table, its key, code and name columns, their captions, the form's
+' caption and its id for UserRight.
 Partial Public MustInherit Class frmListVisaCode
     ''' <summary>"Normal", "Add" or "Edit": what cmdOK does with the update frame.</summary>
     Private mStatus As String
     ''' <summary>Key (column mKey) of the row being edited.</summary>
     Private mId As String
     Public oTable As DataTable
-    ''' <summary>The form's id for UserRight (also its Name), the table, its key column and its name column.</summary>
-    Private ReadOnly mFormId, mTable, mKey, mTen As String
+    ''' <summary>The form's id for UserRight (also its Name), the table, its key column, its code column (ma) and its name column.</summary>
+    Private ReadOnly mFormId, mTable, mKey, mMa, mTen As String
 
-    Protected Sub New(ByVal formId As String, ByVal table As String, ByVal keyColumn As String, ByVal nameColumn As String, ByVal nameCaption As String, ByVal caption As String)
+    Protected Sub New(ByVal formId As String, ByVal table As String, ByVal keyColumn As String, ByVal nameColumn As String, ByVal nameCaption As String, ByVal caption As String, _
+                      Optional ByVal codeColumn As String = "ma", Optional ByVal codeCaption As String = "Mã")
         InitializeComponent()
         mFormId = formId
         mTable = table
         mKey = keyColumn
+        mMa = codeColumn
         mTen = nameColumn
         colId.DataPropertyName = keyColumn
         colId.Name = keyColumn
+        colma.DataPropertyName = codeColumn
+        colma.Name = codeColumn
+        colma.HeaderText = codeCaption
+        lblMa.Text = codeCaption
         colTen.DataPropertyName = nameColumn
         colTen.Name = nameColumn
         colTen.HeaderText = nameCaption
@@ -44,9 +51,9 @@ ErrHandler:
 
     Private Sub QueryList(Optional ByVal location As Integer = 0)
         On Error GoTo ErrHandler
-        oTable = ReadTable("SELECT " & mKey & ", ma, " & mTen & " FROM " & mTable & " ORDER BY ma ")
+        oTable = ReadTable("SELECT " & mKey & ", " & mMa & ", " & mTen & " FROM " & mTable & " ORDER BY " & mMa & ", " & mTen)
         dgdList.DataSource = oTable
-        If location > 0 And location < dgdList.RowCount Then dgdList.CurrentCell = dgdList.Rows(location).Cells("ma")
+        If location > 0 And location < dgdList.RowCount Then dgdList.CurrentCell = dgdList.Rows(location).Cells(mMa)
         InsertAutoNumberToGrid(dgdList)
         Exit Sub
 ErrHandler:
@@ -98,7 +105,7 @@ ErrHandler:
         If mStatus = "Normal" And UserRight(mFormId, "Edit") Then
             Dim index As Integer = dgdList.CurrentRow.Index
             mId = dgdList(mKey, index).Value.ToString
-            txtMa.Text = dgdList("ma", index).Value.ToString
+            txtMa.Text = dgdList(mMa, index).Value.ToString
             txtTen.Text = dgdList(mTen, index).Value.ToString
             mStatus = "Edit"
             SetMenu(False)
@@ -115,7 +122,7 @@ ErrHandler:
             Exit Sub
         End If
         Dim index As Integer = dgdList.CurrentRow.Index
-        If ConfirmMessage(True, "Delete: " & dgdList("ma", index).Value.ToString & " - " & dgdList(mTen, index).Value.ToString) <> 1 Then Exit Sub
+        If ConfirmMessage(True, "Delete: " & dgdList(mMa, index).Value.ToString & " - " & dgdList(mTen, index).Value.ToString) <> 1 Then Exit Sub
         ExecParams("DELETE FROM " & mTable & " WHERE " & mKey & " = @p0", dgdList(mKey, index).Value.ToString)
         QueryList(index)
         Exit Sub
@@ -131,10 +138,10 @@ ErrHandler:
             Exit Sub
         End If
         If mStatus = "Add" Then
-            ExecParams("INSERT INTO " & mTable & " (" & mKey & ", ma, " & mTen & ") VALUES (@p0, @p1, @p2)", NewId(), txtMa.Text.Trim, txtTen.Text.Trim)
+            ExecParams("INSERT INTO " & mTable & " (" & mKey & ", " & mMa & ", " & mTen & ") VALUES (@p0, @p1, @p2)", NewId(), txtMa.Text.Trim, txtTen.Text.Trim)
         ElseIf mStatus = "Edit" Then
             location = dgdList.CurrentRow.Index
-            ExecParams("UPDATE " & mTable & " SET ma = @p1, " & mTen & " = @p2 WHERE " & mKey & " = @p0", mId, txtMa.Text.Trim, txtTen.Text.Trim)
+            ExecParams("UPDATE " & mTable & " SET " & mMa & " = @p1, " & mTen & " = @p2 WHERE " & mKey & " = @p0", mId, txtMa.Text.Trim, txtTen.Text.Trim)
         End If
         mStatus = "Normal"
         SetMenu(True)

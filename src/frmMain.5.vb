@@ -141,7 +141,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub mnuListCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListTerminal.Click
+    Private Sub mnuListCharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListCharge.Click
 
         On Error GoTo ErrHandler
 

@@ -4,6 +4,7 @@ Option Explicit On
 ' for each screen that nothing else opens (issue 15: reach every part from the program's start).
 Partial Friend Class frmMain
     Friend WithEvents mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuListCharge, mnuListCarrier As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -22,6 +23,11 @@ Partial Friend Class frmMain
         mnuListNotify = NewItem("mnuListNotify", "List Of Notifies") : mnuListPreVessel = NewItem("mnuListPreVessel", "List Of Pre-Vessel")
         mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel, _
             FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, 0, Me))})
+        ' The freight charge list and the carriers list, beside the other freight lists (List > Items and
+        ' List > Service are the visa items and services).
+        mnuListCharge = NewItem("mnuListCharge", "List Charge")
+        mnuListCarrier = FormItem("mnuListCarrier", "List of Suppliers", Sub() ShowForm(frmCarrier, 0, Me))
+        mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListCharge, mnuListCarrier})
 
         DocumentToolStripMenuItem = NewItem("DocumentToolStripMenuItem", "Inbound")
         HandlingFeeToolStripMenuItem1 = NewItem("HandlingFeeToolStripMenuItem1", "Freight & Charges (Inbound)")
@@ -211,9 +217,14 @@ Partial Friend Class frmMain
         OpenForm(Sub() ShowForm(frmRegLicense, 0, Me))
     End Sub
 
-    ''' <summary>List › Service: the suppliers of services (carriers, table ShippingLine).</summary>
+    ''' <summary>List › Items: the visa items (visa_charges) that debit/credit lines and contracts choose.</summary>
+    Private Sub mnuListTerminal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuListTerminal.Click
+        OpenForm(Sub() ShowForm(frmListVisaCharges, 0, Me))
+    End Sub
+
+    ''' <summary>List › Service: the visa services (visa_service) that Services Client and the reports choose.</summary>
     Private Sub smnuCarrier_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuCarrier.Click
-        OpenForm(Sub() ShowForm(frmCarrier, 0, Me))
+        OpenForm(Sub() ShowForm(frmListVisaService, 0, Me))
     End Sub
 
     ''' <summary>

@@ -45,7 +45,7 @@ Public Class ListTests
 
     <Fact>
     Public Sub SupplierSavedOnListServiceIsWrittenToShippingLine()
-        Dim f = Open(Of frmCarrier)(Main.smnuCarrier)
+        Dim f = Open(Of frmCarrier)(Main.mnuListCarrier)
         Try
             Dim name = "SUP-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
             Assert.Equal("12 Harbour Rd", NewSupplier(f, name, "0281234"))
@@ -60,7 +60,7 @@ Public Class ListTests
 
     <Fact>
     Public Sub SupplierListFindsByTheChosenColumnNumbersRowsAndExportsThem()
-        Dim f = Open(Of frmCarrier)(Main.smnuCarrier)
+        Dim f = Open(Of frmCarrier)(Main.mnuListCarrier)
         Try
             Dim tag = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
             NewSupplier(f, "FIND-A-" & tag, "111" & tag)

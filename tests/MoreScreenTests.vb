@@ -111,7 +111,7 @@ Public Class MoreScreenTests
 
     <Fact>
     Public Sub ChargeListAddsFindsEditsAndDeletes()
-        Dim f = OpenByMenu(Of frmListCharge)(Function(m) m.mnuListTerminal)
+        Dim f = OpenByMenu(Of frmListCharge)(Function(m) m.mnuListCharge)
         Dim code = "C" & Unique()
         Click(f.smnuAdd)
         f.txtCharge_CODE.Text = code : f.txtChargeName.Text = "handling " & code
