@@ -25,6 +25,8 @@ Partial Class frmListCustomer
         Me.smnuDelete = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuSelect = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuExportExcel = New System.Windows.Forms.ToolStripMenuItem
+        Me.smnuReportCusMarket = New System.Windows.Forms.ToolStripMenuItem
+        Me.smnuReportCusPIC = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.cboFind = New System.Windows.Forms.ComboBox
         Me.txtFind = New System.Windows.Forms.TextBox
@@ -71,7 +73,7 @@ Partial Class frmListCustomer
         '
         'MenuStrip
         '
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.smnuAdd, Me.smnuEdit, Me.smnuDelete, Me.smnuSelect, Me.smnuExportExcel, Me.smnuExit})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.smnuAdd, Me.smnuEdit, Me.smnuDelete, Me.smnuSelect, Me.smnuExportExcel, Me.smnuReportCusMarket, Me.smnuReportCusPIC, Me.smnuExit})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Size = New System.Drawing.Size(900, 24)
         Me.MenuStrip.Text = "MenuStrip"
@@ -106,6 +108,18 @@ Partial Class frmListCustomer
         Me.smnuExportExcel.ForeColor = System.Drawing.Color.Maroon
         Me.smnuExportExcel.Text = "Export &Excel"
         Me.smnuExportExcel.Name = "smnuExportExcel"
+        '
+        'smnuReportCusMarket
+        '
+        Me.smnuReportCusMarket.ForeColor = System.Drawing.Color.Maroon
+        Me.smnuReportCusMarket.Text = "Report Cus. &Market"
+        Me.smnuReportCusMarket.Name = "smnuReportCusMarket"
+        '
+        'smnuReportCusPIC
+        '
+        Me.smnuReportCusPIC.ForeColor = System.Drawing.Color.Maroon
+        Me.smnuReportCusPIC.Text = "Report Cus. &PIC"
+        Me.smnuReportCusPIC.Name = "smnuReportCusPIC"
         '
         'smnuExit
         '
@@ -451,6 +465,8 @@ Partial Class frmListCustomer
     Friend WithEvents smnuDelete As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents smnuSelect As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents smnuExportExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuReportCusMarket As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuReportCusPIC As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents smnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cboFind As System.Windows.Forms.ComboBox
     Friend WithEvents txtFind As System.Windows.Forms.TextBox

@@ -213,6 +213,35 @@ ErrHandler:
         End Try
     End Sub
 
+    ''' <summary>Report Cus. Market: the chosen client's card with the markets of its bookings.</summary>
+    Private Sub smnuReportCusMarket_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuReportCusMarket.Click
+        Try
+            If dgdList.CurrentRow Is Nothing Then Exit Sub
+            Dim id As String = dgdList("customer_id", dgdList.CurrentRow.Index).Value.ToString
+            Dim frm As New frmReportCusMarket
+            frm.oTable = ReadParams("SELECT * FROM customer WHERE customer_id = @p0", id)
+            frm.oTableMarket = ReadParams("SELECT DISTINCT Market.MarketCode, Market.Market FROM ContainerOutboundNotify INNER JOIN Market ON Market.Market_ID = ContainerOutboundNotify.Market_ID " & _
+                                          "WHERE ContainerOutboundNotify.customer_id = @p0 ORDER BY Market.MarketCode", id)
+            frm.Show()
+        Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+        End Try
+    End Sub
+
+    ''' <summary>Report Cus. PIC: the chosen client's card with its persons (PIC).</summary>
+    Private Sub smnuReportCusPIC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuReportCusPIC.Click
+        Try
+            If dgdList.CurrentRow Is Nothing Then Exit Sub
+            Dim id As String = dgdList("customer_id", dgdList.CurrentRow.Index).Value.ToString
+            Dim frm As New frmReportCusPIC
+            frm.oTable = ReadParams("SELECT * FROM customer WHERE customer_id = @p0", id)
+            frm.oTablePIC = ReadParams("SELECT * FROM PIC WHERE customer_id = @p0 AND ISNULL(continued, 1) = 1 ORDER BY PIC", id)
+            frm.Show()
+        Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+        End Try
+    End Sub
+
     Private Sub smnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuExit.Click
         Close()
     End Sub

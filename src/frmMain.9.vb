@@ -124,10 +124,7 @@ Partial Friend Class frmMain
         frmAdmin.DropDownItems.AddRange(New ToolStripItem() {WeeklyReportToHOToolStripMenuItem, _
             FormItem("frmBaocaoDebitCreditStatementLog", "Statement Log", Sub() ShowForm(frmBaocaoDebitCreditStatementLog, 0, Me)), _
             FormItem("frmVisaReportgeneral", "Report General", Sub() ShowForm(frmVisaReportgeneral, 0, Me)), _
-            FormItem("frmReportCusMarket", "Report Cus. Market", Sub() ShowForm(frmReportCusMarket, 0, Me)), _
-            FormItem("frmReportCusPIC", "Report Cus. PIC", Sub() ShowForm(frmReportCusPIC, 0, Me)), _
             FormItem("frmBienbangiaochungtu", "Biên bản bàn giao chứng từ", Sub() ShowForm(frmBienbangiaochungtu, 0, Me))})
-        smnuCongvan.DropDownItems.Add(FormItem("frmPrintNhatky", "Print Công văn", Sub() ShowForm(frmPrintNhatky, 0, Me)))
 
         FreightToolStripMenuItem = NewItem("FreightToolStripMenuItem", "Công nợ Freight-Handling-Commission")
         HandlingComToolStripMenuItem = NewItem("HandlingComToolStripMenuItem", "Công nợ Handling-Commission")
