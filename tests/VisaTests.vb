@@ -1,0 +1,239 @@
+Imports DALNOREL
+
+''' <summary>
+''' The visa jobs: Services Client's Edit (its tabs, charge lists, applicants and cash loans, picture delete),
+''' Thêm khách vào Công văn's delete, the visa items and services lists, Report General, and the customer
+''' cards that the Client list prints.
+''' </summary>
+Public Class VisaTests
+    Public Sub New()
+        Assert.True(Login())
+        ctrFrmMain = Main
+        Messages.Clear()
+    End Sub
+
+    Private Shared ReadOnly Property Main As frmMain
+        Get
+            Return DALNOREL.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
+        Answer(Sub() item.PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
+    Private Shared Sub Confirm(button As Object)
+        Answer(Sub() button.PerformClick(), Function(f)
+                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
+                                                If ok Is Nothing Then Return False
+                                                ok.PerformClick()
+                                                Return True
+                                            End Function)
+    End Sub
+
+    ''' <summary>The item of frmMain's menus named name, at any depth.</summary>
+    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
+        For Each i In items.OfType(Of ToolStripMenuItem)()
+            If i.Name = name Then Return i
+            Dim found = MenuItem(i.DropDownItems, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function Texts(combo As ComboBox) As String()
+        Return combo.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray
+    End Function
+
+    ''' <summary>A client's service u with its contract price for charge "Fee u", and a charge of another service.</summary>
+    Private Shared Function NewJob(u As String) As Guid
+        Dim cus = Guid.NewGuid, svc = Guid.NewGuid, con = Guid.NewGuid, fee = Guid.NewGuid, job = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO visa_service (serviceid, ServiceName, filename) VALUES (@p0, @p1, 'ALL-IN-VISA')", svc, "SVC " & u)
+        ExecParams("INSERT INTO visa_charges (chargesid, nhomdichvu, tenphi) VALUES (@p0, @p1, @p2)", fee, "SVC " & u, "Fee " & u)
+        ExecParams("INSERT INTO visa_charges (chargesid, nhomdichvu, tenphi) VALUES (@p0, @p1, @p2)", Guid.NewGuid, "OTHER " & u, "Other fee " & u)
+        ExecParams("INSERT INTO visa_contract (contractid, clientid, sohopdong) VALUES (@p0, @p1, @p2)", con, cus, "HD " & u)
+        ExecParams("INSERT INTO visa_details_contract_charges (chargesid, contractid, currencyUSD, currencyVND, exchange) VALUES (@p0, @p1, 0, 1500000, 1)", fee, con)
+        ExecParams("INSERT INTO visa_serviceclient (ServiceClientID, clientid, serviceid, contractid, ref, ngaybooking, ngaythuchien, ghichu, debitno, creditno, dateupdate) " & _
+                   "VALUES (@p0, @p1, @p2, @p3, @p4, '01-Mar-2024', '05-Mar-2024', 'seeded', 0, 0, GETDATE())", job, cus, svc, con, "R" & u)
+        Return job
+    End Function
+
+    ''' <summary>Processing > Service > Services Client with the job chosen and Edit clicked.</summary>
+    Private Shared Function EditJob(u As String) As frmOutbound
+        For Each f In Application.OpenForms.OfType(Of frmOutbound).ToList
+            f.Close()
+        Next
+        Dim o = Open(Of frmOutbound)(Main.InputToolStripMenuItem)
+        Dim row = o.dgdHBL.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Ref").Value.ToString = "R" & u)
+        o.dgdHBL.CurrentCell = row.Cells("Ref")
+        Answer(Sub() o.EditToolStripMenuItem5.PerformClick())
+        Return o
+    End Function
+
+    <Fact>
+    Public Sub EditShowsTheServiceAndSavesItsChanges()
+        Dim u = Unique(), job = NewJob(u)
+        Dim o = EditJob(u)
+        Assert.True(o.TabControl1.Visible)
+        o.txtghichu.Text = "edited " & u
+        o.txtNgaythuchien.Value = New Date(2024, 3, 9)
+        Answer(Sub() o.cmdOK.PerformClick())
+        Assert.Empty(Messages)
+        Assert.Equal("edited " & u, Scalar("SELECT ghichu FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'"))
+        Assert.Equal("09-Mar-2024", Scalar("SELECT ngaythuchien FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'"))
+        o.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DebitAndCreditLinesChooseTheChargesOfTheService()
+        Dim u = Unique(), job = NewJob(u)
+        Dim o = EditJob(u)
+        Assert.Contains("Fee " & u, Texts(o.cboitemdebit))
+        Assert.DoesNotContain("Other fee " & u, Texts(o.cboitemdebit))
+        Assert.Contains("Fee " & u, Texts(o.cboitemcredit))
+        Answer(Sub() o.AddToolStripMenuItem1.PerformClick())
+        o.cbocusdebit.Text = "Visa client " & u
+        o.cboitemdebit.Text = "Fee " & u
+        Assert.Equal("1500000", o.txtunitpricedebit.Text)
+        Answer(Sub() GetType(frmOutbound).GetMethod("cmdok_debit_Click_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o.cmdok_debit, EventArgs.Empty}))
+        Assert.Equal("Fee " & u, Scalar("SELECT c.tenphi FROM visa_debitcredit d JOIN visa_charges c ON c.chargesid = d.chargesid WHERE d.serviceclientid = '" & job.ToString & "'"))
+        Answer(Sub() o.cmdCancel.PerformClick())
+        ' A new service offers the charges too: Insert no longer empties the lists it has just filled.
+        Answer(Sub() o.InsertToolStripMenuItem.PerformClick())
+        Assert.Contains("Fee " & u, Texts(o.cboitemdebit))
+        o.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditShowsTheApplicantsAndCashLoansOfTheService()
+        Dim u = Unique(), job = NewJob(u)
+        ExecParams("INSERT INTO visa_visa (visaID, ServiceClientID, hovaten, socv, dateupdate) VALUES (@p0, @p1, @p2, 'CV-1', GETDATE())", Guid.NewGuid, job, "APPLICANT " & u)
+        ExecParams("INSERT INTO notify (notify_id, cl1, cl2, cl3) VALUES (@p0, @p1, @p2, 'advance')", Guid.NewGuid, "loan-" & u, job.ToString)
+        Dim o = EditJob(u)
+        Assert.Equal("APPLICANT " & u, o.DataGridView1.Rows(0).Cells("tenkhachhang").Value)
+        Assert.Equal("loan-" & u, o.dgdcashloan.Rows(0).Cells(0).Value)
+        o.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmedPictureDeleteRemovesThePicture()
+        Dim u = Unique(), job = NewJob(u)
+        ExecParams("INSERT INTO dalnorel_hinh (hinhID, blob_id, path) VALUES (@p0, @p1, @p2)", Guid.NewGuid, job, "/tmp/pic" & u & ".png")
+        Dim o = EditJob(u)
+        o.dgdThemhinh.Rows(0).Selected = True
+        Confirm(o.XóaToolStripMenuItem1)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM dalnorel_hinh WHERE blob_id = '" & job.ToString & "'")))
+        o.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmedDeleteRemovesThePersonFromTheLetter()
+        Dim u = Unique(), cv = Guid.NewGuid
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, continued, Approve) VALUES (@p0, @p1, 1, 0)", cv, "CV-" & u)
+        For Each n In {"ONE ", "TWO "}
+            ExecParams("INSERT INTO visa_chitietcongvan (chitietcongvanid, congvanid, hovaten, continued, Approve) VALUES (@p0, @p1, @p2, 1, 0)", Guid.NewGuid, cv, n & u)
+        Next
+        Dim f = Open(Of frmCongvan)(Main.ThêmKháchVàoCôngVănToolStripMenuItem)
+        f.cboCongvan.Text = "CV-" & u
+        Answer(Sub() f.Button1.PerformClick())
+        f.DataGridView1.ClearSelection()
+        f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("hovaten").Value = "TWO " & u).Selected = True
+        Confirm(f.DeleteToolStripMenuItem)
+        Assert.Equal("ONE " & u, String.Join(",", f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("hovaten").Value)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM visa_chitietcongvan WHERE congvanid = '" & cv.ToString & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ItemsListAddsFindsEditsAndDeletesVisaCharges()
+        Dim u = Unique()
+        Dim f = Open(Of frmListVisaCharges)(Main.mnuListTerminal)
+        For Each n In {"A", "B"}
+            Answer(Sub() f.smnuAdd.PerformClick())
+            f.txtMa.Text = "SVC " & u : f.txtTen.Text = "Fee " & n & u
+            Answer(Sub() f.cmdOK.PerformClick())
+        Next
+        f.cboFind.Text = "Tên phí (Item)" : f.txtFind.Text = "Fee B" & u
+        Answer(Sub() f.cmdFind.PerformClick())
+        Answer(Sub() f.smnuEdit.PerformClick())
+        f.txtTen.Text = "Fee C" & u
+        Answer(Sub() f.cmdOK.PerformClick())
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM visa_charges WHERE nhomdichvu = 'SVC " & u & "' AND tenphi = 'Fee C" & u & "'")))
+        f.txtFind.Text = "Fee A" & u
+        Answer(Sub() f.cmdFind.PerformClick())
+        Confirm(f.smnuDelete)
+        Assert.Equal("Fee C" & u, Scalar("SELECT tenphi FROM visa_charges WHERE nhomdichvu = 'SVC " & u & "'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ServiceListAddsTheServicesThatServicesClientOffers()
+        Dim u = Unique()
+        Dim f = Open(Of frmListVisaService)(Main.smnuCarrier)
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.txtMa.Text = "SVC " & u : f.txtTen.Text = "ALL-IN-VISA"
+        Answer(Sub() f.cmdOK.PerformClick())
+        f.Close()
+        Assert.Equal("ALL-IN-VISA", Scalar("SELECT filename FROM visa_service WHERE ServiceName = 'SVC " & u & "'"))
+        Dim o = Open(Of frmOutbound)(Main.InputToolStripMenuItem)
+        Assert.Contains("SVC " & u, Texts(o.cboloaihinhdichvu))
+        o.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportGeneralListsTheClientsDebitLinesOfThePeriod()
+        Dim u = Unique(), job = NewJob(u)
+        Dim cus = Scalar("SELECT clientid FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'")
+        For Each l In {New Object() {"Debit", "in period", "02-Mar-2024"}, New Object() {"Debit", "after", "02-May-2024"}, New Object() {"Credit", "a credit", "03-Mar-2024"}}
+            ExecParams("INSERT INTO visa_debitcredit (debitcreditid, ServiceClientID, clientid, debitcredit, note, ngayphatsinhphi) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", Guid.NewGuid, job, cus, l(0), l(1), l(2))
+        Next
+        Dim f = Open(Of frmVisaReportgeneral)(MenuItem(Main.MainMenu1.Items, "frmVisaReportgeneral"))
+        f.cbotenCongty.Text = "Visa client " & u
+        f.dtpbatdau.Value = New Date(2024, 3, 1) : f.dtpngayketthuc.Value = New Date(2024, 3, 31)
+        Answer(Sub() f.Button1.PerformClick())
+        Assert.Equal({"in period"}, f.dtpdebit.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("note").Value.ToString).ToArray)
+        f.Close()
+    End Sub
+
+    ''' <summary>List > Client, the client of u chosen.</summary>
+    Private Shared Function ClientList(u As String) As frmListCustomer
+        Dim f = Open(Of frmListCustomer)(Main.frmClient)
+        f.dgdList.CurrentCell = f.dgdList.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("company").Value = "Visa client " & u).Cells("company")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ClientListPrintsTheChosenClientsPersons()
+        Dim u = Unique(), job = NewJob(u)
+        Dim cus = Scalar("SELECT clientid FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'")
+        ExecParams("INSERT INTO PIC (continued, customer_id, PIC, surname) VALUES (1, @p0, 'P1', @p1)", cus, "PERSON " & u)
+        Dim l = ClientList(u)
+        Answer(Sub() l.smnuReportCusPIC.PerformClick())
+        Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = Application.OpenForms.OfType(Of frmReportCusPIC)().Single().rptcuspic.ReportSource
+        Assert.Equal("Visa client " & u, r.ReportDefinition.ReportObjects("txtcompany").Text)
+        Assert.Equal("PERSON " & u, Application.OpenForms.OfType(Of frmReportCusPIC)().Single().oTablePIC.Rows.Cast(Of DataRow).Single()("surname"))
+        l.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClientListPrintsTheMarketsOfTheChosenClientsBookings()
+        Dim u = Unique(), job = NewJob(u), mk = Guid.NewGuid
+        Dim cus = Scalar("SELECT clientid FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'")
+        ExecParams("INSERT INTO Market (Market_ID, Market, MarketCode, continued) VALUES (@p0, @p1, 'M1', 1)", mk, "MARKET " & u)
+        ExecParams("INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, customer_id, Market_ID) VALUES (@p0, @p1, @p2)", Guid.NewGuid, cus, mk)
+        Dim l = ClientList(u)
+        Answer(Sub() l.smnuReportCusMarket.PerformClick())
+        Dim f = Application.OpenForms.OfType(Of frmReportCusMarket)().Single()
+        Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = f.rptCusMarket.ReportSource
+        Assert.Equal("Visa client " & u, r.ReportDefinition.ReportObjects("txtcompany").Text)
+        Assert.Equal("MARKET " & u, f.oTableMarket.Rows.Cast(Of DataRow).Single()("Market"))
+        l.Close()
+    End Sub
+End Class
