@@ -4,6 +4,7 @@ Option Explicit On
 ' for each screen that nothing else opens (issue 15: reach every part from the program's start).
 Partial Friend Class frmMain
     Friend WithEvents mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuListCharge, mnuListCarrier As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InputBillNumberToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -23,6 +24,11 @@ Partial Friend Class frmMain
         mnuListNotify = NewItem("mnuListNotify", "List Of Notifies") : mnuListPreVessel = NewItem("mnuListPreVessel", "List Of Pre-Vessel")
         mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel, _
             FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, 0, Me))})
+        ' The freight charge list and the carriers list, beside the other freight lists (List > Items and
+        ' List > Service are the visa items and services).
+        mnuListCharge = NewItem("mnuListCharge", "List Charge")
+        mnuListCarrier = FormItem("mnuListCarrier", "List of Suppliers", Sub() ShowForm(frmCarrier, 0, Me))
+        mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListCharge, mnuListCarrier})
 
         DocumentToolStripMenuItem = NewItem("DocumentToolStripMenuItem", "Inbound")
         HandlingFeeToolStripMenuItem1 = NewItem("HandlingFeeToolStripMenuItem1", "Freight & Charges (Inbound)")
@@ -119,10 +125,7 @@ Partial Friend Class frmMain
         frmAdmin.DropDownItems.AddRange(New ToolStripItem() {WeeklyReportToHOToolStripMenuItem, _
             FormItem("frmBaocaoDebitCreditStatementLog", "Statement Log", Sub() ShowForm(frmBaocaoDebitCreditStatementLog, 0, Me)), _
             FormItem("frmVisaReportgeneral", "Report General", Sub() ShowForm(frmVisaReportgeneral, 0, Me)), _
-            FormItem("frmReportCusMarket", "Report Cus. Market", Sub() ShowForm(frmReportCusMarket, 0, Me)), _
-            FormItem("frmReportCusPIC", "Report Cus. PIC", Sub() ShowForm(frmReportCusPIC, 0, Me)), _
             FormItem("frmBienbangiaochungtu", "Biên bản bàn giao chứng từ", Sub() ShowForm(frmBienbangiaochungtu, 0, Me))})
-        smnuCongvan.DropDownItems.Add(FormItem("frmPrintNhatky", "Print Công văn", Sub() ShowForm(frmPrintNhatky, 0, Me)))
 
         FreightToolStripMenuItem = NewItem("FreightToolStripMenuItem", "Công nợ Freight-Handling-Commission")
         HandlingComToolStripMenuItem = NewItem("HandlingComToolStripMenuItem", "Công nợ Handling-Commission")
@@ -272,9 +275,14 @@ Partial Friend Class frmMain
         OpenForm(Sub() ShowForm(frmRegLicense, 0, Me))
     End Sub
 
-    ''' <summary>List › Service: the suppliers of services (carriers, table ShippingLine).</summary>
+    ''' <summary>List › Items: the visa items (visa_charges) that debit/credit lines and contracts choose.</summary>
+    Private Sub mnuListTerminal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuListTerminal.Click
+        OpenForm(Sub() ShowForm(frmListVisaCharges, 0, Me))
+    End Sub
+
+    ''' <summary>List › Service: the visa services (visa_service) that Services Client and the reports choose.</summary>
     Private Sub smnuCarrier_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuCarrier.Click
-        OpenForm(Sub() ShowForm(frmCarrier, 0, Me))
+        OpenForm(Sub() ShowForm(frmListVisaService, 0, Me))
     End Sub
 
     ''' <summary>
