@@ -99,7 +99,7 @@ Partial Public Class frmFreightTariff
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."))
         Else
             strDeleteRecord = "Delete a record Of the market : " & GrdData(MarketName & "MarketCode", index).Value.ToString
-            If ConfirmMessage(True, strDeleteRecord) = MsgBoxResult.Yes Then
+            If ConfirmMessage(True, strDeleteRecord) = MsgBoxResult.Ok Then
                 ' The record is not removed. Its Continued flag is set to 0, and the Continued=1
                 ' filter means a tariff that is already retired is not matched again. Single
                 ' quotes in the key are doubled so the value stays inside the SQL string literal.
@@ -371,6 +371,20 @@ Err_Handler:
         Try
             If dgdWUS.RowCount = 0 Then Exit Sub
             ExportExecel(dgdWUS, Me)
+        Catch ex As Exception
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The menu bar's Export Excel exports the grid of the selected market's tab, as that tab's own
+    ''' export does.
+    ''' </summary>
+    Private Sub mnuExportExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportExcel.Click
+        Try
+            Dim GrdData As DataGridView = CType(TabControl1.SelectedTab.Controls("dgd" & TabControl1.SelectedTab.Text), DataGridView)
+            If GrdData.RowCount = 0 Then Exit Sub
+            ExportExecel(GrdData, Me)
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try

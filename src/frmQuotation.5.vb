@@ -49,7 +49,7 @@ Partial Public Class frmQuotation
             Exit Sub
         End If
         Dim msg As String = "Delete the Debit: " & dgddebitGrid.Item("item_debit", index).Value.ToString
-        If General.ConfirmMessage(True, msg) = MsgBoxResult.Yes Then
+        If General.ConfirmMessage(True, msg) = MsgBoxResult.Ok Then
 
             cmd.ActiveConnection = strconn
             cmd.CommandText = "delete from outboundfreight where outboundfreightid= ? "
@@ -76,7 +76,7 @@ ErrorHandle:
             Exit Sub
         End If
         Dim msg As String = "Delete the Debit: " & dgdCreditGrid.Item("item_credit", index).Value.ToString
-        If General.ConfirmMessage(True, msg) = MsgBoxResult.Yes Then
+        If General.ConfirmMessage(True, msg) = MsgBoxResult.Ok Then
 
             cmd.ActiveConnection = strconn
             cmd.CommandText = "delete from outboundfreight where outboundfreightid= ? "
@@ -283,7 +283,7 @@ ErrorHandle:
             Call tong()
             Dim smg As String
             smg = "Copy " & cboitemdebit.Text & " to Credit Note ?"
-            If General.ConfirmMessage(True, smg) = MsgBoxResult.Yes Then
+            If General.ConfirmMessage(True, smg) = MsgBoxResult.Ok Then
                 ' mStatusRate is still "Add" or "Edit" here, because it is reset only afterwards.
                 ' copy writes a credit line only when it is "Add", so an edit is never copied.
                 copy()

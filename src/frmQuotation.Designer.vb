@@ -2844,7 +2844,6 @@ Partial Class frmQuotation
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.PrintToolStripMenuItem.Text = "Print"
-        Me.PrintToolStripMenuItem.Visible = False
         '
         'smnuExit
         '

@@ -2620,7 +2620,6 @@ Partial Class frmQuotationInbound
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.PrintToolStripMenuItem.Text = "Print"
-        Me.PrintToolStripMenuItem.Visible = False
         '
         'smnuExit
         '

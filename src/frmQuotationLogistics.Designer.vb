@@ -2603,7 +2603,6 @@ Partial Class frmQuotationLogistics
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.PrintToolStripMenuItem.Text = "Print"
-        Me.PrintToolStripMenuItem.Visible = False
         '
         'smnuExit
         '
