@@ -1150,7 +1150,7 @@ CREATE TABLE service (
   serviceid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, AreaTs nvarchar(255),
   areav1 nvarchar(255), continued bit DEFAULT 1, Country nvarchar(255), Editable bit DEFAULT 1,
   frequency nvarchar(255), pod_code nvarchar(255), pol_code nvarchar(255), port_code nvarchar(255),
-  Port_ID uniqueidentifier, reefer bit, remarks nvarchar(max), routingcode nvarchar(255), service nvarchar(255),
+  Port_ID uniqueidentifier, reefer int, remarks nvarchar(max), routingcode nvarchar(255), service nvarchar(255),
   ServiceName nvarchar(255), shippingline nvarchar(255), Terminal nvarchar(255), totaletd float,
   transitport nvarchar(255), type nvarchar(255), updatetime datetime DEFAULT (GETDATE()),
   userid nvarchar(128) DEFAULT (USER_NAME()), via1 nvarchar(255))

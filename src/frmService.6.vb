@@ -12,8 +12,8 @@ Partial Public Class frmService
                 ExecParams("INSERT INTO ratedetail (RateDetailId, serviceid, continued, Editable, Approve) VALUES (@p0, @p1, 1, 1, 0)", mRateId, mServiceId)
             End If
             ExecParams("UPDATE ratedetail SET serviceid1 = @p1, Indate = @p2, outdate = @p3, polname1 = @p4, podname1 = @p5, currency = @p6, shippingline1 = @p7, " _
-                & "GP20 = @p8, GP40 = @p9, HC40 = @p10, HC45 = @p11, RF20 = @p12, RF40 = @p13, RH40 = @p14, ot20 = @p15, ot40 = @p16, fr20 = @p17, fr40 = @p18, " _
-                & "CBM = @p19, agency = @p20, a45 = @p21, min = @p22, d45 = @p23, d100 = @p24, d250 = @p25, d300 = @p26, d500 = @p27, d1000 = @p28, remarks1 = @p29, " _
+                & "[20gp] = @p8, [40gp] = @p9, [40hc] = @p10, [45hc] = @p11, [20rf] = @p12, [40rf] = @p13, [40rh] = @p14, [20ot] = @p15, [40ot] = @p16, [20fr] = @p17, [40fr] = @p18, " _
+                & "CBM = @p19, agency = @p20, a45 = @p21, min = @p22, d45 = @p23, d100 = @p24, d250 = @p25, d300 = @p26, d500 = @p27, d1000 = @p28, remarks = @p29, " _
                 & "userid = @p30, updatetime = @p31 WHERE RateDetailId = @p0", _
                 mRateId, FindValueID(cboService, cboService.Text), DTPIndate.Value.Date.ToString, DTPOutDate.Value.Date.ToString, txtPOL.Text, txtPOD.Text, cbounit.Text, txtShippinglines.Text, _
                 txt20gp.Text, txt40gp.Text, txt40hc.Text, txt45hc.Text, txt20rf.Text, txt40rf.Text, txt40rh.Text, txt20ot.Text, Txt40ot.Text, txt20fr.Text, txt40fr.Text, _
