@@ -304,7 +304,9 @@ CREATE TABLE DALNOREL_Quotation (
   schedule_Transit nvarchar(255), transportmode nvarchar(255), userupdate nvarchar(128), validity nvarchar(255))
 GO
 CREATE TABLE DALNOREL_QuotationDetails (
-  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), quotationid uniqueidentifier)
+  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), quotationid uniqueidentifier, Dest nvarchar(255),
+  Frequency nvarchar(255), OceanFreightPerCBMorTON nvarchar(255), POL nvarchar(255), remarks nvarchar(max),
+  Route nvarchar(255), TerminalPort nvarchar(255), TT nvarchar(255), Valid nvarchar(255))
 GO
 CREATE TABLE dalnorel_sum (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), company nvarchar(255), customerid uniqueidentifier,

@@ -162,6 +162,8 @@ ErrorHandler:
     Private Sub QueryBranch()
 
         On Error GoTo ErrorHandler
+        cboCus.Items.Clear()
+        loadDataToObject(cboCus, "Select customer_id,company From customer where continued=1 order by company ", "customer_id", "company")
         Exit Sub
 
 ErrorHandler:
@@ -181,7 +183,8 @@ ErrorHandler:
     Public Sub QueryGridcharge(Optional ByVal location As Integer = 0)
         Try
             Dim strquery As String
-            strquery = "Select dalnorel_quotationdetails.id,quotationid,no,item,lcl_cbm,[20dc],[40dc],[20rf],[40rf],[40hc] "
+            strquery = "Select dalnorel_quotationdetails.id,dalnorel_quotationdetails.id AS QuotationDetailsID,quotationid,no,item,lcl_cbm,[20dc],[40dc],[20rf],[40rf],[40hc] "
+            strquery = strquery & ",POL,Dest,OceanFreightPerCBMorTON,Frequency,TT,Route,TerminalPort,Valid,remarks "
             strquery = strquery & " From DALNOREL_Quotation LEFT JOIN DALNOREL_QuotationDetails on DALNOREL_Quotation.id=DALNOREL_QuotationDetails.QuotationID "
             ' The Where tests a QuotationDetails column, so a quotation with no detail rows
             ' returns nothing and the charge grid ends empty. Only rows with continued=1 are
@@ -444,6 +447,14 @@ ErrorHandler:
                     ' QuotationID is written on both paths, so an edited charge line is linked to
                     ' whichever quotation mID holds at the time of saving.
                     .Fields("QuotationID").Value = getID(mID)
+                    .Fields("POL").Value = Trim(txtPOL.Text)
+                    .Fields("Dest").Value = Trim(txtDest.Text)
+                    .Fields("OceanFreightPerCBMorTON").Value = Trim(txtOceanFreightPerCBMorTON.Text)
+                    .Fields("Frequency").Value = Trim(txtFrequency.Text)
+                    .Fields("TT").Value = Trim(txtTransitTime.Text)
+                    .Fields("TerminalPort").Value = Trim(txtTransitPort.Text)
+                    .Fields("Valid").Value = Trim(txtValid.Text)
+                    .Fields("remarks").Value = Trim(txtRemarks.Text)
                     .Update()
 
                 End With
