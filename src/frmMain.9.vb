@@ -151,7 +151,6 @@ Partial Friend Class frmMain
         smnuOther.DropDownItems.AddRange(New ToolStripItem() { _
             FormItem("frmHoadonvaora", "Hóa đơn (vào/ra)", Sub() ShowForm(frmHoadonvaora, 0, Me)), _
             FormItem("frmCustomerTax", "Customer Tax", Sub() ShowForm(frmCustomerTax, 0, Me)), _
-            FormItem("frmPrintPhieuchiALVARA", "Cash Loan ALVARA", Sub() ShowForm(frmPrintPhieuchiALVARA, 0, Me)), _
             FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, 0, Me))})
 
         mnuToolPermission.DropDownItems.Add(FormItem("frmListNamePermission", "List Name Permission", Sub() ShowForm(frmListNamePermission, 0, Me)))

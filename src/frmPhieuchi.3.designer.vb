@@ -50,6 +50,7 @@ Partial Class frmPhieuchi
     Friend WithEvents DALNORELToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BELSATECToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CashLoanALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents o3 As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents o2 As System.Windows.Forms.TextBox

@@ -266,4 +266,17 @@ Err_Handler:
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
+
+    ''' <summary>
+    ''' Cash Loan ALVARA: the cash-loan slip of the current voucher, handed over in gPhieuchiSITCID.
+    ''' </summary>
+    Private Sub CashLoanALVARAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashLoanALVARAToolStripMenuItem.Click
+        If dgdTaxInvoice.CurrentRow Is Nothing OrElse dgdTaxInvoice.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            Exit Sub
+        End If
+        gPhieuchiSITCID = dgdTaxInvoice.Item("PhieuchiID", dgdTaxInvoice.CurrentRow.Index).Value.ToString.Trim()
+        Dim f As New frmPrintPhieuchiALVARA()
+        f.Show()
+    End Sub
 End Class

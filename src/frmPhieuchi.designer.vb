@@ -164,6 +164,7 @@ Partial Class frmPhieuchi
         Me.DALNORELToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BELSATECToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ALVARAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CashLoanALVARAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FilterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InputDetailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StaticiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -1699,7 +1700,7 @@ Partial Class frmPhieuchi
         '
         'PrintToolStripMenuItem
         '
-        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DALNORELToolStripMenuItem, Me.BELSATECToolStripMenuItem, Me.ALVARAToolStripMenuItem})
+        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DALNORELToolStripMenuItem, Me.BELSATECToolStripMenuItem, Me.ALVARAToolStripMenuItem, Me.CashLoanALVARAToolStripMenuItem})
         Me.PrintToolStripMenuItem.ForeColor = System.Drawing.Color.Maroon
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
@@ -1725,6 +1726,12 @@ Partial Class frmPhieuchi
         Me.ALVARAToolStripMenuItem.Name = "ALVARAToolStripMenuItem"
         Me.ALVARAToolStripMenuItem.Size = New System.Drawing.Size(101, 22)
         Me.ALVARAToolStripMenuItem.Text = "ALVARA"
+        '
+        'CashLoanALVARAToolStripMenuItem
+        '
+        Me.CashLoanALVARAToolStripMenuItem.ForeColor = System.Drawing.Color.Maroon
+        Me.CashLoanALVARAToolStripMenuItem.Name = "CashLoanALVARAToolStripMenuItem"
+        Me.CashLoanALVARAToolStripMenuItem.Text = "Cash Loan ALVARA"
         '
         'FilterToolStripMenuItem
         '
