@@ -287,6 +287,13 @@ CREATE TABLE customer (
   type nvarchar(255), updatetime datetime DEFAULT (GETDATE()), userid nvarchar(255) DEFAULT (USER_NAME()),
   VIPCode nvarchar(255), Web nvarchar(255))
 GO
+CREATE TABLE CustomerTax (
+  customer_id uniqueidentifier NOT NULL PRIMARY KEY, AccountBankID uniqueidentifier, AccountNo nvarchar(255),
+  Address nvarchar(255), Approve bit DEFAULT 0, bank nvarchar(255), Company nvarchar(255), continued bit DEFAULT 1,
+  currency nvarchar(10), customer nvarchar(255), [Date] datetime, director nvarchar(255), Editable bit DEFAULT 1,
+  Exchangerate float, InvoiceNo nvarchar(255), MethodPayment nvarchar(255), serialNo nvarchar(255),
+  TaxCode nvarchar(255), updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
+GO
 CREATE TABLE DALNOREL_BookingSea (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, continued bit DEFAULT 1,
   dateupdate datetime, Editable bit DEFAULT 1, hoten nvarchar(255), Manhanvien nvarchar(255),
