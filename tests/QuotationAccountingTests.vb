@@ -1,0 +1,335 @@
+Imports System.IO
+Imports DALNOREL
+
+''' <summary>
+''' Quotations, pricing and accounting: the quotation print and charge lines, Freight Tariff's delete and
+''' menu-bar export, Shipping Service's edit and rates, the Proposal LCL / Other workbooks, DALNOREL_Quotation,
+''' the Cash Loan ALVARA slip of a Phiếu chi, and Customer Tax; each opened from frmMain's menu.
+''' </summary>
+Public Class QuotationAccountingTests
+    Private ReadOnly U As String = Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    Private ReadOnly Cus As String = Guid.NewGuid.ToString
+
+    Public Sub New()
+        Assert.True(Login())
+        ' The templates are found beside the program, as frmMain's Load sets it.
+        Option_Renamed.StartupPath = CurDir()
+        ExecParams("INSERT INTO customer (customer_id, company, Address, TaxCode, continued) VALUES (@p0, @p1, '12 Le Loi', @p2, 1)", Cus, "CUS " & U, "03" & U)
+    End Sub
+
+    ''' <summary>Clicks the frmMain item named name and returns the screen of type T it opened.</summary>
+    Private Shared Function OpenByMenu(Of T As Form)(name As String) As T
+        Dim m As New frmMain
+        Answer(Sub() MenuItem(m.MainMenu1.Items, name).PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
+        For Each i In items.OfType(Of ToolStripMenuItem)()
+            If i.Name = name Then Return i
+            Dim found = MenuItem(i.DropDownItems, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
+    Private Shared Function Click(button As Object) As String
+        Messages.Clear()
+        Answer(Sub() button.PerformClick())
+        Return String.Join("|", Messages)
+    End Function
+
+    ''' <summary>Clicks button and answers each question it asks with OK.</summary>
+    Private Shared Sub Confirm(button As Object)
+        Answer(Sub() button.PerformClick(), Function(f)
+                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
+                                                If ok Is Nothing Then Return False
+                                                ok.PerformClick()
+                                                Return True
+                                            End Function)
+    End Sub
+
+    ''' <summary>Search, answered with the filter's "All": the screen lists all its rows.</summary>
+    Private Shared Sub SearchAll(item As ToolStripItem)
+        Answer(Sub() item.PerformClick(), Function(f)
+                                              If Not TypeOf f Is frmFilter Then Return False
+                                              CType(f, frmFilter).cmdAll.PerformClick()
+                                              Return True
+                                          End Function)
+    End Sub
+
+    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+        grid.ClearSelection()
+        grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        row.Selected = True
+    End Sub
+
+    ''' <summary>The newest file named pattern in folder, written since started.</summary>
+    Private Shared Function Newest(folder As String, pattern As String, started As Date) As String
+        Return Directory.GetFiles(folder, pattern).Where(Function(x) File.GetLastWriteTime(x) >= started).OrderByDescending(Function(x) File.GetLastWriteTime(x)).First()
+    End Function
+
+    Private Shared Function Cell(file As String, sheet As String, address As String) As String
+        Using s = IO.File.OpenRead(file)
+            Dim ws = NPOI.SS.UserModel.WorkbookFactory.Create(s).GetSheet(sheet)
+            Dim a As New NPOI.SS.Util.CellReference(address)
+            Return ws.GetRow(a.Row).GetCell(a.Col).ToString
+        End Using
+    End Function
+
+    ''' <summary>A quotation of the outbound screen with one Debit line of charge code "C" &amp; U; returns its id.</summary>
+    Private Function Quotation() As String
+        Dim q = Guid.NewGuid.ToString, charge = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Ocean freight', 1)", charge, "C" & U)
+        ExecParams("INSERT INTO quotation (quotationid, quotationno, company, customer_id, continued, Editable, Approve) VALUES (@p0, @p1, @p2, @p3, 1, 1, 0)", q, "Q" & U, "CUS " & U, Cus)
+        ExecParams("INSERT INTO outboundfreight (outboundfreightid, quotationid, customerid, itemid, currency, containertype, unitprice, quantity, debitcredit) VALUES (@p0, @p1, @p2, @p3, 'USD', '20DC', '150', '2', 'Debit')", Guid.NewGuid.ToString, q, Cus, charge)
+        Return q
+    End Function
+
+    Private Shared Function Lines(q As String, side As String) As Integer
+        Return CInt(Scalar("SELECT COUNT(*) FROM outboundfreight WHERE quotationid = '" & q & "' AND debitcredit = '" & side & "'"))
+    End Function
+
+    ''' <summary>Presses the viewer's "Print to file" and reads back the file it wrote.</summary>
+    Private Shared Function PrintToFile(viewer As Control, reportName As String) As String
+        Dim bar = viewer.Controls.OfType(Of ToolStrip)().Single()
+        Dim file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
+        IO.File.Delete(file)
+        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
+        Return IO.File.ReadAllText(file)
+    End Function
+
+    ''' <summary>Print, shown again on the menu bar, prints the current quotation (quotation joined to customer: salename is the quotation's).</summary>
+    <Fact>
+    Public Sub QuotationPrintShowsTheQuotationWithItsDebitLines()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        Assert.True(f.PrintToolStripMenuItem.Visible)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Assert.Equal("", Click(f.PrintToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintQuotation)().Last()
+        Dim text = PrintToFile(p.CrystalReportViewer1, "ReportQuotation")
+        Assert.Contains("quotationno: Q" & U, text)
+        Assert.Contains("C" & U & vbTab & "Ocean freight" & vbTab & "USD", text)
+        p.Close()
+        f.Close()
+    End Sub
+
+    ''' <summary>ConfirmMessage answers OK or Cancel: OK deletes the selected Debit line.</summary>
+    <Fact>
+    Public Sub QuotationDebitLineIsDeletedOnOk()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.dgddebitGrid.Rows(0).Selected = True
+        Confirm(f.DeleteToolStripMenuItem)
+        Assert.Equal(0, Lines(q, "Debit"))
+        f.Close()
+    End Sub
+
+    ''' <summary>A Debit line saved on the screen asks "Copy ... to Credit Note ?"; OK adds it as a Credit line.</summary>
+    <Fact>
+    Public Sub QuotationDebitLineIsCopiedToCreditOnOk()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.AddToolStripMenuItem)
+        f.cbocusdebit.Text = "CUS " & U
+        f.cboitemdebit.Text = "C" & U
+        f.txtcurrdebit.Text = "USD"
+        f.txtquantitydebit.Text = "3"
+        f.txtunitpricedebit.Text = "90"
+        f.txtexdebit.Text = "23000"
+        f.txttaxdebit.Text = "10"
+        Confirm(f.cmdok_debit)
+        Assert.Equal(2, Lines(q, "Debit"))
+        Assert.Equal(1, Lines(q, "Credit"))
+        Assert.Equal("90", Scalar("SELECT unitprice FROM outboundfreight WHERE quotationid = '" & q & "' AND debitcredit = 'Credit'"))
+        f.Close()
+    End Sub
+
+    Private Function Tariff() As String
+        Dim t = Guid.NewGuid.ToString
+        If CInt(Scalar("SELECT COUNT(*) FROM Market WHERE MarketCode = 'AFR'")) = 0 Then ExecParams("INSERT INTO Market (Market_ID, MarketCode, Market, continued) VALUES (@p0, 'AFR', 'Africa', 1)", Guid.NewGuid.ToString)
+        ExecParams("INSERT INTO FreightTariff (FreightTariffID, Market_ID, TariffREF, POL, POD, GP20, continued, Approve) " &
+                   "SELECT @p0, Market_ID, @p1, 'VNSGN', 'DEHAM', '1500', 1, 0 FROM Market WHERE MarketCode = 'AFR'", t, "TR-" & U)
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TariffDeleteRetiresTheRowOnOk()
+        Dim t = Tariff()
+        Dim f = OpenByMenu(Of frmFreightTariff)("frmFreightTariff")
+        f.TabControl1.SelectedTab = f.TabControl1.TabPages.Cast(Of TabPage).First(Function(p) p.Text = "AFR")
+        SelectRow(f.dgdAFR, "AFRFreightTariffID", t)
+        Confirm(f.DeleteToolStripMenuItem)
+        Assert.Equal(False, Scalar("SELECT continued FROM FreightTariff WHERE FreightTariffID = '" & t & "'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>The menu bar's Export Excel exports the grid of the tab shown.</summary>
+    <Fact>
+    Public Sub TariffMenuBarExportWritesTheShownMarketsGrid()
+        Tariff()
+        Dim f = OpenByMenu(Of frmFreightTariff)("frmFreightTariff")
+        f.TabControl1.SelectedTab = f.TabControl1.TabPages.Cast(Of TabPage).First(Function(p) p.Text = "AFR")
+        Dim started = Date.Now.AddSeconds(-1)
+        Assert.Equal("", Click(f.mnuExportExcel))
+        Dim file = Newest(Path.Combine(Path.GetTempPath(), "Excel"), "*.xls", started)
+        Using s = IO.File.OpenRead(file)
+            Dim ws = NPOI.SS.UserModel.WorkbookFactory.Create(s).GetSheetAt(0)
+            Dim texts = Enumerable.Range(0, ws.LastRowNum + 1).SelectMany(Function(r) ws.GetRow(r).Cells.Select(Function(c) c.ToString)).ToList
+            Assert.Contains("TR-" & U, texts)
+        End Using
+        f.Close()
+    End Sub
+
+    Private Function Service(reefer As Integer) As String
+        Dim s = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO service (serviceid, ServiceName, Country, totaletd, remarks, reefer, continued, Editable, Approve) VALUES (@p0, @p1, 'Germany', 28, 'keep', @p2, 1, 1, 0)", s, "SVC " & U, reefer)
+        Return s
+    End Function
+
+    ''' <summary>Edit reads the stored reefer flag (1 or 0, as Save writes it) and saves the service.</summary>
+    <Fact>
+    Public Sub ServiceEditReadsTheReeferFlagAndSaves()
+        Dim s = Service(1)
+        Dim f = OpenByMenu(Of frmService)("mnuShippingService")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "ServiceID", s)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.chkrefeer.Checked)
+        f.txtCountry.Text = "France"
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal("FRANCE", Scalar("SELECT Country FROM service WHERE serviceid = '" & s & "'"))
+        Assert.Equal(1, CInt(Scalar("SELECT reefer FROM service WHERE serviceid = '" & s & "'")))
+        f.Close()
+    End Sub
+
+    ''' <summary>A rate added on a service's Rate tab is stored where the rate grid and Rate Details read it ([20gp], remarks).</summary>
+    <Fact>
+    Public Sub ServiceRateShowsInTheRateGrid()
+        Dim s = Service(0)
+        Dim f = OpenByMenu(Of frmService)("mnuShippingService")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "ServiceID", s)
+        Click(f.smnuEdit)
+        Click(f.AddToolStripMenuItem)
+        f.TabControl1.SelectedTab = f.TabPage2
+        f.txt20gp.Text = "1000"
+        f.TextBox1.Text = "first " & U
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("1000", f.dgdrate.Rows(0).Cells("GP20").Value)
+        Assert.Equal("first " & U, f.dgdrate.Rows(0).Cells("Remarks1").Value)
+        f.Close()
+    End Sub
+
+    Private Function Proposal(table As String) As String
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO " & table & " (id, proposalno, customerid, continued) VALUES (@p0, @p1, @p2, 1)", id, "P" & U, Cus)
+        Return id
+    End Function
+
+    ''' <summary>Export fills the sheet of proposal.xls that the proposal's kind opens, and saves the copy to Documents.</summary>
+    Private Sub ExportsIntoItsSheet(id As String, grid As DataGridView, export As ToolStripItem, sheet As String, prefix As String)
+        SelectRow(grid, "id", id)
+        Dim started = Date.Now.AddSeconds(-1)
+        Assert.Equal("", Click(export))
+        Dim file = Newest(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), prefix & " *.xls", started)
+        Assert.Equal("P" & U, Cell(file, sheet, "J8"))
+        Assert.Equal("CUS " & U, Cell(file, sheet, "B9"))
+    End Sub
+
+    <Fact>
+    Public Sub ProposalLclExportsIntoTheDtdLclSheet()
+        Dim id = Proposal("Express_proposal_dtdLCL")
+        Dim f = OpenByMenu(Of frmProposalLCL)("frmProposalLCL")
+        ExportsIntoItsSheet(id, f.dgdCharge, f.ExportToolStripMenuItem, "dtd lcl", "ProposalLCL")
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProposalOtherExportsIntoTheOtherSheet()
+        Dim id = Proposal("Express_Proposal_other")
+        Dim f = OpenByMenu(Of frmProposalOther)("frmProposalOther")
+        ExportsIntoItsSheet(id, f.dgdCharge, f.ExportToolStripMenuItem, "other", "ProposalOther")
+        f.Close()
+    End Sub
+
+    ''' <summary>The customer list is filled, so a quotation is saved with its customer.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationIsSavedWithItsCustomer()
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        Click(f.smnuAdd)
+        f.txtNo.Text = "DQ" & U
+        f.cboCus.Text = "CUS " & U
+        f.txtOrigin.Text = "Ho Chi Minh"
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal(Cus, Scalar("SELECT khachhangid FROM DALNOREL_Quotation WHERE [no] = 'DQ" & U & "'").ToString)
+        f.Close()
+    End Sub
+
+    ''' <summary>A rate line added on the second tab keeps what was entered and is listed in the rate grid.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationRateLineKeepsWhatWasEntered()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO DALNOREL_Quotation (id, [no], khachhangid, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "DQ" & U, Cus)
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        SelectRow(f.dgdNhanvien, "ID", q)
+        Click(f.smnuEdit)
+        Click(f.AddToolStripMenuItem)
+        f.tabUpdate.SelectedTabIndex = 1
+        f.txtPOL.Text = "VNSGN" : f.txtDest.Text = "Hamburg" : f.txtOceanFreightPerCBMorTON.Text = "45" : f.txtRemarks.Text = "lcl " & U
+        Assert.Equal("", Click(f.cmdOKCharge))
+        Dim row = f.dgdCharge.Rows(0)
+        Assert.Equal({"VNSGN", "Hamburg", "45", "lcl " & U}, {"POL", "DEst", "OceanFreightPerCBMorTON", "remarksLCL"}.Select(Function(c) row.Cells(c).Value.ToString))
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi's Print > Cash Loan ALVARA prints the chosen payment on the cash-loan slip.</summary>
+    <Fact>
+    Public Sub CashLoanAlvaraPrintsTheChosenPayment()
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, customer_id, ngay, currency, sotien, noidung, continued, Editable, Approve) VALUES (@p0, @p1, @p2, '12/14/2026', 'VND', 3000000, @p3, 1, 1, 0)", id, "PC" & U, Cus, "Chi " & U)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", id)
+        Assert.Equal("", Click(f.CashLoanALVARAToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintPhieuchiALVARA)().Last()
+        ' The slip is saved in My Documents\ALVARA, as on the users' machines.
+        Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ALVARA")
+        Directory.CreateDirectory(folder)
+        Dim started = Date.Now.AddSeconds(-1)
+        p.CHKHCM.Checked = True
+        Assert.Equal("", Click(p.Button1))
+        Assert.Equal("Chi " & U, Cell(Newest(folder, "CashLoan-*.xlsx", started), "Sheet1", "A8"))
+        p.Close()
+        f.Close()
+    End Sub
+
+    ''' <summary>Customer Tax: the chosen customer's tax code is shown; OK saves its row, which the list shows and Delete withdraws.</summary>
+    <Fact>
+    Public Sub CustomerTaxIsSavedListedAndWithdrawn()
+        Dim f = OpenByMenu(Of frmCustomerTax)("frmCustomerTax")
+        f.cboCustomer.Text = "CUS " & U
+        Assert.Equal("03" & U, f.txtTax.Text)
+        f.txtSerialNO.Text = "AA/" & U
+        f.txtPersonInCharge.Text = "Tran Van Minh"
+        Assert.Equal("", Click(f.cmdOK))
+        Click(f.cmdFilter)
+        Assert.Equal(1, f.dgdShipper.RowCount)
+        Assert.Equal("AA/" & U, f.dgdShipper.Rows(0).Cells("serialNo").Value)
+        SelectRow(f.dgdShipper, "customer_id", Cus)
+        Confirm(f.DelateToolStripMenuItem)
+        Assert.Equal(False, Scalar("SELECT continued FROM CustomerTax WHERE customer_id = '" & Cus & "'"))
+        f.Close()
+    End Sub
+End Class
