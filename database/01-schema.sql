@@ -287,6 +287,13 @@ CREATE TABLE customer (
   type nvarchar(255), updatetime datetime DEFAULT (GETDATE()), userid nvarchar(255) DEFAULT (USER_NAME()),
   VIPCode nvarchar(255), Web nvarchar(255))
 GO
+CREATE TABLE CustomerTax (
+  customer_id uniqueidentifier NOT NULL PRIMARY KEY, AccountBankID uniqueidentifier, AccountNo nvarchar(255),
+  Address nvarchar(255), Approve bit DEFAULT 0, bank nvarchar(255), Company nvarchar(255), continued bit DEFAULT 1,
+  currency nvarchar(10), customer nvarchar(255), [Date] datetime, director nvarchar(255), Editable bit DEFAULT 1,
+  Exchangerate float, InvoiceNo nvarchar(255), MethodPayment nvarchar(255), serialNo nvarchar(255),
+  TaxCode nvarchar(255), updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
+GO
 CREATE TABLE DALNOREL_BookingSea (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, continued bit DEFAULT 1,
   dateupdate datetime, Editable bit DEFAULT 1, hoten nvarchar(255), Manhanvien nvarchar(255),
@@ -304,7 +311,9 @@ CREATE TABLE DALNOREL_Quotation (
   schedule_Transit nvarchar(255), transportmode nvarchar(255), userupdate nvarchar(128), validity nvarchar(255))
 GO
 CREATE TABLE DALNOREL_QuotationDetails (
-  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), quotationid uniqueidentifier)
+  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), quotationid uniqueidentifier, Dest nvarchar(255),
+  Frequency nvarchar(255), OceanFreightPerCBMorTON nvarchar(255), POL nvarchar(255), remarks nvarchar(max),
+  Route nvarchar(255), TerminalPort nvarchar(255), TT nvarchar(255), Valid nvarchar(255))
 GO
 CREATE TABLE dalnorel_sum (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), company nvarchar(255), customerid uniqueidentifier,
@@ -1150,7 +1159,7 @@ CREATE TABLE service (
   serviceid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, AreaTs nvarchar(255),
   areav1 nvarchar(255), continued bit DEFAULT 1, Country nvarchar(255), Editable bit DEFAULT 1,
   frequency nvarchar(255), pod_code nvarchar(255), pol_code nvarchar(255), port_code nvarchar(255),
-  Port_ID uniqueidentifier, reefer bit, remarks nvarchar(max), routingcode nvarchar(255), service nvarchar(255),
+  Port_ID uniqueidentifier, reefer int, remarks nvarchar(max), routingcode nvarchar(255), service nvarchar(255),
   ServiceName nvarchar(255), shippingline nvarchar(255), Terminal nvarchar(255), totaletd float,
   transitport nvarchar(255), type nvarchar(255), updatetime datetime DEFAULT (GETDATE()),
   userid nvarchar(128) DEFAULT (USER_NAME()), via1 nvarchar(255))
