@@ -1,11 +1,17 @@
 Partial Public Class frmCantruCongnoNhapXuat
 
     ''' <summary>
-    ''' The date range is used only while the (From...To...) box is checked.
+    ''' Loads the customer list for the one-customer mode.
+    ''' </summary>
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        QueryAgency()
+    End Sub
+
+    ''' <summary>
+    ''' Nothing to do: the query filters by the date range in both modes, so the pickers stay open;
+    ''' the box only chooses between all customers and the one named.
     ''' </summary>
     Private Sub chkFromTo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFromTo.CheckedChanged
-        dtpFrom.Enabled = chkFromTo.Checked
-        dtpto.Enabled = chkFromTo.Checked
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

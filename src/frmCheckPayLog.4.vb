@@ -1,12 +1,10 @@
 Partial Public Class frmCheckPayLog
 
     ''' <summary>
-    ''' Loads the customer list and syncs the date pickers with the (From...To...) box once, as
-    ''' CheckedChanged does not fire for the initial state.
+    ''' Loads the customer list. The date pickers stay open: the statement filters by their range
+    ''' whether or not (From...To...) is checked.
     ''' </summary>
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        dtpFrom.Enabled = chkFromTo.Checked
-        dtpto.Enabled = chkFromTo.Checked
         QueryAgency()
     End Sub
 

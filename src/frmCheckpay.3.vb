@@ -89,6 +89,7 @@ Partial Public Class frmCheckpay
 
                                 dgData4.Rows.Add(1)
                                 dgData4.Item("bl_idIB", count).Value = rs2.Tables(0).Rows(i)("blib_id").ToString
+                                dgData4.Rows(count).Tag = j
 
                                 ' Single quotes are doubled so an ID containing a quote stays
                                 ' inside the SQL literal.
@@ -181,6 +182,7 @@ Partial Public Class frmCheckpay
 
                                     dgData4.Rows.Add(1)
                                     dgData4.Item("bl_idIB", count).Value = rs2.Tables(0).Rows(i)("blib_id").ToString
+                                    dgData4.Rows(count).Tag = j
 
                                     strsql = " select * from customer where customer_id='" & rs2.Tables(0).Rows(i)("CustomerIDdebit" & j).ToString.Replace("'", "''") & "'"
                                     rs3 = ReadDataSet(strsql)
@@ -330,6 +332,7 @@ Partial Public Class frmCheckpay
                             If chkFromTo.Checked = True Then
                                 dgData6.Rows.Add(1)
                                 dgData6.Item("bl_id2IB", count).Value = rs2.Tables(0).Rows(i)("blib_id").ToString
+                                dgData6.Rows(count).Tag = j
                                 strsql = " select * from customer where customer_id='" & rs2.Tables(0).Rows(i)("CustomerIDcredit" & j).ToString.Replace("'", "''") & "'"
                                 rs3 = ReadDataSet(strsql)
                                 If rs3.Tables(0).Rows.Count > 0 Then
@@ -401,6 +404,7 @@ Partial Public Class frmCheckpay
                                 If rs2.Tables(0).Rows(i)("CustomerIDcredit" & j).ToString = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     dgData6.Rows.Add(1)
                                     dgData6.Item("bl_id2IB", count).Value = rs2.Tables(0).Rows(i)("blib_id").ToString
+                                    dgData6.Rows(count).Tag = j
                                     strsql = " select * from customer where customer_id='" & rs2.Tables(0).Rows(i)("CustomerIDcredit" & j).ToString.Replace("'", "''") & "'"
                                     rs3 = ReadDataSet(strsql)
                                     If rs3.Tables(0).Rows.Count > 0 Then

@@ -99,6 +99,7 @@ Partial Public Class frmCheckpay
                                 ' when a row is added, and it addresses dgData and dgdStatement
                                 ' together because rows are added to both in step.
                                 dgData.Item("bl_id", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                dgData.Rows(j2).Tag = i
                                 Try
 
 
@@ -215,6 +216,7 @@ Partial Public Class frmCheckpay
                                 If ds.Tables(0).Rows(j).Item("CustomerIDdebit" & i).ToString() = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     Me.dgData.Rows.Add(1)
                                     dgData.Item("bl_id", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                    dgData.Rows(j2).Tag = i
                                     Try
 
 
@@ -385,6 +387,7 @@ Partial Public Class frmCheckpay
                             If chkFromTo.Checked = True Then
                                 Me.dgData2.Rows.Add(1)
                                 dgData2.Item("bl_id2", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                dgData2.Rows(j2).Tag = i
                                 Try
 
                                     If ds.Tables(0).Rows(j).Item("CustomerIDcredit" & i).ToString() <> "" Then
@@ -477,6 +480,7 @@ Partial Public Class frmCheckpay
                                 If ds.Tables(0).Rows(j).Item("CustomerIDcredit" & i).ToString() = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     Me.dgData2.Rows.Add(1)
                                     dgData2.Item("bl_id2", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                    dgData2.Rows(j2).Tag = i
                                     Try
 
                                         If ds.Tables(0).Rows(j).Item("CustomerIDcredit" & i).ToString() <> "" Then

@@ -1,12 +1,10 @@
 Partial Public Class frmCheckpay
 
     ''' <summary>
-    ''' Loads the customer list and syncs the date pickers with the (From...To...) box once, as
-    ''' CheckedChanged does not fire for the initial state.
+    ''' Loads the customer list. The date pickers stay open: the statement filters by their range
+    ''' whether or not (From...To...) is checked.
     ''' </summary>
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        dtpFrom.Enabled = chkFromTo.Checked
-        dtpto.Enabled = chkFromTo.Checked
         QueryAgency()
     End Sub
 
@@ -15,13 +13,21 @@ Partial Public Class frmCheckpay
     End Sub
 
     ''' <summary>
-    ''' A click on a paid tick box commits it at once; a grid otherwise keeps the tick pending until
-    ''' the cell is left.
+    ''' A click on a paid tick box commits it and writes it to that charge's paycheck column
+    ''' (debit or credit slot, outbound or inbound). Each charge row carries its slot number in
+    ''' Tag, set as the grid is filled; the total rows carry none.
     ''' </summary>
     Private Sub dgData_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgData.CellContentClick, dgData2.CellContentClick, dgData4.CellContentClick, dgData6.CellContentClick
         Dim grid As DataGridView = CType(sender, DataGridView)
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
             grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            If grid.Rows(e.RowIndex).Tag Is Nothing Then Exit Sub
+            ' table, key, paycheck column, grid's id column
+            Dim target() As String = {"outbound", "blob_id", "paycheckdebit", "bl_id"}
+            If grid Is dgData2 Then target = New String() {"outbound", "blob_id", "paycheckcredit", "bl_id2"}
+            If grid Is dgData4 Then target = New String() {"inbound", "blib_id", "paycheckdebit", "bl_idIB"}
+            If grid Is dgData6 Then target = New String() {"inbound", "blib_id", "paycheckcredit", "bl_id2IB"}
+            ExecParams("UPDATE " & target(0) & " SET " & target(2) & grid.Rows(e.RowIndex).Tag & " = @p0 WHERE " & target(1) & " = @p1", CBool(grid.Item(e.ColumnIndex, e.RowIndex).Value), grid.Item(target(3), e.RowIndex).Value)
         End If
     End Sub
 
