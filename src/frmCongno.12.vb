@@ -15,6 +15,8 @@ Partial Public Class frmCongno
             fraUpdate.Visible = False
             Cursor = Cursors.WaitCursor
             QueryContainerOutboundNotify(mFilter, 1, 0)
+            LoadComboFind(cboFind, dgdContianerOutboundNotify)
+            TickDisplayItems(smnuDisplay, dgdContianerOutboundNotify)
             If gOptCurProfile <> "CALTEZA_IOB" Then
                 objProfile.Profile(gOptCurProfile, Me.Name, "Get")
             End If
@@ -77,19 +79,19 @@ ErrHandler:
 
     ' Fills the booking tab from row index of the booking grid.
     Sub ReFreshData(ByVal index As Integer)
+        ReFreshData(tab, dgdContianerOutboundNotify, index)
+    End Sub
+
+    ' The booking tab's boxes, each with the booking grid's column it shows; frmCongnoHandling's tab
+    ' and grid are the same.
+    Friend Shared Sub ReFreshData(ByVal booking As Control, ByVal grid As DataGridView, ByVal index As Integer)
         Try
-            txtfileno.Text = dgdContianerOutboundNotify("fileno", index).Value.ToString
-            txtBillNo.Text = dgdContianerOutboundNotify("BillNo", index).Value.ToString
-            txtETD.Text = dgdContianerOutboundNotify("LeavingDate", index).Value.ToString
-            txtPOL.Text = dgdContianerOutboundNotify("PortOfLoading", index).Value.ToString
-            txtOPL.Text = dgdContianerOutboundNotify("Tranship", index).Value.ToString
-            txtCommondity.Text = dgdContianerOutboundNotify("Commodity", index).Value.ToString
-            txtCanvasCode.Text = dgdContianerOutboundNotify("SaleCode", index).Value.ToString
-            txtPOD.Text = dgdContianerOutboundNotify("PortOfUnLoading", index).Value.ToString
-            txtFDEST.Text = dgdContianerOutboundNotify("Destination", index).Value.ToString
-            txtCusName.Text = dgdContianerOutboundNotify("Company", index).Value.ToString
-            txtServiceContract.Text = dgdContianerOutboundNotify("ServiceContract", index).Value.ToString
-            txtremarksBooking.Text = dgdContianerOutboundNotify("ReMarks", index).Value.ToString
+            For Each pair As String In New String() {"txtfileno:fileno", "txtBillNo:BillNo", "txtETD:LeavingDate", "txtPOL:PortOfLoading", _
+                    "txtOPL:Tranship", "txtCommondity:Commodity", "txtCanvasCode:SaleCode", "txtPOD:PortOfUnLoading", "txtFDEST:Destination", _
+                    "txtCusName:Company", "txtServiceContract:ServiceContract", "txtremarksBooking:ReMarks"}
+                Dim p() As String = pair.Split(":"c)
+                booking.Controls(p(0)).Text = grid(p(1), index).Value.ToString
+            Next
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -12,18 +12,36 @@ Partial Public Class frmCongno
             smnuDisplayPortOfUnLoading.Click, smnuDisplayRemarks.Click, smnuDisplayRepresentative.Click, smnuDisplaySellWay.Click, _
             smnuDisplayServiceContract.Click, smnuDisplaySpencialEquipment.Click, smnuDisplayTelephone.Click, smnuDisplayTranship.Click, _
             smnuDisplayUpdateTime.Click, smnuDisplayUserId.Click, smnuDisplayVentilation.Click, smnuDisplayVessel.Click
-        Dim item As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        item.Checked = Not item.Checked
-        Dim col As String = DisplayColumn(item.Name)
-        If dgdContianerOutboundNotify.Columns.Contains(col) Then dgdContianerOutboundNotify.Columns(col).Visible = item.Checked
+        ShowColumn(CType(sender, ToolStripMenuItem), dgdContianerOutboundNotify)
     End Sub
 
     ''' <summary>
-    ''' The grid column (a name of QueryContainerOutboundNotify's select) that a View item stands for.
+    ''' Flips the tick of a View item and shows or hides its column of the booking grid to match.
+    ''' frmCongnoHandling, whose View menu and booking grid are the same, uses it too.
     ''' </summary>
-    Private Function DisplayColumn(ByVal itemName As String) As String
+    Friend Shared Sub ShowColumn(ByVal item As ToolStripMenuItem, ByVal grid As DataGridView)
+        item.Checked = Not item.Checked
+        Dim col As String = DisplayColumn(item.Name)
+        If grid.Columns.Contains(col) Then grid.Columns(col).Visible = item.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Ticks each View item whose column the grid shows, so that the ticks start in step with the
+    ''' columns.
+    ''' </summary>
+    Friend Shared Sub TickDisplayItems(ByVal menu As ToolStripMenuItem, ByVal grid As DataGridView)
+        For Each item As ToolStripItem In menu.DropDownItems
+            Dim col As String = DisplayColumn(item.Name)
+            If TypeOf item Is ToolStripMenuItem AndAlso grid.Columns.Contains(col) Then CType(item, ToolStripMenuItem).Checked = grid.Columns(col).Visible
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The booking grid's column that a View item stands for.
+    ''' </summary>
+    Private Shared Function DisplayColumn(ByVal itemName As String) As String
         Select Case itemName
-            Case "smnuDisplayAddres" : Return "address"
+            Case "smnuDisplayAddres" : Return "Address"
             Case "smnuDisplayApprove" : Return "Approve"
             Case "smnuDisplayBookingDate" : Return "BookingDate"
             Case "smnuDisplayBookingNo" : Return "fileno"
@@ -40,11 +58,11 @@ Partial Public Class frmCongno
             Case "smnuDisplayMarket" : Return "Market"
             Case "smnuDisplayPackingWay" : Return "PackingWay"
             Case "smnuDisplayPortOfUnLoading" : Return "PortOfUnLoading"
-            Case "smnuDisplayRemarks" : Return "Remarks"
+            Case "smnuDisplayRemarks" : Return "ReMarks"
             Case "smnuDisplayRepresentative" : Return "Representative"
             Case "smnuDisplaySellWay" : Return "Sell_Way"
             Case "smnuDisplayServiceContract" : Return "ServiceContract"
-            Case "smnuDisplaySpencialEquipment" : Return "SpencialEquipment"
+            Case "smnuDisplaySpencialEquipment" : Return "SpecialEquipment"
             Case "smnuDisplayTelephone" : Return "Telephone"
             Case "smnuDisplayTranship" : Return "Tranship"
             Case "smnuDisplayUpdateTime" : Return "UpdateTime"

@@ -351,6 +351,8 @@ ErrorHandler:
             txtloaitiente.Text = dgdCongNohangTau("loaitiente", index).Value.ToString
             txtHDHT.Text = dgdCongNohangTau("sohd", index).Value.ToString
             txttigia.Text = dgdCongNohangTau("tigia", index).Value.ToString
+            txtsombl.Text = dgdCongNohangTau("Bl_no", index).Value.ToString
+            txtnguoitt.Text = dgdCongNohangTau("Nguoi", index).Value.ToString
 
             If txtsotien.Text <> "" And txttigia.Text <> "" Then
                 ' Uses the same amount-times-rate rule for the carrier amount, and the total is

@@ -10,8 +10,8 @@ Public Class frmViewChitietCongTyDaTraTien
             dgdPort.DataSource = Nothing
         Else
             SetDefaultGrid(dgdPort, mbkColor, mcbkColor, mcfrColor, msbkColor, msfrColor, mAlign, mFont)
-            Dim oData As String = "select charge_code,checkPrint,billoflading.bl_no as bl_no , handlingoutbound.agencyname,pricedebit,pricecredit,handlingoutbound.tax as tax ,handlingoutbound.currency as currency ,thanhtoan,chungtu,ngaythanhtoan,soptpc,handlingoutbound.remarks,handlingoutbound.userid,handlingoutbound.updatetime,handlingoutbound.approve,handlingoutbound.editable,handlingoutbound.continued " + _
-                                "FROM (handlingoutbound left join billoflading on handlingoutbound.bl_id=billoflading.bl_id )"
+            Dim oData As String = "select charge_code,checkPrint,billoflading_house.blh_no as bl_no , handlingoutbound.agencyname,pricedebit,pricecredit,handlingoutbound.tax as tax ,handlingoutbound.currency as currency ,thanhtoan,chungtu,ngaythanhtoan,soptpc,handlingoutbound.remarks,handlingoutbound.userid,handlingoutbound.updatetime,handlingoutbound.approve,handlingoutbound.editable,handlingoutbound.continued " + _
+                                "FROM (handlingoutbound left join billoflading_house on handlingoutbound.bl_id=billoflading_house.blh_id )"
             ' Single quotes are doubled so each value stays inside its SQL literal. The agency
             ' name matches as a substring, and only continued, paid, credit-only USD rows are
             ' kept.
