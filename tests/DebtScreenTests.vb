@@ -1,0 +1,162 @@
+Imports DALNOREL
+
+''' <summary>
+''' Payment's statement and debt screens: the date range of Check pay and its kin, the customers of Cấn
+''' trừ, the paid tick of Check pay, Find / View / carrier Edit of Công nợ Freight-Handling-Commission,
+''' the bills of the paid detail views, and Công nợ Handling-Commission.
+''' </summary>
+Public Class DebtScreenTests
+    Public Sub New()
+        Assert.True(Login())
+        Messages.Clear()
+    End Sub
+
+    Private Shared ReadOnly Property Main As frmMain
+        Get
+            Return DALNOREL.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Private Shared Function Open(Of T As Form)(item As ToolStripItem) As T
+        Answer(Sub() item.PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Raises a grid's cell event (OnCellContentClick, OnCellDoubleClick) as a click does.</summary>
+    Private Shared Sub Raise(grid As DataGridView, name As String, col As Integer, row As Integer)
+        Answer(Sub() GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))
+    End Sub
+
+    ''' <summary>A booking of customer "Cus u" with bill "BL u" and one USD freight line (sale, buy).</summary>
+    Private Shared Function Booking(u As String, sale As Integer, buy As Integer) As String
+        Dim id = Guid.NewGuid.ToString, cus = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, customer_id) VALUES (@p0, @p1, @p2)", id, "F" & u, cus)
+        ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "BL" & u, id)
+        ExecParams("INSERT INTO FreightSale (ContainerOutBoundNotifyId, chargecode, unit, freightsale, freight) VALUES (@p0, 'OF', 'USD', @p1, @p2)", id, CStr(sale), CStr(buy))
+        Return id
+    End Function
+
+    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
+        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(column).Value.ToString = value).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub StatementDatePickersTakeInputWithOrWithoutFromTo()
+        For Each item In {Main.mnuPayment.DropDownItems("frmCheckpay"), Main.mnuPayment.DropDownItems("frmCheckPayLog"), Main.CôngNợLogisticsToolStripMenuItem, Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem}
+            Answer(Sub() item.PerformClick())
+            Dim f = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Controls.Find("chkFromTo", True).Length > 0)
+            For Each fromTo In {False, True, False}
+                CType(f.Controls.Find("chkFromTo", True)(0), CheckBox).Checked = fromTo
+                Assert.True(f.Controls.Find("dtpFrom", True)(0).Enabled And f.Controls.Find("dtpto", True)(0).Enabled, item.Text)
+            Next
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CantruListsTheCustomersToChooseOne()
+        Dim u = Unique()
+        ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", Guid.NewGuid.ToString, "Cus " & u)
+        Dim f = Open(Of frmCantruCongnoNhapXuat)(Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem)
+        Assert.Contains("Cus " & u, f.cboagencyname.Items.Cast(Of Object).Select(Function(i) i.ToString))
+    End Sub
+
+    <Fact>
+    Public Sub CheckPayTickMarksThatChargePaid()
+        Dim id = Guid.NewGuid.ToString, day = New Date(2200 + New Random().Next(5000), 6, 1)
+        ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, CustomerIDDebit2, itemsDebit2, currencyDebit2, QuantityDebit2, pricedebit2, paycheckdebit2) VALUES (@p0, 'R', @p1, @p2, 'THC', 'USD', 1, 100, 0)", id, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString)
+        Dim f = Open(Of frmCheckpay)(Main.mnuPayment.DropDownItems("frmCheckpay"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Equal(id, f.dgData.Rows(0).Cells("bl_id").Value)
+        ' A click on the box makes its cell current and ticks it while editing.
+        f.dgData.CurrentCell = f.dgData.Rows(0).Cells("PayCheckDebit")
+        CType(f.dgData.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
+        Raise(f.dgData, "OnCellContentClick", f.dgData.Columns("PayCheckDebit").Index, 0)
+        Assert.Equal(True, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub CongnoFindGoesToTheBookingOfTheText()
+        Dim u = Unique(), id = Booking(u, 0, 0), other = Booking(Unique(), 0, 0)
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", other)
+        c.cboFind.SelectedIndex = c.cboFind.FindStringExact("Company")
+        c.txtContainerOutboundNotify.Text = "Cus " & u
+        c.cmdFind.PerformClick()
+        Assert.Equal(id, c.dgdContianerOutboundNotify.CurrentRow.Cells("ContainerOutBoundNotifyId").Value.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub CongnoViewItemShowsOrHidesItsColumnAtTheFirstClick()
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        For Each v In {Tuple.Create(c.smnuDisplayFax, "Fax"), Tuple.Create(c.smnuDisplayAddres, "Address"), Tuple.Create(c.smnuDisplayRemarks, "ReMarks"), Tuple.Create(c.smnuDisplaySpencialEquipment, "SpecialEquipment"), Tuple.Create(c.smnuDisplayRepresentative, "Representative"), Tuple.Create(c.smnuDisplayUserId, "UserId")}
+            Dim col = c.dgdContianerOutboundNotify.Columns(v.Item2), shown = col.Visible
+            Assert.Equal(shown, v.Item1.Checked)
+            v.Item1.PerformClick()
+            Assert.Equal({Not shown, Not shown}, {col.Visible, v.Item1.Checked})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CongnoCarrierDebtEditKeepsItsBillAndPayer()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr P', 0, 0)", id, "BL" & u, "HT" & u)
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        c.txtsombl.Text = "BL OTHER" : c.txtnguoitt.Text = "Mr Other"
+        SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() c.smnuEdit.PerformClick())
+        c.fraUpdate.SelectedTab = c.TabPage2
+        SelectRow(c.dgdCongNohangTau, "sohd", "HT" & u)
+        Answer(Sub() c.EditToolStripMenuItem.PerformClick())
+        c.txtsotien.Text = "450"
+        Answer(Sub() c.cmdOKht.PerformClick())
+        Assert.Equal("BL" & u & " Mr P", Scalar("SELECT bl_no + ' ' + nguoi FROM congnoht WHERE sotien = 450 AND sohoadon = 'HT" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub PaidDetailViewsShowTheHouseBill()
+        Dim u = Unique(), bl = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no) VALUES (@p0, @p1)", bl, "HB" & u)
+        For Each v In {New Object() {"USD", 100, 0}, New Object() {"VND", 50000, 0}, New Object() {"USD", 0, 60}, New Object() {"VND", 0, 70000}}
+            ExecParams("INSERT INTO handlingoutbound (bl_id, charge_code, agencyname, currency, pricedebit, pricecredit, thanhtoan) VALUES (@p0, 'THC', @p1, @p2, @p3, @p4, 1)", bl, "Agent " & u, v(0), v(1), v(2))
+        Next
+        For Each item In {Main.DanhSáchĐãThuTiềnToolStripMenuItem, Main.DanhSáchĐãTrảTiềnToolStripMenuItem}
+            Dim l = Open(Of frmCongnoDanhSach)(item)
+            l.txtAgency.Text = u
+            Answer(Sub() l.cmdFind.PerformClick())
+            Assert.Equal(2, l.dgdCongno.Rows.Count)
+            For Each r As DataGridViewRow In l.dgdCongno.Rows
+                l.dgdCongno.CurrentCell = r.Cells("bl_no")
+                Answer(Sub() l.cmdView.PerformClick())
+                Dim view = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Name.ToLower.StartsWith("frmviewchitiet"))
+                Assert.Equal({"HB" & u}, CType(view.Controls.Find("dgdPort", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(x) Not x.IsNewRow).Select(Function(x) x.Cells("BL_No").Value.ToString))
+                view.Close()
+            Next
+            l.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub HandlingCommissionEditsAPaymentAndShowsWhatIsOwed()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr X', 0, 0)", id, "BL" & u, "HT" & u)
+        Dim f = Open(Of frmCongnoHandling)(Main.HandlingComToolStripMenuItem)
+        SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() f.smnuEdit.PerformClick())
+        f.fraUpdate.SelectedTab = f.TabPage2
+        Assert.Equal({"USD (1,000)", "USD (1,200)"}, {f.txtsotienTraHT.Text, f.txtsotienKHTra.Text})
+        Raise(f.dgdCongNohangTau, "OnCellDoubleClick", 2, 0)
+        Assert.Equal("Mr X", f.txtnguoitt.Text)
+        f.txtsotien.Text = "350" : f.chkdathanhtoanHT.Checked = True
+        Answer(Sub() f.cmdOKht.PerformClick())
+        Assert.Equal("USD (650)", f.txtsotienTraHT.Text)
+        Assert.Equal(350.0, CDbl(Scalar("SELECT sotien FROM congnoht WHERE sohoadon = 'HT" & u & "'")))
+    End Sub
+End Class
