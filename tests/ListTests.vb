@@ -125,7 +125,7 @@ Public Class ListTests
             Assert.Equal(2500000.0, Scalar(sql))
 
             ' Edit reads the row back into the boxes; OK updates that row in place.
-            Dim row = f.dgdterminal.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ghichu").Value) = "first " & tag)
+            Dim row = f.dgdterminal.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ghichu").Value.ToString = "first " & tag)
             f.dgdterminal.CurrentCell = row.Cells("sohopdong")
             Answer(Sub() f.smnuEdit.PerformClick())
             Assert.Equal("100", f.txtgiatienUSD.Text)
