@@ -154,7 +154,6 @@ Partial Friend Class frmMain
             FormItem("frmPrintPhieuchiALVARA", "Cash Loan ALVARA", Sub() ShowForm(frmPrintPhieuchiALVARA, 0, Me)), _
             FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, 0, Me))})
 
-        mnuToolPermission.DropDownItems.Add(FormItem("frmListNamePermission", "List Name Permission", Sub() ShowForm(frmListNamePermission, 0, Me)))
         mnuTool.DropDownItems.Add(FormItem("frm", "Form4", Sub() ShowForm(My.Forms.frm, 0, Me)))
         mnuQuery.DropDownItems.Add(FormItem("frmFilterBaseMaster", "Filter Base Master", Sub() ShowForm(frmFilterBaseMaster, 0, Me)))
         mnuHelp.DropDownItems.Add(FormItem("help", "Help", Sub() ShowForm(My.Forms.help, 0, Me)))

@@ -1,4 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class frmListNamePermission
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class frmListCharge
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -372,8 +372,8 @@
         Me.Controls.Add(Me.txtCharge)
         Me.Controls.Add(Me.cboFind)
         Me.Controls.Add(Me.MenuStrip)
-        Me.Name = "frmListNamePermission"
-        Me.Text = "List Name Permission"
+        Me.Name = "frmListCharge"
+        Me.Text = "List Charge"
         Me.MenuStrip.ResumeLayout(False)
         Me.MenuStrip.PerformLayout()
         CType(Me.dgdForm, System.ComponentModel.ISupportInitialize).EndInit()

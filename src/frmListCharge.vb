@@ -5,7 +5,7 @@ Option Explicit On
 Imports ADODB
 Imports System.Data.SqlClient
 
-Public Class frmListNamePermission
+Public Class frmListCharge
     Dim ChargeLanh As Boolean = False
     Dim index As Integer = 0
     Dim rsChargeList As New ADODB.Recordset
