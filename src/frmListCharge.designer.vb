@@ -28,6 +28,8 @@
         Me.MenuStrip = New System.Windows.Forms.MenuStrip
         Me.smnuEdit = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuDelete = New System.Windows.Forms.ToolStripMenuItem
+        Me.smnuAdd = New System.Windows.Forms.ToolStripMenuItem
+        Me.smnuExportExcel = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuDisplay = New System.Windows.Forms.ToolStripMenuItem
         Me.smnuDisplayCharge = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
@@ -61,12 +63,18 @@
         '
         'MenuStrip
         '
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.smnuEdit, Me.smnuDelete, Me.smnuDisplay, Me.smnuExit})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.smnuAdd, Me.smnuEdit, Me.smnuDelete, Me.smnuDisplay, Me.smnuExportExcel, Me.smnuExit})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
         Me.MenuStrip.Size = New System.Drawing.Size(681, 24)
         Me.MenuStrip.TabIndex = 24
         Me.MenuStrip.Text = "MenuStrip"
+        '
+        'smnuAdd
+        '
+        Me.smnuAdd.ForeColor = System.Drawing.Color.Maroon
+        Me.smnuAdd.Name = "smnuAdd"
+        Me.smnuAdd.Text = "&Insert"
         '
         'smnuEdit
         '
@@ -120,6 +128,12 @@
         Me.smnuDisplayUpdateTime.Size = New System.Drawing.Size(146, 22)
         Me.smnuDisplayUpdateTime.Text = "Date &Update"
         '
+        'smnuExportExcel
+        '
+        Me.smnuExportExcel.ForeColor = System.Drawing.Color.Maroon
+        Me.smnuExportExcel.Name = "smnuExportExcel"
+        Me.smnuExportExcel.Text = "Export Excel"
+        '
         'smnuExit
         '
         Me.smnuExit.ForeColor = System.Drawing.Color.Maroon
@@ -144,7 +158,6 @@
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgdForm.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgdForm.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgdForm.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.form_ID, Me.formid, Me.NameF, Me.menuF, Me.UserId, Me.UpdateTime})
         DataGridViewCellStyle26.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle26.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle26.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -168,8 +181,6 @@
         '
         'fraUpdate
         '
-        Me.fraUpdate.Controls.Add(Me.Label1)
-        Me.fraUpdate.Controls.Add(Me.txtmenu)
         Me.fraUpdate.Controls.Add(Me.lblCharge)
         Me.fraUpdate.Controls.Add(Me.txtName)
         Me.fraUpdate.Controls.Add(Me.lblChargeCode)
@@ -213,7 +224,7 @@
         Me.lblChargeCode.Name = "lblChargeCode"
         Me.lblChargeCode.Size = New System.Drawing.Size(39, 13)
         Me.lblChargeCode.TabIndex = 14
-        Me.lblChargeCode.Text = " Form :"
+        Me.lblChargeCode.Text = " Code :"
         Me.lblChargeCode.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtform
@@ -361,7 +372,7 @@
         Me.txtmenu.Size = New System.Drawing.Size(269, 20)
         Me.txtmenu.TabIndex = 20
         '
-        'frmListNamePermission
+        'frmListCharge
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -393,6 +404,8 @@
     Friend WithEvents smnuDisplayUserId As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents smnuDisplayUpdateTime As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents smnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuExportExcel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dgdForm As System.Windows.Forms.DataGridView
     Friend WithEvents fraUpdate As System.Windows.Forms.GroupBox
     Friend WithEvents lblCharge As System.Windows.Forms.Label

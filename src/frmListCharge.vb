@@ -15,7 +15,7 @@ Public Class frmListCharge
     Public oTable As System.Data.DataTable
     Public ds As New System.Data.DataSet
 
-    Const strFormSelect As String = "SELECT form_ID, formid, name , menu, UserId, Updatetime "
+    Const strFormSelect As String = "SELECT charge_id, charge_code, charge, Approve, Editable, continued, userid, updatetime "
     Const strFormOrder1 As String = " ORDER BY formid  Desc "
 
     Private Function CheckData() As Boolean
@@ -169,7 +169,7 @@ ErrorHandler:
         Return cou
     End Function
 
-    Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
         On Error GoTo L0
 
         If mStatus = "Normal" And UserRight("frmListCharge", "Add") Then
@@ -349,6 +349,14 @@ L0:
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
+    Private Sub smnuExportExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuExportExcel.Click
+        Try
+            If dgdForm.RowCount > 0 Then ExportExecel(dgdForm, Me)
+        Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+        End Try
+    End Sub
+
     Private Sub QueryCharge(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo ErrorHandler
         Dim strQuery As String
@@ -373,6 +381,7 @@ L0:
         oTable = dsCharge.Tables(0)
 
         dgdForm.DataSource = dsCharge.Tables("ChargeList")
+        UpdateFrame()
         If Not dgdForm.Enabled Then dgdForm.Enabled = True
 
         Me.Cursor = Cursors.Default
@@ -512,9 +521,8 @@ ErrorHandler:
     Private Sub RefreshData(ByVal index As Integer)
         On Error GoTo ErrorHandler
 
-        txtform.Text = dgdForm("formid", index).Value.ToString
-        txtName.Text = dgdForm("namef", index).Value.ToString
-        txtmenu.Text = dgdForm("menuF", index).Value.ToString
+        txtform.Text = dgdForm("Charge_CODE", index).Value.ToString
+        txtName.Text = dgdForm("Charge", index).Value.ToString
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description))

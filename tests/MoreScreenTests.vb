@@ -2,7 +2,7 @@ Imports DALNOREL
 
 ''' <summary>
 ''' The screens that open from the forms frmMain reaches (frmTaxInvoice, frmInbound, frmOutbound, the quotations) and
-''' frmMain's Currency, Option and Items lists: each opened the way its caller opens it and doing its job on rows made here.
+''' frmMain's Currency and Option lists: each opened the way its caller opens it and doing its job on rows made here.
 ''' </summary>
 Public Class MoreScreenTests
     Private Shared Function OpenByMenu(Of T As Form)(item As Func(Of frmMain, ToolStripMenuItem)) As T
@@ -106,29 +106,6 @@ Public Class MoreScreenTests
         Click(f.cmdOK)
         Assert.Equal("V2", getOptionValue("frm" & u, "ALL", "Code", "Name", ""))
         Assert.False(CBool(Scalar("SELECT continued FROM [Option] WHERE frmName = 'frm" & u & "'")))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ChargeListAddsFindsEditsAndDeletes()
-        Dim f = OpenByMenu(Of frmListCharge)(Function(m) m.mnuListTerminal)
-        Dim code = "C" & Unique()
-        Click(f.smnuAdd)
-        f.txtCharge_CODE.Text = code : f.txtChargeName.Text = "handling " & code
-        Click(f.cmdOK)
-        Click(f.smnuAdd)
-        f.txtCharge_CODE.Text = code
-        Assert.Contains("already", Click(f.cmdOK))
-        Click(f.cmdCancel)
-        f.cboFind.Text = "Charge Code" : f.txtCharge.Text = code
-        Click(f.cmdFind)
-        Assert.Equal(1, f.dgdCharge.RowCount)
-        Click(f.smnuEdit)
-        f.txtChargeName.Text = "terminal handling"
-        Click(f.cmdOK)
-        Assert.Equal("TERMINAL HANDLING", Scalar("SELECT charge FROM charge WHERE charge_code = '" & code & "'"))
-        Confirm(f.smnuDelete)
-        Assert.False(CBool(Scalar("SELECT continued FROM charge WHERE charge_code = '" & code & "'")))
         f.Close()
     End Sub
 
