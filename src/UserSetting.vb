@@ -16,9 +16,10 @@ Public Class UserSetting
         End If
     End Sub
 
+    ''' <summary>A flag not yet saved is True: the lists' Display items (their only callers) show a column until the user hides it.</summary>
     Public Function GetBParm(ByVal parmId As String) As Boolean
         Dim v As Object = ScalarParams("SELECT BParm FROM UserSetting WHERE UserId = @p0 AND ParmId = @p1", strUserId, parmId)
-        Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CBool(v)
+        Return v Is Nothing OrElse IsDBNull(v) OrElse CBool(v)
     End Function
 
     Public Sub SetBParm(ByVal parmId As String, ByVal value As Boolean)
