@@ -289,8 +289,16 @@ CREATE TABLE customer (
 GO
 CREATE TABLE DALNOREL_BookingSea (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, continued bit DEFAULT 1,
-  dateupdate datetime, Editable bit DEFAULT 1, hoten nvarchar(255), Manhanvien nvarchar(255),
-  userupdate nvarchar(128))
+  dateupdate datetime, Editable bit DEFAULT 1, hoten nvarchar(255), Manhanvien nvarchar(255) DEFAULT (''),
+  userupdate nvarchar(128), SHIPPER nvarchar(max), CONSIGNEE nvarchar(max), NOTIFYPARTY nvarchar(max),
+  PONUMBER nvarchar(255), SERVICECONTRACTNUMBER nvarchar(255), SERVICEENQUIRED nvarchar(255), SCACCODE nvarchar(255),
+  VESSELVOY nvarchar(255), ETD datetime, PORTOFLOADING nvarchar(255), PORTOFDISCHARGE nvarchar(255),
+  PLACEOFDELIVERY nvarchar(255), SERVICEINQUIRED nvarchar(255), CARGORECEIPTMODE nvarchar(255),
+  VOLUMENUMBEREQUIPMENTTYPE nvarchar(255), COMMODITY nvarchar(255), NUMBERTYPEOFPACKAGE nvarchar(255),
+  GROSSWEIGHTMEASUREMENT nvarchar(255), REEFERSHIPMENTFORREEFER nvarchar(255), FRESHAIREXCHANGEREQUIREMENTS nvarchar(255),
+  Ventilation nvarchar(255), AGRICULTURESHIPMENTS nvarchar(255), STUFFINGPLACE nvarchar(255),
+  RETUNRFULLCONTAINER nvarchar(255), FREIGHTCHARGES nvarchar(255), SPECIALREQUIREMENTS nvarchar(max),
+  SHIPPERCONFIRMATION nvarchar(255))
 GO
 CREATE TABLE dalnorel_hinh (
   hinhID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), blob_id uniqueidentifier, path nvarchar(255))

@@ -29,12 +29,77 @@ ErrorHandler:
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-
+        On Error GoTo ErrorHandler
+        Dim rsLoc As New Recordset
+        Dim cmdSelect As New ADODB.Command
+        ' The three tabs' fields go into the request being edited (mID), or into a new row on Add
+        ' (mID is then the placeholder, which no row has).
+        If mStatus = "Add" Or mStatus = "Edit" Then
+            cmdSelect.ActiveConnection = strconn
+            cmdSelect.CommandText = "SELECT * FROM DALNOREL_BookingSea WHERE ID = ?"
+            cmdSelect.Parameters.Append(cmdSelect.CreateParameter("ID", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, mID))
+            rsLoc.Open(cmdSelect, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            With rsLoc
+                If .EOF Then
+                    .AddNew()
+                    .Fields("ID").Value = uniqueidentifier.NewId()
+                End If
+                .Fields("SHIPPER").Value = txtShipper.Text.Trim
+                .Fields("CONSIGNEE").Value = txtConsignee.Text.Trim
+                .Fields("NOTIFYPARTY").Value = txtNotify.Text.Trim
+                .Fields("PONUMBER").Value = txtPONumber.Text.Trim
+                .Fields("SERVICECONTRACTNUMBER").Value = txtServiceContract.Text.Trim
+                .Fields("SERVICEENQUIRED").Value = txtServiceEnquired.Text.Trim
+                .Fields("SCACCODE").Value = txtSCACCode.Text.Trim
+                .Fields("VESSELVOY").Value = cboVesselVoy.Text.Trim
+                .Fields("ETD").Value = dtpETD.Value.Date
+                .Fields("PORTOFLOADING").Value = cboPortOfLoading.Text.Trim
+                .Fields("PORTOFDISCHARGE").Value = cboPortOfDischarge.Text.Trim
+                .Fields("PLACEOFDELIVERY").Value = cboPlaceOfDelivery.Text.Trim
+                .Fields("SERVICEINQUIRED").Value = txtServiceInquired.Text.Trim
+                .Fields("CARGORECEIPTMODE").Value = txtcargoReceiptMode.Text.Trim
+                .Fields("VOLUMENUMBEREQUIPMENTTYPE").Value = txtVolumn.Text.Trim
+                .Fields("COMMODITY").Value = txtCommodity.Text.Trim
+                .Fields("NUMBERTYPEOFPACKAGE").Value = txtTypePackage.Text.Trim
+                .Fields("GROSSWEIGHTMEASUREMENT").Value = txtGWeightMeas.Text.Trim
+                .Fields("REEFERSHIPMENTFORREEFER").Value = txtReeferShipment.Text.Trim
+                .Fields("FRESHAIREXCHANGEREQUIREMENTS").Value = txtFreshAirExchange.Text.Trim
+                .Fields("Ventilation").Value = txtVent.Text.Trim
+                .Fields("AGRICULTURESHIPMENTS").Value = txtAgriculture.Text.Trim
+                .Fields("STUFFINGPLACE").Value = txtStuffing.Text.Trim
+                .Fields("RETUNRFULLCONTAINER").Value = txtReturnFull.Text.Trim
+                .Fields("FREIGHTCHARGES").Value = txtFreightCharge.Text.Trim
+                .Fields("SPECIALREQUIREMENTS").Value = txtSpecialRequirement.Text.Trim
+                .Fields("SHIPPERCONFIRMATION").Value = txtShipperConfirmation.Text.Trim
+                .Update()
+            End With
+            rsLoc.Close()
+            QueryNhanvien("", 1, 0)
+            tabUpdate.Visible = False
+            ReFormat()
+            SetMenu(True)
+            mStatus = "Normal"
+            reText(mStatus)
+            blnUpdated = True
+        End If
+        Exit Sub
+ErrorHandler:
+        DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub frmListOffice_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-
-
+        On Error GoTo ErrorHandler
+        mStatus = "Normal"
+        blnUpdated = False
+        mID = "{00000000-0000-0000-0000-000000000000}"
+        tabUpdate.Visible = False
+        SetDefaultGrid(dgdNhanvien, mbkColor, mcbkColor, mcfrColor, msbkColor, msfrColor, mAlign, mFont)
+        QueryNhanvien()
+        UpdateFrame()
+        ReFormat()
+        Exit Sub
+ErrorHandler:
+        DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub frmListOffice_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
@@ -180,7 +245,7 @@ ErrorHandler:
 
             ' This lookup has no continued filter, so it finds the record whatever its current
             ' state.
-            szSQl = "Select * from veltevannhanvien where Id= '" & dgdNhanvien.Item("ID", index).Value.ToString.Replace("'", "''") & "'"
+            szSQl = "Select * from DALNOREL_BookingSea where Id= '" & dgdNhanvien.Item("ID", index).Value.ToString.Replace("'", "''") & "'"
             rsOfficeList.Open(szsql, CALTEZAEnv.CALTEZAConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
             ' The row is not removed. Setting continued to 0 drops it from every listing built by
             ' MakeQueryNhanvien, whose base filter is Continued = 1.
@@ -197,6 +262,16 @@ ErrorHandler:
     End Sub
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
-
+        ' As the Delete key on the grid (dgdOffice_KeyDown): each selected request, then the list again.
+        Dim mSelected, i As Integer
+        mSelected = dgdNhanvien.Rows.GetRowCount(DataGridViewElementStates.Selected)
+        If mSelected = 0 Then
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        For i = 0 To mSelected - 1
+            DeleteRow(dgdNhanvien.SelectedRows(i).Index)
+        Next
+        QueryNhanvien("", 1, 0)
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.Compatibility.VB6
 Partial Public Class DALNOREL_BookingSea
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Public Sub smnuEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub smnuEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuEdit.Click
         On Error GoTo ErrorHandler
         Dim mApprove As Boolean
         Dim mIndex As Integer
@@ -53,7 +53,7 @@ ErrorHandler:
             Me.Text = "Booking Sea -> Add."
         End If
     End Sub
-    Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuExit.Click
         On Error GoTo ErrorHandler
         Me.Close()
         Exit Sub
@@ -180,8 +180,55 @@ ErrorHandler:
         cboPlaceOfDelivery.Text = ""
         txtcargoReceiptMode.Text = ""
         txtServiceInquired.Text = ""
+        txtVolumn.Text = ""
+        txtCommodity.Text = ""
+        txtTypePackage.Text = ""
+        txtGWeightMeas.Text = ""
+        txtReeferShipment.Text = ""
+        txtFreshAirExchange.Text = ""
+        txtVent.Text = ""
+        txtAgriculture.Text = ""
+        txtStuffing.Text = ""
+        txtReturnFull.Text = ""
+        txtFreightCharge.Text = ""
+        txtSpecialRequirement.Text = ""
+        txtShipperConfirmation.Text = ""
     End Sub
     Private Sub RefreshData(ByVal index As Integer)
+        On Error GoTo ErrorHandler
+        ' The request's fields into the three tabs, as cmdOK saves them.
+        With dgdNhanvien
+            txtShipper.Text = .Item("SHIPPER", index).Value.ToString
+            txtConsignee.Text = .Item("CONSIGNEE", index).Value.ToString
+            txtNotify.Text = .Item("NOTIFYPARTY", index).Value.ToString
+            txtPONumber.Text = .Item("PONUMBER", index).Value.ToString
+            txtServiceContract.Text = .Item("SERVICECONTRACTNUMBER", index).Value.ToString
+            txtServiceEnquired.Text = .Item("SERVICEENQUIRED", index).Value.ToString
+            txtSCACCode.Text = .Item("SCACCODE", index).Value.ToString
+            cboVesselVoy.Text = .Item("VESSELVOY", index).Value.ToString
+            If Not IsDBNull(.Item("ETD", index).Value) Then dtpETD.Value = .Item("ETD", index).Value
+            cboPortOfLoading.Text = .Item("PORTOFLOADING", index).Value.ToString
+            cboPortOfDischarge.Text = .Item("PORTOFDISCHARGE", index).Value.ToString
+            cboPlaceOfDelivery.Text = .Item("PLACEOFDELIVERY", index).Value.ToString
+            txtServiceInquired.Text = .Item("SERVICEINQUIRED", index).Value.ToString
+            txtcargoReceiptMode.Text = .Item("CARGORECEIPTMODE", index).Value.ToString
+            txtVolumn.Text = .Item("VOLUMENUMBEREQUIPMENTTYPE", index).Value.ToString
+            txtCommodity.Text = .Item("COMMODITY", index).Value.ToString
+            txtTypePackage.Text = .Item("NUMBERTYPEOFPACKAGE", index).Value.ToString
+            txtGWeightMeas.Text = .Item("GROSSWEIGHTMEASUREMENT", index).Value.ToString
+            txtReeferShipment.Text = .Item("REEFERSHIPMENTFORREEFER", index).Value.ToString
+            txtFreshAirExchange.Text = .Item("FRESHAIREXCHANGEREQUIREMENTS", index).Value.ToString
+            txtVent.Text = .Item("Ventilation", index).Value.ToString
+            txtAgriculture.Text = .Item("AGRICULTURESHIPMENTS", index).Value.ToString
+            txtStuffing.Text = .Item("STUFFINGPLACE", index).Value.ToString
+            txtReturnFull.Text = .Item("RETUNRFULLCONTAINER", index).Value.ToString
+            txtFreightCharge.Text = .Item("FREIGHTCHARGES", index).Value.ToString
+            txtSpecialRequirement.Text = .Item("SPECIALREQUIREMENTS", index).Value.ToString
+            txtShipperConfirmation.Text = .Item("SHIPPERCONFIRMATION", index).Value.ToString
+        End With
+        Exit Sub
+ErrorHandler:
+        DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Error)
     End Sub
 
     Private Sub frmListOffice_Move(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -194,7 +241,7 @@ ErrorHandler:
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Error)
     End Sub
 
-    Private Sub smnuExportEcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub smnuExportEcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuExportEcel.Click
         Try
             If dgdNhanvien.RowCount > 0 Then
                 ExportExecel(dgdNhanvien, Me)
@@ -292,7 +339,7 @@ ErrorHandler:
         End Try
     End Sub
 
-    Private Sub LọcThôngTinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LọcThôngTinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LọcThôngTinToolStripMenuItem.Click
         Try
             gNameForm = Me.Name
             ShowForm(frmFilter, 1, Me)

@@ -1219,136 +1219,163 @@ Partial Class DALNOREL_BookingSea
         '
         'SHIPPER
         '
+        Me.SHIPPER.DataPropertyName = "SHIPPER"
         Me.SHIPPER.HeaderText = "Shipper"
         Me.SHIPPER.Name = "SHIPPER"
         '
         'CONSIGNEE
         '
+        Me.CONSIGNEE.DataPropertyName = "CONSIGNEE"
         Me.CONSIGNEE.HeaderText = "Consignee"
         Me.CONSIGNEE.Name = "CONSIGNEE"
         '
         'NOTIFYPARTY
         '
+        Me.NOTIFYPARTY.DataPropertyName = "NOTIFYPARTY"
         Me.NOTIFYPARTY.HeaderText = "Notify Party"
         Me.NOTIFYPARTY.Name = "NOTIFYPARTY"
         '
         'PONUMBER
         '
+        Me.PONUMBER.DataPropertyName = "PONUMBER"
         Me.PONUMBER.HeaderText = "PO Number"
         Me.PONUMBER.Name = "PONUMBER"
         '
         'SERVICECONTRACTNUMBER
         '
+        Me.SERVICECONTRACTNUMBER.DataPropertyName = "SERVICECONTRACTNUMBER"
         Me.SERVICECONTRACTNUMBER.HeaderText = "Service Contract "
         Me.SERVICECONTRACTNUMBER.Name = "SERVICECONTRACTNUMBER"
         '
         'SERVICEENQUIRED
         '
+        Me.SERVICEENQUIRED.DataPropertyName = "SERVICEENQUIRED"
         Me.SERVICEENQUIRED.HeaderText = "Service Enquired"
         Me.SERVICEENQUIRED.Name = "SERVICEENQUIRED"
         '
         'SCACCODE
         '
+        Me.SCACCODE.DataPropertyName = "SCACCODE"
         Me.SCACCODE.HeaderText = "SCAC Code"
         Me.SCACCODE.Name = "SCACCODE"
         '
         'VESSELVOY
         '
+        Me.VESSELVOY.DataPropertyName = "VESSELVOY"
         Me.VESSELVOY.HeaderText = "Vessel Voy"
         Me.VESSELVOY.Name = "VESSELVOY"
         '
         'ETD
         '
+        Me.ETD.DataPropertyName = "ETD"
         Me.ETD.HeaderText = "ETD"
         Me.ETD.Name = "ETD"
         '
         'PORTOFLOADING
         '
+        Me.PORTOFLOADING.DataPropertyName = "PORTOFLOADING"
         Me.PORTOFLOADING.HeaderText = "Port Of Loading"
         Me.PORTOFLOADING.Name = "PORTOFLOADING"
         '
         'PORTOFDISCHARGE
         '
+        Me.PORTOFDISCHARGE.DataPropertyName = "PORTOFDISCHARGE"
         Me.PORTOFDISCHARGE.HeaderText = "Port Of Discharge"
         Me.PORTOFDISCHARGE.Name = "PORTOFDISCHARGE"
         '
         'PLACEOFDELIVERY
         '
+        Me.PLACEOFDELIVERY.DataPropertyName = "PLACEOFDELIVERY"
         Me.PLACEOFDELIVERY.HeaderText = "Place Of Delivery"
         Me.PLACEOFDELIVERY.Name = "PLACEOFDELIVERY"
         '
         'SERVICEINQUIRED
         '
+        Me.SERVICEINQUIRED.DataPropertyName = "SERVICEINQUIRED"
         Me.SERVICEINQUIRED.HeaderText = "Service Inquired"
         Me.SERVICEINQUIRED.Name = "SERVICEINQUIRED"
         '
         'CARGORECEIPTMODE
         '
+        Me.CARGORECEIPTMODE.DataPropertyName = "CARGORECEIPTMODE"
         Me.CARGORECEIPTMODE.HeaderText = "Cargo Receipt Mode"
         Me.CARGORECEIPTMODE.Name = "CARGORECEIPTMODE"
         '
         'VOLUMENUMBEREQUIPMENTTYPE
         '
+        Me.VOLUMENUMBEREQUIPMENTTYPE.DataPropertyName = "VOLUMENUMBEREQUIPMENTTYPE"
         Me.VOLUMENUMBEREQUIPMENTTYPE.HeaderText = "Volumn"
         Me.VOLUMENUMBEREQUIPMENTTYPE.Name = "VOLUMENUMBEREQUIPMENTTYPE"
         '
         'COMMODITY
         '
+        Me.COMMODITY.DataPropertyName = "COMMODITY"
         Me.COMMODITY.HeaderText = "Commodity"
         Me.COMMODITY.Name = "COMMODITY"
         '
         'NUMBERTYPEOFPACKAGE
         '
+        Me.NUMBERTYPEOFPACKAGE.DataPropertyName = "NUMBERTYPEOFPACKAGE"
         Me.NUMBERTYPEOFPACKAGE.HeaderText = "Number Of Package"
         Me.NUMBERTYPEOFPACKAGE.Name = "NUMBERTYPEOFPACKAGE"
         '
         'GROSSWEIGHTMEASUREMENT
         '
+        Me.GROSSWEIGHTMEASUREMENT.DataPropertyName = "GROSSWEIGHTMEASUREMENT"
         Me.GROSSWEIGHTMEASUREMENT.HeaderText = "Gross Weight & Meas"
         Me.GROSSWEIGHTMEASUREMENT.Name = "GROSSWEIGHTMEASUREMENT"
         '
         'REEFERSHIPMENTFORREEFER
         '
+        Me.REEFERSHIPMENTFORREEFER.DataPropertyName = "REEFERSHIPMENTFORREEFER"
         Me.REEFERSHIPMENTFORREEFER.HeaderText = "Reefer Shippment"
         Me.REEFERSHIPMENTFORREEFER.Name = "REEFERSHIPMENTFORREEFER"
         '
         'FRESHAIREXCHANGEREQUIREMENTS
         '
+        Me.FRESHAIREXCHANGEREQUIREMENTS.DataPropertyName = "FRESHAIREXCHANGEREQUIREMENTS"
         Me.FRESHAIREXCHANGEREQUIREMENTS.HeaderText = "Fresh Exchange"
         Me.FRESHAIREXCHANGEREQUIREMENTS.Name = "FRESHAIREXCHANGEREQUIREMENTS"
         '
         'Ventilation
         '
+        Me.Ventilation.DataPropertyName = "Ventilation"
         Me.Ventilation.HeaderText = "Vent"
         Me.Ventilation.Name = "Ventilation"
         '
         'AGRICULTURESHIPMENTS
         '
+        Me.AGRICULTURESHIPMENTS.DataPropertyName = "AGRICULTURESHIPMENTS"
         Me.AGRICULTURESHIPMENTS.HeaderText = "Agricuture Shipment"
         Me.AGRICULTURESHIPMENTS.Name = "AGRICULTURESHIPMENTS"
         '
         'STUFFINGPLACE
         '
+        Me.STUFFINGPLACE.DataPropertyName = "STUFFINGPLACE"
         Me.STUFFINGPLACE.HeaderText = "Stuffing Place"
         Me.STUFFINGPLACE.Name = "STUFFINGPLACE"
         '
         'RETUNRFULLCONTAINER
         '
+        Me.RETUNRFULLCONTAINER.DataPropertyName = "RETUNRFULLCONTAINER"
         Me.RETUNRFULLCONTAINER.HeaderText = "Return Full Cont"
         Me.RETUNRFULLCONTAINER.Name = "RETUNRFULLCONTAINER"
         '
         'FREIGHTCHARGES
         '
+        Me.FREIGHTCHARGES.DataPropertyName = "FREIGHTCHARGES"
         Me.FREIGHTCHARGES.HeaderText = "Freight charges"
         Me.FREIGHTCHARGES.Name = "FREIGHTCHARGES"
         '
         'SPECIALREQUIREMENTS
         '
+        Me.SPECIALREQUIREMENTS.DataPropertyName = "SPECIALREQUIREMENTS"
         Me.SPECIALREQUIREMENTS.HeaderText = "Special Requirement"
         Me.SPECIALREQUIREMENTS.Name = "SPECIALREQUIREMENTS"
         '
         'SHIPPERCONFIRMATION
         '
+        Me.SHIPPERCONFIRMATION.DataPropertyName = "SHIPPERCONFIRMATION"
         Me.SHIPPERCONFIRMATION.HeaderText = "Shipper Confirmation"
         Me.SHIPPERCONFIRMATION.Name = "SHIPPERCONFIRMATION"
         '
