@@ -24,5 +24,28 @@ Partial Public Class frmListPreVessel
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
+    ''' <summary>
+    ''' Find: the vessels whose code, name, voyage or nationality (cboFind) is like the text (its words
+    ''' in order, as MakeFilter makes them); all vessels when the text is empty.
+    ''' </summary>
+    Private Sub cmdFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFind.Click
+        On Error GoTo ErrorHandler
+        Dim strColumn As String = ""
+        Select Case cboFind.Text
+            Case "CODE" : strColumn = "PRE_VESSEL_CODE"
+            Case "NAME" : strColumn = "PRE_VESSEL"
+            Case "VOYAGE" : strColumn = "PRE_VESSEL_VOYAGE"
+            Case "NATIONALITY" : strColumn = "NATIONALITY"
+        End Select
+        If txtPreVessel.Text.Trim = "" Or strColumn = "" Then
+            QueryPreVessel(mFilter, 1, 15)
+        Else
+            oTable = ReadParams(MakeQueryPreVessel("AND " & strColumn & " LIKE @p0 " & mFilter, 15), MakeFilter(txtPreVessel.Text, " "))
+            dgdPreVessel.DataSource = oTable
+        End If
+        Exit Sub
+ErrorHandler:
+        MsgBox(msgErr(Me, Err.Description, ""))
+    End Sub
 
 End Class
