@@ -38,6 +38,9 @@ Public Class frmLogin
         strconnDG = BuildConnection("")
 
         Try
+            ' A login is checked anew by the server: a pooled connection opened before a password change
+            ' would let the old password in.
+            SqlConnection.ClearAllPools()
             Using cn As New SqlConnection(strconnDG)
                 cn.Open()
 

@@ -21,12 +21,10 @@ Public Class PasswordTests
         Assert.Contains("The old password is invalid", Change("wrong-old", "newsecret1"))
         Assert.Contains("The password has been changed", Change("dalnorel", "newsecret1"))
         Try
-            SqlClient.SqlConnection.ClearAllPools() ' a pooled connection was logged in with the old password
             Assert.False(Login("dbo", "dalnorel"))
             Assert.True(Login("dbo", "newsecret1"))
         Finally
             Assert.Contains("The password has been changed", Change("newsecret1", "dalnorel"))
-            SqlClient.SqlConnection.ClearAllPools() ' the pool keeps the refused login's error for a while
         End Try
         Assert.True(Login())
     End Sub
