@@ -50,6 +50,8 @@ ErrHandler:
         If oTable Is Nothing OrElse mTable = "" Then Exit Sub
         If Not Allowed() Then Exit Sub
         dgdList.EndEdit()
+        ' A row typed into the grid's new line is still pending while it is current: commit it too.
+        BindingContext(oTable).EndCurrentEdit()
         Dim n As Integer = 0
         For Each r As DataRow In oTable.Rows
             Dim args As New List(Of Object)
