@@ -47,6 +47,7 @@ Public Class ScreenTests
     <Fact>
     Public Sub BookingSeaTabsShowThePanelOfTheSelectedTab()
         Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea")
+        Answer(Sub() f.smnuAdd.PerformClick()) ' the entry tabs show on Add
         f.tabUpdate.SelectedTabIndex = 1
         Assert.Same(f.TabControlPanel2, f.tabUpdate.SelectedPanel)
         Assert.True(f.TabControlPanel2.Visible)
