@@ -426,7 +426,7 @@ CREATE TABLE express_zone (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), code nvarchar(255), pwd nvarchar(255))
 GO
 CREATE TABLE FilterList (
-  Caption nvarchar(255), FieldId nvarchar(128), TableId nvarchar(128), Sequence int)
+  Caption nvarchar(255), FieldId nvarchar(128), TableId nvarchar(128), Sequence int, FieldType nvarchar(1))
 GO
 CREATE TABLE FormList (
   FormId nvarchar(128) NOT NULL PRIMARY KEY, Menu nvarchar(128), Name nvarchar(255))

@@ -28,6 +28,7 @@ Partial Public Class frmFreightTariff
             SQL = "Select FreightTariffID,[Date],DateExp,MarketCode as MarketCode,POL,POD,TariffREF,DateREF,GP20,GP40,HC40,HC45,RF20,RF40,RH40, FreightTariff.UserID,FreightTariff.UpdateTime,FreightTariff.Approve"
             SQL = SQL & " From (FreightTariff Inner JOIN Market On FreightTariff.Market_ID=Market.Market_ID)"
             SQL = SQL & " Where FreightTariff.Continued=1 And Market.MarketCode='" & Replace(AgrMarketCode, "'", "''") & "' "
+            SQL = SQL & agr
 
 
             Dim TB As DataTable
