@@ -17,8 +17,9 @@ GO
 CREATE TABLE BillOfLading (
   bl_id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agencyname nvarchar(255), BL_NO nvarchar(255),
   cnt nvarchar(255), Consignee_Id uniqueidentifier, ContainerOutBoundNotifyId uniqueidentifier,
-  continued bit DEFAULT 1, creativeDate datetime, creativeuser nvarchar(128), Load_Date nvarchar(255),
-  Notify_Id uniqueidentifier, Pre_Vessel_Id uniqueidentifier, ServiceContract nvarchar(255),
+  continued bit DEFAULT 1, creativeDate datetime, creativeuser nvarchar(128), Load_Date datetime DEFAULT (GETDATE()),
+  Notify_Id uniqueidentifier, Notify2_ID uniqueidentifier, Notify3_ID uniqueidentifier, Pre_Vessel_Id uniqueidentifier,
+  ServiceContract nvarchar(255),
   Shipper_Id uniqueidentifier, updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
 GO
 CREATE TABLE billoflading_house (
@@ -1049,7 +1050,11 @@ CREATE TABLE outbound (
   UnitpriceDebit3 float, UnitpriceDebit4 float, UnitpriceDebit5 float, UnitpriceDebit6 float,
   UnitpriceDebit7 float, UnitpriceDebit8 float, UnitpriceDebit9 float, vessel nvarchar(255), VoyAge nvarchar(255),
   air bit, agencyname nvarchar(255), itemALVARA nvarchar(255), itemALVARA1 nvarchar(255),
-  itemALVARA2 nvarchar(255), ops nvarchar(255), userupdate nvarchar(128))
+  itemALVARA2 nvarchar(255), ops nvarchar(255), userupdate nvarchar(128),
+  attachlist nvarchar(max), BL_TYPE nvarchar(255), collect nvarchar(255), DEL nvarchar(255), DESCRIPTION nvarchar(max),
+  DEST nvarchar(255), FreightAmount nvarchar(255), FreightPayableAt nvarchar(255), importCY nvarchar(255),
+  kgavailable nvarchar(255), numberoforiginal nvarchar(255), onboardDate nvarchar(255), placeanddate nvarchar(255),
+  POR nvarchar(255), prepaid nvarchar(255), ShippingMarks nvarchar(max), tongkien float)
 GO
 CREATE TABLE outboundfreight (
   outboundfreightid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), containertype nvarchar(255),

@@ -2,6 +2,7 @@
 ' (README: Parts left out), so it holds only the members its callers use.
 Public Class frmListBaseMaster
     Inherits System.Windows.Forms.Form
+    ''' <summary>The booking of the master bill that Bill of Lading > Debit/Credit Agent prints; that item sets it.</summary>
     Public BookingId As String
     Friend WithEvents chkHBL As New System.Windows.Forms.CheckBox
     Friend WithEvents chkPrepaid As New System.Windows.Forms.CheckBox With {.Text = "PREPAID"}

@@ -73,7 +73,7 @@ Partial Friend Class frmMain
             BillItem("frmRptInstructionAMS", "Instruction (AMS)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionAMS, 0, Me)), _
             BillItem("frmRptInstructionDetails", "Instruction (Details)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionDetails, 0, Me)), _
             BillItem("frmRptFreightNoteOutbound_House", "Freight Note", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptFreightNoteOutbound_House, 0, Me)), _
-            BillItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
+            BillItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", MasterBillSql, AddressOf ChooseAgentBill, Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
             BillItem("frmRptCargoManifest", "Rpt Cargo Manifest", HouseBillSql, AddressOf ChooseManifestBill, Sub() ShowForm(frmRptCargoManifest, 0, Me)), _
             BillItem("frmRptExportCargoManiFest", "Report Manifest Outbound", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRptExportCargoManiFest, 0, Me)), _
             FormItem("MANIFEST", "MANIFEST", Sub() ShowForm(MANIFEST, 0, Me))})
@@ -176,7 +176,7 @@ Partial Friend Class frmMain
     ' The rows a bill print is chosen by, its bill number as @p0: the outbound shipment, the house bill, the master bill.
     Private Const ShipmentSql As String = "SELECT blob_id FROM outbound WHERE (hblhawb = @p0 OR mblmawb = @p0) AND continued = 1"
     Private Const HouseBillSql As String = "SELECT blh_id, blh_no FROM billoflading_house WHERE blh_no = @p0 AND continued = 1"
-    Private Const MasterBillSql As String = "SELECT bl_id, BL_NO FROM BillOfLading WHERE BL_NO = @p0 AND continued = 1"
+    Private Const MasterBillSql As String = "SELECT bl_id, BL_NO, ContainerOutBoundNotifyId FROM BillOfLading WHERE BL_NO = @p0 AND continued = 1"
 
     ''' <summary>
     ''' A bill print (issue 26): asks for the bill number (the current bill proposed), finds its row by sql,
@@ -214,6 +214,12 @@ Partial Friend Class frmMain
     Private Function ChooseMasterBill(ByVal r As DataRow) As Boolean
         gBillOfLadingRpt = r("bl_id").ToString : gBillNoRpt = r("BL_NO").ToString
         Return True
+    End Function
+
+    ''' <summary>The master bill, and its booking, which the Debit/Credit Agent print reads as frmListBaseMaster.BookingId.</summary>
+    Private Function ChooseAgentBill(ByVal r As DataRow) As Boolean
+        frmListBaseMaster.BookingId = r("ContainerOutBoundNotifyId").ToString
+        Return ChooseMasterBill(r)
     End Function
 
     ''' <summary>The shipment and one customer of its charge lines (outboundfreight), asked by code (a debit customer proposed).</summary>

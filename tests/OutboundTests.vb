@@ -172,6 +172,23 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
+        Dim u = Unique()
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued) " &
+                   "VALUES (@p0, @p1, @p2, @p3, 'HOCHIMINH', 'HCM CY', 'ROTTERDAM CY', 'AS ARRANGED', 'PREPAID', 1)", Guid.NewGuid.ToString, "HB" & u, "MB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmBillDALBEREN)().ToList()
+            old.Close()
+        Next
+        Ask("frmBillDALBEREN", "HB" & u)
+        Assert.Empty(Messages)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmBillDALBEREN)().Single())
+        Assert.Contains("billNo: MB" & u, text)
+        Assert.Contains("PlaceOfReceipt: HCM CY", text)
+        Assert.Contains("PlaceOfDelivery: ROTTERDAM CY", text)
+        Application.OpenForms.OfType(Of frmBillDALBEREN)().Single().Close()
+    End Sub
+
+    <Fact>
     Public Sub ShipmentReportTakesTheShipmentAndItsCustomer()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, continued) VALUES (@p0, @p1, 1)", ob, "HB" & u)
