@@ -115,11 +115,11 @@ Partial Public Class frmExpress_Rate_Express
          GroupBox14.Visible = True
 
          ' Each box is added in its own Try, so a blank or non-numeric box is left out instead of
-         ' ending the import. Example: txtDRow 8, txtRowPerEnd1 50 and the rest blank give 58 and
-         ' a Maximum of 59.
+         ' ending the import. Example: txtDRowEnd 8, txtRowPerEnd1 50 and the rest blank give 58
+         ' and a Maximum of 59.
          Dim tong As Integer
          Try
-            tong = CDbl(txtDRow.Text)
+            tong = CDbl(txtDRowEnd.Text)
          Catch ex As Exception
          End Try
          Try

@@ -124,10 +124,6 @@ Partial Public Class frmInbound
         End Try
     End Sub
 
-    Private Sub cbopodCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbopodCode.SelectedIndexChanged
-
-    End Sub
-
     Private Sub cmdCancelHinh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancelHinh.Click
 
         mStatusHinh = "Normal"

@@ -525,7 +525,7 @@ Partial Public Class frmInbound
     End Sub
 
     ''' <summary>Port code to port name, as frmLogistics' cbopolCode/cbopodcode do.</summary>
-    Private Sub cboPOL_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPOL.Leave, cboPOL.SelectedIndexChanged, cbopodCode.Leave
+    Private Sub cboPOL_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPOL.Leave, cboPOL.SelectedIndexChanged, cbopodCode.Leave, cbopodCode.SelectedIndexChanged
         Try
             Dim tb As DataTable = ReadParams("select port from port where port_code = @p0", sender.Text)
             If tb.Rows.Count = 0 Then Exit Sub

@@ -105,7 +105,7 @@ Partial Public Class frmLogistics
                 mStatusHinh = "Add"
                 cmdOKHinh.Enabled = True
                 cmdCancelHinh.Enabled = True
-                ButtonX1.Enabled = True
+                ButtonX2.Enabled = True
 
             Else
                 General.DisplayMessage(True, "Sorry, the proccess requires an access rigth to carry out.", , MsgBoxStyle.Exclamation)
@@ -119,7 +119,7 @@ Partial Public Class frmLogistics
 
         mStatusHinh = "Normal"
         dgdThemhinh.Enabled = True
-        ButtonX1.Enabled = False
+        ButtonX2.Enabled = False
         cmdOKHinh.Enabled = False
     End Sub
 

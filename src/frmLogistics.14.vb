@@ -236,7 +236,7 @@ Partial Public Class frmLogistics
             QueryHinhanh()
             dgdThemhinh.Enabled = True
             cmdOKHinh.Enabled = False
-            ButtonX1.Enabled = False
+            ButtonX2.Enabled = False
             mStatusHinh = "Normal"
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))

@@ -515,7 +515,7 @@ ErrorHandler:
                 k = 25
                 Dim dset As New DataSet
 
-                Dim numbver As Integer = 0
+                Dim numbver As Integer = dgdterminal.CurrentRow.Index
                 exlsheet.Range("c5").Value2 = dgdterminal.Item("hovaten", numbver).Value.ToString
                 exlsheet.Range("c6").Value2 = dgdterminal.Item("chucvu", numbver).Value.ToString
                 exlsheet.Range("c7").Value2 = dgdterminal.Item("bophan", numbver).Value.ToString
