@@ -121,14 +121,19 @@ Module Module_CSCL
         ExecParams("INSERT INTO [" & historyTable & "] (HistoryId, TableName, KeyField, KeyValue, Data, UserId, UpdateTime) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, GETDATE())", Guid.NewGuid, table, keyField, keyValue, sw.ToString, strUserId)
     End Sub
 
-    ''' <summary>Copies the bill table.keyField = sourceId onto the bill targetField = targetId (all other columns).</summary>
+    ''' <summary>The columns that name a bill rather than describe it: CopyHBL leaves them as they are on the target.</summary>
+    Private ReadOnly BillIdentity As String() = {"ref", "hbl", "hblhawb", "nodebit", "nocredit", "logistics_id"}
+
+    ''' <summary>Copies the bill table.keyField = sourceId onto the bill targetField = targetId: its details, not its
+    ''' identity (its id, REF, HBL/HAWB, debit/credit note numbers). Nothing is copied while either bill is unchosen.</summary>
     Public Sub CopyHBL(ByVal table As String, ByVal keyField As String, ByVal sourceId As String, ByVal targetField As String, ByVal targetId As String)
+        If sourceId = "" Or targetId = "" Then Exit Sub
         Dim tb As DataTable = ReadParams("SELECT * FROM " & table & " WHERE " & keyField & " = @p0", sourceId)
         If tb.Rows.Count = 0 Then Exit Sub
         Dim sets As String = "", args As New List(Of Object)
         args.Add(targetId)
         For Each c As DataColumn In tb.Columns
-            If String.Compare(c.ColumnName, keyField, True) <> 0 And String.Compare(c.ColumnName, targetField, True) <> 0 Then
+            If String.Compare(c.ColumnName, keyField, True) <> 0 And String.Compare(c.ColumnName, targetField, True) <> 0 And Array.IndexOf(BillIdentity, c.ColumnName.ToLower) < 0 Then
                 args.Add(tb.Rows(0)(c))
                 sets = sets & IIf(sets = "", "", ", ") & "[" & c.ColumnName & "] = @p" & (args.Count - 1)
             End If
