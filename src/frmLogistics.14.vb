@@ -44,12 +44,13 @@ Partial Public Class frmLogistics
         ShowFor(frmReportLogChiPhiLamHang)
     End Sub
 
-    ''' <summary>The hidden bill prints (as frmOutbound's): the bill id goes in gOutboundID too.</summary>
+    ''' <summary>The bill prints (as frmOutbound's): the bill id goes in gOutboundID too; Bill AIR Original reads it from Logistics.</summary>
     Private Sub ArriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArriToolStripMenuItem.Click, DOToolStripMenuItem.Click, DebitToolStripMenuItem.Click, BillContructionToolStripMenuItem.Click
         If dgdHBL.CurrentRow IsNot Nothing Then gOutboundID = dgdHBL.Item("BLOB_ID", dgdHBL.CurrentRow.Index).Value.ToString
         If sender Is ArriToolStripMenuItem Then
             ShowFor(frmPrintBillSEAOriginal)
         ElseIf sender Is DOToolStripMenuItem Then
+            frmPrintBillAIROriginal.BillTable = "Logistics"
             ShowFor(frmPrintBillAIROriginal)
         ElseIf sender Is DebitToolStripMenuItem Then
             ShowFor(frmBillCargomanifest)

@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 
 ''' <summary>
-''' Fills an air waybill template from the outbound row chosen by gOutboundID. Load and Refresh
+''' Fills an air waybill template from the BillTable row chosen by gOutboundID. Load and Refresh
 ''' build through PrintRpt, while PRINTREPORT fills the delivery order or arrival templates instead.
 ''' </summary>
 Public Class frmPrintBillAIROriginal
@@ -22,6 +22,8 @@ Public Class frmPrintBillAIROriginal
     ''' REF and the send status, and applies the global margins.
     ''' </summary>
     Public flag As Integer
+    ''' <summary>The table of the bill gOutboundID names: Outbound, or Logistics when the logistics screen prints its shipment.</summary>
+    Public BillTable As String = "Outbound"
     Private oTableCountContainerType As New DataTable       'Noi dung cua table nay la hang lay ve trong courable hang, du lieu nay de tru di nhung hang bi detach
     Const strBillOfLadingSelect As String = "SELECT BillOfLadingIB.BLIB_Id as BillOfLadingId,BillOfLadingIB.BLIB_NO ,  Vessel as OCeanVessel,VoyAge,POR,REF, PoL,DEST,ICDPort, PoD, Del, DESCRIPTIONFORSHIPPER, DESCRIPTIONOFGOODS,MARKS,CY_CFS_ITEM, BL_TYPE "
     Const strCargo As String = "Select Container.CONTAINER_NO,Seal,Container.CTN_SIZE_TYPE,Amount,Kind,RECEIVEDATE,Note,Meas,MeasUnit,GROSSWEIGHT,GROSSUNIT "
@@ -32,7 +34,7 @@ Public Class frmPrintBillAIROriginal
         Dim strSQL As String
 
         strSQL = strCustomerInfo
-        strSQL = strSQL & " FROM Outbound "
+        strSQL = strSQL & " FROM " & BillTable & " "
         strSQL = strSQL & "  "
         strSQL = strSQL & "  "
         strSQL = strSQL & "WHERE "
@@ -84,7 +86,7 @@ L0:
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
         On Error GoTo L0
         Dim strSQL As String
-        strSQL = " select * from outbound "
+        strSQL = " select * from " & BillTable & " "
         ' Unlike the customer and remark queries, this one does not filter on Continued.
         strSQL = strSQL & " WHERE (BLoB_ID = @OutboundID) "
         strSQL = strSQL & "  "
@@ -140,7 +142,7 @@ L0:
         On Error GoTo L0
 
         Dim strSQL As String
-        strSQL = " select * from Outbound "
+        strSQL = " select * from " & BillTable & " "
         strSQL = strSQL & "WHERE (BLOB_ID = @OutboundID) "
 
         If Not IsNothing(argCriteria) And argCriteria <> "" Then
@@ -202,7 +204,7 @@ L0:
         Dim objDataAdapter As SqlDataAdapter
         Dim strSQL As String
         strSQL = "SELECT * "
-        strSQL = strSQL & "FROM Outbound "
+        strSQL = strSQL & "FROM " & BillTable & " "
         strSQL = strSQL & "WHERE BLOB_id = @OutboundID And Continued=1"
 
         objCmd = New SqlCommand(strSQL, objConn)
