@@ -410,6 +410,7 @@ ErrHandler:
         End If
         cryReportDocument.Refresh()
 
+        CrystalReportViewer1.ReportSource = cryReportDocument
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub

@@ -31,6 +31,24 @@ Partial Public Class frmInbound
         End Try
     End Sub
 
+    ''' <summary>The prints of the selected bill's BillOfLadingIB row (same BLIB_ID): its label, its DEM &amp; DET (the lines are typed in frmDEMInBound) and its discharged containers.</summary>
+    Private Sub FormLableInBoundToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormLableInBoundToolStripMenuItem.Click, ReportDEMDETToolStripMenuItem.Click, DischargedListToolStripMenuItem.Click
+        Try
+            If Not SelectInboundRow() Then Exit Sub
+            gFormLabelIB = gInboundID
+            gBillInboundID = gInboundID
+            If sender Is FormLableInBoundToolStripMenuItem Then
+                VB6.ShowForm(frmFormLableIB, VB6.FormShowConstants.Modal, Me)
+            ElseIf sender Is ReportDEMDETToolStripMenuItem Then
+                VB6.ShowForm(frmDEMInBound, VB6.FormShowConstants.Modal, Me)
+            Else
+                VB6.ShowForm(frmRptDischargeList, VB6.FormShowConstants.Modal, Me)
+            End If
+        Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+        End Try
+    End Sub
+
     Private Sub ArrivalDOToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArrivalDOToolStripMenuItem.Click
         Try
             If Not SelectInboundRow() Then Exit Sub

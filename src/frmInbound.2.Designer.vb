@@ -133,7 +133,7 @@ Partial Class frmInbound
         '
         'PrintToolStripMenuItem
         '
-        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArriToolStripMenuItem, Me.DOToolStripMenuItem, Me.DebitToolStripMenuItem, Me.CreditToolStripMenuItem, Me.CấnTrừDeCreToolStripMenuItem, Me.EManifestToolStripMenuItem, Me.CoverSheetToolStripMenuItem, Me.JobProfitToolStripMenuItem, Me.ArrivalDOToolStripMenuItem, Me.HistoryToolStripMenuItem})
+        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArriToolStripMenuItem, Me.DOToolStripMenuItem, Me.DebitToolStripMenuItem, Me.CreditToolStripMenuItem, Me.CấnTrừDeCreToolStripMenuItem, Me.EManifestToolStripMenuItem, Me.CoverSheetToolStripMenuItem, Me.JobProfitToolStripMenuItem, Me.ArrivalDOToolStripMenuItem, Me.FormLableInBoundToolStripMenuItem, Me.ReportDEMDETToolStripMenuItem, Me.DischargedListToolStripMenuItem, Me.HistoryToolStripMenuItem})
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.PrintToolStripMenuItem.Text = "Print"
@@ -197,6 +197,24 @@ Partial Class frmInbound
         Me.HistoryToolStripMenuItem.Name = "HistoryToolStripMenuItem"
         Me.HistoryToolStripMenuItem.Size = New System.Drawing.Size(272, 22)
         Me.HistoryToolStripMenuItem.Text = "History"
+        '
+        'FormLableInBoundToolStripMenuItem
+        '
+        Me.FormLableInBoundToolStripMenuItem.Name = "FormLableInBoundToolStripMenuItem"
+        Me.FormLableInBoundToolStripMenuItem.Size = New System.Drawing.Size(272, 22)
+        Me.FormLableInBoundToolStripMenuItem.Text = "Form Lable InBound"
+        '
+        'ReportDEMDETToolStripMenuItem
+        '
+        Me.ReportDEMDETToolStripMenuItem.Name = "ReportDEMDETToolStripMenuItem"
+        Me.ReportDEMDETToolStripMenuItem.Size = New System.Drawing.Size(272, 22)
+        Me.ReportDEMDETToolStripMenuItem.Text = "Report DEM & DET"
+        '
+        'DischargedListToolStripMenuItem
+        '
+        Me.DischargedListToolStripMenuItem.Name = "DischargedListToolStripMenuItem"
+        Me.DischargedListToolStripMenuItem.Size = New System.Drawing.Size(272, 22)
+        Me.DischargedListToolStripMenuItem.Text = "Discharged list"
         '
         'ExportEDIToolStripMenuItem
         '

@@ -82,6 +82,9 @@ Partial Class frmInbound
         Me.JobProfitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ArrivalDOToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HistoryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FormLableInBoundToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReportDEMDETToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DischargedListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExportEDIToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem

@@ -184,6 +184,7 @@ Partial Public Class frmInbound
     Friend WithEvents ExportExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button26 As System.Windows.Forms.Button
     Friend WithEvents HistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FormLableInBoundToolStripMenuItem, ReportDEMDETToolStripMenuItem, DischargedListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label57 As System.Windows.Forms.Label
     Friend WithEvents cboops As System.Windows.Forms.ComboBox
     Friend WithEvents Label169 As System.Windows.Forms.Label

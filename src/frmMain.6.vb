@@ -401,7 +401,7 @@ ErrHandle:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
-    Private Sub InputBillNumberToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InputBillNumberToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InputBillNumberToolStripMenuItem2.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmInputBillInbound, 0, Me)
 
@@ -528,7 +528,7 @@ ErrHandle:
 
     End Sub
 
-    Private Sub InsertLcogistToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InsertLcogistToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InsertLcogistToolStripMenuItem.Click
         On Error GoTo ErrHandle
         Support.ShowForm(frmInsertLogistics, 0, Me)
         Exit Sub

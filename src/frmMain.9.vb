@@ -7,6 +7,7 @@ Partial Friend Class frmMain
     Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputBillNumberToolStripMenuItem2, InsertLcogistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, RateDetailsToolStripMenuItem, OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FreightToolStripMenuItem, HandlingComToolStripMenuItem, CôngNợLogisticsToolStripMenuItem, CấnTrừCôngNợNhậpXuấtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchChưaThuTiềnUSDToolStripMenuItem, DanhSáchĐãThuTiềnToolStripMenuItem, DanhSáchChưaTrảTiềnToolStripMenuItem, DanhSáchĐãTrảTiềnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -24,6 +25,7 @@ Partial Friend Class frmMain
             FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, 0, Me))})
 
         DocumentToolStripMenuItem = NewItem("DocumentToolStripMenuItem", "Inbound")
+        InputBillNumberToolStripMenuItem2 = NewItem("InputBillNumberToolStripMenuItem2", "Input Bill Number")
         HandlingFeeToolStripMenuItem1 = NewItem("HandlingFeeToolStripMenuItem1", "Freight & Charges (Inbound)")
         CommissionToolStripMenuItem = NewItem("CommissionToolStripMenuItem", "Commission Inbound")
         giayUyQuyenToolStripMenuItem = NewItem("giayUyQuyenToolStripMenuItem", "Danh sách giấy ủy quyền Hàng không")
@@ -31,13 +33,10 @@ Partial Friend Class frmMain
         mnuListShipperIB = NewItem("mnuListShipperIB", "List Of Shippers") : mnuListConsigneeIB = NewItem("mnuListConsigneeIB", "List Of Consignees")
         mnuListNotifyIB = NewItem("mnuListNotifyIB", "List Of Notifies")
         Dim mnuInbound As ToolStripMenuItem = NewItem("mnuInbound", "Inbound")
-        mnuInbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, _
+        mnuInbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem, InputBillNumberToolStripMenuItem2, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, _
             TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB, _
             FormItem("frmChargeDetailsIn", "Charge Details In", Sub() ShowForm(frmChargeDetailsIn, 0, Me)), _
-            FormItem("frmFormLableIB", "Form Lable InBound", Sub() ShowForm(frmFormLableIB, 0, Me)), _
-            FormItem("frmReportDEMDET", "Report DEM & DET", Sub() ShowForm(frmReportDEMDET, 0, Me)), _
-            FormItem("frmReportDetailQuantityInbound", "Report (Detail Quantity Inbound)", Sub() ShowForm(frmReportDetailQuantityInbound, 0, Me)), _
-            FormItem("frmRptDischargeList", "Discharged list", Sub() ShowForm(frmRptDischargeList, 0, Me))})
+            FormItem("frmReportDetailQuantityInbound", "Report (Detail Quantity Inbound)", Sub() ShowForm(frmReportDetailQuantityInbound, 0, Me))})
 
         DocumentToolStripMenuItem1 = NewItem("DocumentToolStripMenuItem1", "Service_Client")
         BookingOrderToolStripMenuItem = NewItem("BookingOrderToolStripMenuItem", "Booking - Ship Order Number")
@@ -79,11 +78,11 @@ Partial Friend Class frmMain
         mnuOutbound.DropDownItems.Add(mnuBillOfLading)
 
         DocumentToolStripMenuItem2 = NewItem("DocumentToolStripMenuItem2", "Logistics")
+        InsertLcogistToolStripMenuItem = NewItem("InsertLcogistToolStripMenuItem", "Insert Logistics")
         ShipmentFollowUpToolStripMenuItem = NewItem("ShipmentFollowUpToolStripMenuItem", "Shipment Follow Up")
         Dim mnuLogistics As ToolStripMenuItem = NewItem("mnuLogistics", "Logistics")
-        mnuLogistics.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, _
-            FormItem("frmPhieuyeucauxe", "Phiếu yêu cầu xe", Sub() ShowForm(frmPhieuyeucauxe, 0, Me)), _
-            FormItem("frmReportBaocaoChiPhiLamHang", "Báo cáo chi phí làm hàng và lợi nhuận", Sub() ShowForm(frmReportBaocaoChiPhiLamHang, 0, Me))})
+        mnuLogistics.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem2, InsertLcogistToolStripMenuItem, ShipmentFollowUpToolStripMenuItem, _
+            FormItem("frmPhieuyeucauxe", "Phiếu yêu cầu xe", Sub() ShowForm(frmPhieuyeucauxe, 0, Me))})
 
         DocumentToolStripMenuItem3 = NewItem("DocumentToolStripMenuItem3", "Courier Documnet")
         ImportRatesToolStripMenuItem = NewItem("ImportRatesToolStripMenuItem", "Economy Rates")
