@@ -1,0 +1,269 @@
+Imports DALNOREL
+
+''' <summary>
+''' Processing > Inbound, Logistics and Courier: new shipments, copies, the prints reached from a chosen
+''' shipment, the field helpers and the rate import, each opened from frmMain's menu and done through the
+''' screens' controls.
+''' </summary>
+Public Class InboundLogisticsTests
+    Public Sub New()
+        Assert.True(Login())
+        ctrFrmMain = Main
+        Messages.Clear()
+    End Sub
+
+    Private Shared ReadOnly Property Main As frmMain
+        Get
+            Return DALNOREL.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
+        Answer(Sub() item.PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
+    Private Shared Function Click(button As Object) As String
+        Messages.Clear()
+        Answer(Sub() button.PerformClick())
+        Return String.Join("|", Messages)
+    End Function
+
+    ''' <summary>Selects the grid row whose cell in column holds value, as a user's click does.</summary>
+    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+        grid.ClearSelection()
+        grid.CurrentCell = row.Cells(column)
+        row.Selected = True
+    End Sub
+
+    ''' <summary>Presses the viewer's "Print to file" and reads back the file it wrote.</summary>
+    Private Shared Function PrintToFile(form As Form, reportName As String) As String
+        Dim bar = form.Controls.Find("CrystalReportViewer1", True).Single().Controls.OfType(Of ToolStrip)().Single()
+        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
+        IO.File.Delete(file)
+        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
+        Return IO.File.ReadAllText(file)
+    End Function
+
+    ''' <summary>Clicks item, which shows the print T modally, and gives back what the print writes to file.</summary>
+    Private Shared Function PrintModal(Of T As Form)(item As ToolStripMenuItem, reportName As String) As String
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() item.PerformClick(), Function(f As Form)
+                                              If Not TypeOf f Is T Then Return False
+                                              text = PrintToFile(f, reportName)
+                                              f.Close()
+                                              Return True
+                                          End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Return text
+    End Function
+
+    ''' <summary>An inbound shipment and its bill (BillOfLadingIB, same id) with one discharged container; frmInbound open on it.</summary>
+    Private Shared Function OpenInbound(u As String) As frmInbound
+        Dim ib = Guid.NewGuid, ctn = Guid.NewGuid
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, mbl, vessel, eta, sailingdate, pol, podcode, fcl, lcl, consol, air, closefile, nhanlenh, continued) VALUES (@p0, @p1, @p2, 'M1', 'EVER ACE', '10-Jan-2026', '01-Jan-2026', 'SHANGHAI', '', 1, 0, 0, 0, 0, 0, 1)", ib, "R" & u, "H" & u)
+        ExecParams("INSERT INTO billofladingib (blib_id, blib_no, hbl, consignee, vessel, voyage, eta, continued) VALUES (@p0, @p1, @p1, @p2, 'EVER ACE', 'V1', '10-Jan-2026', 1)", ib, "H" & u, "Consignee " & u)
+        ExecParams("INSERT INTO container (ctn_id, container_no, ctn_size_type) VALUES (@p0, @p1, '40HC')", ctn, "CONT" & u)
+        ExecParams("INSERT INTO cargoib (blib_id, ctn_id, container_type, seal, continued) VALUES (@p0, @p1, '40HC', 'S1', 1)", ib, ctn)
+        Dim f = Open(Of frmInbound)(Main.DocumentToolStripMenuItem)
+        SelectRow(f.dgdHBL, "HBL", "H" & u)
+        Return f
+    End Function
+
+    ''' <summary>A logistics shipment; frmLogistics open on it.</summary>
+    Private Shared Function OpenLogistics(u As String) As frmLogistics
+        ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, vessel, consignee, description, eta, sailingdate, fcl, lcl, consol, air, closefile, continued) VALUES (@p0, @p1, @p2, @p3, 'WAN HAI 301', 'ALPHA TRADING', 'SPARE PARTS', '12-Jan-2026', '03-Jan-2026', 1, 0, 0, 0, 1, 1)", Guid.NewGuid, "R" & u, "H" & u, "M" & u)
+        Dim f = Open(Of frmLogistics)(Main.DocumentToolStripMenuItem2)
+        SelectRow(f.dgdHBL, "HBLHAWB", "H" & u)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub InputBillNumberStartsAnInboundShipmentThatEditCompletes()
+        Dim u = Unique()
+        Dim f = Open(Of frmInputBillInbound)(Main.InputBillNumberToolStripMenuItem2)
+        f.txtBillNumber.Text = "h" & u : f.txtMBL.Text = "M" & u : f.txteta.Text = "10-Mar-2026" : f.txtetd.Text = "01-Mar-2026"
+        Assert.Contains("FCL,LCL,Consol", Click(f.cmdOK))
+        f.chkfcl.Checked = True
+        Click(f.cmdOK)
+        Assert.Equal("H" & u, gBillOfLadingNumber)
+        Assert.Equal("H" & u, Scalar("SELECT b.blib_no FROM billofladingib b JOIN inbound i ON i.blib_id = b.blib_id WHERE i.hbl = 'H" & u & "'"))
+        Dim ib = Open(Of frmInbound)(Main.DocumentToolStripMenuItem)
+        SelectRow(ib.dgdHBL, "HBL", "H" & u)
+        Click(ib.EditToolStripMenuItem5)
+        Assert.Equal("M" & u, ib.txtMBL.Text)
+        ib.txtVessel.Text = "EVER ACE"
+        Click(ib.cmdOK)
+        Assert.Equal("EVER ACE", Scalar("SELECT vessel FROM inbound WHERE hbl = 'H" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub InsertLogisticsStartsAShipmentTheListShowsOnce()
+        Dim u = Unique()
+        Dim lg = Open(Of frmLogistics)(Main.DocumentToolStripMenuItem2)
+        Dim f = Open(Of frmInsertLogistics)(Main.InsertLcogistToolStripMenuItem)
+        f.txtHBLHAWB.Text = "H" & u : f.txtMBLMAWB.Text = "M" & u : f.txteta.Text = "10-Mar-2026" : f.txtetd.Text = "01-Mar-2026"
+        Click(f.cmdOK)
+        SelectRow(lg.dgdHBL, "HBLHAWB", "H" & u)
+        Click(lg.EditToolStripMenuItem5)
+        Assert.Equal("M" & u, lg.txtMBLMAWB.Text)
+        f = Open(Of frmInsertLogistics)(Main.InsertLcogistToolStripMenuItem)
+        f.txtHBLHAWB.Text = "H" & u : f.txteta.Text = "10-Mar-2026" : f.txtetd.Text = "01-Mar-2026"
+        Assert.Contains("đã có", Click(f.cmdOK))
+        Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM logistics WHERE hblhawb = 'H" & u & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub InboundCopyTakesTheDetailsButNotTheBillsIdentity()
+        Dim u = Unique()
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, nodebit, continued) VALUES (@p0, @p1, @p2, 'DN2', 1)", Guid.NewGuid, "R2" & u, "T" & u)
+        Dim f = OpenInbound(u)
+        Click(f.CopyFromToolStripMenuItem)
+        f.cboCopyHBL.Text = "H" & u : f.cboCopyHBLFrom.Text = "T" & u : f.chkbill.Checked = True
+        Click(f.cmdOKCopy)
+        Assert.Equal("R2" & u & "|T" & u & "|DN2|EVER ACE|M1", Scalar("SELECT ref + '|' + hbl + '|' + nodebit + '|' + vessel + '|' + mbl FROM inbound WHERE hbl = 'T" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsCopyWithNothingChosenCopiesNothing()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Click(f.CopyFromToolStripMenuItem)
+        Assert.Equal("", Click(f.cmdOKCopy))
+        Assert.Equal("H" & u, Scalar("SELECT hblhawb FROM logistics WHERE ref = 'R" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CoverSheetPrintsTheChosenLogisticsShipment()
+        Dim u = Unique()
+        Dim text = PrintModal(Of frmReportBaocaoChiPhiLamHang)(OpenLogistics(u).CoverSheetToolStripMenuItem, "ReportChiPhiLamHang")
+        Assert.Contains("txtrefno: R" & u, text)
+        Assert.Contains("Consignee_1: ALPHA TRADING", text)
+    End Sub
+
+    <Fact>
+    Public Sub BillAirOriginalPrintsTheChosenLogisticsShipment()
+        Dim u = Unique()
+        Dim text = PrintModal(Of frmPrintBillAIROriginal)(OpenLogistics(u).DOToolStripMenuItem, "rptAirOriginal")
+        Assert.Contains("hblhawb: H" & u, text)
+        Assert.Contains("mblmawb: M" & u, text)
+    End Sub
+
+    <Fact>
+    Public Sub FormLabelPrintsTheChosenInboundBill()
+        Dim u = Unique()
+        Dim text = PrintModal(Of frmFormLableIB)(OpenInbound(u).FormLableInBoundToolStripMenuItem, "RptFormLabel")
+        Assert.Contains("Consignee_1: Consignee " & u, text)
+    End Sub
+
+    <Fact>
+    Public Sub DischargedListListsTheChosenBillsContainers()
+        Dim u = Unique()
+        Dim text = PrintModal(Of frmRptDischargeList)(OpenInbound(u).DischargedListToolStripMenuItem, "ReportDischargeList")
+        Assert.Contains("CONT" & u, text)
+    End Sub
+
+    <Fact>
+    Public Sub DemDetPrintsTheLinesChosenForTheBill()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.ReportDEMDETToolStripMenuItem.PerformClick(),
+               Function(w As Form)
+                   Dim d = TryCast(w, frmDEMInBound)
+                   If d Is Nothing Then Return False
+                   Assert.Equal("Bill : H" & u, d.lblBill.Text)
+                   d.dgdDet.Rows.Add("01/04/2026", "05/04/2026", "40HC", 2, 5, 250, "DEM", "")
+                   d.dgdDet.ClearSelection()
+                   d.dgdDet.Rows(0).Selected = True
+                   ' The print opens over this modal form: a second Answer answers it.
+                   Answer(Sub() d.cmdPrint.PerformClick(), Function(r As Form)
+                                                               If r Is d Then Return True
+                                                               If Not TypeOf r Is frmReportDEMDET Then Return False
+                                                               text = PrintToFile(r, "ReportDEMDET_new")
+                                                               r.Close()
+                                                               Return True
+                                                           End Function)
+                   d.Close()
+                   Return True
+               End Function)
+        Assert.Contains("BL_NO: H" & u, text)
+        Assert.Contains("txtamount1: 250", text)
+        Assert.Contains("txtqtt1: 2", text)
+    End Sub
+
+    <Fact>
+    Public Sub PodCodeFillsThePortNameWhenChosen()
+        Dim u = Unique()
+        ExecParams("INSERT INTO port (port_code, port, show, continued) VALUES (@p0, @p1, '1', 1)", "P" & u.Substring(0, 4), "PORT " & u)
+        Dim f = OpenInbound(u)
+        Click(f.EditToolStripMenuItem5)
+        f.cbopodCode.SelectedIndex = f.cbopodCode.FindStringExact("P" & u.Substring(0, 4))
+        Assert.Equal("PORT " & u, f.txtPOD.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsPictureAddEnablesTheUploadButton()
+        Dim f = OpenLogistics(Unique())
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage6
+        Click(f.ThToolStripMenuItem)
+        Assert.True(f.ButtonX2.Enabled)
+        Click(f.cmdCancelHinh)
+        Assert.False(f.ButtonX2.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub EconomyRatesImportEveryRowToTheEndRow()
+        Dim u = Unique()
+        ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
+        ExecParams("INSERT INTO express_zone (id, code, pwd) VALUES (@p0, 'A', @p1)", Guid.NewGuid, "PW" & u)
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        Dim wb = xl.Workbooks.Add()
+        Dim ws = wb.Worksheets(1)
+        ws.Name = "Sheet1"
+        For r = 2 To 4
+            ws.Cells(r, 1).Value = r * 0.5 - 0.5 : ws.Cells(r, 2).Value = r * 10
+        Next
+        wb.SaveAs(path)
+        xl.Quit()
+        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
+        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
+        f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "4"
+        Assert.DoesNotContain("not a valid value", Click(f.Button1))
+        Assert.Equal(40.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND r.weight = 1.5 AND r.price <> 0 AND z.pwd = 'PW" & u & "'")))
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub CarRequestPrintsTheSelectedRequest()
+        Dim u = Unique()
+        For Each name In {"A" & u, "B" & u}
+            ExecParams("INSERT INTO phieuyeucauxe (id, hovaten, chucvu, bophan, loaixeyeucau, giodi, phutdi, ngaydi) VALUES (@p0, @p1, 'NV', 'LOG', '7 CHO', '08', '30', '15/01/2026')", Guid.NewGuid, name)
+        Next
+        Dim f = Open(Of frmPhieuyeucauxe)(Main.mnuInput.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Name = "mnuLogistics").DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Name = "frmPhieuyeucauxe"))
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(w As Form)
+                                                      If Not TypeOf w Is frmFilter Then Return False
+                                                      CType(w, frmFilter).cmdAll.PerformClick()
+                                                      Return True
+                                                  End Function)
+        SelectRow(f.dgdterminal, "hovaten", "B" & u)
+        ' The template is found in StartupPath, which frmMain's Load sets to the program's folder.
+        StartupPath = AppDomain.CurrentDomain.BaseDirectory
+        Dim started = Now.AddSeconds(-1)
+        Assert.Equal("", Click(f.PrintToolStripMenuItem))
+        Dim file = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Phieuyeucauxe *.xls").Where(Function(p) IO.File.GetLastWriteTime(p) >= started).Single()
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        Assert.Equal("B" & u, CStr(xl.Workbooks.Open(file).Worksheets(1).Range("c5").Value2))
+        xl.Quit()
+    End Sub
+End Class
