@@ -251,11 +251,15 @@ Public Class InboundLogisticsTests
             ExecParams("INSERT INTO phieuyeucauxe (id, hovaten, chucvu, bophan, loaixeyeucau, giodi, phutdi, ngaydi) VALUES (@p0, @p1, 'NV', 'LOG', '7 CHO', '08', '30', '15/01/2026')", Guid.NewGuid, name)
         Next
         Dim f = Open(Of frmPhieuyeucauxe)(Main.mnuInput.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Name = "mnuLogistics").DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Name = "frmPhieuyeucauxe"))
+        Dim search As frmFilter = Nothing
         Answer(Sub() f.smnuSearch.PerformClick(), Function(w As Form)
                                                       If Not TypeOf w Is frmFilter Then Return False
-                                                      CType(w, frmFilter).cmdAll.PerformClick()
+                                                      search = w
+                                                      search.cmdAll.PerformClick()
                                                       Return True
                                                   End Function)
+        ' Disposed while its owner is alive: Mono's finalizer of an owned dialog fails at exit.
+        search.Dispose()
         SelectRow(f.dgdterminal, "hovaten", "B" & u)
         ' The template is found in StartupPath, which frmMain's Load sets to the program's folder.
         StartupPath = AppDomain.CurrentDomain.BaseDirectory
