@@ -188,6 +188,7 @@ ErrorHandler:
         ' Left joins keep entries whose contract or fee no longer exists; their sohopdong and
         ' tenphi come back NULL.
         strQuery = strQuery + " FROM visa_details_contract_charges left join visa_contract on visa_contract.contractid=visa_details_contract_charges.contractid left join visa_charges on visa_details_contract_charges.chargesid=visa_charges.chargesid  "
+        If Not IsNothing(argCriteria) And argCriteria.Trim <> "" Then strQuery = strQuery & " WHERE 1 = 1 " & argCriteria
         strQuery = strQuery + "  order by visa_details_contract_charges.dateupdate"
 
         MakeQueryTerminal = strQuery

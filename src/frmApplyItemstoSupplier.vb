@@ -142,6 +142,7 @@ ErrorHandler:
         ' rows show blank names.
         strSql = " select nhacungcap_chargesID,visa_nhacungcap_charges.nhacungcapid,company,tenphi,visa_nhacungcap_charges.chargesid,currencyUSD,currencyVND,exchange,timeForService,visa_nhacungcap_charges.ghichu  "
         strSql = strSql & " FROM visa_nhacungcap_charges left join customer on customer.customer_id=visa_nhacungcap_charges.nhacungcapid left join visa_charges on visa_nhacungcap_charges.chargesid=visa_charges.chargesid  "
+        If Not IsNothing(argCriteria) And argCriteria.Trim <> "" Then strSql = strSql & " WHERE 1 = 1 " & argCriteria
         strSql = strSql & "  order by company "
 
         Return strSql

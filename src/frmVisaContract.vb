@@ -165,6 +165,7 @@ Err_:
         ' empty.
         strSql &= " FROM visa_contract left join customer on visa_contract.clientid=customer.customer_id "
 
+        If Not IsNothing(argCriteria) And argCriteria.Trim <> "" Then strSql = strSql & " WHERE 1 = 1 " & argCriteria
         MakeQueryTerminal = strSql & "  order by dateupdate"
 
 

@@ -129,4 +129,20 @@ Public Class FilterTests
             Answer(Sub() f.Close())
         End Try
     End Sub
+
+    <Fact>
+    Public Sub VisaContractSearchListsJustTheMatchingContracts()
+        Dim u = Unique()
+        For Each no In {"HA" & u, "HB" & u}
+            ExecParams("INSERT INTO visa_contract (contractid, sohopdong) VALUES (@p0, @p1)", Guid.NewGuid, no)
+        Next
+        Dim f = Open(Of frmVisaContract)("ChargeDetailsToolStripMenuItem")
+        Try
+            Search(f.smnuSearch, "Số hợp đồng", "", "HB" & u)
+            Assert.Equal({"HB" & u}, Column(f.dgdterminal, "sohopdong"))
+            Assert.Empty(Messages)
+        Finally
+            Answer(Sub() f.Close())
+        End Try
+    End Sub
 End Class
