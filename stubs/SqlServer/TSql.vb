@@ -146,7 +146,7 @@ Friend Class TSql
     Private Shared Function Continues(cur As List(Of Tok), t As Tok) As Boolean
         Dim prev = cur(cur.Count - 1), first = cur(0)
         If prev.Is("union") OrElse prev.Is("all") OrElse prev.Is("except") OrElse prev.Is("intersect") OrElse prev.Is("on") OrElse prev.Is("for") Then Return True
-        If first.Is("grant") Then Return True
+        If first.Is("grant") OrElse (first.Is("create") AndAlso cur(1).Is("trigger")) Then Return True
         Dim d = 0, hasSelect = False, hasValues = False, hasSet = False
         For Each c In cur
             If c.Kind = TK.LParen Then d += 1
@@ -181,6 +181,7 @@ Friend Class TSql
             If L(1).Is("unique") Then k = 2
             If L(k).Is("clustered") OrElse L(k).Is("nonclustered") Then L.RemoveAt(k)
             If L(1).Is("table") AndAlso L(0).Is("create") Then r.Sql.Add(CreateTable()) : Return r
+            If L(1).Is("trigger") AndAlso L(0).Is("create") Then CreateTrigger(r, spid) : Return r
             If L(1).Is("table") AndAlso L.Count > 4 AndAlso L(3).Is("add") Then AlterAdd(r) : Return r
             If L(k).Is("index") Then StripIndexOptions()
         End If
@@ -648,6 +649,16 @@ Friend Class TSql
         Next
         Return "CREATE TABLE " & New Tok(TK.Quoted, table).Sql() & " (" & String.Join(", ", defs) & ")"
     End Function
+
+    ' CREATE TRIGGER name ON table AFTER|FOR INSERT[, UPDATE][, DELETE] AS statement: one SQLite trigger per event.
+    Private Sub CreateTrigger(r As Rewritten, spid As Integer)
+        Dim k = L.FindIndex(Function(t) t.Is("as"))
+        Dim body = New TSql(Cat, DbName).Rewrite(L.GetRange(k + 1, L.Count - k - 1), spid).Sql(0)
+        For Each ev In L.GetRange(6, k - 6).Where(Function(t) t.Kind = TK.Word)
+            r.Sql.Add("CREATE TRIGGER " & New Tok(TK.Quoted, L(2).Text & "_" & ev.Text.ToLowerInvariant()).Sql() & " AFTER " & ev.Text.ToUpperInvariant() &
+                      " ON " & New Tok(TK.Quoted, L(4).Text).Sql() & " FOR EACH ROW BEGIN " & body & "; END")
+        Next
+    End Sub
 
     Private Sub AlterAdd(r As Rewritten)
         Dim table = L(2).Text, s = 4
