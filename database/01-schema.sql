@@ -6,7 +6,7 @@ GO
 CREATE TABLE actualfreight (
   hoadonid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, billno nvarchar(255),
   continued bit DEFAULT 1, CurrencyID uniqueidentifier, doanhsochuathue float, Editable bit DEFAULT 1,
-  ghichu nvarchar(max), kihieuhoadon nvarchar(255), masothuenguoi float, mathang nvarchar(255),
+  ghichu nvarchar(max), kihieuhoadon nvarchar(255), masothuenguoi nvarchar(255), mathang nvarchar(255),
   ngaythangnam nvarchar(255), sohoadon nvarchar(255), stt nvarchar(255), tennguoi nvarchar(255), thuegtgt float,
   thuesuat float, updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), vao bit)
 GO
@@ -51,7 +51,8 @@ CREATE TABLE BL_Clause (
   BL_ClauseID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()))
 GO
 CREATE TABLE BookingCancelLog (
-  BookingNo nvarchar(255), customer nvarchar(255), DateCancel datetime)
+  BookingCancellog uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), BookingNo nvarchar(255),
+  customer nvarchar(255), DateCancel datetime)
 GO
 CREATE TABLE BookingEDI (
   ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1)
@@ -130,34 +131,34 @@ CREATE TABLE Commondity (
 GO
 CREATE TABLE CongnoCommissionCus (
   CongnoCommissionCusID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
-  BL_NO nvarchar(255), collect bit, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
-  dathanhtoan bit, Editable bit DEFAULT 1, id uniqueidentifier, loaitiente nvarchar(10), ngay datetime,
+  BL_NO nvarchar(255), collect int, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
+  dathanhtoan int, Editable bit DEFAULT 1, id uniqueidentifier, loaitiente nvarchar(10), ngay datetime,
   nguoi nvarchar(255), sohoadon nvarchar(255), sotien float, tigia float, updatetime datetime DEFAULT (GETDATE()),
   userupdate nvarchar(128))
 GO
 CREATE TABLE CongnoCommissionsale (
   CongnoCommissionSaleid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
-  BL_NO nvarchar(255), collect bit, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
-  dathanhtoan bit, Editable bit DEFAULT 1, loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255),
+  BL_NO nvarchar(255), collect int, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
+  dathanhtoan int, Editable bit DEFAULT 1, loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255),
   sohoadon nvarchar(255), sotien float, tigia float, updatetime datetime DEFAULT (GETDATE()),
   userupdate nvarchar(128))
 GO
 CREATE TABLE congnohandling (
   congnohandlingid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
-  BL_NO nvarchar(255), collect bit, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
-  dathanhtoan bit, Editable bit DEFAULT 1, loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255),
+  BL_NO nvarchar(255), collect int, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1,
+  dathanhtoan int, Editable bit DEFAULT 1, loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255),
   sohoadon nvarchar(255), sotien float, tigia float, updatetime datetime DEFAULT (GETDATE()),
   userupdate nvarchar(128))
 GO
 CREATE TABLE congnoht (
   congnohtid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, BL_NO nvarchar(255),
-  collect bit, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, dathanhtoan bit,
+  collect int, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, dathanhtoan int,
   Editable bit DEFAULT 1, loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255), sohoadon nvarchar(255),
   sotien float, tigia float, updatetime datetime DEFAULT (GETDATE()), userupdate nvarchar(128))
 GO
 CREATE TABLE congnokh (
   congnokhid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, BL_NO nvarchar(255),
-  collect bit, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, dathanhtoan bit,
+  collect int, ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, dathanhtoan int,
   Editable bit DEFAULT 1, filenokh nvarchar(255), loaitiente nvarchar(10), ngay datetime, nguoi nvarchar(255),
   sohoadon nvarchar(255), sotien float, tigia float, updatetime datetime DEFAULT (GETDATE()),
   userupdate nvarchar(128))
@@ -195,7 +196,7 @@ CREATE TABLE ContainerOutboundNotify (
   ClosingTime nvarchar(255), CMND nvarchar(255), Cold nvarchar(255), Commondity nvarchar(255),
   connvsl nvarchar(255), Consignee nvarchar(max), cont1 nvarchar(255), cont2 nvarchar(255), cont3 nvarchar(255),
   cont4 nvarchar(255), ContactUs nvarchar(255), ContainerOutboundNotify_Code nvarchar(255),
-  continued bit DEFAULT 1, currency nvarchar(10), customer_id uniqueidentifier, CustomsLiquiDate datetime,
+  continued bit DEFAULT 1, currency nvarchar(10), customer_id uniqueidentifier, CustomsLiquiDate nvarchar(255),
   date_of_issue nvarchar(255), DateClosing1 nvarchar(50), DateClosing2 nvarchar(50),
   Deadfreightcondition nvarchar(255), Deadlineforpayment nvarchar(255), Delay nvarchar(255),
   delivery nvarchar(255), DESCRIPTIONFORSHIPPER nvarchar(max), descriptionofgood nvarchar(max),
@@ -217,14 +218,14 @@ CREATE TABLE ContainerOutboundNotify (
   Port_Of_Discharge_CODE nvarchar(255), Port_Of_Discharge_Name nvarchar(255), Port_Of_Loading_Code nvarchar(255),
   PORT_OF_LOADING_ID uniqueidentifier, Port_Of_Loading_Name nvarchar(255), PortOfLoading nvarchar(255),
   PortOfUnLoading nvarchar(255), PreightCharges nvarchar(255), PREPAID_OR_COLLECT nvarchar(255),
-  PrepaidAt nvarchar(255), quantity nvarchar(255), quantity1 float, quantity2 float,
+  PrepaidAt nvarchar(255), quantity nvarchar(255), quantity1 nvarchar(255), quantity2 nvarchar(255),
   ReceiptContainer nvarchar(255), remarks nvarchar(max), Representative nvarchar(255), REVENUETON nvarchar(255),
   RF20 nvarchar(255), RF40 nvarchar(255), RH40 nvarchar(255), SailingScheduleID uniqueidentifier,
   Sale_ID uniqueidentifier, salecode nvarchar(255), salename nvarchar(255), SCAC_Code nvarchar(255),
   seal1 nvarchar(255), seal2 nvarchar(255), seal3 nvarchar(255), seal4 nvarchar(255), SecondSendDate nvarchar(50),
-  Sell_Way nvarchar(255), ServiceContract nvarchar(255), ServiceFeeder float, shipper nvarchar(max),
+  Sell_Way nvarchar(255), ServiceContract nvarchar(255), ServiceFeeder nvarchar(255), shipper nvarchar(max),
   shippingline nvarchar(255), ShippingMarks nvarchar(max), slh nvarchar(255), Slot nvarchar(255),
-  SlotExchange float, SOC nvarchar(255), SoLuong20FR float, SoLuong20GP float, SoLuong20OT float,
+  SlotExchange nvarchar(255), SOC nvarchar(255), SoLuong20FR float, SoLuong20GP float, SoLuong20OT float,
   SoLuong20RF float, SoLuong40FR float, SoLuong40GP float, SoLuong40HC float, SoLuong40OT float, SoLuong40RF float,
   SoLuong40RH float, SoLuong45HC float, SoLuongCBM float, SpecialRemarks nvarchar(max),
   SpencialEquipment nvarchar(255), sr nvarchar(255), SupplyDate nvarchar(255), SupplyOrderPlace nvarchar(255),
@@ -236,7 +237,7 @@ CREATE TABLE ContainerOutboundNotify (
   VIA2 nvarchar(255), VIA3 nvarchar(255), VIA4 nvarchar(255), volumn nvarchar(255), voy nvarchar(255),
   Voymother nvarchar(255), VoyNo nvarchar(255), w20FR nvarchar(255), W20GP nvarchar(255), w20OT nvarchar(255),
   W20RF nvarchar(255), w40FR nvarchar(255), W40GP nvarchar(255), W40HC nvarchar(255), w40OT nvarchar(255),
-  W40RF nvarchar(255), W40RH nvarchar(255), W45HC nvarchar(255), Wait nvarchar(255), wCBM nvarchar(255),
+  W40RF nvarchar(255), W40RH nvarchar(255), W45HC nvarchar(255), Wait int DEFAULT 0, wCBM nvarchar(255),
   WeekOfYear nvarchar(255))
 GO
 CREATE TABLE containerrepair (
@@ -258,7 +259,8 @@ CREATE TABLE containertype (
 GO
 CREATE TABLE courierdocument (
   courierid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), AdminDebit float, AdminPhanTramDebit float,
-  amountcredit float, amountdebit float, Approve bit DEFAULT 0, CBM nvarchar(255), checkprint bit, [close] bit,
+  amountcredit float, amountdebit float, Approve bit DEFAULT 0, CBM nvarchar(255), checkprint bit DEFAULT 0,
+  [close] bit,
   com nvarchar(255), continued bit DEFAULT 1, cuoccredit float, CuocDebit float, cur nvarchar(10),
   CY_CFS_ITEM nvarchar(255), Date nvarchar(255), date_ nvarchar(255), datecredit float, dateupdate datetime,
   details nvarchar(max), Detailscredit float, Editable bit DEFAULT 1, eta nvarchar(255), etd nvarchar(255),
@@ -312,8 +314,9 @@ CREATE TABLE dalnorel_sum (
   tienthuedebit float, tongtiencredit float, tongtiendebit float, userid nvarchar(128) DEFAULT (USER_NAME()))
 GO
 CREATE TABLE dalnorel_tamcongno (
-  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), baocao nvarchar(255), credit nvarchar(50),
-  creditVND nvarchar(50), cur nvarchar(10), customer nvarchar(255), debit nvarchar(50), debitVND nvarchar(50),
+  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), baocao nvarchar(255),
+  credit nvarchar(50) DEFAULT ('0'), creditVND nvarchar(50) DEFAULT ('0'), cur nvarchar(10), customer nvarchar(255),
+  debit nvarchar(50) DEFAULT ('0'), debitVND nvarchar(50) DEFAULT ('0'),
   hbl nvarchar(255), MBL nvarchar(255), ngay nvarchar(50), Ngaycredit nvarchar(50), Ngaydebit nvarchar(50),
   Ngayhoadondebit nvarchar(50), ref nvarchar(255), remarks nvarchar(max), remarksbc nvarchar(max),
   tigiacredit float, tigiadebit float, userid nvarchar(128) DEFAULT (USER_NAME()), vessel nvarchar(255))
@@ -331,79 +334,54 @@ CREATE TABLE express_port_zone (
   portid uniqueidentifier, zoneid uniqueidentifier)
 GO
 CREATE TABLE Express_Proposal_DTDFCL (
-  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), [2-billFee20] float, [2-billFee40] float,
-  [2-customs20] nvarchar(255), [2-customs40] nvarchar(255), [2-customsFee20] float, [2-customsFee40] float,
-  [2-delivery20] nvarchar(255), [2-delivery40] nvarchar(255), [2-ebs20] nvarchar(255), [2-ebs40] nvarchar(255),
-  [2-lift20] nvarchar(255), [2-lift40] nvarchar(255), [2-numberofCtnr20] nvarchar(255),
-  [2-numberofCtnr40] nvarchar(255), [2-surrender20] nvarchar(255), [2-surrender40] nvarchar(255),
-  [2-thc20] nvarchar(255), [2-thc40] nvarchar(255), [20] nvarchar(255), [201] nvarchar(255), [202] nvarchar(255),
-  [3-cic20] nvarchar(255), [3-cic40] nvarchar(255), [3-cleaningfee20] float, [3-cleaningfee40] float,
-  [3-customs20] nvarchar(255), [3-customs40] nvarchar(255), [3-delivery20] nvarchar(255),
-  [3-delivery40] nvarchar(255), [3-lift20] nvarchar(255), [3-lift40] nvarchar(255),
-  [3-numberofctnr20] nvarchar(255), [3-numberofctnr40] nvarchar(255), [3-thc20] nvarchar(255),
-  [3-thc40] nvarchar(255), [40] nvarchar(255), [401] nvarchar(255), [402] nvarchar(255), [40hq] nvarchar(255),
-  [40hq1] nvarchar(255), [40hq2] nvarchar(255), _20 nvarchar(255), _201 nvarchar(255), _202 nvarchar(255),
-  _2billfee20 float, _2billfee40 float, _2customs20 nvarchar(255), _2customs40 nvarchar(255), _2customsFee20 float,
-  _2customsFee40 float, _2delivery20 nvarchar(255), _2delivery40 nvarchar(255), _2ebs20 nvarchar(255),
-  _2ebs40 nvarchar(255), _2lift20 nvarchar(255), _2lift40 nvarchar(255), _2numberofCtnr20 nvarchar(255),
-  _2numberofCtnr40 nvarchar(255), _2surrender20 nvarchar(255), _2surrender40 nvarchar(255), _2thc20 nvarchar(255),
-  _2thc40 nvarchar(255), _3cic20 nvarchar(255), _3cic40 nvarchar(255), _3cleaningfee20 float,
-  _3cleaningfee40 float, _3customs20 nvarchar(255), _3customs40 nvarchar(255), _3delivery20 nvarchar(255),
-  _3delivery40 nvarchar(255), _3lift20 nvarchar(255), _3lift40 nvarchar(255), _3numberofCtnr20 nvarchar(255),
-  _3numberofCtnr40 nvarchar(255), _40 nvarchar(255), _401 nvarchar(255), _402 nvarchar(255), _40hq nvarchar(255),
-  _40hq1 nvarchar(255), _40hq2 nvarchar(255), _date nvarchar(255), Approve bit DEFAULT 0, continued bit DEFAULT 1,
-  customerid uniqueidentifier, CustomsFee20 float, CustomsFee40 float, Date datetime, dateupdate datetime,
-  do20 nvarchar(255), do40 nvarchar(255), Editable bit DEFAULT 1, effdate datetime, handling20 nvarchar(255),
-  handling40 nvarchar(255), note nvarchar(max), proposalno nvarchar(255), routing nvarchar(255),
-  routing1 nvarchar(255), routing2 nvarchar(255), sale nvarchar(255), servicecode nvarchar(255),
-  shippingline nvarchar(255), shippingline1 nvarchar(255), shippingline2 nvarchar(255), transittime nvarchar(255),
-  userupdate nvarchar(128), validity nvarchar(255))
+  id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), [2-billFee20] nvarchar(255),
+  [2-billFee40] nvarchar(255), [2-customs20] nvarchar(255), [2-customs40] nvarchar(255),
+  [2-customsFee20] nvarchar(255), [2-customsFee40] nvarchar(255), [2-delivery20] nvarchar(255),
+  [2-delivery40] nvarchar(255), [2-ebs20] nvarchar(255), [2-ebs40] nvarchar(255), [2-lift20] nvarchar(255),
+  [2-lift40] nvarchar(255), [2-numberofCtnr20] nvarchar(255), [2-numberofCtnr40] nvarchar(255),
+  [2-surrender20] nvarchar(255), [2-surrender40] nvarchar(255), [2-thc20] nvarchar(255), [2-thc40] nvarchar(255),
+  [20] nvarchar(255), [201] nvarchar(255), [202] nvarchar(255), [3-cic20] nvarchar(255), [3-cic40] nvarchar(255),
+  [3-cleaningfee20] nvarchar(255), [3-cleaningfee40] nvarchar(255), [3-customs20] nvarchar(255),
+  [3-customs40] nvarchar(255), [3-delivery20] nvarchar(255), [3-delivery40] nvarchar(255), [3-lift20] nvarchar(255),
+  [3-lift40] nvarchar(255), [3-numberofctnr20] nvarchar(255), [3-numberofctnr40] nvarchar(255),
+  [3-thc20] nvarchar(255), [3-thc40] nvarchar(255), [40] nvarchar(255), [401] nvarchar(255), [402] nvarchar(255),
+  [40hq] nvarchar(255), [40hq1] nvarchar(255), [40hq2] nvarchar(255), Approve bit DEFAULT 0,
+  continued bit DEFAULT 1, customerid uniqueidentifier, CustomsFee20 nvarchar(255), CustomsFee40 nvarchar(255),
+  Date datetime, dateupdate datetime, do20 nvarchar(255), do40 nvarchar(255), Editable bit DEFAULT 1,
+  effdate datetime, handling20 nvarchar(255), handling40 nvarchar(255), note nvarchar(max),
+  proposalno nvarchar(255), routing nvarchar(255), routing1 nvarchar(255), routing2 nvarchar(255),
+  sale nvarchar(255), servicecode nvarchar(255), shippingline nvarchar(255), shippingline1 nvarchar(255),
+  shippingline2 nvarchar(255), transittime nvarchar(255), userupdate nvarchar(128), validity nvarchar(255))
 GO
 CREATE TABLE Express_proposal_dtdLCL (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), [1cbm] nvarchar(255), [2-add] nvarchar(255),
-  [2-cfs] nvarchar(255), [2-customsfee] float, [2-ebs] nvarchar(255), [2-thc] nvarchar(255),
-  [2-upto] nvarchar(255), [2-volume] float, [3-add] nvarchar(255), [3-cfs] nvarchar(255), [3-cic] nvarchar(255),
-  [3-thc] nvarchar(255), [3-upto] nvarchar(255), [3-volume] float, _1cbm nvarchar(255), _2add nvarchar(255),
-  _2cfs nvarchar(255), _2customsfee float, _2ebs nvarchar(255), _2thc nvarchar(255), _2upto nvarchar(255),
-  _2volume float, _3add nvarchar(255), _3cfs nvarchar(255), _3cic nvarchar(255), _3thc nvarchar(255),
-  _3upto nvarchar(255), _3volume float, _date nvarchar(255), _do nvarchar(255), Approve bit DEFAULT 0,
-  continued bit DEFAULT 1, customerid uniqueidentifier, customsfee float, Date datetime, dateupdate datetime,
-  do nvarchar(255), Editable bit DEFAULT 1, effdate datetime, handling nvarchar(255), min nvarchar(255),
-  note nvarchar(max), POD nvarchar(255), POL nvarchar(255), proposalno nvarchar(255), sale nvarchar(255),
-  servicecode nvarchar(255), transittime nvarchar(255), userupdate nvarchar(128), validity nvarchar(255))
+  [2-cfs] nvarchar(255), [2-customsfee] nvarchar(255), [2-ebs] nvarchar(255), [2-thc] nvarchar(255),
+  [2-upto] nvarchar(255), [2-volume] nvarchar(255), [3-add] nvarchar(255), [3-cfs] nvarchar(255),
+  [3-cic] nvarchar(255), [3-thc] nvarchar(255), [3-upto] nvarchar(255), [3-volume] nvarchar(255),
+  Approve bit DEFAULT 0, continued bit DEFAULT 1, customerid uniqueidentifier, customsfee nvarchar(255),
+  Date datetime, dateupdate datetime, do nvarchar(255), Editable bit DEFAULT 1, effdate datetime,
+  handling nvarchar(255), min nvarchar(255), note nvarchar(max), POD nvarchar(255), POL nvarchar(255),
+  proposalno nvarchar(255), sale nvarchar(255), servicecode nvarchar(255), transittime nvarchar(255),
+  userupdate nvarchar(128), validity nvarchar(255))
 GO
 CREATE TABLE Express_Proposal_other (
   id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), [100] nvarchar(255), [1000] nvarchar(255),
-  [10001] nvarchar(255), [10002] nvarchar(255), [1001] nvarchar(255), [1002] nvarchar(255), [2-billfee] float,
-  [2-co] nvarchar(255), [2-customs] nvarchar(255), [2-Fumigation] nvarchar(255),
-  [2-OutboundCustoms100] nvarchar(255), [2-OutboundCustoms1000] nvarchar(255),
-  [2-OutboundCustoms300] nvarchar(255), [2-OutboundCustoms45] nvarchar(255), [2-OutboundCustoms500] nvarchar(255),
-  [2-OutboundCustomsMin] nvarchar(255), [2-OutboundCustomsN] nvarchar(255), [2-pickup100] nvarchar(255),
-  [2-pickup1000] nvarchar(255), [2-pickup300] nvarchar(255), [2-pickup45] nvarchar(255),
-  [2-pickup500] nvarchar(255), [2-pickupMin] nvarchar(255), [2-pickupn] nvarchar(255), [2-TCS] nvarchar(255),
-  [3-customsFee] float, [3-delivery100] nvarchar(255), [3-delivery1000] nvarchar(255),
-  [3-delivery300] nvarchar(255), [3-delivery45] nvarchar(255), [3-delivery500] nvarchar(255),
-  [3-deliverymin] nvarchar(255), [3-deliveryn] nvarchar(255), [3-dofee] float, [3-handlingFee] float,
-  [3-inboundCustoms100] nvarchar(255), [3-inboundCustoms1000] nvarchar(255), [3-inboundCustoms300] nvarchar(255),
-  [3-inboundCustoms45] nvarchar(255), [3-inboundCustoms500] nvarchar(255), [3-inboundCustomsMin] nvarchar(255),
-  [3-inboundCustomsn] nvarchar(255), [3-tcsfee] float, [300] nvarchar(255), [3001] nvarchar(255),
-  [3002] nvarchar(255), [45] nvarchar(255), [451] nvarchar(255), [452] nvarchar(255), [500] nvarchar(255),
-  [5001] nvarchar(255), [5002] nvarchar(255), _100 nvarchar(255), _1000 nvarchar(255), _10001 nvarchar(255),
-  _10002 nvarchar(255), _1001 nvarchar(255), _1002 nvarchar(255), _2billfee float, _2co nvarchar(255),
-  _2customs nvarchar(255), _2Fumigation nvarchar(255), _2OutboundCustoms100 nvarchar(255),
-  _2OutboundCustoms1000 nvarchar(255), _2OutboundCustoms300 nvarchar(255), _2OutboundCustoms45 nvarchar(255),
-  _2OutboundCustoms500 nvarchar(255), _2OutboundCustomsMin nvarchar(255), _2OutboundCustomsN nvarchar(255),
-  _2Pickup100 nvarchar(255), _2Pickup1000 nvarchar(255), _2Pickup300 nvarchar(255), _2Pickup45 nvarchar(255),
-  _2Pickup500 nvarchar(255), _2PickupMin nvarchar(255), _2Pickupn nvarchar(255), _2TCS nvarchar(255),
-  _300 nvarchar(255), _3001 nvarchar(255), _3002 nvarchar(255), _3customsfee float, _3delivery100 nvarchar(255),
-  _3delivery1000 nvarchar(255), _3delivery300 nvarchar(255), _3delivery45 nvarchar(255),
-  _3delivery500 nvarchar(255), _3deliverymin nvarchar(255), _3deliveryN nvarchar(255), _3dofee float,
-  _3handling nvarchar(255), _3inboundCustoms100 nvarchar(255), _3inboundCustoms1000 nvarchar(255),
-  _3inboundCustoms300 nvarchar(255), _3inboundCustoms45 nvarchar(255), _3inboundCustoms500 nvarchar(255),
-  _3inboundCustomsMin nvarchar(255), _3inboundCustomsN nvarchar(255), _3tcsfee float, _45 nvarchar(255),
-  _451 nvarchar(255), _452 nvarchar(255), _500 nvarchar(255), _5001 nvarchar(255), _5002 nvarchar(255),
-  _date nvarchar(255), airline nvarchar(255), airline1 nvarchar(255), airline2 nvarchar(255),
-  Approve bit DEFAULT 0, billfee float, billfee1 float, billfee2 float, continued bit DEFAULT 1,
+  [10001] nvarchar(255), [10002] nvarchar(255), [1001] nvarchar(255), [1002] nvarchar(255),
+  [2-billfee] nvarchar(255), [2-co] nvarchar(255), [2-customs] nvarchar(255), [2-Fumigation] nvarchar(255),
+  [2-OutboundCustoms100] nvarchar(255), [2-OutboundCustoms1000] nvarchar(255), [2-OutboundCustoms300] nvarchar(255),
+  [2-OutboundCustoms45] nvarchar(255), [2-OutboundCustoms500] nvarchar(255), [2-OutboundCustomsMin] nvarchar(255),
+  [2-OutboundCustomsN] nvarchar(255), [2-pickup100] nvarchar(255), [2-pickup1000] nvarchar(255),
+  [2-pickup300] nvarchar(255), [2-pickup45] nvarchar(255), [2-pickup500] nvarchar(255), [2-pickupMin] nvarchar(255),
+  [2-pickupn] nvarchar(255), [2-TCS] nvarchar(255), [3-customsFee] nvarchar(255), [3-delivery100] nvarchar(255),
+  [3-delivery1000] nvarchar(255), [3-delivery300] nvarchar(255), [3-delivery45] nvarchar(255),
+  [3-delivery500] nvarchar(255), [3-deliverymin] nvarchar(255), [3-deliveryn] nvarchar(255),
+  [3-dofee] nvarchar(255), [3-handlingFee] nvarchar(255), [3-inboundCustoms100] nvarchar(255),
+  [3-inboundCustoms1000] nvarchar(255), [3-inboundCustoms300] nvarchar(255), [3-inboundCustoms45] nvarchar(255),
+  [3-inboundCustoms500] nvarchar(255), [3-inboundCustomsMin] nvarchar(255), [3-inboundCustomsn] nvarchar(255),
+  [3-tcsfee] nvarchar(255), [300] nvarchar(255), [3001] nvarchar(255), [3002] nvarchar(255), [45] nvarchar(255),
+  [451] nvarchar(255), [452] nvarchar(255), [500] nvarchar(255), [5001] nvarchar(255), [5002] nvarchar(255),
+  airline nvarchar(255), airline1 nvarchar(255), airline2 nvarchar(255), Approve bit DEFAULT 0,
+  billfee nvarchar(255), billfee1 nvarchar(255), billfee2 nvarchar(255), continued bit DEFAULT 1,
   customerid uniqueidentifier, Date datetime, dateupdate datetime, des nvarchar(255), des1 nvarchar(255),
   des2 nvarchar(255), Editable bit DEFAULT 1, effdate datetime, fsc nvarchar(255), fsc1 nvarchar(255),
   fsc2 nvarchar(255), min nvarchar(255), min1 nvarchar(255), min2 nvarchar(255), N nvarchar(255), n1 nvarchar(255),
@@ -478,9 +456,9 @@ CREATE TABLE giayuyquyen (
   giayuyquyenID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
   billno nvarchar(255), billnophu nvarchar(255), chuyenbay nvarchar(255), continued bit DEFAULT 1,
   customername nvarchar(255), den nvarchar(255), diachi nvarchar(255), Editable bit DEFAULT 1,
-  hethan nvarchar(255), loaihang nvarchar(255), masothue float, ngaychuyenbay nvarchar(255), so nvarchar(255),
-  sokien float, ten nvarchar(255), trongluong nvarchar(255), tu nvarchar(255),
-  updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), weightcharge float)
+  hethan nvarchar(255), loaihang nvarchar(255), masothue nvarchar(255), ngaychuyenbay nvarchar(255), so nvarchar(255),
+  sokien nvarchar(255), ten nvarchar(255), trongluong nvarchar(255), tu nvarchar(255),
+  updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), weightcharge nvarchar(255))
 GO
 CREATE TABLE handlingInbound (
   handlingInboundid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agencyname nvarchar(255),
@@ -488,13 +466,14 @@ CREATE TABLE handlingInbound (
   chungtu nvarchar(255), continued bit DEFAULT 1, currency nvarchar(10), customerid uniqueidentifier,
   Editable bit DEFAULT 1, ngay datetime, ngaythanhtoan nvarchar(50), [no] nvarchar(255), pricecredit float,
   pricecredittruocthue nvarchar(255), pricedebit float, pricedebittruocthue nvarchar(255), quantity float,
-  remarks nvarchar(max), remarkscredit float, soptpc nvarchar(255), stt nvarchar(255), tax nvarchar(255),
+  remarks nvarchar(max), remarkscredit nvarchar(255), soptpc nvarchar(255), stt nvarchar(255), tax nvarchar(255),
   taxpricecredit nvarchar(255), taxpricedebit nvarchar(255), thanhtoan bit, unit nvarchar(255),
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
 GO
 CREATE TABLE handlingOutbound (
-  handlingoutboundid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agencyname nvarchar(255),
-  Approve bit DEFAULT 0, bl_id uniqueidentifier, charge_code nvarchar(255), checkprint bit, chungtu nvarchar(255),
+  handlingoutboundid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agency_id uniqueidentifier,
+  agencyname nvarchar(255), Approve bit DEFAULT 0, bl_id uniqueidentifier, charge_code nvarchar(255), checkprint bit,
+  chungtu nvarchar(255),
   continued bit DEFAULT 1, currency nvarchar(10), customerid uniqueidentifier, Editable bit DEFAULT 1,
   foragency nvarchar(255), mf_filing_type nvarchar(255), ngay datetime, ngaythanhtoan nvarchar(50),
   [no] nvarchar(255), price float, pricecredit float, pricecredittruocthue nvarchar(255), pricedebit float,
@@ -712,7 +691,7 @@ CREATE TABLE logistics (
   CustomerIDDebit6 uniqueidentifier, CustomerIDDebit7 uniqueidentifier, CustomerIDDebit8 uniqueidentifier,
   CustomerIDDebit9 uniqueidentifier, CY_CFS_ITEM nvarchar(255), datereport nvarchar(50), dateupdate datetime,
   DEL nvarchar(255), Description nvarchar(max), DEST nvarchar(255), Editable bit DEFAULT 1,
-  emailkhachhang nvarchar(255), eta nvarchar(50), FCL bit, FreightAmount float, FreightPayableAt nvarchar(255),
+  emailkhachhang nvarchar(255), eta nvarchar(50), FCL bit, FreightAmount nvarchar(255), FreightPayableAt nvarchar(255),
   hbl nvarchar(255), hblhawb nvarchar(255), importCY nvarchar(255), itemALVARA nvarchar(255),
   itemsCredit1 nvarchar(255), itemsCredit10 nvarchar(255), itemsCredit11 nvarchar(255),
   itemsCredit12 nvarchar(255), itemsCredit13 nvarchar(255), itemsCredit14 nvarchar(255),
@@ -751,7 +730,7 @@ CREATE TABLE logistics (
   ngayhoadondebit2 nvarchar(50), ngayhoadondebit20 nvarchar(50), ngayhoadondebit3 nvarchar(50),
   ngayhoadondebit4 nvarchar(50), ngayhoadondebit5 nvarchar(50), ngayhoadondebit6 nvarchar(50),
   ngayhoadondebit7 nvarchar(50), ngayhoadondebit8 nvarchar(50), ngayhoadondebit9 nvarchar(50),
-  ngayphancong nvarchar(255), nhanvienchungtu nvarchar(255), nocredit float, nodebit float,
+  ngayphancong nvarchar(255), nhanvienchungtu nvarchar(255), nocredit nvarchar(255), nodebit nvarchar(255),
   noigiaohang nvarchar(255), noteCredit1 nvarchar(max), noteCredit10 nvarchar(max), noteCredit11 nvarchar(max),
   noteCredit12 nvarchar(max), noteCredit13 nvarchar(max), noteCredit14 nvarchar(max), noteCredit15 nvarchar(max),
   noteCredit16 nvarchar(max), Notecredit17 nvarchar(max), Notecredit18 nvarchar(max), Notecredit19 nvarchar(max),
@@ -772,7 +751,7 @@ CREATE TABLE logistics (
   paycheckdebit17 bit, paycheckdebit18 bit, paycheckdebit19 bit, paycheckdebit2 bit, paycheckdebit20 bit,
   paycheckdebit3 bit, paycheckdebit4 bit, paycheckdebit5 bit, paycheckdebit6 bit, paycheckdebit7 bit,
   paycheckdebit8 bit, paycheckdebit9 bit, pkgs nvarchar(255), placeanddate nvarchar(255), POD nvarchar(255),
-  podcode nvarchar(255), POL nvarchar(255), polcode nvarchar(255), POR nvarchar(255), prepaid uniqueidentifier,
+  podcode nvarchar(255), POL nvarchar(255), polcode nvarchar(255), POR nvarchar(255), prepaid nvarchar(255),
   pricecredit1 float, Pricecredit10 float, Pricecredit11 float, Pricecredit12 float, Pricecredit13 float,
   Pricecredit14 float, Pricecredit15 float, Pricecredit16 float, Pricecredit17 float, Pricecredit18 float,
   Pricecredit19 float, Pricecredit2 float, Pricecredit20 float, Pricecredit3 float, Pricecredit4 float,
@@ -824,8 +803,8 @@ CREATE TABLE logistics (
   tigiadebit11 float, tigiadebit12 float, tigiadebit13 float, tigiadebit14 float, tigiadebit15 float,
   tigiadebit16 float, tigiadebit17 float, tigiadebit18 float, tigiadebit19 float, tigiadebit2 float,
   tigiadebit20 float, tigiadebit3 float, tigiadebit4 float, tigiadebit5 float, tigiadebit6 float,
-  tigiadebit7 float, tigiadebit8 float, tigiadebit9 float, tkhq nvarchar(255), tongkg float, tongkhoi float,
-  tongkien float, tongsoluong float, tongsoluong1 float, tongsoluong2 float, Unitpricecredit1 float,
+  tigiadebit7 float, tigiadebit8 float, tigiadebit9 float, tkhq nvarchar(255), tongkg nvarchar(255), tongkhoi nvarchar(255),
+  tongkien nvarchar(255), tongsoluong nvarchar(255), tongsoluong1 nvarchar(255), tongsoluong2 nvarchar(255), Unitpricecredit1 float,
   Unitpricecredit10 float, Unitpricecredit11 float, Unitpricecredit12 float, Unitpricecredit13 float,
   Unitpricecredit14 float, Unitpricecredit15 float, Unitpricecredit16 float, UnitPricecredit17 float,
   UnitPricecredit18 float, UnitPricecredit19 float, UnitPricecredit2 float, UnitPricecredit20 float,
@@ -1070,7 +1049,7 @@ CREATE TABLE phieuchi (
   ngayve nvarchar(255), nguoinoptien nvarchar(255), noidung nvarchar(max), nomi nvarchar(255), ofc nvarchar(255),
   olc nvarchar(255), ozb nvarchar(255), pttt nvarchar(255), ref nvarchar(255), sale nvarchar(255),
   sohd nvarchar(255), sophieuchi nvarchar(255), sotaikhoan nvarchar(255), sotien float, stt nvarchar(255),
-  thoihanhoantamung nvarchar(255), tigia float, tk nvarchar(255), tkco nvarchar(255), tkno nvarchar(255),
+  thoihanhoantamung nvarchar(255), tigia float DEFAULT 1, tk nvarchar(255), tkco nvarchar(255), tkno nvarchar(255),
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), vesselvoy nvarchar(255),
   ydc nvarchar(255))
 GO
@@ -1114,7 +1093,7 @@ CREATE TABLE PriceBillMaster (
 GO
 CREATE TABLE quotation (
   quotationid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
-  company nvarchar(255), continued bit DEFAULT 1, customer nvarchar(255), customer_id uniqueidentifier,
+  continued bit DEFAULT 1, customer_id uniqueidentifier,
   dateupdate datetime, Editable bit DEFAULT 1, frequency nvarchar(255), o1 nvarchar(255), o2 nvarchar(255),
   o3 nvarchar(255), o4 nvarchar(255), POD nvarchar(255), POL nvarchar(255), port_code nvarchar(255),
   Port_ID uniqueidentifier, quotationno nvarchar(255), remarks nvarchar(max), routing nvarchar(255),
@@ -1187,6 +1166,10 @@ CREATE TABLE taxdetail (
   pricebantruocthue float, quantity float, stt nvarchar(255), taxinvoiceid uniqueidentifier, taxpriceban float,
   unitprice float, thanhtien float)
 GO
+-- A detail line's amount (thanhtien, read by the invoice's receipt) is its amount before tax unless given.
+CREATE TRIGGER taxdetail_thanhtien ON taxdetail AFTER INSERT, UPDATE AS
+UPDATE taxdetail SET thanhtien = pricebantruocthue WHERE thanhtien IS NULL
+GO
 CREATE TABLE taxinvoice (
   taxinvoiceid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
   billnumber nvarchar(255), bl_cde nvarchar(255), bus_codea nvarchar(255), bus_codeb nvarchar(255),
@@ -1194,11 +1177,11 @@ CREATE TABLE taxinvoice (
   chungtu nvarchar(255), continued bit DEFAULT 1, customer_id uniqueidentifier, customerSign nvarchar(255),
   dateinvoice nvarchar(50), dep_cde nvarchar(255), directorSign nvarchar(255), dmbtr nvarchar(255),
   Editable bit DEFAULT 1, exchange float, huy bit, ieflag nvarchar(255), im_cmpcde nvarchar(255),
-  int_id uniqueidentifier, invoiceno nvarchar(255), lydohuy nvarchar(255), masterbill nvarchar(255),
+  int_id nvarchar(255), invoiceno nvarchar(255), lydohuy nvarchar(255), masterbill nvarchar(255),
   methodpayment nvarchar(255), phieuthu nvarchar(255), PORT_CDE nvarchar(255), pre_cde nvarchar(255),
   reg_cde nvarchar(255), serialno nvarchar(255), sotaikhoan nvarchar(255), thanhtoan bit,
-  updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), VAT bit,
-  VATShow nvarchar(255), vender_id uniqueidentifier, vesselvoy nvarchar(255), xcitc nvarchar(255))
+  updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()), VAT nvarchar(255),
+  VATShow nvarchar(255), vender_id nvarchar(255), vesselvoy nvarchar(255), xcitc nvarchar(255))
 GO
 CREATE TABLE tempInNhatKy (
   blob_id uniqueidentifier, dateupdate datetime, ngay nvarchar(255), noidung nvarchar(max),
@@ -1291,8 +1274,9 @@ CREATE TABLE visa_coquanphathanhthithuc (
   ma nvarchar(255), tencoquanphathanhthithuc nvarchar(255), visa_coquanphathanhthithuc nvarchar(255))
 GO
 CREATE TABLE visa_debitcredit (
-  Approve bit DEFAULT 0, chargesid uniqueidentifier, clientid uniqueidentifier, containertype nvarchar(255),
-  currency nvarchar(10), dateupdate datetime, debitcredit nvarchar(255), debitcreditid uniqueidentifier,
+  debitcreditid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0,
+  chargesid uniqueidentifier, clientid uniqueidentifier, containertype nvarchar(255),
+  currency nvarchar(10), dateupdate datetime, debitcredit nvarchar(255),
   discount nvarchar(255), kindofService nvarchar(255), ngay nvarchar(255), ngayhoadon nvarchar(255),
   ngayphatsinhphi nvarchar(255), nhanvientheodoi nvarchar(255), note nvarchar(max), os nvarchar(255),
   pax nvarchar(255), paycheck bit, price float, pricenotaxvnd float, pricethue float, pricetruocthue float,
@@ -1301,7 +1285,7 @@ CREATE TABLE visa_debitcredit (
 GO
 CREATE TABLE visa_details_contract_charges (
   details_contract_chargesID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), chargesid uniqueidentifier,
-  contractid uniqueidentifier, currencyuSD float, currencyVND float, dateupdate datetime, exchange float,
+  contractid uniqueidentifier, currencyuSD nvarchar(255), currencyVND nvarchar(255), dateupdate datetime, exchange nvarchar(255),
   ghichu nvarchar(max), timeForService nvarchar(255), userupdate nvarchar(128))
 GO
 CREATE TABLE visa_mucdichnhapcanh (
@@ -1309,7 +1293,7 @@ CREATE TABLE visa_mucdichnhapcanh (
 GO
 CREATE TABLE visa_nhacungcap_charges (
   nhacungcap_chargesID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), chargesid uniqueidentifier,
-  currencyuSD float, currencyVND float, exchange float, ghichu nvarchar(max), nhacungcapid uniqueidentifier,
+  currencyuSD nvarchar(255), currencyVND nvarchar(255), exchange nvarchar(255), ghichu nvarchar(max), nhacungcapid uniqueidentifier,
   timeForService nvarchar(255))
 GO
 CREATE TABLE visa_quoctich (
@@ -1320,7 +1304,7 @@ CREATE TABLE visa_service (
 GO
 CREATE TABLE visa_serviceclient (
   ServiceClientID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), clientid uniqueidentifier,
-  contractid uniqueidentifier, creditno float, dateupdate datetime, debitno float, ghichu nvarchar(max),
+  contractid uniqueidentifier, creditno nvarchar(255), dateupdate datetime, debitno nvarchar(255), ghichu nvarchar(max),
   ngaybooking nvarchar(50), ngaythuchien nvarchar(50), ref nvarchar(255), serviceid uniqueidentifier,
   userupdate nvarchar(128))
 GO

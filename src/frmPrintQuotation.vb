@@ -24,7 +24,7 @@ Public Class frmPrintQuotation
                 lines = ReadParams("SELECT q.[no], q.item, q.lcl_cbm, q.[20dc], q.[40dc], q.[20rf], q.[40rf], q.[40hc] FROM DALNOREL_Quotation q " & _
                                    "INNER JOIN DALNOREL_QuotationDetails d ON q.id = d.QuotationID WHERE d.QuotationID = @p0 AND q.continued = 1", id)
             Else
-                head = ReadParams("SELECT quotationno, dateupdate AS quotationdate, ISNULL(customer.company, quotation.customer) AS company, shippingline AS carrier, POL AS origin, POD AS Destination, " & _
+                head = ReadParams("SELECT quotationno, dateupdate AS quotationdate, customer.company AS company, shippingline AS carrier, POL AS origin, POD AS Destination, " & _
                                   "Subject, routing, transittime AS schedule_Transit, frequency, validdate AS validity, terms AS Payment, salename, remarks " & _
                                   "FROM quotation LEFT JOIN customer ON quotation.customer_id = customer.customer_id WHERE quotationid = @p0", id)
                 If head.Rows.Count = 0 Then

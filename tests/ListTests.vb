@@ -122,7 +122,7 @@ Public Class ListTests
             f.txtghichu.Text = "first " & tag
             Answer(Sub() f.cmdOk.PerformClick())
             Dim sql = "SELECT currencyVND FROM visa_details_contract_charges WHERE contractid = '" & contractId.ToString & "'"
-            Assert.Equal(2500000.0, Scalar(sql))
+            Assert.Equal("2,500,000", Scalar(sql))
 
             ' Edit reads the row back into the boxes; OK updates that row in place.
             Dim row = f.dgdterminal.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ghichu").Value) = "first " & tag)
@@ -131,7 +131,7 @@ Public Class ListTests
             Assert.Equal("100", f.txtgiatienUSD.Text)
             f.txttigia.Text = "26000"
             Answer(Sub() f.cmdOk.PerformClick())
-            Assert.Equal(2600000.0, Scalar(sql))
+            Assert.Equal("2,600,000", Scalar(sql))
             Assert.Equal(1, Scalar("SELECT COUNT(*) FROM visa_details_contract_charges WHERE contractid = '" & contractId.ToString & "'"))
             Assert.Empty(Messages)
         Finally
