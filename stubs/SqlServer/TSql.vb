@@ -146,7 +146,7 @@ Friend Class TSql
     Private Shared Function Continues(cur As List(Of Tok), t As Tok) As Boolean
         Dim prev = cur(cur.Count - 1), first = cur(0)
         If prev.Is("union") OrElse prev.Is("all") OrElse prev.Is("except") OrElse prev.Is("intersect") OrElse prev.Is("on") OrElse prev.Is("for") Then Return True
-        If first.Is("grant") OrElse (first.Is("create") AndAlso cur(1).Is("trigger")) Then Return True
+        If first.Is("grant") OrElse (first.Is("create") AndAlso cur.Count > 1 AndAlso cur(1).Is("trigger")) Then Return True
         Dim d = 0, hasSelect = False, hasValues = False, hasSet = False
         For Each c In cur
             If c.Kind = TK.LParen Then d += 1
