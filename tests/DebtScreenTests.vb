@@ -35,7 +35,7 @@ Public Class DebtScreenTests
     Private Shared Function Booking(u As String, sale As Integer, buy As Integer) As String
         Dim id = Guid.NewGuid.ToString, cus = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
-        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, customer_id) VALUES (@p0, @p1, @p2)", id, "F" & u, cus)
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, customer_id) VALUES (@p0, @p1, @p2)", id, CStr(CLng("&H" & Left(u, 6))), cus)
         ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "BL" & u, id)
         ExecParams("INSERT INTO FreightSale (ContainerOutBoundNotifyId, chargecode, unit, freightsale, freight) VALUES (@p0, 'OF', 'USD', @p1, @p2)", id, CStr(sale), CStr(buy))
         Return id

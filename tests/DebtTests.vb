@@ -35,7 +35,7 @@ Public Class DebtTests
     Private Shared Function Booking(u As String, sailing As String, bookingDate As Date) As String
         Dim id = Guid.NewGuid.ToString, cus = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
-        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, BookingNo, customer_id, SailingScheduleID, BookingDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", id, "F" & u, "BK" & u, cus, sailing, bookingDate)
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, BookingNo, customer_id, SailingScheduleID, BookingDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", id, CStr(CLng("&H" & Left(u, 6))), "BK" & u, cus, sailing, bookingDate)
         ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "BL" & u, id)
         Return id
     End Function
@@ -143,7 +143,7 @@ Public Class DebtTests
         Dim f = Open(Of frmProfit)(Congno().ProfitToolStripMenuItem)
         f.dtpFrom.Value = New Date(2031, 4, 1) : f.dtpTo.Value = New Date(2031, 4, 30)
         Answer(Sub() f.cmdView.PerformClick())
-        Dim rows = f.dgdThongke.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("fileno").Value = "F" & u)
+        Dim rows = f.dgdThongke.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("fileno").Value = CStr(CLng("&H" & Left(u, 6))))
         Assert.Equal({"USD 800 600 180", "VND 1000000 800000 200000"}, rows.Select(Function(r) r.Cells("currency").Value & " " & r.Cells("sale").Value & " " & r.Cells("buy").Value & " " & r.Cells("profit").Value))
         f.Close()
     End Sub

@@ -83,7 +83,7 @@ Public Class QuotationAccountingTests
     Private Function Quotation() As String
         Dim q = Guid.NewGuid.ToString, charge = Guid.NewGuid.ToString
         ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Ocean freight', 1)", charge, "C" & U)
-        ExecParams("INSERT INTO quotation (quotationid, quotationno, company, customer_id, continued, Editable, Approve) VALUES (@p0, @p1, @p2, @p3, 1, 1, 0)", q, "Q" & U, "CUS " & U, Cus)
+        ExecParams("INSERT INTO quotation (quotationid, quotationno, customer_id, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "Q" & U, Cus)
         ExecParams("INSERT INTO outboundfreight (outboundfreightid, quotationid, customerid, itemid, currency, containertype, unitprice, quantity, debitcredit) VALUES (@p0, @p1, @p2, @p3, 'USD', '20DC', '150', '2', 'Debit')", Guid.NewGuid.ToString, q, Cus, charge)
         Return q
     End Function

@@ -40,7 +40,7 @@ Public Class ScreenTests
     Private Shared Sub AddBooking(u As String)
         Dim customer = Guid.NewGuid.ToString, booking = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company, address, continued) VALUES (@p0, @p1, @p2, 1)", customer, "Company " & u, "Street " & u)
-        ExecParams("INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, fileno, Customer_ID, Continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", booking, "F" & u, customer)
+        ExecParams("INSERT INTO ContainerOutboundNotify (ContainerOutBoundNotifyId, fileno, Customer_ID, Continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", booking, CStr(CLng("&H" & Left(u, 6))), customer)
         ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "BL" & u, booking)
     End Sub
 
@@ -72,7 +72,7 @@ Public Class ScreenTests
         Login()
         AddBooking(u)
         Dim f = OpenByMenu(Of frmCongno)("FreightToolStripMenuItem")
-        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).Single(Function(r) "F" & u = r.Cells("fileno").Value.ToString)
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CLng("&H" & Left(u, 6))) = r.Cells("fileno").Value.ToString)
         Assert.Equal("BL" & u, row.Cells("BillNo").Value.ToString)
         Assert.Equal("Company " & u, row.Cells("Company").Value.ToString)
         f.Close()
