@@ -27,6 +27,10 @@ Partial Class frmInputOutbound
         Me.txtShipper = New System.Windows.Forms.TextBox
         Me.lblConsignee = New System.Windows.Forms.Label
         Me.txtConsignee = New System.Windows.Forms.TextBox
+        Me.lbleta = New System.Windows.Forms.Label
+        Me.txteta = New System.Windows.Forms.TextBox
+        Me.lbletd = New System.Windows.Forms.Label
+        Me.txtetd = New System.Windows.Forms.TextBox
         Me.cmdOK = New System.Windows.Forms.Button
         Me.cmdCancel = New System.Windows.Forms.Button
         Me.SuspendLayout()
@@ -103,22 +107,50 @@ Partial Class frmInputOutbound
         Me.txtConsignee.Size = New System.Drawing.Size(240, 20)
         Me.txtConsignee.TabIndex = 4
         '
+        'lbleta
+        '
+        Me.lbleta.Location = New System.Drawing.Point(8, 151)
+        Me.lbleta.Name = "lbleta"
+        Me.lbleta.Size = New System.Drawing.Size(100, 20)
+        Me.lbleta.Text = "ETA (dd-MMM-yyyy)"
+        '
+        'txteta
+        '
+        Me.txteta.Location = New System.Drawing.Point(112, 148)
+        Me.txteta.Name = "txteta"
+        Me.txteta.Size = New System.Drawing.Size(240, 20)
+        Me.txteta.TabIndex = 5
+        '
+        'lbletd
+        '
+        Me.lbletd.Location = New System.Drawing.Point(8, 179)
+        Me.lbletd.Name = "lbletd"
+        Me.lbletd.Size = New System.Drawing.Size(100, 20)
+        Me.lbletd.Text = "ETD (dd-MMM-yyyy)"
+        '
+        'txtetd
+        '
+        Me.txtetd.Location = New System.Drawing.Point(112, 176)
+        Me.txtetd.Name = "txtetd"
+        Me.txtetd.Size = New System.Drawing.Size(240, 20)
+        Me.txtetd.TabIndex = 6
+        '
         'cmdOK
         '
-        Me.cmdOK.Location = New System.Drawing.Point(196, 152)
+        Me.cmdOK.Location = New System.Drawing.Point(196, 208)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(75, 23)
-        Me.cmdOK.TabIndex = 5
+        Me.cmdOK.TabIndex = 7
         Me.cmdOK.Text = "OK"
         Me.cmdOK.UseVisualStyleBackColor = True
         '
         'cmdCancel
         '
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdCancel.Location = New System.Drawing.Point(277, 152)
+        Me.cmdCancel.Location = New System.Drawing.Point(277, 208)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(75, 23)
-        Me.cmdCancel.TabIndex = 6
+        Me.cmdCancel.TabIndex = 8
         Me.cmdCancel.Text = "Cancel"
         Me.cmdCancel.UseVisualStyleBackColor = True
         '
@@ -128,7 +160,7 @@ Partial Class frmInputOutbound
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.cmdCancel
-        Me.ClientSize = New System.Drawing.Size(360, 184)
+        Me.ClientSize = New System.Drawing.Size(360, 240)
         Me.Controls.Add(Me.lblBillNumber)
         Me.Controls.Add(Me.txtBillNumber)
         Me.Controls.Add(Me.lblMasterBill)
@@ -139,6 +171,10 @@ Partial Class frmInputOutbound
         Me.Controls.Add(Me.txtShipper)
         Me.Controls.Add(Me.lblConsignee)
         Me.Controls.Add(Me.txtConsignee)
+        Me.Controls.Add(Me.lbleta)
+        Me.Controls.Add(Me.txteta)
+        Me.Controls.Add(Me.lbletd)
+        Me.Controls.Add(Me.txtetd)
         Me.Controls.Add(Me.cmdOK)
         Me.Controls.Add(Me.cmdCancel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -158,6 +194,10 @@ Partial Class frmInputOutbound
     Friend WithEvents txtShipper As System.Windows.Forms.TextBox
     Friend WithEvents lblConsignee As System.Windows.Forms.Label
     Friend WithEvents txtConsignee As System.Windows.Forms.TextBox
+    Friend WithEvents lbleta As System.Windows.Forms.Label
+    Friend WithEvents txteta As System.Windows.Forms.TextBox
+    Friend WithEvents lbletd As System.Windows.Forms.Label
+    Friend WithEvents txtetd As System.Windows.Forms.TextBox
     Friend WithEvents cmdOK As System.Windows.Forms.Button
     Friend WithEvents cmdCancel As System.Windows.Forms.Button
 End Class

@@ -1,9 +1,11 @@
 Option Strict Off
 Option Explicit On
 ' Input Bill Number (Outbound) (frmMain > Outbound > Input Bill Number): starts an outbound shipment by its
-' bill number, as frmInputBillNumber does for the master bill at login. OK writes the shipment (outbound),
-' its house bill (billoflading_house) and, when a master bill number is given and new, the master bill
-' (BillOfLading); these are the rows that the outbound freight screens and the bill prints read. A number
+' bill number, as frmInputBillNumber does for the master bill at login. OK writes the shipment (outbound,
+' with its ETA and ETD (sailingdate), dd-MMM-yyyy as the inbound and logistics ones take them; a chosen
+' booking proposes its own), its house bill (billoflading_house) and, when a master bill number is given
+' and new, the master bill (BillOfLading); these are the rows that the outbound freight screens and the
+' bill prints read. A number
 ' already entered (as a house or master bill of a shipment) is not written again. Either way it becomes
 ' the current bill (gBillOfLadingNumber), which the bill prints propose.
 Partial Public Class frmInputOutbound
@@ -23,6 +25,10 @@ Partial Public Class frmInputOutbound
                 Exit Sub
             End If
             If ReadParams("SELECT blob_id FROM outbound WHERE (hblhawb = @p0 OR mblmawb = @p0) AND continued = 1", billNo).Rows.Count = 0 Then
+                If txteta.Text.Trim.Length <> 11 Or txtetd.Text.Trim.Length <> 11 Then
+                    DisplayMessage(True, "ETD, ETA (dd-MMM-yyyy)", "", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
                 Dim booking As String = FindValueID(cboBookingNo, cboBookingNo.Text)
                 Dim bookingId As Object = IIf(booking = "", Nothing, booking), blId As Object = Nothing
                 If master <> "" Then
@@ -35,12 +41,26 @@ Partial Public Class frmInputOutbound
                 End If
                 ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, bl_id, NVOCC_MASTER_BL_NO, ContainerOutBoundNotifyId, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 1)", _
                     Guid.NewGuid.ToString, billNo, blId, master, bookingId, txtShipper.Text, txtConsignee.Text)
-                ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1)", _
-                    Guid.NewGuid.ToString, billNo, master, txtShipper.Text, txtConsignee.Text)
+                ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, Consignee, eta, sailingdate, continued) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 1)", _
+                    Guid.NewGuid.ToString, billNo, master, txtShipper.Text, txtConsignee.Text, txteta.Text.Trim, txtetd.Text.Trim)
             End If
             gBillOfLadingNumber = billNo
             frmMain.Text = gCompanyE & " - (" & strServer & " - " & strDatabase & " - " & strUserName & " - " & gDepartment & " - " & gBillOfLadingNumber & ")"
             Me.Close()
+        Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>A chosen booking proposes its ETD and ETA (ContainerOutboundNotify), as the logistics screen does from its booking.</summary>
+    Private Sub cboBookingNo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBookingNo.SelectedIndexChanged
+        Try
+            If cboBookingNo.SelectedIndex < 0 Then Exit Sub
+            Dim rows As DataTable = ReadParams("SELECT etd, eta FROM ContainerOutboundNotify WHERE ContainerOutBoundNotifyId = @p0", cboBookingNo.SelectedItem.ID)
+            If rows.Rows.Count > 0 Then
+                If Not IsDBNull(rows.Rows(0)("etd")) Then txtetd.Text = CDate(rows.Rows(0)("etd")).ToString("dd-MMM-yyyy")
+                If Not IsDBNull(rows.Rows(0)("eta")) Then txteta.Text = CDate(rows.Rows(0)("eta")).ToString("dd-MMM-yyyy")
+            End If
         Catch ex As Exception
             DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try

@@ -580,7 +580,7 @@ ErrorHandler:
         End If
     End Sub
 
-    Private Sub mnuListBillOfLadingMasterBase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListBillOfLadingMasterBase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListBillOfLadingMasterBase.Click
         On Error GoTo ErrorHandler
         If LoginSucceeded = True Then
             ' The placeholder bill number only raises an alert; the list still opens.

@@ -7,7 +7,7 @@ Partial Friend Class frmMain
     Friend WithEvents mnuListCharge, mnuListCarrier As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents InputBillNumberToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputBillNumberToolStripMenuItem1, mnuListBillOfLadingMasterBase As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocumentToolStripMenuItem2, ShipmentFollowUpToolStripMenuItem, DocumentToolStripMenuItem3, ImportRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InputBillNumberToolStripMenuItem2, InsertLcogistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, RateDetailsToolStripMenuItem, OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
@@ -64,7 +64,8 @@ Partial Friend Class frmMain
             BillItem("frmReportCanTru", "Report Cấn trừ", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportCanTru, 0, Me)), _
             BillItem("frmPrintOutboundJobprofit", "Job profit", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmPrintOutboundJobprofit, 0, Me))})
         Dim mnuBillOfLading As ToolStripMenuItem = NewItem("mnuBillOfLading", "Bill of Lading")
-        mnuBillOfLading.DropDownItems.AddRange(New ToolStripItem() { _
+        mnuListBillOfLadingMasterBase = NewItem("mnuListBillOfLadingMasterBase", "List Bill Of Lading Master")
+        mnuBillOfLading.DropDownItems.AddRange(New ToolStripItem() {mnuListBillOfLadingMasterBase, _
             BillItem("frmBillDALBEREN", "Bill DALBEREN", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillDALBEREN, 0, Me)), _
             BillItem("frmBillLORLALIX", "Bill LORLALIX", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillLORLALIX, 0, Me)), _
             BillItem("frmBillUnited", "Bill United", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillUnited, 0, Me)), _
@@ -157,7 +158,6 @@ Partial Friend Class frmMain
             FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, 0, Me))})
 
         mnuTool.DropDownItems.Add(FormItem("frm", "Form4", Sub() ShowForm(My.Forms.frm, 0, Me)))
-        mnuQuery.DropDownItems.Add(FormItem("frmFilterBaseMaster", "Filter Base Master", Sub() ShowForm(frmFilterBaseMaster, 0, Me)))
         mnuHelp.DropDownItems.Add(FormItem("help", "Help", Sub() ShowForm(My.Forms.help, 0, Me)))
     End Sub
 

@@ -1,8 +1,8 @@
 Imports DALNOREL
 
 ''' <summary>
-''' The search dialogs: frmFilter, which the list screens' Search / Open show with the fields that FilterList
-''' holds for the calling screen, and Query > Filter Base Master (frmFilterBaseMaster).
+''' The search dialog frmFilter, which the list screens' Search / Open show with the fields that FilterList
+''' holds for the calling screen (Filter Base Master, the master bill list's search: OutboundTests).
 ''' </summary>
 Public Class FilterTests
     Public Sub New()
@@ -108,25 +108,6 @@ Public Class FilterTests
         Finally
             Answer(Sub() f.Close())
             ExecParams("DELETE FROM Market WHERE Market_ID = @p0", market)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub FilterBaseMasterOffersTheMasterBillColumnsAndBuildsTheCondition()
-        Dim u = Unique()
-        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid, "MB-" & u)
-        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid, "MC-" & u)
-        Dim f = Open(Of frmFilterBaseMaster)("frmFilterBaseMaster")
-        Try
-            Assert.Equal("Bill No.", f.dbcField.Text)
-            f.txtValue.Text = "MB-" & u
-            Answer(Sub() f.cmdOK.PerformClick())
-            Assert.Empty(Messages)
-            ' The condition it leaves for the master bill list selects just that bill.
-            Dim rows = ReadTable("SELECT BL_NO FROM BillOfLading WHERE continued = 1 " & f.strQuery)
-            Assert.Equal({"MB-" & u}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
-        Finally
-            Answer(Sub() f.Close())
         End Try
     End Sub
 

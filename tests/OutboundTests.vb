@@ -2,7 +2,8 @@ Imports DALNOREL
 
 ''' <summary>
 ''' Processing > Outbound: freight charge lines and their debit note, the tracking list, the booking's ALVARA
-''' print, Input Bill Number (frmInputOutbound) and the bill prints that ask for the bill they print.
+''' print, Input Bill Number (frmInputOutbound), the bill prints that ask for the bill they print, and the master bill
+''' list (frmListBaseMaster) with its search (frmFilterBaseMaster).
 ''' </summary>
 Public Class OutboundTests
     Public Sub New()
@@ -145,11 +146,57 @@ Public Class OutboundTests
         For i = 1 To 2
             Dim f = Open(Of frmInputOutbound)("InputBillNumberToolStripMenuItem1")
             f.txtBillNumber.Text = "hb" & u : f.txtMasterBill.Text = "MB" & u : f.txtShipper.Text = "Ship " & u
+            f.txteta.Text = "20-Dec-2026" : f.txtetd.Text = "12-Dec-2026"
             Answer(Sub() f.cmdOK.PerformClick())
         Next
         Assert.Equal(1, CInt(ScalarParams("SELECT COUNT(*) FROM outbound WHERE hblhawb = @p0 AND mblmawb = @p1 AND shipper = @p2", "HB" & u, "MB" & u, "Ship " & u)))
         Assert.Equal(1, CInt(ScalarParams("SELECT COUNT(*) FROM billoflading_house h INNER JOIN BillOfLading b ON b.bl_id = h.bl_id WHERE h.blh_no = @p0 AND b.BL_NO = @p1", "HB" & u, "MB" & u)))
         Assert.Equal("HB" & u, gBillOfLadingNumber)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentFromInputBillNumberPrintsItsBookingsEta()
+        Dim u = Unique(), cus = Customer(u), bk = Booking(u, cus)
+        ExecParams("UPDATE ContainerOutboundNotify SET eta = @p0 WHERE ContainerOutBoundNotifyId = @p1", #12/20/2026#, bk)
+        Dim f = Open(Of frmInputOutbound)("InputBillNumberToolStripMenuItem1")
+        f.txtBillNumber.Text = "HB" & u
+        Pick(f.cboBookingNo, "BK" & u)
+        Assert.Equal("20-Dec-2026", f.txteta.Text)
+        Answer(Sub() f.cmdOK.PerformClick())
+        Dim charge = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", charge, "F" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) " &
+                   "SELECT blob_id, @p1, @p2, 'Debit', 'USD', 100, 100 FROM outbound WHERE hblhawb = @p0", "HB" & u, charge, cus)
+        For Each old In Application.OpenForms.OfType(Of frmReportCanTru)().ToList()
+            old.Close()
+        Next
+        Ask("frmReportCanTru", "HB" & u, "C" & u)
+        Assert.Empty(Messages)
+        Dim print = Application.OpenForms.OfType(Of frmReportCanTru)().Single(Function(p) Not p.IsDisposed)
+        Dim text = ViewerText(print)
+        Assert.Contains("txthbl: HB" & u, text)
+        Assert.Contains("Arrival: " & CStr(#12/20/2026#), text)
+        print.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MasterBillListSearchListsJustTheMatchingBill()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "MB-" & u, bk)
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid.ToString, "MC-" & u)
+        Dim f = Open(Of frmListBaseMaster)("mnuListBillOfLadingMasterBase")
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d)
+                                                       Dim dlg = TryCast(d, frmFilterBaseMaster)
+                                                       If dlg Is Nothing Then Return False
+                                                       dlg.dbcField.SelectedIndex = dlg.dbcField.FindStringExact("Bill No.")
+                                                       dlg.txtValue.Text = "MB-" & u
+                                                       dlg.cmdOK.PerformClick()
+                                                       Return True
+                                                   End Function)
+        Assert.Empty(Messages)
+        Assert.Equal({"MB-" & u}, f.dgdList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("BL_NO").Value.ToString))
+        Assert.Equal(bk, f.BookingId)
+        f.Close()
     End Sub
 
     <Fact>
