@@ -157,9 +157,7 @@ Public Class ListToolTests
         Click(f.cmdLoad)
         Dim g = f.dgdList
         g.CurrentCell = g.Rows(g.NewRowIndex).Cells("Code")
-        g.BeginEdit(True)
-        g.EditingControl.Text = "D" & u
-        g.NotifyCurrentCellDirty(True)
+        g.CurrentCell.Value = "D" & u
         Assert.Contains("Saved: 1 row(s).", Click(f.cmdSave))
         Assert.Equal(1, ExecParams("DELETE FROM Department WHERE Code = @p0", "D" & u)) ' a department without a name would stand in others' lists
         f.Close()
