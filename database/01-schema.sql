@@ -210,7 +210,7 @@ CREATE TABLE ContainerOutboundNotify (
   limitedBooking datetime, Load_Date nvarchar(255), LocalCargo nvarchar(255), lockorder bit,
   Market_ID uniqueidentifier, MaxWLocal nvarchar(255), MaxWMainPort nvarchar(255), MBL nvarchar(255),
   mother nvarchar(255), MotherSailingScheduleID uniqueidentifier, Ngaycapcont datetime,
-  NO_OF_COPY_BL nvarchar(255), NO_OF_ORIGINAL_BL nvarchar(255), note nvarchar(max), Notify nvarchar(max),
+  NO_OF_COPY_BL nvarchar(255), NO_OF_ORIGINAL_BL nvarchar(255) DEFAULT (N'0'), note nvarchar(max), Notify nvarchar(max),
   notShowDes nvarchar(255), Othertermsconditions nvarchar(255), PackingWay nvarchar(255), Payable_At nvarchar(255),
   payer nvarchar(255), PaymentTerm nvarchar(255), pkgs nvarchar(255), PLACE_OF_BL_ISSUE_NAME nvarchar(255),
   Place_Of_Delivery_CODE nvarchar(255), Place_Of_Delivery_Name nvarchar(255),
