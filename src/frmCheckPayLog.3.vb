@@ -103,6 +103,7 @@ Partial Public Class frmCheckPayLog
                             If chkFromTo.Checked = True Then
                                 Me.dgData.Rows.Add(1)
                                 Me.dgData.Item("bl_id", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
+                                Me.dgData.Rows(rowb1).Tag = j
                                 Try
                                     If ds.Tables(0).Rows(i)("CustomerIDdebit" & j).ToString = "" Then
                                     Else
@@ -211,6 +212,7 @@ Partial Public Class frmCheckPayLog
                                 If ds.Tables(0).Rows(i)("CustomerIDdebit" & j).ToString = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     Me.dgData.Rows.Add(1)
                                     Me.dgData.Item("bl_id", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
+                                    Me.dgData.Rows(rowb1).Tag = j
                                     Try
                                         If ds.Tables(0).Rows(i)("CustomerIDdebit" & j).ToString = "" Then
                                         Else
@@ -370,6 +372,7 @@ Partial Public Class frmCheckPayLog
 
                                 Me.dgData2.Rows.Add(1)
                                 Me.dgData2.Item("bl_id2", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
+                                Me.dgData2.Rows(rowb1).Tag = j
                                 Try
                                     If ds.Tables(0).Rows(i)("CustomerIDcredit" & j).ToString = "" Then
                                     Else
@@ -458,6 +461,7 @@ Partial Public Class frmCheckPayLog
 
                                     Me.dgData2.Rows.Add(1)
                                     Me.dgData2.Item("bl_id2", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
+                                    Me.dgData2.Rows(rowb1).Tag = j
                                     Try
                                         If ds.Tables(0).Rows(i)("CustomerIDcredit" & j).ToString = "" Then
                                         Else

@@ -13,14 +13,15 @@ Partial Public Class frmCheckPayLog
     End Sub
 
     ''' <summary>
-    ''' A click on a paid tick box commits it at once; a grid otherwise keeps the tick pending until
-    ''' the cell is left.
+    ''' A click on a paid tick box writes it to that logistics charge's paycheck column (debit or
+    ''' credit slot), as Check pay does. dgData4 and dgData6 are never filled here, so their rows
+    ''' carry no slot and nothing is written for them.
     ''' </summary>
     Private Sub dgData_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgData.CellContentClick, dgData2.CellContentClick, dgData4.CellContentClick, dgData6.CellContentClick
-        Dim grid As DataGridView = CType(sender, DataGridView)
-        If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
-            grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-        End If
+        ' table, key, paycheck column, grid's id column
+        Dim target() As String = {"logistics", "blob_id", "paycheckdebit", "bl_id"}
+        If sender Is dgData2 Then target = New String() {"logistics", "blob_id", "paycheckcredit", "bl_id2"}
+        frmCheckpay.SavePayCheck(CType(sender, DataGridView), e, target)
     End Sub
 
     ''' <summary>

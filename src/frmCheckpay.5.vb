@@ -13,20 +13,28 @@ Partial Public Class frmCheckpay
     End Sub
 
     ''' <summary>
-    ''' A click on a paid tick box commits it and writes it to that charge's paycheck column
-    ''' (debit or credit slot, outbound or inbound). Each charge row carries its slot number in
-    ''' Tag, set as the grid is filled; the total rows carry none.
+    ''' A click on a paid tick box writes it to that charge's paycheck column (debit or credit
+    ''' slot, outbound or inbound).
     ''' </summary>
     Private Sub dgData_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgData.CellContentClick, dgData2.CellContentClick, dgData4.CellContentClick, dgData6.CellContentClick
-        Dim grid As DataGridView = CType(sender, DataGridView)
+        ' table, key, paycheck column, grid's id column
+        Dim target() As String = {"outbound", "blob_id", "paycheckdebit", "bl_id"}
+        If sender Is dgData2 Then target = New String() {"outbound", "blob_id", "paycheckcredit", "bl_id2"}
+        If sender Is dgData4 Then target = New String() {"inbound", "blib_id", "paycheckdebit", "bl_idIB"}
+        If sender Is dgData6 Then target = New String() {"inbound", "blib_id", "paycheckcredit", "bl_id2IB"}
+        SavePayCheck(CType(sender, DataGridView), e, target)
+    End Sub
+
+    ''' <summary>
+    ''' Commits a click on a paid tick box at once (a grid otherwise keeps the tick pending until the
+    ''' cell is left) and writes it to target = {table, key, paycheck column, grid's id column}, in
+    ''' the slot whose number the charge row carries in Tag, set as the grid is filled; the total
+    ''' rows carry none. Check Pay Logistics saves its ticks through it too.
+    ''' </summary>
+    Friend Shared Sub SavePayCheck(ByVal grid As DataGridView, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal target() As String)
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
             grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
             If grid.Rows(e.RowIndex).Tag Is Nothing Then Exit Sub
-            ' table, key, paycheck column, grid's id column
-            Dim target() As String = {"outbound", "blob_id", "paycheckdebit", "bl_id"}
-            If grid Is dgData2 Then target = New String() {"outbound", "blob_id", "paycheckcredit", "bl_id2"}
-            If grid Is dgData4 Then target = New String() {"inbound", "blib_id", "paycheckdebit", "bl_idIB"}
-            If grid Is dgData6 Then target = New String() {"inbound", "blib_id", "paycheckcredit", "bl_id2IB"}
             ExecParams("UPDATE " & target(0) & " SET " & target(2) & grid.Rows(e.RowIndex).Tag & " = @p0 WHERE " & target(1) & " = @p1", CBool(grid.Item(e.ColumnIndex, e.RowIndex).Value), grid.Item(target(3), e.RowIndex).Value)
         End If
     End Sub

@@ -2,8 +2,8 @@ Imports DALNOREL
 
 ''' <summary>
 ''' Payment's statement and debt screens: the date range of Check pay and its kin, the customers of Cấn
-''' trừ, the paid tick of Check pay, Find / View / carrier Edit of Công nợ Freight-Handling-Commission,
-''' the bills of the paid detail views, and Công nợ Handling-Commission.
+''' trừ, the paid tick of Check pay and Check Pay Logistics, Find / View / carrier Edit of Công nợ
+''' Freight-Handling-Commission, the bills of the paid detail views, and Công nợ Handling-Commission.
 ''' </summary>
 Public Class DebtScreenTests
     Public Sub New()
@@ -80,6 +80,21 @@ Public Class DebtScreenTests
         CType(f.dgData.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
         Raise(f.dgData, "OnCellContentClick", f.dgData.Columns("PayCheckDebit").Index, 0)
         Assert.Equal(True, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub CheckPayLogisticsTickMarksThatChargePaid()
+        Dim id = Guid.NewGuid.ToString, day = New Date(2200 + New Random().Next(5000), 6, 1)
+        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDcredit2, itemscredit2, currencycredit2, Quantitycredit2, pricecredit2, paycheckcredit2) VALUES (@p0, 'R', @p1, 1, @p2, 'TRUCK', 'USD', 1, 100, 0)", id, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString)
+        Dim f = Open(Of frmCheckPayLog)(Main.mnuPayment.DropDownItems("frmCheckPayLog"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Equal(id, f.dgData2.Rows(0).Cells("bl_id2").Value)
+        f.dgData2.CurrentCell = f.dgData2.Rows(0).Cells("PayCheckCredit2")
+        CType(f.dgData2.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
+        Raise(f.dgData2, "OnCellContentClick", f.dgData2.Columns("PayCheckCredit2").Index, 0)
+        Assert.Equal(True, CBool(Scalar("SELECT paycheckcredit2 FROM logistics WHERE blob_id = '" & id & "'")))
     End Sub
 
     <Fact>
