@@ -268,6 +268,7 @@ ErrorHandler:
             txtloaitienKH.Text = dgdCongnoKhachHang("loaitiente1", index).Value.ToString
             txtHDKH.Text = dgdCongnoKhachHang("sohdkh", index).Value.ToString
             TextBox9.Text = dgdCongnoKhachHang("tigia1", index).Value.ToString
+            txtsofile.Text = dgdCongnoKhachHang("FileNoKH", index).Value.ToString
 
             If txtsotienkh.Text <> "" And TextBox9.Text <> "" Then
                 ' Total equals amount times exchange rate, for example 100 × 23000 = 2300000. When

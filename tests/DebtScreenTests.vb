@@ -2,8 +2,8 @@ Imports DALNOREL
 
 ''' <summary>
 ''' Payment's statement and debt screens: the date range of Check pay and its kin, the customers of Cấn
-''' trừ, the paid tick of Check pay and Check Pay Logistics, Find / View / carrier Edit of Công nợ
-''' Freight-Handling-Commission, the bills of the paid detail views, and Công nợ Handling-Commission.
+''' trừ, the paid tick of Check pay and Check Pay Logistics, Find / View / carrier and customer Edit of
+''' Công nợ Freight-Handling-Commission, the bills of the paid detail views, and Công nợ Handling-Commission.
 ''' </summary>
 Public Class DebtScreenTests
     Public Sub New()
@@ -133,6 +133,22 @@ Public Class DebtScreenTests
         c.txtsotien.Text = "450"
         Answer(Sub() c.cmdOKht.PerformClick())
         Assert.Equal("BL" & u & " Mr P", Scalar("SELECT bl_no + ' ' + nguoi FROM congnoht WHERE sotien = 450 AND sohoadon = 'HT" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CongnoCustomerPaymentEditKeepsItsFileNumber()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0)", id, "F" & u, "KH" & u)
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        c.txtsofile.Text = "F OTHER"
+        SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() c.smnuEdit.PerformClick())
+        c.fraUpdate.SelectedTab = c.TabPage2
+        SelectRow(c.dgdCongnoKhachHang, "sohdKH", "KH" & u)
+        Answer(Sub() c.EditToolStripMenuItem1.PerformClick())
+        c.txtsotienkh.Text = "450"
+        Answer(Sub() c.cmdOkKH.PerformClick())
+        Assert.Equal("F" & u, Scalar("SELECT filenokh FROM congnokh WHERE sotien = 450 AND sohoadon = 'KH" & u & "'"))
     End Sub
 
     <Fact>
