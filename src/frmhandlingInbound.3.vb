@@ -189,11 +189,10 @@ err_trap:
         MakeQueryPortNumber = MakeQueryPortNumber & "WHERE  "
         MakeQueryPortNumber = MakeQueryPortNumber & ""
         MakeQueryPortNumber = MakeQueryPortNumber & " handlingInbound.Continued = 1 "
-        MakeQueryPortNumber = MakeQueryPortNumber & " order by No "
         If Not IsNothing(argCriteria) And argCriteria.Trim <> "" Then
-            Return MakeQueryPortNumber & argCriteria
+            Return MakeQueryPortNumber & argCriteria & " order by No "
         Else
-            Return MakeQueryPortNumber
+            Return MakeQueryPortNumber & " order by No "
         End If
         Exit Function
 err_trap:

@@ -145,4 +145,20 @@ Public Class FilterTests
             Answer(Sub() f.Close())
         End Try
     End Sub
+
+    <Fact>
+    Public Sub InboundChargesSearchNarrowsTheListOfNumbersToo()
+        Dim u = Unique()
+        For Each no In {"NA" & u, "NB" & u}
+            ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, continued) VALUES (@p0, @p1, @p2, 'THC', 100, 1)", Guid.NewGuid, "Agent " & no, no)
+        Next
+        Dim f = Open(Of frmhandlingInbound)("HandlingFeeToolStripMenuItem1")
+        Try
+            Search(f.smnuSearch, "Agency/Cus/Carrier name", "", "Agent NB" & u)
+            Assert.Equal({"NB" & u}, Column(f.dgdNumber, "so"))
+            Assert.Empty(Messages)
+        Finally
+            Answer(Sub() f.Close())
+        End Try
+    End Sub
 End Class
