@@ -1246,8 +1246,8 @@ CREATE TABLE taxinvoice (
   VATShow nvarchar(255), vender_id uniqueidentifier, vesselvoy nvarchar(255), xcitc nvarchar(255))
 GO
 CREATE TABLE tempInNhatKy (
-  blob_id uniqueidentifier, dateupdate datetime, ngay nvarchar(255), noidung nvarchar(max),
-  userupdate nvarchar(128))
+  TempInNhatKy uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), blob_id uniqueidentifier,
+  dateupdate datetime, ngay nvarchar(255), noidung nvarchar(max), userupdate nvarchar(128))
 GO
 CREATE TABLE Terminal (
   TerminalID uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, code nvarchar(255),

@@ -44,6 +44,12 @@ Partial Public Class frmLogistics
         ShowFor(frmReportLogChiPhiLamHang)
     End Sub
 
+    ''' <summary>The diary (nhatkylohang) of the chosen shipment: frmPrintNhatky reads its id from gPrintCongvanID.</summary>
+    Private Sub NhatkyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NhatkyToolStripMenuItem.Click
+        If dgdHBL.CurrentRow IsNot Nothing Then gPrintCongvanID = dgdHBL.Item("BLOB_ID", dgdHBL.CurrentRow.Index).Value.ToString
+        ShowFor(frmPrintNhatky)
+    End Sub
+
     ''' <summary>The bill prints (as frmOutbound's): the bill id goes in gOutboundID too; Bill AIR Original reads it from Logistics.</summary>
     Private Sub ArriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArriToolStripMenuItem.Click, DOToolStripMenuItem.Click, DebitToolStripMenuItem.Click, BillContructionToolStripMenuItem.Click
         If dgdHBL.CurrentRow IsNot Nothing Then gOutboundID = dgdHBL.Item("BLOB_ID", dgdHBL.CurrentRow.Index).Value.ToString

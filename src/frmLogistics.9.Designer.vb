@@ -45,6 +45,7 @@ Partial Class frmLogistics
     Friend WithEvents CoverSheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents JobProfitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LocalChargesReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NhatkyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents chkBank As System.Windows.Forms.CheckBox
     Friend WithEvents Label31 As System.Windows.Forms.Label

@@ -25,6 +25,7 @@ Partial Class frmLogistics
         Me.CoverSheetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.JobProfitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LocalChargesReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.NhatkyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HistoryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ContextMenuStrip3 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.AddToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -639,7 +640,7 @@ Partial Class frmLogistics
         '
         'PrintToolStripMenuItem
         '
-        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArriToolStripMenuItem, Me.DOToolStripMenuItem, Me.BillContructionToolStripMenuItem, Me.DebitToolStripMenuItem, Me.PackingListToolStripMenuItem, Me.CreditToolStripMenuItem, Me.CreditToolStripMenuItem1, Me.CToolStripMenuItem, Me.CoverSheetToolStripMenuItem, Me.JobProfitToolStripMenuItem, Me.LocalChargesReportToolStripMenuItem, Me.HistoryToolStripMenuItem})
+        Me.PrintToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArriToolStripMenuItem, Me.DOToolStripMenuItem, Me.BillContructionToolStripMenuItem, Me.DebitToolStripMenuItem, Me.PackingListToolStripMenuItem, Me.CreditToolStripMenuItem, Me.CreditToolStripMenuItem1, Me.CToolStripMenuItem, Me.CoverSheetToolStripMenuItem, Me.JobProfitToolStripMenuItem, Me.LocalChargesReportToolStripMenuItem, Me.NhatkyToolStripMenuItem, Me.HistoryToolStripMenuItem})
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
         Me.PrintToolStripMenuItem.Text = "Print"
@@ -715,6 +716,12 @@ Partial Class frmLogistics
         Me.LocalChargesReportToolStripMenuItem.Size = New System.Drawing.Size(186, 22)
         Me.LocalChargesReportToolStripMenuItem.Text = "Local Charges Report"
         Me.LocalChargesReportToolStripMenuItem.ToolTipText = "Bảng tổng kết chi phí làm hàng"
+        '
+        'NhatkyToolStripMenuItem
+        '
+        Me.NhatkyToolStripMenuItem.Name = "NhatkyToolStripMenuItem"
+        Me.NhatkyToolStripMenuItem.Size = New System.Drawing.Size(186, 22)
+        Me.NhatkyToolStripMenuItem.Text = "Nhật ký lô hàng"
         '
         'HistoryToolStripMenuItem
         '

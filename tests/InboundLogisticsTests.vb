@@ -157,6 +157,17 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub DiaryPrintsTheChosenLogisticsShipment()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLOB_ID").Value.ToString
+        ExecParams("INSERT INTO nhatkylohang (blob_id, ngay, noidung, userupdate, dateupdate) VALUES (@p0, '05/01/2026', @p1, 'dbo', GETDATE())", id, "Picked up " & u)
+        Dim text = PrintModal(Of frmPrintNhatky)(f.NhatkyToolStripMenuItem, "rptPhieuXNK_Nhatky")
+        Assert.Contains("txtref: R" & u, text)
+        Assert.Equal("Picked up " & u, Scalar("SELECT noidung FROM tempInNhatKy WHERE blob_id = '" & id & "'"))
+    End Sub
+
+    <Fact>
     Public Sub FormLabelPrintsTheChosenInboundBill()
         Dim u = Unique()
         Dim text = PrintModal(Of frmFormLableIB)(OpenInbound(u).FormLableInBoundToolStripMenuItem, "RptFormLabel")
