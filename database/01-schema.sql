@@ -856,8 +856,11 @@ CREATE TABLE logistics (
   TaxPrepaid nvarchar(255), Total nvarchar(255), TotalAgentCollect nvarchar(255), TotalAgentPrepaid nvarchar(255),
   TotalCarrierCollect nvarchar(255), TotalCarrierPrepaid nvarchar(255), TotalCollect nvarchar(255),
   TotalPrepaid nvarchar(255), vCollect nvarchar(255), vPrepaid nvarchar(255), WCCollect nvarchar(255),
-  wcPrepaid nvarchar(255),
-  logistics_id AS (blob_id))
+  wcPrepaid nvarchar(255), logistics_id uniqueidentifier)
+GO
+-- Nothing writes logistics_id, which the logistics prints and debt screens read as the shipment's id.
+CREATE TRIGGER logistics_logistics_id ON logistics AFTER INSERT AS
+UPDATE logistics SET logistics_id = blob_id WHERE logistics_id IS NULL
 GO
 CREATE TABLE logisticsfreight (
   logisticsfreightid uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), Approve bit DEFAULT 0, bank bit,

@@ -19,7 +19,7 @@ Friend Class Catalog
             End Using
             For Each n In names
                 Dim cols As New List(Of KeyValuePair(Of String, String))
-                cmd.CommandText = "SELECT name, type FROM pragma_table_xinfo(@t) WHERE hidden <> 1"
+                cmd.CommandText = "SELECT name, type FROM pragma_table_info(@t)"
                 cmd.Parameters.Clear() : cmd.Parameters.AddWithValue("@t", n)
                 Using rd = cmd.ExecuteReader()
                     While rd.Read() : cols.Add(New KeyValuePair(Of String, String)(rd.GetString(0), rd.GetString(1).ToLowerInvariant())) : End While

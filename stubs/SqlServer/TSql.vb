@@ -643,14 +643,9 @@ Friend Class TSql
         Dim p = 2
         While p < L.Count AndAlso L(p).Kind <> TK.LParen : p += 1 : End While
         Dim table = L(p - 1).Text, m = Match(p)
-        Dim defs As New List(Of String), cols = Parts(p + 1, m).Select(Function(q) L.GetRange(q(0), q(1) - q(0))).ToList()
-        For Each d In cols
-            ' A computed column (name AS (column)) is a generated column of the type of the column it reads.
-            If d.Count > 2 AndAlso d(1).Is("as") Then
-                Dim src = cols.FirstOrDefault(Function(c) c.Count > 1 AndAlso d.Count = 5 AndAlso String.Equals(c(0).Text, d(3).Text, StringComparison.OrdinalIgnoreCase))
-                d = d.Take(1).Concat(If(src Is Nothing, New Tok() {}, src.Skip(1).Take(1))).Concat({New Tok(TK.Word, "GENERATED"), New Tok(TK.Word, "ALWAYS")}).Concat(d.Skip(1)).ToList()
-            End If
-            defs.Add(ColumnDef(table, d))
+        Dim defs As New List(Of String)
+        For Each part In Parts(p + 1, m)
+            defs.Add(ColumnDef(table, L.GetRange(part(0), part(1) - part(0))))
         Next
         Return "CREATE TABLE " & New Tok(TK.Quoted, table).Sql() & " (" & String.Join(", ", defs) & ")"
     End Function
