@@ -138,7 +138,7 @@ Public Class DebtScreenTests
     <Fact>
     Public Sub CongnoCustomerPaymentEditKeepsItsFileNumber()
         Dim u = Unique(), id = Booking(u, 1200, 1000)
-        ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0)", id, "F" & u, "KH" & u)
+        ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0)", id, CStr(CLng("&H" & Left(u, 6))), "KH" & u)
         Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
         c.txtsofile.Text = "F OTHER"
         SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
@@ -148,7 +148,7 @@ Public Class DebtScreenTests
         Answer(Sub() c.EditToolStripMenuItem1.PerformClick())
         c.txtsotienkh.Text = "450"
         Answer(Sub() c.cmdOkKH.PerformClick())
-        Assert.Equal("F" & u, Scalar("SELECT filenokh FROM congnokh WHERE sotien = 450 AND sohoadon = 'KH" & u & "'"))
+        Assert.Equal(CStr(CLng("&H" & Left(u, 6))), Scalar("SELECT filenokh FROM congnokh WHERE sotien = 450 AND sohoadon = 'KH" & u & "'"))
     End Sub
 
     <Fact>
