@@ -8,10 +8,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Public Class BookingReportTests
     Private Shared ReadOnly Day As New Date(2000 + New Random().Next(40, 90), 3, 11)
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>
     ''' Market MK+u with customer, feeder V+u voyage F+u and mother MV+u voyage M+u; bookings B1+u (2x20GP, 1x40HC)
     ''' and B2+u (1x20GP) booked on Day; supply orders O1+u (1x20GP) and O2+u (1x40HC) of B1 ordered on Day.

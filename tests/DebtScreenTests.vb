@@ -22,10 +22,6 @@ Public Class DebtScreenTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Raises a grid's cell event (OnCellContentClick, OnCellDoubleClick) as a click does.</summary>
     Private Shared Sub Raise(grid As DataGridView, name As String, col As Integer, row As Integer)
         Answer(Sub() GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))

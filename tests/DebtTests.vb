@@ -23,10 +23,6 @@ Public Class DebtTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     Private Shared Sub Line(table As String, bl As String, agency As String, cur As String, debit As Double, credit As Double, paid As Integer)
         ExecParams("INSERT INTO " & table & " (" & IIf(table = "handlingInbound", "blib_id", "bl_id") & ", charge_code, agencyname, currency, pricedebit, pricecredit, thanhtoan) VALUES (@p0, 'THC', @p1, @p2, @p3, @p4, @p5)", bl, agency, cur, debit, credit, paid)
     End Sub

@@ -17,20 +17,6 @@ Public Class FilterTests
         End Get
     End Property
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
-    ''' <summary>The item of frmMain's menus named name, at any depth.</summary>
-    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = MenuItem(i.DropDownItems, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     Private Shared Function Open(Of T As Form)(item As String) As T
         Answer(Sub() MenuItem(Main.MainMenu1.Items, item).PerformClick())
         Return Application.OpenForms.OfType(Of T)().Single()

@@ -23,10 +23,6 @@ Public Class InboundLogisticsTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()

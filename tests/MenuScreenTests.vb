@@ -11,10 +11,6 @@ Public Class MenuScreenTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Clicks button (or menu item) of the open form and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()

@@ -13,10 +13,6 @@ Public Class MoreScreenTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()
@@ -33,16 +29,6 @@ Public Class MoreScreenTests
                                                 Return True
                                             End Function)
     End Sub
-
-    ''' <summary>The item of frmMain's menus named name, at any depth.</summary>
-    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = MenuItem(i.DropDownItems, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 
     ''' <summary>Selects the grid row whose cell in column holds value, as a user's click does.</summary>
     Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)

@@ -58,10 +58,6 @@ Public Class OutboundTests
         Return all(f).OfType(Of TextBox)().First(Function(t) t.Multiline AndAlso t.ReadOnly).Text
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     Private Shared Function Customer(u As String) As String
         Dim id = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company, Customer_Code, Tel, continued) VALUES (@p0, @p1, @p2, '111', 1)", id, "Cus " & u, "C" & u)

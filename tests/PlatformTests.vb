@@ -6,9 +6,6 @@ Imports DALNOREL
 ''' the prints save (dollar amounts in workbooks, Windows drive paths, the My Documents\ALVARA folder).
 ''' </summary>
 Public Class PlatformTests
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
 
     ''' <summary>Clicks the frmMain menu item of that name and gives back the form of type T it opened.</summary>
     Private Shared Function OpenByMenu(Of T As Form)(name As String) As T

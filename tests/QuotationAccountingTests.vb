@@ -24,15 +24,6 @@ Public Class QuotationAccountingTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = MenuItem(i.DropDownItems, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()

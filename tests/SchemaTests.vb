@@ -33,10 +33,6 @@ Public Class SchemaTests
         Return Nothing
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()

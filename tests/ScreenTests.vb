@@ -32,10 +32,6 @@ Public Class ScreenTests
         Return Nothing
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>A customer and a booking of it with its bill of lading, as frmCongno's list joins them.</summary>
     Private Shared Sub AddBooking(u As String)
         Dim customer = Guid.NewGuid.ToString, booking = Guid.NewGuid.ToString

@@ -81,4 +81,19 @@ Public Module TestHost
             Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
         End Using
     End Function
+
+    ''' <summary>A short text no earlier test used, to tell a test's own rows apart.</summary>
+    Public Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>The menu item named name among items and their drop-downs, at any depth.</summary>
+    Public Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
+        For Each i In items.OfType(Of ToolStripMenuItem)()
+            If i.Name = name Then Return i
+            Dim found = MenuItem(i.DropDownItems, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
 End Module

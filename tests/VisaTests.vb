@@ -23,10 +23,6 @@ Public Class VisaTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Function Unique() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
     Private Shared Sub Confirm(button As Object)
         Answer(Sub() button.PerformClick(), Function(f)
@@ -36,16 +32,6 @@ Public Class VisaTests
                                                 Return True
                                             End Function)
     End Sub
-
-    ''' <summary>The item of frmMain's menus named name, at any depth.</summary>
-    Private Shared Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = MenuItem(i.DropDownItems, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 
     Private Shared Function Texts(combo As ComboBox) As String()
         Return combo.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray
