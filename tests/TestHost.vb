@@ -46,6 +46,8 @@ Public Module TestHost
         Answer(Sub() f.cmdOK.PerformClick())
         If Not f.IsDisposed Then f.Close()
         If LoginSucceeded Then CreateObjects()
+        ' The screens size themselves from frmMain, which the program shows maximized.
+        DALNOREL.My.MyProject.Forms.frmMain.Bounds = Screen.PrimaryScreen.WorkingArea
         Return LoginSucceeded
     End Function
 
