@@ -11,17 +11,6 @@ Public Class DebtScreenTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    Private Shared Function Open(Of T As Form)(item As ToolStripItem) As T
-        Answer(Sub() item.PerformClick())
-        Return Application.OpenForms.OfType(Of T)().Single()
-    End Function
-
     ''' <summary>Raises a grid's cell event (OnCellContentClick, OnCellDoubleClick) as a click does.</summary>
     Private Shared Sub Raise(grid As DataGridView, name As String, col As Integer, row As Integer)
         Answer(Sub() GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))

@@ -11,18 +11,6 @@ Public Class DebtTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    ''' <summary>Clicks a menu item and returns the open form of type T.</summary>
-    Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
-        Answer(Sub() item.PerformClick())
-        Return Application.OpenForms.OfType(Of T)().Single()
-    End Function
-
     Private Shared Sub Line(table As String, bl As String, agency As String, cur As String, debit As Double, credit As Double, paid As Integer)
         ExecParams("INSERT INTO " & table & " (" & IIf(table = "handlingInbound", "blib_id", "bl_id") & ", charge_code, agencyname, currency, pricedebit, pricecredit, thanhtoan) VALUES (@p0, 'THC', @p1, @p2, @p3, @p4, @p5)", bl, agency, cur, debit, credit, paid)
     End Sub

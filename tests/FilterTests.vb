@@ -11,12 +11,6 @@ Public Class FilterTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
     Private Shared Function Open(Of T As Form)(item As String) As T
         Answer(Sub() MenuItem(Main.MainMenu1.Items, item).PerformClick())
         Return Application.OpenForms.OfType(Of T)().Single()

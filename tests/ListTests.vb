@@ -22,18 +22,6 @@ Public Class ListTests
         ctrFrmMain = mainBefore
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    ''' <summary>Clicks a frmMain menu item and returns the form it opened.</summary>
-    Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
-        Answer(Sub() item.PerformClick())
-        Return Application.OpenForms.OfType(Of T)().Single()
-    End Function
-
     Private Shared Function NewSupplier(f As frmCarrier, name As String, tel As String) As Object
         Answer(Sub() f.smnuAdd.PerformClick())
         f.txtCarrier.Text = name

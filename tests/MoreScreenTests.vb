@@ -104,8 +104,8 @@ Public Class MoreScreenTests
         ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'THC', 1)", item, "T" & u)
         ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, itemid, debitcredit, currency, unitprice, quantity, price, showarrival) VALUES (@p0, @p1, @p2, 'Debit', 'USD', '120', '1', 120, 1)", Guid.NewGuid, ib, item)
         ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, itemid, debitcredit, currency, unitprice, quantity, price, showarrival) VALUES (@p0, @p1, NULL, 'Debit', 'USD', '77', '1', 77, 0)", Guid.NewGuid, ib)
-        For Each open In Application.OpenForms.OfType(Of frmInbound)().ToList
-            open.Close()
+        For Each openForm In Application.OpenForms.OfType(Of frmInbound)().ToList
+            openForm.Close()
         Next
         Dim f = OpenByMenu(Of frmInbound)(Function(m) m.DocumentToolStripMenuItem)
         SelectRow(f.dgdHBL, "REF", "R" & u)
@@ -164,8 +164,8 @@ Public Class MoreScreenTests
                            Guid.NewGuid, inv, CStr(j), "ITEM" & j & " " & u, 1000000 * j, 100000 * j, 1100000 * j)
             Next
         Next
-        For Each open In Application.OpenForms.OfType(Of frmTaxInvoice)().ToList
-            open.Close()
+        For Each openForm In Application.OpenForms.OfType(Of frmTaxInvoice)().ToList
+            openForm.Close()
         Next
         Dim f = OpenByMenu(Of frmTaxInvoice)(Function(m) m.TaxInvoiceToolStripMenuItem)
         Click(f.RefreshToolStripMenuItem)

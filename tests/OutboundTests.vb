@@ -12,34 +12,19 @@ Public Class OutboundTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    Private Shared Function Item(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = Item(i.DropDownItems, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Clicks frmMain's item and gives back the form of type T it opened, new.</summary>
     Private Shared Function Open(Of T As Form)(itemName As String) As T
         For Each old In Application.OpenForms.OfType(Of T)().ToList()
             old.Close()
         Next
-        Answer(Sub() Item(Main.MainMenu1.Items, itemName).PerformClick())
+        Answer(Sub() MenuItem(Main.MainMenu1.Items, itemName).PerformClick())
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
     ''' <summary>Clicks item while each input box it asks is answered with the next of answers.</summary>
     Private Shared Sub Ask(itemName As String, ParamArray answers As String())
         Dim n = 0
-        Answer(Sub() Item(Main.MainMenu1.Items, itemName).PerformClick(),
+        Answer(Sub() MenuItem(Main.MainMenu1.Items, itemName).PerformClick(),
                Function(f)
                    Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
                    If box Is Nothing OrElse n >= answers.Length OrElse Not f.Visible Then Return False

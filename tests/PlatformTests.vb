@@ -12,16 +12,8 @@ Public Class PlatformTests
         Assert.True(Login())
         Dim m As New frmMain
         ctrFrmMain = m : Option_Renamed.StartupPath = CurDir() ' as frmMain_Load does
-        Answer(Sub() Item(m.MainMenu1.Items, name).PerformClick())
+        Answer(Sub() MenuItem(m.MainMenu1.Items, name).PerformClick())
         Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Function Item(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
-        For Each i In items.OfType(Of ToolStripMenuItem)()
-            Dim found = If(i.Name = name, i, Item(i.DropDownItems, name))
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
     End Function
 
     Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)

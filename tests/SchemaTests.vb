@@ -11,28 +11,6 @@ Public Class SchemaTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    ''' <summary>Clicks a menu item and returns the open form of type T.</summary>
-    Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
-        Answer(Sub() item.PerformClick())
-        Return Application.OpenForms.OfType(Of T)().Single()
-    End Function
-
-    ''' <summary>The item of frmMain's menus named name, at any depth.</summary>
-    Private Shared Function MenuItem(name As String, Optional items As ToolStripItemCollection = Nothing) As ToolStripMenuItem
-        For Each i In If(items, Main.MainMenu1.Items).OfType(Of ToolStripMenuItem)()
-            If i.Name = name Then Return i
-            Dim found = MenuItem(name, i.DropDownItems)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
     Private Shared Function Click(button As Object) As String
         Messages.Clear()
@@ -176,7 +154,7 @@ Public Class SchemaTests
     Public Sub ProposalFclIsEditedWithItsFeesAndSavedWithOneLeftBlank()
         Dim u = Unique()
         ExecParams("INSERT INTO Express_Proposal_DTDFCL (proposalno, customerid, [20], [2-billFee20], [2-billFee40], Date, effdate, continued) VALUES (@p0, @p1, '1200', '10', '15', '2026-12-01', '2026-12-01', 1)", "PF" & u, Customer("Shipper " & u))
-        Dim f = Open(Of frmProposalFCL)(MenuItem("frmProposalFCL"))
+        Dim f = Open(Of frmProposalFCL)(MenuItem(Main.MainMenu1.Items, "frmProposalFCL"))
         SelectRow(f.dgdCharge, "ProposalNo", "PF" & u)
         Assert.Equal("", Click(f.smnuEdit))
         Assert.Equal({"10", "15"}, {f.txt2billfee20.Text, f.txt2billfee40.Text})
@@ -190,7 +168,7 @@ Public Class SchemaTests
     Public Sub ProposalLclIsAddedWithItsFeesLeftBlank()
         Dim u = Unique()
         Customer("Shipper " & u)
-        Dim f = Open(Of frmProposalLCL)(MenuItem("frmProposalLCL"))
+        Dim f = Open(Of frmProposalLCL)(MenuItem(Main.MainMenu1.Items, "frmProposalLCL"))
         Click(f.smnuAdd)
         f.txtproposalno.Text = "PL" & u
         Pick(f.cboCustomer, "Shipper " & u)
@@ -204,7 +182,7 @@ Public Class SchemaTests
     Public Sub ProposalOtherIsEditedWithItsFeesAndSavedWithOneLeftBlank()
         Dim u = Unique()
         ExecParams("INSERT INTO Express_Proposal_other (proposalno, customerid, min, [2-billfee], [3-dofee], Date, effdate, continued) VALUES (@p0, @p1, '50', '7', '9', '2026-12-01', '2026-12-01', 1)", "PO" & u, Customer("Shipper " & u))
-        Dim f = Open(Of frmProposalOther)(MenuItem("frmProposalOther"))
+        Dim f = Open(Of frmProposalOther)(MenuItem(Main.MainMenu1.Items, "frmProposalOther"))
         SelectRow(f.dgdCharge, "ProposalNo", "PO" & u)
         Assert.Equal("", Click(f.smnuEdit))
         Assert.Equal({"7", "9"}, {f.txt2billfee.Text, f.txt3dofee.Text})
@@ -218,8 +196,8 @@ Public Class SchemaTests
     Public Sub DebtStatementsTotalTheChargesThatSetOnlyOneOfTheirAmounts()
         For Each screen In {New Object() {Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem, "outbound", GetType(frmCantruCongnoNhapXuat)},
                             New Object() {Main.CôngNợLogisticsToolStripMenuItem, "logistics", GetType(frmCongnoLogistics)},
-                            New Object() {MenuItem("frmCheckpay"), "outbound", GetType(frmCheckpay)}, New Object() {MenuItem("frmCheckPayLog"), "logistics", GetType(frmCheckPayLog)},
-                            New Object() {MenuItem("frmBaocaoDebitCreditStatementLog"), "logistics", GetType(frmBaocaoDebitCreditStatementLog)}}
+                            New Object() {MenuItem(Main.MainMenu1.Items, "frmCheckpay"), "outbound", GetType(frmCheckpay)}, New Object() {MenuItem(Main.MainMenu1.Items, "frmCheckPayLog"), "logistics", GetType(frmCheckPayLog)},
+                            New Object() {MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"), "logistics", GetType(frmBaocaoDebitCreditStatementLog)}}
             Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5)
             ExecParams("INSERT INTO " & screen(1) & " (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, UnitPriceDebit1, Pricetruocthuedebit1, taxpricedebit1, pricedebit1, paycheckdebit1, tigiadebit1) " &
                        "VALUES (@p0, @p1, 'MBL', 'HBL', @p2, 1, @p3, 'TRUCKING', 'USD', 1, 100, 100, 0, 100, 0, 1)", Guid.NewGuid, "REF" & u, day.ToString("MM/dd/yyyy"), Customer("Cus " & u))
@@ -350,7 +328,7 @@ Public Class SchemaTests
     <Fact>
     Public Sub InvoiceInOrOutKeepsTheTaxCodeAsTyped()
         Dim u = Unique()
-        Dim f = Open(Of frmHoadonvaora)(MenuItem("frmHoadonvaora"))
+        Dim f = Open(Of frmHoadonvaora)(MenuItem(Main.MainMenu1.Items, "frmHoadonvaora"))
         Click(f.smnuAdd)
         f.txtkihieuhoadon.Text = "AA/26E" : f.txtsohoadon.Text = "H" & u : f.txttennguoi.Text = "Seller " & u
         f.txtmasothuenguoi.Text = "0301234567" : f.txtdoanhsochuathue.Text = "1000000" : f.txtthuesuat.Text = "10"

@@ -32,8 +32,8 @@ Public Module TestHost
         StartServer()
         ' Each test starts as the program does, with no screen left open by an earlier one.
         Answer(Sub()
-                   For Each open In Application.OpenForms.Cast(Of Form).ToList
-                       open.Close()
+                   For Each openForm In Application.OpenForms.Cast(Of Form).ToList
+                       openForm.Close()
                    Next
                End Sub)
         strServer = "127.0.0.1," & Port
@@ -47,7 +47,7 @@ Public Module TestHost
         If Not f.IsDisposed Then f.Close()
         If LoginSucceeded Then CreateObjects()
         ' The screens size themselves from frmMain, which the program shows maximized.
-        DALNOREL.My.MyProject.Forms.frmMain.Bounds = Screen.PrimaryScreen.WorkingArea
+        Main.Bounds = Screen.PrimaryScreen.WorkingArea
         Return LoginSucceeded
     End Function
 
@@ -87,6 +87,18 @@ Public Module TestHost
     ''' <summary>A short text no earlier test used, to tell a test's own rows apart.</summary>
     Public Function Unique() As String
         Return Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    Friend ReadOnly Property Main As frmMain
+        Get
+            Return DALNOREL.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    ''' <summary>Clicks a menu item and returns the form of type T it opened.</summary>
+    Public Function Open(Of T As Form)(item As ToolStripItem) As T
+        Answer(Sub() item.PerformClick())
+        Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
     ''' <summary>The menu item named name among items and their drop-downs, at any depth.</summary>

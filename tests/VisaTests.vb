@@ -12,12 +12,6 @@ Public Class VisaTests
         Messages.Clear()
     End Sub
 
-    Private Shared ReadOnly Property Main As frmMain
-        Get
-            Return DALNOREL.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
     Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
         Answer(Sub() item.PerformClick())
         Return Application.OpenForms.OfType(Of T)().Last()
