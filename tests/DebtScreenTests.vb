@@ -26,10 +26,6 @@ Public Class DebtScreenTests
         Return id
     End Function
 
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(column).Value.ToString = value).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-    End Sub
-
     <Fact>
     Public Sub StatementDatePickersTakeInputWithOrWithoutFromTo()
         For Each item In {Main.mnuPayment.DropDownItems("frmCheckpay"), Main.mnuPayment.DropDownItems("frmCheckPayLog"), Main.CôngNợLogisticsToolStripMenuItem, Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem}

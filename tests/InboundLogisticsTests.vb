@@ -17,37 +17,13 @@ Public Class InboundLogisticsTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
-    ''' <summary>Selects the grid row whose cell in column holds value, as a user's click does.</summary>
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
-        grid.ClearSelection()
-        grid.CurrentCell = row.Cells(column)
-        row.Selected = True
-    End Sub
-
-    ''' <summary>Presses the viewer's "Print to file" and reads back the file it wrote.</summary>
-    Private Shared Function PrintToFile(form As Form, reportName As String) As String
-        Dim bar = form.Controls.Find("CrystalReportViewer1", True).Single().Controls.OfType(Of ToolStrip)().Single()
-        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
-        IO.File.Delete(file)
-        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
-        Return IO.File.ReadAllText(file)
-    End Function
-
     ''' <summary>Clicks item, which shows the print T modally, and gives back what the print writes to file.</summary>
     Private Shared Function PrintModal(Of T As Form)(item As ToolStripMenuItem, reportName As String) As String
         Dim text As String = Nothing
         Messages.Clear()
         Answer(Sub() item.PerformClick(), Function(f As Form)
                                               If Not TypeOf f Is T Then Return False
-                                              text = PrintToFile(f, reportName)
+                                              text = PrintToFile(f.Controls.Find("CrystalReportViewer1", True).Single(), reportName)
                                               f.Close()
                                               Return True
                                           End Function)
@@ -189,7 +165,7 @@ Public Class InboundLogisticsTests
                    Answer(Sub() d.cmdPrint.PerformClick(), Function(r As Form)
                                                                If r Is d Then Return True
                                                                If Not TypeOf r Is frmReportDEMDET Then Return False
-                                                               text = PrintToFile(r, "ReportDEMDET_new")
+                                                               text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDEMDET_new")
                                                                r.Close()
                                                                Return True
                                                            End Function)

@@ -16,33 +16,6 @@ Public Class ListToolTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    Private Shared Function FindItem(items As ToolStripItemCollection, name As String) As ToolStripItem
-        For Each i As ToolStripItem In items
-            If i.Name = name Then Return i
-            Dim d = TryCast(i, ToolStripDropDownItem)
-            Dim inner = If(d Is Nothing, Nothing, FindItem(d.DropDownItems, name))
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
-    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
-    Private Shared Sub Confirm(button As Object)
-        Answer(Sub() button.PerformClick(), Function(f)
-                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
-                                                If ok Is Nothing Then Return False
-                                                ok.PerformClick()
-                                                Return True
-                                            End Function)
-    End Sub
-
     ''' <summary>Selects the grid row whose cell in column holds value, as a click on its row header does.</summary>
     Private Shared Function SelectRow(grid As DataGridView, column As String, value As String) As DataGridViewRow
         Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)

@@ -11,13 +11,6 @@ Public Class MenuScreenTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    ''' <summary>Clicks button (or menu item) of the open form and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
     ''' <summary>Clicks button, runs onOpen on the modal form of type T it opens, and closes that form; other modal windows are closed.</summary>
     Private Shared Sub OnModal(Of T As Form)(button As Object, onOpen As Action(Of T))
         Dim done = False

@@ -13,40 +13,6 @@ Public Class MoreScreenTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
-    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
-    Private Shared Sub Confirm(button As Object)
-        Answer(Sub() button.PerformClick(), Function(f)
-                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
-                                                If ok Is Nothing Then Return False
-                                                ok.PerformClick()
-                                                Return True
-                                            End Function)
-    End Sub
-
-    ''' <summary>Selects the grid row whose cell in column holds value, as a user's click does.</summary>
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
-        grid.ClearSelection()
-        grid.CurrentCell = row.Cells(column)
-        row.Selected = True
-    End Sub
-
-    ''' <summary>Presses the viewer's "Print to file" and reads back the file it wrote.</summary>
-    Private Shared Function PrintToFile(viewer As Control, reportName As String) As String
-        Dim bar = viewer.Controls.OfType(Of ToolStrip)().Single()
-        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
-        IO.File.Delete(file)
-        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
-        Return IO.File.ReadAllText(file)
-    End Function
-
     <Fact>
     Public Sub CurrencyRateAddedIsTheOneTigiaReturns()
         Dim f = OpenByMenu(Of frmCurrency)(Function(m) m.mnuCurrency)

@@ -16,13 +16,6 @@ Public Class PlatformTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
-        grid.ClearSelection()
-        grid.CurrentCell = row.Cells(column)
-        row.Selected = True
-    End Sub
-
     ''' <summary>Runs action (closing its message boxes, and modal forms but keep) and gives back the files the Excel stand-in says it saved.</summary>
     Private Shared Function Saved(action As Action, Optional keep As Form = Nothing) As List(Of String)
         Dim said As New StringWriter, out = Console.Out

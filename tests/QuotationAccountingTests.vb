@@ -24,23 +24,6 @@ Public Class QuotationAccountingTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
-    ''' <summary>Clicks button and answers each question it asks with OK.</summary>
-    Private Shared Sub Confirm(button As Object)
-        Answer(Sub() button.PerformClick(), Function(f)
-                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
-                                                If ok Is Nothing Then Return False
-                                                ok.PerformClick()
-                                                Return True
-                                            End Function)
-    End Sub
-
     ''' <summary>Search, answered with the filter's "All": the screen lists all its rows.</summary>
     Private Shared Sub SearchAll(item As ToolStripItem)
         Answer(Sub() item.PerformClick(), Function(f)
@@ -48,13 +31,6 @@ Public Class QuotationAccountingTests
                                               CType(f, frmFilter).cmdAll.PerformClick()
                                               Return True
                                           End Function)
-    End Sub
-
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
-        grid.ClearSelection()
-        grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-        row.Selected = True
     End Sub
 
     ''' <summary>The newest file named pattern in folder, written since started.</summary>
@@ -81,15 +57,6 @@ Public Class QuotationAccountingTests
 
     Private Shared Function Lines(q As String, side As String) As Integer
         Return CInt(Scalar("SELECT COUNT(*) FROM outboundfreight WHERE quotationid = '" & q & "' AND debitcredit = '" & side & "'"))
-    End Function
-
-    ''' <summary>Presses the viewer's "Print to file" and reads back the file it wrote.</summary>
-    Private Shared Function PrintToFile(viewer As Control, reportName As String) As String
-        Dim bar = viewer.Controls.OfType(Of ToolStrip)().Single()
-        Dim file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
-        IO.File.Delete(file)
-        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
-        Return IO.File.ReadAllText(file)
     End Function
 
     ''' <summary>Print, shown again on the menu bar, prints the current quotation (quotation joined to customer: salename is the quotation's).</summary>

@@ -11,37 +11,10 @@ Public Class SchemaTests
         Messages.Clear()
     End Sub
 
-    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
-    Private Shared Function Click(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick())
-        Return String.Join("|", Messages)
-    End Function
-
     ''' <summary>Chooses the item of combo whose text starts with text, as a user's pick does.</summary>
     Private Shared Sub Pick(combo As ComboBox, text As String)
         combo.SelectedIndex = combo.Items.Cast(Of Object).ToList.FindIndex(Function(i) combo.GetItemText(i).StartsWith(text))
     End Sub
-
-    ''' <summary>Makes the grid row whose cell in column holds value the current one.</summary>
-    Private Shared Sub SelectRow(grid As DataGridView, column As String, value As String)
-        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
-        grid.ClearSelection()
-        grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-        row.Selected = True
-    End Sub
-
-    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
-    Private Shared Function Confirm(button As Object) As String
-        Messages.Clear()
-        Answer(Sub() button.PerformClick(), Function(f)
-                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
-                                                If ok Is Nothing Then Return False
-                                                ok.PerformClick()
-                                                Return True
-                                            End Function)
-        Return String.Join("|", Messages)
-    End Function
 
     ''' <summary>Brings the tab page that holds control to the front, as a user's click on its tab does.</summary>
     Private Shared Sub ShowTab(control As Control)

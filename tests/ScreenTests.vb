@@ -22,16 +22,6 @@ Public Class ScreenTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    Private Shared Function FindItem(items As ToolStripItemCollection, name As String) As ToolStripItem
-        For Each i As ToolStripItem In items
-            If i.Name = name Then Return i
-            Dim d = TryCast(i, ToolStripDropDownItem)
-            Dim inner = If(d Is Nothing, Nothing, FindItem(d.DropDownItems, name))
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>A customer and a booking of it with its bill of lading, as frmCongno's list joins them.</summary>
     Private Shared Sub AddBooking(u As String)
         Dim customer = Guid.NewGuid.ToString, booking = Guid.NewGuid.ToString

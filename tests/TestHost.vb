@@ -101,6 +101,51 @@ Public Module TestHost
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>Clicks button (or menu item) and gives back the texts of the message boxes it showed.</summary>
+    Public Function Click(button As Object) As String
+        Messages.Clear()
+        Answer(Sub() button.PerformClick())
+        Return String.Join("|", Messages)
+    End Function
+
+    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
+    Public Sub Confirm(button As Object)
+        Answer(Sub() button.PerformClick(), Function(f)
+                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
+                                                If ok Is Nothing Then Return False
+                                                ok.PerformClick()
+                                                Return True
+                                            End Function)
+    End Sub
+
+    ''' <summary>Prints the report that viewer (a CrystalReportViewer) shows to a file and gives back its text.</summary>
+    Public Function PrintToFile(viewer As Control, reportName As String) As String
+        Dim bar = viewer.Controls.OfType(Of ToolStrip)().Single()
+        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, reportName & ".txt")
+        IO.File.Delete(file)
+        bar.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print to file").PerformClick()
+        Return IO.File.ReadAllText(file)
+    End Function
+
+    ''' <summary>The item named name among items and the drop-downs of any of them, at any depth.</summary>
+    Public Function FindItem(items As ToolStripItemCollection, name As String) As ToolStripItem
+        For Each i As ToolStripItem In items
+            If i.Name = name Then Return i
+            Dim d = TryCast(i, ToolStripDropDownItem)
+            Dim inner = If(d Is Nothing, Nothing, FindItem(d.DropDownItems, name))
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Makes the grid row whose cell in column holds value the current and selected one, as a user's click on it does.</summary>
+    Public Sub SelectRow(grid As DataGridView, column As String, value As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+        grid.ClearSelection()
+        grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        row.Selected = True
+    End Sub
+
     ''' <summary>The menu item named name among items and their drop-downs, at any depth.</summary>
     Public Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
         For Each i In items.OfType(Of ToolStripMenuItem)()

@@ -17,16 +17,6 @@ Public Class VisaTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Clicks button, which asks to confirm, and answers OK.</summary>
-    Private Shared Sub Confirm(button As Object)
-        Answer(Sub() button.PerformClick(), Function(f)
-                                                Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")
-                                                If ok Is Nothing Then Return False
-                                                ok.PerformClick()
-                                                Return True
-                                            End Function)
-    End Sub
-
     Private Shared Function Texts(combo As ComboBox) As String()
         Return combo.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray
     End Function
