@@ -121,11 +121,12 @@ Module Module_CSCL
         ExecParams("INSERT INTO [" & historyTable & "] (HistoryId, TableName, KeyField, KeyValue, Data, UserId, UpdateTime) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, GETDATE())", Guid.NewGuid, table, keyField, keyValue, sw.ToString, strUserId)
     End Sub
 
-    ''' <summary>The columns that name a bill rather than describe it: CopyHBL leaves them as they are on the target.</summary>
-    Private ReadOnly BillIdentity As String() = {"ref", "hbl", "hblhawb", "nodebit", "nocredit", "logistics_id"}
+    ''' <summary>The columns that name a bill or hold its state rather than describe it: CopyHBL leaves them as they are on the target.</summary>
+    Private ReadOnly BillIdentity As String() = {"ref", "hbl", "hblhawb", "nodebit", "nocredit", "logistics_id", "closefile", "approve", "editable", "continued", "userupdate", "dateupdate"}
 
     ''' <summary>Copies the bill table.keyField = sourceId onto the bill targetField = targetId: its details, not its
-    ''' identity (its id, REF, HBL/HAWB, debit/credit note numbers). Nothing is copied while either bill is unchosen.</summary>
+    ''' identity (its id, REF, HBL/HAWB, debit/credit note numbers) nor its state (closed, approved, editable, continued,
+    ''' last update). Nothing is copied while either bill is unchosen.</summary>
     Public Sub CopyHBL(ByVal table As String, ByVal keyField As String, ByVal sourceId As String, ByVal targetField As String, ByVal targetId As String)
         If sourceId = "" Or targetId = "" Then Exit Sub
         Dim tb As DataTable = ReadParams("SELECT * FROM " & table & " WHERE " & keyField & " = @p0", sourceId)

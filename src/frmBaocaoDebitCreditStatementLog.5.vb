@@ -1,21 +1,18 @@
 Partial Public Class frmBaocaoDebitCreditStatementLog
 
     ''' <summary>
-    ''' Loads the customer list and syncs the date pickers with the (From...To...) box once, as
-    ''' CheckedChanged does not fire for the initial state.
+    ''' Loads the customer list. The date pickers stay open: the statement filters by their range
+    ''' whether or not (From...To...) is checked.
     ''' </summary>
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        dtpFrom.Enabled = chkFromTo.Checked
-        dtpto.Enabled = chkFromTo.Checked
         QueryAgency()
     End Sub
 
     ''' <summary>
-    ''' The date range is used only while the (From...To...) box is checked.
+    ''' Nothing to do: the query filters by the date range in both modes, so the pickers stay open;
+    ''' the box only chooses between all customers and the one named.
     ''' </summary>
     Private Sub chkFromTo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFromTo.CheckedChanged
-        dtpFrom.Enabled = chkFromTo.Checked
-        dtpto.Enabled = chkFromTo.Checked
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -87,14 +87,16 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
-    Public Sub InboundCopyTakesTheDetailsButNotTheBillsIdentity()
+    Public Sub InboundCopyTakesTheDetailsButNotTheBillsIdentityOrState()
         Dim u = Unique()
-        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, nodebit, continued) VALUES (@p0, @p1, @p2, 'DN2', 1)", Guid.NewGuid, "R2" & u, "T" & u)
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, nodebit, continued, closefile, approve) VALUES (@p0, @p1, @p2, 'DN2', 1, 0, 0)", Guid.NewGuid, "R2" & u, "T" & u)
         Dim f = OpenInbound(u)
+        ExecParams("UPDATE inbound SET closefile = 1, approve = 1 WHERE hbl = @p0", "H" & u)
         Click(f.CopyFromToolStripMenuItem)
         f.cboCopyHBL.Text = "H" & u : f.cboCopyHBLFrom.Text = "T" & u : f.chkbill.Checked = True
         Click(f.cmdOKCopy)
         Assert.Equal("R2" & u & "|T" & u & "|DN2|EVER ACE|M1", Scalar("SELECT ref + '|' + hbl + '|' + nodebit + '|' + vessel + '|' + mbl FROM inbound WHERE hbl = 'T" & u & "'"))
+        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM inbound WHERE hbl = 'T" & u & "' AND (closefile = 1 OR approve = 1)")))
     End Sub
 
     <Fact>

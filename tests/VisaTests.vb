@@ -172,6 +172,20 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub StatementLogForOneClientTakesThePeriodTyped()
+        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 3, 5)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1) VALUES (@p0, @p1, @p2, 1, @p3, 'Trucking', 'VND', 1)", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
+        f.cboagencyname.Text = "Visa client " & u
+        Assert.True(f.dtpFrom.Enabled And f.dtpto.Enabled)
+        f.dtpFrom.Value = day.AddDays(-4) : f.dtpto.Value = day.AddDays(26)
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Equal("R" & u, f.dgData.Rows(0).Cells("fileno").Value)
+        f.Close()
+    End Sub
+
     ''' <summary>List > Client, the client of u chosen.</summary>
     Private Shared Function ClientList(u As String) As frmListCustomer
         Dim f = Open(Of frmListCustomer)(Main.frmClient)
