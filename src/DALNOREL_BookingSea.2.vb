@@ -235,7 +235,7 @@ ErrorHandler:
                 Exit Sub
             End If
         End If
-        If Not UserRightForm.UserRight("frmVeltevannhanvien", "Delete") Then
+        If Not UserRightForm.UserRight("frmDALNOREL_BookingSea", "Delete") Then
             DisplayMessage(True, "Xin lỗi, bạn cần được phân quyền để thực hiện chức năng này.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

@@ -23,7 +23,7 @@ Partial Public Class DALNOREL_BookingSea
             If mIndex >= 0 Then
                 mApprove = .Item("Approve", mIndex).Value
                 mEditable = .Item("Editable", mIndex).Value
-                If mStatus = "Normal" And mApprove = False And mEditable = True And UserRightForm.UserRight("frmVeltevannhanvien", "Edit") Then
+                If mStatus = "Normal" And mApprove = False And mEditable = True And UserRightForm.UserRight("frmDALNOREL_BookingSea", "Edit") Then
                     dgdNhanvien.Height = 430
                     dgdNhanvien.Enabled = False
                     tabUpdate.Visible = True

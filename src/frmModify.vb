@@ -23,6 +23,12 @@ Public Class frmModify
         If Not Allowed() Then Exit Sub
         mTable = txtTable.Text.Trim
         oTable = ReadTable("SELECT * FROM [" & mTable & "]")
+        ' Mono's grid keeps a row begun on its new line (also one that Save committed behind its back) through a new DataSource
+        ' and then takes the table's last row for its new line. It drops that row when it binds again (its BindingContext reset)
+        ' with the new line current; a move there begins a row where none is begun and may stop a line above, hence two.
+        If dgdList.NewRowIndex >= 0 Then dgdList.CurrentCell = dgdList.Rows(dgdList.NewRowIndex).Cells(0)
+        If dgdList.NewRowIndex >= 0 Then dgdList.CurrentCell = dgdList.Rows(dgdList.NewRowIndex).Cells(0)
+        dgdList.BindingContext = Nothing
         dgdList.DataSource = oTable
         InsertAutoNumberToGrid(dgdList)
         Exit Sub

@@ -6,8 +6,8 @@ Imports DALNOREL
 ''' </summary>
 Public Class ListToolTests
     ''' <summary>Clicks the item of frmMain's menus named itemName and gives back the form of type T it opened anew.</summary>
-    Private Shared Function OpenByMenu(Of T As Form)(itemName As String) As T
-        Assert.True(Login())
+    Private Shared Function OpenByMenu(Of T As Form)(itemName As String, Optional user As String = "dbo", Optional password As String = "dalnorel") As T
+        Assert.True(Login(user, password))
         Dim m As New frmMain
         Dim item = FindItem(m.MainMenu1.Items, itemName)
         Assert.NotNull(item)
@@ -99,6 +99,31 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
+    ''' <summary>A user given Edit and Delete on the screen (frmDALNOREL_BookingSea), and on no other, edits and removes a request.</summary>
+    <Fact>
+    Public Sub BookingSeaEditAndDeleteTakeTheUsersRightsOnTheScreen()
+        Assert.True(Login())
+        Dim usr = "bs" & Unique().ToLower
+        ExecParams("EXEC sp_addlogin @p0, @p1", usr, "pw")
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, Discontinued) VALUES (@p0, 'frmDALNOREL_BookingSea', 1, 1, 1, 1, 0)", usr)
+        Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea", usr, "pw")
+        Dim po = "PO" & Unique()
+        Click(f.smnuAdd)
+        f.txtShipper.Text = "HANOI SHOES" : f.txtPONumber.Text = po
+        Click(f.cmdOK)
+        SelectRow(f.dgdNhanvien, "PONUMBER", po)
+        Assert.Equal("", Click(f.smnuEdit))
+        f.txtConsignee.Text = "BREMEN IMPORTS GMBH"
+        Click(f.cmdOK)
+        Assert.Equal("BREMEN IMPORTS GMBH", Scalar("SELECT CONSIGNEE FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po & "'"))
+        SelectRow(f.dgdNhanvien, "PONUMBER", po)
+        Confirm(f.smnuDelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po & "'")))
+        f.Close()
+        Assert.True(Login()) ' back to dbo for the tests after
+    End Sub
+
     ''' <summary>A user who never chose the Display items sees the vessels' columns; Find lists the vessels whose name is like the text.</summary>
     <Fact>
     Public Sub PreVesselListShowsItsColumnsAndFindsByName()
@@ -117,18 +142,38 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
-    ''' <summary>A row typed into the grid's new line, still the current row, is saved by the first Save.</summary>
-    <Fact>
-    Public Sub ModifyTableSavesARowTypedIntoTheNewLine()
+    ''' <summary>Opens Modify Table on Department and saves a row with code typed into the grid's new line, still its current row.</summary>
+    Private Shared Function SaveANewDepartment(code As String) As frmModify
         Dim f = OpenByMenu(Of frmModify)("ModifyTableToolStripMenuItem")
-        Dim u = Unique()
         f.txtTable.Text = "Department"
         Click(f.cmdLoad)
         Dim g = f.dgdList
         g.CurrentCell = g.Rows(g.NewRowIndex).Cells("Code")
-        g.CurrentCell.Value = "D" & u
+        g.CurrentCell.Value = code
         Assert.Contains("Saved: 1 row(s).", Click(f.cmdSave))
-        Assert.Equal(1, ExecParams("DELETE FROM Department WHERE Code = @p0", "D" & u)) ' a department without a name would stand in others' lists
+        Return f
+    End Function
+
+    ''' <summary>A row typed into the grid's new line, still the current row, is saved by the first Save.</summary>
+    <Fact>
+    Public Sub ModifyTableSavesARowTypedIntoTheNewLine()
+        Dim code = "D" & Unique()
+        Dim f = SaveANewDepartment(code)
+        Assert.Equal(1, ExecParams("DELETE FROM Department WHERE Code = @p0", code)) ' a department without a name would stand in others' lists
+        f.Close()
+    End Sub
+
+    ''' <summary>After Save has inserted a row typed into the grid's new line, Load lists the whole table, that row too.</summary>
+    <Fact>
+    Public Sub ModifyTableLoadsTheWholeTableAfterSavingANewRow()
+        Dim code = "D" & Unique()
+        Dim f = SaveANewDepartment(code)
+        Click(f.cmdLoad)
+        Dim listed = f.dgdList.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells("Code").Value)).ToList
+        Dim count = CInt(Scalar("SELECT COUNT(*) FROM Department"))
+        ExecParams("DELETE FROM Department WHERE Code = @p0", code)
+        Assert.Contains(code, listed)
+        Assert.Equal(count, listed.Count)
         f.Close()
     End Sub
 End Class
