@@ -63,7 +63,6 @@ INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightData', N'frmUserRightD
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightForm', N'frmUserRightForm')
 GO
-INSERT INTO FormList (FormId, Name) VALUES (N'frmVeltevannhanvien', N'frmVeltevannhanvien')
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'mnuCustomerService', N'mnuCustomerService')
 GO
@@ -159,7 +158,6 @@ INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecu
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserRightForm', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
-INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmVeltevannhanvien', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'mnuCustomerService', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO

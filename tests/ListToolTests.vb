@@ -142,36 +142,21 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Opens Modify Table on Department and saves a row with code typed into the grid's new line, still its current row.</summary>
-    Private Shared Function SaveANewDepartment(code As String) As frmModify
+    ''' <summary>A row typed into the grid's new line, still the current row, is saved by the first Save; Load then lists the whole table, that row too.</summary>
+    <Fact>
+    Public Sub ModifyTableSavesARowTypedIntoTheNewLineAndLoadsTheWholeTable()
         Dim f = OpenByMenu(Of frmModify)("ModifyTableToolStripMenuItem")
+        Dim code = "D" & Unique()
         f.txtTable.Text = "Department"
         Click(f.cmdLoad)
         Dim g = f.dgdList
         g.CurrentCell = g.Rows(g.NewRowIndex).Cells("Code")
         g.CurrentCell.Value = code
         Assert.Contains("Saved: 1 row(s).", Click(f.cmdSave))
-        Return f
-    End Function
-
-    ''' <summary>A row typed into the grid's new line, still the current row, is saved by the first Save.</summary>
-    <Fact>
-    Public Sub ModifyTableSavesARowTypedIntoTheNewLine()
-        Dim code = "D" & Unique()
-        Dim f = SaveANewDepartment(code)
-        Assert.Equal(1, ExecParams("DELETE FROM Department WHERE Code = @p0", code)) ' a department without a name would stand in others' lists
-        f.Close()
-    End Sub
-
-    ''' <summary>After Save has inserted a row typed into the grid's new line, Load lists the whole table, that row too.</summary>
-    <Fact>
-    Public Sub ModifyTableLoadsTheWholeTableAfterSavingANewRow()
-        Dim code = "D" & Unique()
-        Dim f = SaveANewDepartment(code)
         Click(f.cmdLoad)
         Dim listed = f.dgdList.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells("Code").Value)).ToList
         Dim count = CInt(Scalar("SELECT COUNT(*) FROM Department"))
-        ExecParams("DELETE FROM Department WHERE Code = @p0", code)
+        Assert.Equal(1, ExecParams("DELETE FROM Department WHERE Code = @p0", code)) ' a department without a name would stand in others' lists
         Assert.Contains(code, listed)
         Assert.Equal(count, listed.Count)
         f.Close()
