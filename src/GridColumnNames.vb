@@ -4,8 +4,10 @@ Imports System.Globalization
 Imports System.Windows.Forms
 ''' <summary>
 ''' The forms look grid columns and cells up by name in any letter case ("currency" for the column
-''' Currency), as Windows Forms on .NET allows. Mono's DataGridView compares those names exactly, so
-''' at start the three look-ups are given the column's own spelling first (Lib.Harmony patches them).
+''' Currency), as Windows Forms on .NET allows, where the first column in column order whose name
+''' matches in any case is the one found (Remarks1 before a later remarks1). Mono's DataGridView
+''' compares those names exactly, so at start the three look-ups are given that column's own
+''' spelling first (Lib.Harmony patches them).
 ''' </summary>
 Module GridColumnNames
     Private mPatched As Boolean
@@ -25,7 +27,7 @@ Module GridColumnNames
     End Sub
 
     Private Function Spelled(ByVal columns As DataGridViewColumnCollection, ByVal name As String) As String
-        If name Is Nothing OrElse columns.Contains(name) Then Return name
+        If name Is Nothing Then Return name
         For Each c As DataGridViewColumn In columns
             If String.Compare(c.Name, name, True, CultureInfo.InvariantCulture) = 0 Then Return c.Name
         Next

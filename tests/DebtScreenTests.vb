@@ -48,7 +48,7 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
-    Public Sub CheckPayTickMarksThatChargePaid()
+    Public Sub CheckPayTickMarksThatChargePaidAndShowsItTicked()
         Dim id = Guid.NewGuid.ToString, day = New Date(2200 + New Random().Next(5000), 6, 1)
         ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, CustomerIDDebit2, itemsDebit2, currencyDebit2, QuantityDebit2, pricedebit2, paycheckdebit2) VALUES (@p0, 'R', @p1, @p2, 'THC', 'USD', 1, 100, 0)", id, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString)
         Dim f = Open(Of frmCheckpay)(Main.mnuPayment.DropDownItems("frmCheckpay"))
@@ -61,6 +61,12 @@ Public Class DebtScreenTests
         CType(f.dgData.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
         Raise(f.dgData, "OnCellContentClick", f.dgData.Columns("PayCheckDebit").Index, 0)
         Assert.Equal(True, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
+        ' OK again shows the saved tick ticked, and the first click on it unticks it.
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Equal(Of Object)(True, f.dgData.Rows(0).Cells("PayCheckDebit").FormattedValue)
+        f.dgData.CurrentCell = f.dgData.Rows(0).Cells("PayCheckDebit")
+        Raise(f.dgData, "OnCellContentClick", f.dgData.Columns("PayCheckDebit").Index, 0)
+        Assert.Equal(False, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
     End Sub
 
     <Fact>

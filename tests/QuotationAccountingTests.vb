@@ -172,9 +172,10 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
-    ''' <summary>A rate added on a service's Rate tab is stored where the rate grid and Rate Details read it ([20gp], remarks).</summary>
+    ''' <summary>A rate added on a service's Rate tab is stored where the rate grid and Rate Details read it ([20gp], remarks);
+    ''' its Edit shows and keeps the remarks.</summary>
     <Fact>
-    Public Sub ServiceRateShowsInTheRateGrid()
+    Public Sub ServiceRateShowsInTheRateGridAndEditKeepsItsRemarks()
         Dim s = Service(0)
         Dim f = OpenByMenu(Of frmService)("mnuShippingService")
         SearchAll(f.smnuSearch)
@@ -187,6 +188,12 @@ Public Class QuotationAccountingTests
         Assert.Equal("", Click(f.Button2))
         Assert.Equal("1000", f.dgdrate.Rows(0).Cells("GP20").Value)
         Assert.Equal("first " & U, f.dgdrate.Rows(0).Cells("Remarks1").Value)
+        f.dgdrate.CurrentCell = f.dgdrate.Rows(0).Cells("GP20")
+        Click(f.EditToolStripMenuItem)
+        Assert.Equal("first " & U, f.TextBox1.Text)
+        f.txt20gp.Text = "1250"
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("first " & U, Scalar("SELECT remarks FROM ratedetail WHERE serviceid = '" & s & "' AND [20gp] = '1250'"))
         f.Close()
     End Sub
 

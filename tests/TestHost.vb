@@ -14,6 +14,7 @@ Public Module TestHost
         ' As the program does at start (My.Application's Startup).
         MatchColumnNamesInAnyCase()
         ParseDatePickerTextInAnyFormat()
+        ReadCheckBoxTextAsBoolean()
         Port = CInt(Environment.GetEnvironmentVariable("DALNOREL_SQL_PORT"))
         For i = 1 To 300
             Try
