@@ -24,15 +24,21 @@ Module CheckBoxCellText
         End Try
     End Sub
 
+    ''' <summary>The Boolean that the text the forms write ("True", "False") stands for, Nothing for any other value.</summary>
+    Private Function TextAsBoolean(ByVal value As Object) As Object
+        If TypeOf value Is String AndAlso (value = "True" Or value = "False") Then Return value = "True"
+        Return Nothing
+    End Function
+
     Public Sub FormattedPostfix(ByRef __result As Object)
-        Dim b As Boolean
-        If TypeOf __result Is String AndAlso Boolean.TryParse(__result, b) Then __result = b
+        Dim b As Object = TextAsBoolean(__result)
+        If b IsNot Nothing Then __result = b
     End Sub
 
-    ' A text Value that reads as a Boolean is drawn and toggled as that Boolean; a click's pending tick goes to Mono's own.
+    ' The text "True" or "False" is drawn and toggled as its Boolean; a click's pending tick goes to Mono's own.
     Public Function CurrentPrefix(ByVal __instance As DataGridViewCheckBoxCell, ByVal ___editingCellValueChanged As Boolean, ByRef __result As CheckState) As Boolean
-        Dim b As Boolean
-        If ___editingCellValueChanged OrElse Not TypeOf __instance.Value Is String OrElse Not Boolean.TryParse(__instance.Value, b) Then Return True
+        Dim b As Object = TextAsBoolean(__instance.Value)
+        If ___editingCellValueChanged OrElse b Is Nothing Then Return True
         __result = If(b, CheckState.Checked, CheckState.Unchecked)
         Return False
     End Function
