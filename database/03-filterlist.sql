@@ -2,7 +2,8 @@
 -- preselects the first one in each of its four rows, where a date, yes/no or vessel field would add a condition
 -- of its own: so each form's first Caption is a text or number field. frmFilterBaseMaster lists the rows of
 -- TableId frmListBaseMaster by Sequence. FieldId is the column as the form's list query names it (with its table
--- where the query joins others); FieldType is how the dialogs compare it: C text, N number, D date, B yes/no, V vessel.
+-- where the query joins others; a price that the code keeps as text, as its box shows it, is CAST to the number it
+-- reads, so that it compares as one); FieldType is how the dialogs compare it: C text, N number, D date, B yes/no, V vessel.
 INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmOutbound', 1, N'visa_serviceclient.ref', N'Số tham chiếu (Ref.)', N'C'),
   (N'frmOutbound', 2, N'customer.company', N'Tên công ty (Client)', N'C'),
@@ -25,18 +26,18 @@ GO
 INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmApplyItemstoContract', 1, N'visa_contract.sohopdong', N'Số hợp đồng', N'C'),
   (N'frmApplyItemstoContract', 2, N'visa_charges.tenphi', N'Tên phí', N'C'),
-  (N'frmApplyItemstoContract', 3, N'visa_details_contract_charges.currencyUSD', N'Giá tiền (USD)', N'N'),
-  (N'frmApplyItemstoContract', 4, N'visa_details_contract_charges.currencyVND', N'Giá tiền (VND)', N'N'),
-  (N'frmApplyItemstoContract', 5, N'visa_details_contract_charges.exchange', N'Tỉ giá', N'N'),
+  (N'frmApplyItemstoContract', 3, N'CAST(REPLACE(visa_details_contract_charges.currencyUSD, '','', '''') AS float)', N'Giá tiền (USD)', N'N'),
+  (N'frmApplyItemstoContract', 4, N'CAST(REPLACE(visa_details_contract_charges.currencyVND, '','', '''') AS float)', N'Giá tiền (VND)', N'N'),
+  (N'frmApplyItemstoContract', 5, N'CAST(REPLACE(visa_details_contract_charges.exchange, '','', '''') AS float)', N'Tỉ giá', N'N'),
   (N'frmApplyItemstoContract', 6, N'visa_details_contract_charges.timeForService', N'Thời gian dịch vụ', N'C'),
   (N'frmApplyItemstoContract', 7, N'visa_details_contract_charges.ghichu', N'Ghi chú', N'C')
 GO
 INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmApplyItemstoSupplier', 1, N'customer.company', N'Nhà cung cấp', N'C'),
   (N'frmApplyItemstoSupplier', 2, N'visa_charges.tenphi', N'Tên phí', N'C'),
-  (N'frmApplyItemstoSupplier', 3, N'visa_nhacungcap_charges.currencyUSD', N'Giá tiền (USD)', N'N'),
-  (N'frmApplyItemstoSupplier', 4, N'visa_nhacungcap_charges.currencyVND', N'Giá tiền (VND)', N'N'),
-  (N'frmApplyItemstoSupplier', 5, N'visa_nhacungcap_charges.exchange', N'Tỉ giá', N'N'),
+  (N'frmApplyItemstoSupplier', 3, N'CAST(REPLACE(visa_nhacungcap_charges.currencyUSD, '','', '''') AS float)', N'Giá tiền (USD)', N'N'),
+  (N'frmApplyItemstoSupplier', 4, N'CAST(REPLACE(visa_nhacungcap_charges.currencyVND, '','', '''') AS float)', N'Giá tiền (VND)', N'N'),
+  (N'frmApplyItemstoSupplier', 5, N'CAST(REPLACE(visa_nhacungcap_charges.exchange, '','', '''') AS float)', N'Tỉ giá', N'N'),
   (N'frmApplyItemstoSupplier', 6, N'visa_nhacungcap_charges.timeForService', N'Thời gian dịch vụ', N'C'),
   (N'frmApplyItemstoSupplier', 7, N'visa_nhacungcap_charges.ghichu', N'Ghi chú', N'C')
 GO
@@ -216,8 +217,8 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmLogistics', 6, N'shipper', N'Người gửi', N'C'),
   (N'frmLogistics', 7, N'consignee', N'Người nhận', N'C'),
   (N'frmLogistics', 8, N'notify', N'Người được thông báo', N'C'),
-  (N'frmLogistics', 9, N'nodebit', N'No. Debit', N'N'),
-  (N'frmLogistics', 10, N'nocredit', N'No. Credit', N'N'),
+  (N'frmLogistics', 9, N'nodebit', N'No. Debit', N'C'),
+  (N'frmLogistics', 10, N'nocredit', N'No. Credit', N'C'),
   (N'frmLogistics', 11, N'userupdate', N'User Update', N'C'),
   (N'frmLogistics', 12, N'dateupdate', N'Date Update', N'D')
 GO
@@ -455,7 +456,7 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmGiayUyQuyen', 2, N'so', N'Số', N'C'),
   (N'frmGiayUyQuyen', 3, N'customername', N'Tên khách hàng', N'C'),
   (N'frmGiayUyQuyen', 4, N'diachi', N'Địa chỉ', N'C'),
-  (N'frmGiayUyQuyen', 5, N'masothue', N'Mã số thuế', N'N'),
+  (N'frmGiayUyQuyen', 5, N'masothue', N'Mã số thuế', N'C'),
   (N'frmGiayUyQuyen', 6, N'billno', N'Số không vận đơn chính', N'C'),
   (N'frmGiayUyQuyen', 7, N'billnophu', N'Số không vận đơn phụ', N'C'),
   (N'frmGiayUyQuyen', 8, N'tu', N'Từ', N'C'),
@@ -463,8 +464,8 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmGiayUyQuyen', 10, N'chuyenbay', N'Chuyến bay', N'C'),
   (N'frmGiayUyQuyen', 11, N'ngaychuyenbay', N'Ngày chuyến bay', N'C'),
   (N'frmGiayUyQuyen', 12, N'trongluong', N'Trọng lượng', N'C'),
-  (N'frmGiayUyQuyen', 13, N'weightcharge', N'Trọng lượng tính cước', N'N'),
-  (N'frmGiayUyQuyen', 14, N'sokien', N'Số kiện', N'N'),
+  (N'frmGiayUyQuyen', 13, N'weightcharge', N'Trọng lượng tính cước', N'C'),
+  (N'frmGiayUyQuyen', 14, N'sokien', N'Số kiện', N'C'),
   (N'frmGiayUyQuyen', 15, N'loaihang', N'Loại hàng', N'C'),
   (N'frmGiayUyQuyen', 16, N'hethan', N'Ngày hết hạn', N'C'),
   (N'frmGiayUyQuyen', 17, N'UserId', N'User Update', N'C')
@@ -475,7 +476,7 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmHoadonvaora', 3, N'sohoadon', N'Số hóa đơn', N'C'),
   (N'frmHoadonvaora', 4, N'ngaythangnam', N'Ngày tháng năm', N'C'),
   (N'frmHoadonvaora', 5, N'tennguoi', N'Tên người bán', N'C'),
-  (N'frmHoadonvaora', 6, N'masothuenguoi', N'Mã số thuế người bán', N'N'),
+  (N'frmHoadonvaora', 6, N'masothuenguoi', N'Mã số thuế người bán', N'C'),
   (N'frmHoadonvaora', 7, N'mathang', N'Mặt hàng', N'C'),
   (N'frmHoadonvaora', 8, N'doanhsochuathue', N'Doanh số mua/bán chưa thuế', N'N'),
   (N'frmHoadonvaora', 9, N'thuesuat', N'Thuế suất', N'N'),
@@ -505,7 +506,7 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'DALNOREL_BookingSea', 5, N'SERVICECONTRACTNUMBER', N'Service Contract', N'C'),
   (N'DALNOREL_BookingSea', 6, N'SCACCODE', N'SCAC Code', N'C'),
   (N'DALNOREL_BookingSea', 7, N'VESSELVOY', N'Vessel Voy', N'C'),
-  (N'DALNOREL_BookingSea', 8, N'ETD', N'ETD', N'C'),
+  (N'DALNOREL_BookingSea', 8, N'ETD', N'ETD', N'D'),
   (N'DALNOREL_BookingSea', 9, N'PORTOFLOADING', N'Port Of Loading', N'C'),
   (N'DALNOREL_BookingSea', 10, N'PORTOFDISCHARGE', N'Port Of Discharge', N'C'),
   (N'DALNOREL_BookingSea', 11, N'PLACEOFDELIVERY', N'Place Of Delivery', N'C'),
@@ -517,7 +518,7 @@ INSERT INTO FilterList (TableId, Sequence, FieldId, Caption, FieldType) VALUES
   (N'frmListBaseMaster', 1, N'BillOfLading.BL_NO', N'Bill No.', N'C'),
   (N'frmListBaseMaster', 2, N'BillOfLading.agencyname', N'Agency', N'C'),
   (N'frmListBaseMaster', 3, N'BillOfLading.ServiceContract', N'Service Contract', N'C'),
-  (N'frmListBaseMaster', 4, N'BillOfLading.Load_Date', N'Load Date', N'C'),
+  (N'frmListBaseMaster', 4, N'BillOfLading.Load_Date', N'Load Date', N'D'),
   (N'frmListBaseMaster', 5, N'BillOfLading.creativeDate', N'Creative Date', N'D'),
   (N'frmListBaseMaster', 6, N'BillOfLading.creativeuser', N'Creative User', N'C'),
   (N'frmListBaseMaster', 7, N'BillOfLading.userid', N'User Update', N'C')

@@ -39,13 +39,21 @@ Partial Module Module_CSCL
 
     ''' <summary>Value shown for the item whose ID is id (braces and case ignored), "" when none.</summary>
     Public Function FindIDValue(ByVal combo As Object, ByVal id As String) As String
-        Dim i As Integer = FindItemValueStr(combo, id)
+        Dim i As Integer = FindItemID(combo, id)
         If i < 0 Then Return ""
         Return combo.Items(i).Value
     End Function
 
+    ''' <summary>Index of the item that shows the text value (case ignored), -1 when none.</summary>
+    Public Function FindItemValueStr(ByVal combo As Object, ByVal value As String) As Integer
+        For i As Integer = 0 To combo.Items.Count - 1
+            If String.Compare(combo.Items(i).ToString, value, True) = 0 Then Return i
+        Next
+        Return -1
+    End Function
+
     ''' <summary>Index of the item whose ID is id, -1 when none.</summary>
-    Public Function FindItemValueStr(ByVal combo As Object, ByVal id As String) As Integer
+    Public Function FindItemID(ByVal combo As Object, ByVal id As String) As Integer
         Dim key As String = Trim(id & "").Trim("{"c, "}"c)
         For i As Integer = 0 To combo.Items.Count - 1
             Dim item As Object = combo.Items(i)
@@ -109,7 +117,7 @@ Partial Module Module_CSCL
                 Dim found() As Control = f.Controls.Find(gSCombo, True)
                 If found.Length = 0 Then Exit Sub
                 Dim i As Integer = -1
-                If TypeOf found(0) Is ComboBox Then i = FindItemValueStr(found(0), gSearchID)
+                If TypeOf found(0) Is ComboBox Then i = FindItemID(found(0), gSearchID)
                 If i >= 0 Then
                     CType(found(0), ComboBox).SelectedIndex = i
                     found(0).Text = CType(found(0), ComboBox).Items(i).ToString

@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' <summary>
 ''' Dialog result is left in strQuery. "Cancel" means the user backed out, "" means show all
 ''' records, and a fragment starting with "and " is meant to be appended to an existing WHERE
-''' clause. If OK is pressed with both values blank, strQuery keeps whatever it held before.
+''' clause. If OK is pressed with both values blank, strQuery is "" too.
 ''' </summary>
 Friend Class frmFilterBaseMaster
     Public strQuery As String
@@ -149,6 +149,7 @@ Friend Class frmFilterBaseMaster
             ElseIf txtValue1.Text <> "" Then
                 strQuery = "and " & mQuery2
             Else
+                strQuery = ""
             End If
         End If
         mOldField = dbcField.Text

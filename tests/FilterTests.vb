@@ -18,7 +18,8 @@ Public Class FilterTests
 
     ''' <summary>
     ''' Clicks search, and in the frmFilter it shows chooses field, position (empty: as offered) and value, and
-    ''' OK; a dialog that stays open after that is closed.
+    ''' OK, once the timer's turn is over, so that a message OK shows is answered too; a dialog that stays open
+    ''' after that is closed.
     ''' </summary>
     Private Shared Sub Search(search As Object, field As String, position As String, value As String)
         Dim done = False
@@ -29,7 +30,7 @@ Public Class FilterTests
                                                 d.dbcField.SelectedIndex = d.dbcField.FindStringExact(field)
                                                 If position <> "" Then d.cboPosition.SelectedIndex = d.cboPosition.FindStringExact(position)
                                                 d.txtValue.Text = value
-                                                d.cmdOK.PerformClick()
+                                                d.BeginInvoke(New Action(AddressOf d.cmdOK.PerformClick))
                                                 Return True
                                             End Function)
     End Sub
@@ -38,20 +39,28 @@ Public Class FilterTests
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells(name).Value)).ToList
     End Function
 
+    ''' <summary>
+    ''' Opens the screen of frmMain's item, searches with its control button (see Search) and gives back the
+    ''' cells of column name in its grid then; no message may show.
+    ''' </summary>
+    Private Shared Function Searched(Of T As Form)(item As String, button As Func(Of T, Object), grid As Func(Of T, DataGridView), name As String, field As String, position As String, value As String) As List(Of String)
+        Dim f = Open(Of T)(item)
+        Try
+            Search(button(f), field, position, value)
+            Assert.Empty(Messages)
+            Return Column(grid(f), name)
+        Finally
+            Answer(Sub() f.Close())
+        End Try
+    End Function
+
     <Fact>
     Public Sub InboundSearchListsJustTheBillsWhoseChosenColumnHoldsTheText()
         Dim u = Unique()
         For Each hbl In {"HA" & u, "HB" & u}
             ExecParams("INSERT INTO inbound (blib_id, ref, hbl, mbl, consignee, continued) VALUES (@p0, @p1, @p2, @p3, 'Consignee', 1)", Guid.NewGuid, "R" & hbl, hbl, "M" & u)
         Next
-        Dim f = Open(Of frmInbound)("DocumentToolStripMenuItem")
-        Try
-            Search(f.Button13, "HBL", "", "HB" & u)
-            Assert.Equal({"HB" & u}, Column(f.dgdHBL, "HBL"))
-            Assert.Empty(Messages)
-        Finally
-            Answer(Sub() f.Close())
-        End Try
+        Assert.Equal({"HB" & u}, Searched(Of frmInbound)("DocumentToolStripMenuItem", Function(f) f.Button13, Function(f) f.dgdHBL, "HBL", "HBL", "", "HB" & u))
     End Sub
 
     <Fact>
@@ -121,5 +130,25 @@ Public Class FilterTests
         Finally
             Answer(Sub() f.Close())
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsSearchFindsTheDebitNoteNumberAsTyped()
+        Dim u = Unique()
+        For Each no In {"LDNA" & u, "LDNB" & u}
+            ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, nodebit, continued) VALUES (@p0, @p1, @p2, @p3, 1)", Guid.NewGuid, "R" & no, "H" & no, no)
+        Next
+        Assert.Equal({"HLDNB" & u}, Searched(Of frmLogistics)("DocumentToolStripMenuItem2", Function(f) f.Button13, Function(f) f.dgdHBL, "HBLHAWB", "No. Debit", "=", "LDNB" & u))
+    End Sub
+
+    <Fact>
+    Public Sub ContractItemSearchComparesThePriceKeptAsShownAsANumber()
+        Dim u = Unique()
+        For Each price In {"1500000", "600,000"}
+            ExecParams("INSERT INTO visa_details_contract_charges (currencyUSD, currencyVND, ghichu) VALUES ('', @p0, @p1)", price, price & " " & u)
+        Next
+        Dim listed = Searched(Of frmApplyItemstoContract)("ShipmentFollowDOToolStripMenuItem", Function(f) f.smnuSearch, Function(f) f.dgdterminal, "ghichu", "Giá tiền (VND)", ">", "1000000")
+        Assert.Contains("1500000 " & u, listed)
+        Assert.DoesNotContain("600,000 " & u, listed)
     End Sub
 End Class

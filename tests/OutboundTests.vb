@@ -182,6 +182,35 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub MasterBillListSearchesASecondTimeWithTheFieldsChosenBefore()
+        Dim u = Unique(), shown = ""
+        For Each no In {"MD-" & u, "ME-" & u}
+            ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid.ToString, no)
+        Next
+        Dim f = Open(Of frmListBaseMaster)("mnuListBillOfLadingMasterBase")
+        Dim listed = Function() f.dgdList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("BL_NO").Value.ToString).ToList
+        ' A search on Bill No., then a second one with the value cleared.
+        For Each value In {"MD-" & u, ""}
+            Messages.Clear()
+            Dim done = False
+            Answer(Sub() f.smnuSearch.PerformClick(), Function(d)
+                                                           Dim dlg = TryCast(d, frmFilterBaseMaster)
+                                                           If dlg Is Nothing OrElse done Then Return False
+                                                           done = True
+                                                           shown = dlg.dbcField.Text & "|" & dlg.dbcField1.Text
+                                                           dlg.txtValue.Text = value
+                                                           dlg.BeginInvoke(New Action(AddressOf dlg.cmdOK.PerformClick))
+                                                           Return True
+                                                       End Function)
+            Assert.Empty(Messages)
+            Assert.Contains("MD-" & u, listed())
+            Assert.Equal(value = "", listed().Contains("ME-" & u)) ' ME- only once the value is cleared
+        Next
+        Assert.Equal("Bill No.|Bill No.", shown)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub BillPrintShowsTheBillAskedFor()
         Dim u = Unique()
         ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, 'EURO IMPORTS', 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
