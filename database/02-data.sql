@@ -63,7 +63,6 @@ INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightData', N'frmUserRightD
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'frmUserRightForm', N'frmUserRightForm')
 GO
-GO
 INSERT INTO FormList (FormId, Name) VALUES (N'mnuCustomerService', N'mnuCustomerService')
 GO
 INSERT INTO FormList (FormId, Name) VALUES (N'mnuInbound', N'mnuInbound')
@@ -157,7 +156,6 @@ GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserRightData', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'frmUserRightForm', 1, 1, 1, 1, 1, 1, 1, 0, 1)
-GO
 GO
 INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, URApprove, UrPrint, Discontinued, Editable) VALUES (N'dbo', N'mnuCustomerService', 1, 1, 1, 1, 1, 1, 1, 0, 1)
 GO
