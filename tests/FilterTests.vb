@@ -106,14 +106,7 @@ Public Class FilterTests
         For Each no In {"HA" & u, "HB" & u}
             ExecParams("INSERT INTO visa_contract (contractid, sohopdong) VALUES (@p0, @p1)", Guid.NewGuid, no)
         Next
-        Dim f = Open(Of frmVisaContract)("ChargeDetailsToolStripMenuItem")
-        Try
-            Search(f.smnuSearch, "Số hợp đồng", "", "HB" & u)
-            Assert.Equal({"HB" & u}, Column(f.dgdterminal, "sohopdong"))
-            Assert.Empty(Messages)
-        Finally
-            Answer(Sub() f.Close())
-        End Try
+        Assert.Equal({"HB" & u}, Searched(Of frmVisaContract)("ChargeDetailsToolStripMenuItem", Function(f) f.smnuSearch, Function(f) f.dgdterminal, "sohopdong", "Số hợp đồng", "", "HB" & u))
     End Sub
 
     <Fact>
@@ -122,14 +115,7 @@ Public Class FilterTests
         For Each no In {"NA" & u, "NB" & u}
             ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, continued) VALUES (@p0, @p1, @p2, 'THC', 100, 1)", Guid.NewGuid, "Agent " & no, no)
         Next
-        Dim f = Open(Of frmhandlingInbound)("HandlingFeeToolStripMenuItem1")
-        Try
-            Search(f.smnuSearch, "Agency/Cus/Carrier name", "", "Agent NB" & u)
-            Assert.Equal({"NB" & u}, Column(f.dgdNumber, "so"))
-            Assert.Empty(Messages)
-        Finally
-            Answer(Sub() f.Close())
-        End Try
+        Assert.Equal({"NB" & u}, Searched(Of frmhandlingInbound)("HandlingFeeToolStripMenuItem1", Function(f) f.smnuSearch, Function(f) f.dgdNumber, "so", "Agency/Cus/Carrier name", "", "Agent NB" & u))
     End Sub
 
     <Fact>
