@@ -81,12 +81,13 @@ ErrorHandler:
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         cnnRec.Open()
         adpOffice.Fill(dtsOffice, "Office")
+        cnnRec.Close()
         oTable = dtsOffice.Tables(0)
 
         dgdNhanvien.DataSource = dtsOffice.Tables("Office")
 
         If dgdNhanvien.Enabled = False Then dgdNhanvien.Enabled = True
-        If location > 0 And location <= dgdNhanvien.Rows.Count And dgdNhanvien.Rows.Count > 0 Then
+        If location > 0 And location < dgdNhanvien.Rows.Count And dgdNhanvien.Rows.Count > 0 Then
             dgdNhanvien.Rows(location).Selected = True
             dgdNhanvien.CurrentCell = dgdNhanvien.Rows(location).Cells(1)
         End If
@@ -98,6 +99,7 @@ ErrorHandler:
         InsertAutoNumberToGrid(dgdNhanvien)
         Exit Sub
 ErrorHandler:
+        If Not cnnRec Is Nothing Then cnnRec.Close()
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Error)
     End Sub
 
