@@ -51,13 +51,13 @@ Partial Public Class frmBaocaoloinhuan
                 ' branch.
                 If UCase(cboChinhanh.Text) = "ALL" Then
 
-                    ' The dates are joined into the SQL as text in the current culture, so the
-                    ' server's convert(datetime, ...) has to read that same format. Both bounds
+                    ' The dates are joined into the SQL as yyyyMMdd text, which the server reads
+                    ' the same way whatever its date settings. Both bounds
                     ' are at midnight and BETWEEN is inclusive, so a datereport with a time later
                     ' on the end day falls outside the range.
-                    sqlOutbound = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
-                    sqlInbound = "select DISTINCT REF from inbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
-                    sqlLogistics = "select DISTINCT REF from logistics where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                    sqlOutbound = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
+                    sqlInbound = "select DISTINCT REF from inbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
+                    sqlLogistics = "select DISTINCT REF from logistics where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
                 End If
 
@@ -65,9 +65,9 @@ Partial Public Class frmBaocaoloinhuan
                     ' The branch filter is a substring test on REF: branch text "HN" keeps any REF
                     ' that contains "HN" anywhere. Single quotes are doubled so that a quote typed
                     ' in the box stays inside the string literal.
-                    sqlOutbound = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
-                    sqlInbound = "select DISTINCT REF from inbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
-                    sqlLogistics = "select DISTINCT REF from logistics where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                    sqlOutbound = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                    sqlInbound = "select DISTINCT REF from inbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                    sqlLogistics = "select DISTINCT REF from logistics where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
                 End If
 
                 ' These queries return distinct REF values only. The records behind each REF are
