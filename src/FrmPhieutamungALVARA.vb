@@ -11,6 +11,7 @@ Public Class FrmPhieutamungALVARA
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim xlApp As Excel.Application
+        Dim xlAppn As Object = Nothing
 
         Try
             ' An empty ID returns before Excel is started, so nothing is opened or saved.
@@ -96,10 +97,10 @@ Public Class FrmPhieutamungALVARA
             End If
 
             '------------------Tao ten file-------------------------------------
-            strPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ALVARA\" & "PaymentApproval" & "-" & Now().Second & ".xlsx"
+            strPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ALVARA\" & "PaymentApproval" & "-" & Now().ToString("yyyyMMddHHmmss") & ".xlsx"
 
-            ' 51 is the Excel xlsx workbook format. The file name ends in the current second, 0 to
-            ' 59, so saving at 10:15:07 gives "PaymentApproval-7.xlsx".
+            ' 51 is the Excel xlsx workbook format. The file name ends in the current date and time,
+            ' so saving on 2024-01-02 at 10:15:07 gives "PaymentApproval-20240102101507.xlsx".
             IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ALVARA")
             xlWBk.SaveAs(strPath, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
 
@@ -108,7 +109,7 @@ Public Class FrmPhieutamungALVARA
 
             ' A second Excel instance reopens the file just saved, so the PDF shows exactly what
             ' SaveAs wrote to disk.
-            Dim xlAppn As Object = New Microsoft.Office.Interop.Excel.Application
+            xlAppn = New Microsoft.Office.Interop.Excel.Application
             xlAppn.ScreenUpdating = False
 
             'Bắt đầu in ra PDF các Sheet cần in
@@ -125,8 +126,8 @@ Public Class FrmPhieutamungALVARA
             'File excel này đang mở
             Dim xlWBkn As Microsoft.Office.Interop.Excel.Workbook = xlAppn.Workbooks.Open(strflfile, UpdateLinks:=False, [ReadOnly]:=False)
 
-            ' For "PaymentApproval-7.xlsx", removing "xlsx" leaves "PaymentApproval-7." and
-            ' appending "pdf" gives "PaymentApproval-7.pdf".
+            ' For "PaymentApproval-20240102101507.xlsx", removing "xlsx" leaves
+            ' "PaymentApproval-20240102101507." and appending "pdf" gives "PaymentApproval-20240102101507.pdf".
             xlWBkn.ExportAsFixedFormat(eType, strflfile.Replace("xlsx", "") & "pdf", eQuality, objIncludeDocProps, objIgnorePrintAreas, objFrom, objTo, objOpenAfterPublish)
 
             'sau khi đã in ra PDF rồi thì đóng thằng Excell lại, không lưu cũng được khỏi cần phải có lưu đâu. Quan trọng inRa PDF rồi đóng lại
@@ -143,6 +144,7 @@ Public Class FrmPhieutamungALVARA
             ' The first Excel instance is quit on every exit path, including the early Exit Sub
             ' and errors.
             If xlApp IsNot Nothing Then xlApp.Quit()
+            If xlAppn IsNot Nothing Then xlAppn.Quit()
         End Try
 
 
