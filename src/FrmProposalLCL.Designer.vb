@@ -499,7 +499,7 @@ Partial Class frmProposalLCL
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(33, 13)
         Me.Label11.TabIndex = 139
-        Me.Label11.Text = "CFS :"
+        Me.Label11.Text = "Customs Fee :"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtcustomsfee2
