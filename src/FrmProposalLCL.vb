@@ -153,7 +153,15 @@ ErrorHandler:
         ' COUNT over a column skips rows where Charge_CODE is null.
         rsCheck.Open("select Count(Charge_CODE) as CountNo from Charge", strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
         CodeCharge = rsCheck.Fields("CountNo").Value
+        rsCheck.Close()
     End Function
+    Private Sub CloseRecordset(ByVal rs As ADODB.Recordset)
+        On Error Resume Next
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
+    End Sub
     Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
         On Error GoTo ErrorHandler
         ' Adding needs both Normal mode and the Add right. Either failure shows the same access
@@ -197,6 +205,7 @@ ErrorHandler:
         QueryCharge(, 1, 0)
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
     End Sub
     Public Sub DeleteRow(ByVal index As Integer)
@@ -236,6 +245,7 @@ ErrorHandler:
         blnUpdated = True
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
     End Sub
     Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
@@ -342,8 +352,10 @@ ErrorHandler:
         End If
         InsertAutoNumberToGrid(dgdCharge)
 
+        SqlConn.Dispose()
         Exit Sub
 ErrorHandler:
+        If SqlConn IsNot Nothing Then SqlConn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
     End Sub
     ''' <summary>
@@ -586,6 +598,7 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsRS)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
     End Sub
 
@@ -718,9 +731,9 @@ ErrorHandler:
                 sheetx.Range("j56").Value2 = ds.Tables(0).Rows(0).Item("customsfee").ToString
 
             End If
-            ' The name takes only the current second, for example "ProposalLCL 7.xls" at second 7.
-            ' That allows just 60 distinct names, so a later export can target an existing file.
-            Filename = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalLCL " & Now.Second & ".xls"
+            ' The name takes the current date and time down to the millisecond, so each export
+            ' gets its own file.
+            Filename = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalLCL " & Now.ToString("yyyyMMddHHmmssfff") & ".xls"
             Workbookx.SaveAs(Filename:=Filename, AccessMode:=Excel.XlSaveAsAccessMode.xlShared)
         Catch ex As Exception
             ' Any Excel or database failure ends the export with a message. Excel stays open in

@@ -27,6 +27,12 @@ Namespace ADODB
         adVarWChar = 202
     End Enum
 
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
+    End Enum
+
     Public Enum ObjectStateEnum
         adStateClosed = 0
         adStateOpen = 1

@@ -104,6 +104,30 @@ Namespace ADODB
             If FieldList IsNot Nothing Then SetValues(FieldList, Values)
         End Sub
 
+        ' adEditAdd after AddNew, adEditInProgress after a field of the current row is set, until Update.
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                CheckOpen()
+                If mPos < 0 OrElse mPos >= mTable.Rows.Count Then Return EditModeEnum.adEditNone
+                Select Case mTable.Rows(mPos).RowState
+                    Case DataRowState.Added : Return EditModeEnum.adEditAdd
+                    Case DataRowState.Modified : Return EditModeEnum.adEditInProgress
+                    Case Else : Return EditModeEnum.adEditNone
+                End Select
+            End Get
+        End Property
+
+        ' Drops the current row's pending change: a row begun by AddNew goes, an edited row gets its old values.
+        Public Sub CancelUpdate()
+            Dim row As DataRow = CurrentRow()
+            If row.RowState = DataRowState.Added Then
+                mTable.Rows.Remove(row)
+                If mPos > 0 Then mPos -= 1
+            Else
+                row.RejectChanges()
+            End If
+        End Sub
+
         Public Sub Update(Optional Fields As Object = Nothing, Optional Values As Object = Nothing)
             CurrentRow()
             If Fields IsNot Nothing Then SetValues(Fields, Values)

@@ -25,6 +25,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _fileName = If(filename, "")
         End Sub
 
+        ''' <summary>Lets go of the loaded report; the stand-in keeps no file or print job open for it.</summary>
+        Public Sub Close()
+            _fileName = ""
+        End Sub
+
         Public ReadOnly Property ReportDefinition As ReportDefinition
             Get
                 Return _reportDefinition
