@@ -79,7 +79,7 @@ Err:
         If rs.RecordCount > 0 Then
             rs.MoveFirst()
             If Len(wKey) > 0 Then
-                rs.Find(argField & " LIKE '" & wKey & "%' ")
+                rs.Find(argField & " LIKE '" & Replace(wKey, "'", "''") & "%' ")
                 If rs.EOF And rs.RecordCount > 0 Then
                     FindBetter = FindBetter2(argField, rs, wKey)
                     Exit Function
@@ -214,12 +214,14 @@ Err:
 
             FieldUCase = UCase(rs.Fields(argField).Value)
 
+            j = 0
             For k = 0 To i - 1
-                j = InStr(Right(FieldUCase, Len(FieldUCase) - j), Key2(k))
-                If j <= 0 Then
+                w = InStr(Right(FieldUCase, Len(FieldUCase) - j), Key2(k))
+                If w <= 0 Then
                     Found = False
                     Exit For
                 End If
+                j = j + w
             Next
 
             If Not Found Then
@@ -281,6 +283,7 @@ Err:
         Else
             gDepartment = "."
         End If
+        wRS.Close()
 
         objUserSetting = New UserSetting
         objUserRightForm = New clsUserRightForm
@@ -288,6 +291,9 @@ Err:
         Exit Sub
 Err:
         DisplayMessage(True, Err.Description, "General:CreateObjects")
+        If wRS.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            wRS.Close()
+        End If
     End Sub
 
     Sub DeleteObjects()
