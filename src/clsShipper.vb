@@ -74,7 +74,7 @@ PROC_EXIT:
         If argShipperId = "" Then GoTo PROC_EXIT
 
         rsShipper.MoveFirst()
-        Call rsShipper.Find("CommodityId = '" & Replace(argShipperId, "'", "''") & "' ", , , 0)
+        Call rsShipper.Find("ShipperId = '" & Replace(argShipperId, "'", "''") & "' ", , , 0)
         If rsShipper.EOF = False Then
             ' A null Name returns "", the same as no match.
             If IsDBNull(rsShipper.Fields("Name").Value) = False Then
