@@ -87,7 +87,7 @@ PROC_ERR:
         ' Rows are chosen by the database login through User_Name(), not by argDepartment.
         strSQL = strSQL & "Usr = User_Name() "
 
-        Call rsUserRightData.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+        Call rsUserRightData.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
         Debug.Print(strSQL)
         ' With no rows, the table and its size keep their previous values. On a first load, every
         ' lookup then returns False.
@@ -119,6 +119,7 @@ PROC_ERR:
 
 
 PROC_EXIT:
+        If rsUserRightData.State = ADODB.ObjectStateEnum.adStateOpen Then rsUserRightData.Close()
         Exit Sub
 
 PROC_ERR:
