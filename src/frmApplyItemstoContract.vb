@@ -105,6 +105,7 @@ ErrorHandler:
             SetMenu(True)
             QueryTerminal(mFilter, 1, lngLocation)
             mStatus = "Normal"
+            reText(mStatus)
             ' Reset only in Load, so this stays True for the form's life once any save succeeds.
             blnUpdated = True
         End If
@@ -112,6 +113,10 @@ ErrorHandler:
 ErrorHandler:
         ' no error is expected in this case!
         MsgBox(msgErr(Me, Err.Description, ""))
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
     End Sub
 
     Private Sub frmTerminal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
@@ -387,6 +392,7 @@ ErrorHandler:
         conn.Open()
 
         daTerminalList.Fill(dsTerminalList, "TerminalList")
+        conn.Dispose()
         ' Each query builds a new DataSet; oTable always refers to the table now shown in the
         ' grid.
         oTable = dsTerminalList.Tables(0)
@@ -402,7 +408,7 @@ ErrorHandler:
         If dgdterminal.RowCount = 0 Then
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", vbExclamation)
         End If
-        If location > 0 And location <= dgdterminal.Rows.Count And dgdterminal.Rows.Count > 0 Then
+        If location > 0 And location < dgdterminal.Rows.Count And dgdterminal.Rows.Count > 0 Then
             dgdterminal.Rows(location).Selected = True
             dgdterminal.CurrentCell = dgdterminal.Rows(location).Cells(1)
         End If
@@ -413,6 +419,7 @@ ErrorHandler:
 ErrorHandler:
         ' Error.
         MsgBox(msgErr(Me, Err.Description, ""))
+        If conn IsNot Nothing Then conn.Dispose()
     End Sub
 
     Private Sub SetMenu(ByRef argVisible As Boolean)
@@ -568,13 +575,14 @@ ErrorHandler:
     Private Sub ExportExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportExcelToolStripMenuItem.Click
         Try
             If dgdterminal.RowCount > 0 Then
-                ' The menu is disabled during the export. If the export throws, the catch shows
-                ' the error and the menu stays disabled.
+                ' The menu is disabled during the export. If the export throws, the catch
+                ' enables the menu again and shows the error.
                 SetMenu(False)
                 ExportXls.ExportExecel(Me.dgdterminal, Me)
                 SetMenu(True)
             End If
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
