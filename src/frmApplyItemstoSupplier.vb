@@ -81,12 +81,17 @@ ErrorHandler:
             QueryTerminal(mFilter, 1, nRow)
 
             mStatus = "Normal"
+            reText(mStatus)
             blnUpdated = True
         End If
 
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description))
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
     End Sub
 
     Private Sub frmTerminal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -194,6 +199,10 @@ ErrorHandler:
         QueryTerminal(mFilter, 1, nRow)
         Exit Sub
 ErrorHandler:
+        If rsTerminalList.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            If rsTerminalList.EditMode <> ADODB.EditModeEnum.adEditNone Then rsTerminalList.CancelUpdate()
+            rsTerminalList.Close()
+        End If
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -316,6 +325,7 @@ ErrorHandler:
         Cnn1.Open()
 
         da.Fill(ds, "TerminalList")
+        Cnn1.Close()
         oTable = ds.Tables(0)
         dgdterminal.DataSource = ds.Tables("TerminalList")
         If dgdterminal.Enabled = False Then dgdterminal.Enabled = True
@@ -327,9 +337,13 @@ ErrorHandler:
         ' Row numbers are rewritten after each rebind, because the new data source replaces any
         ' earlier numbering.
         InsertAutoNumberToGrid(dgdterminal)
+        If location > 0 AndAlso location < dgdterminal.RowCount Then
+            dgdterminal.CurrentCell = dgdterminal.Item("company", location)
+        End If
 
         Exit Sub
 ErrorHandler:
+        If Cnn1 IsNot Nothing Then Cnn1.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -464,6 +478,7 @@ ErrorHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            SetMenu(True)
         End Try
     End Sub
 
