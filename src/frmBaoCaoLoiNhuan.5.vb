@@ -23,18 +23,19 @@ Partial Public Class frmBaocaoloinhuan
 
                 Next
                 txttongthu.Text = FormatNumber(dThu.ToString, 0)
-                ' Income is read back from its rounded display text, so 1234.6 income less 200
-                ' expenses gives 1035. If txttongchi is not numeric, CDbl throws and the outer
+                ' Net profit uses the exact income sum, not its rounded display text. If
+                ' txttongchi is not numeric, CDbl throws and the outer
                 ' Catch also skips the row colouring.
-                txtnetProfit.Text = FormatNumber(CDbl(Me.txttongthu.Text) - CDbl(Me.txttongchi.Text), 0)
+                txtnetProfit.Text = FormatNumber(dThu - CDbl(Me.txttongchi.Text), 0)
             Else
                 txttongthu.Text = ""
                 txttongchi.Text = ""
                 txtnetProfit.Text = ""
             End If
-            ' Unlike the sum, this covers every row. A cell holding Nothing throws and leaves the
-            ' remaining rows uncoloured.
+            ' Unlike the sum, this covers every row. A row without a profit figure, such as the
+            ' grid's new-row placeholder, has nothing to colour and is skipped.
             For i = 0 To DataGridView1.Rows.Count - 1
+                If Not IsNumeric(Me.DataGridView1.Item("Column18", i).Value) Then Continue For
                 If CDbl(Me.DataGridView1.Item("Column18", i).Value.ToString) > 0 Then
                     DataGridView1.Rows(i).DefaultCellStyle.ForeColor = Color.Black
                 ElseIf CDbl(Me.DataGridView1.Item("Column18", i).Value.ToString) < 0 Then
@@ -44,7 +45,7 @@ Partial Public Class frmBaocaoloinhuan
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
