@@ -6,9 +6,9 @@ Partial Public Class frmBaocaoDebitCreditStatement
     ''' the credit columns, so each inserted row carries one side.
     ''' </summary>
     Sub sum()
+        Dim rsSum, rs As New ADODB.Recordset
         Try
             Dim rscmd As New ADODB.Command
-            Dim rsSum, rs As New ADODB.Recordset
 
             rscmd.ActiveConnection = Module_CSCL.strconn
             ' Clears this user's earlier rows first, so running the report again does not add to
@@ -208,6 +208,10 @@ Partial Public Class frmBaocaoDebitCreditStatement
 
         Catch ex As Exception
             General.DisplayMessage(True, Err.Description, "", 48)
+            If rs.State <> 0 Then
+                If rs.EditMode <> 0 Then rs.CancelUpdate()
+                rs.Close()
+            End If
         End Try
     End Sub
     ''' <summary>
