@@ -123,10 +123,12 @@ Partial Public Class frmBaocaoDebitCreditStatement
             If DataSet_outboundGrid_debit.Tables(0).Rows.Count > 0 Then
                 For i = 0 To DataSet_outboundGrid_debit.Tables(0).Rows.Count - 1
                     Try
-                        ' Both sums share one Try. A row whose VND value fails CDbl, such as a
-                        ' blank one, still keeps its foreign amount while its VND amount is
-                        ' skipped. A failed foreign value skips both.
+                        ' Each sum has its own Try. A row whose value fails CDbl, such as a
+                        ' blank one, skips only that amount and keeps the other.
                         tongnguyente_outbound = tongnguyente_outbound + CDbl(DataSet_outboundGrid_debit.Tables(0).Rows(i).Item("pricetruocthue").ToString)
+                    Catch ex As Exception
+                    End Try
+                    Try
                         tongVND_outbound = tongVND_outbound + CDbl(DataSet_outboundGrid_debit.Tables(0).Rows(i).Item("pricenotaxvnd").ToString)
                     Catch ex As Exception
 
@@ -188,6 +190,9 @@ Partial Public Class frmBaocaoDebitCreditStatement
                 For i = 0 To DataSet_outboundGrid_credit.Tables(0).Rows.Count - 1
                     Try
                         tongnguyente_inbound = tongnguyente_inbound + CDbl(DataSet_outboundGrid_credit.Tables(0).Rows(i).Item("pricetruocthue").ToString)
+                    Catch ex As Exception
+                    End Try
+                    Try
                         tongVND_inbound = tongVND_inbound + CDbl(DataSet_outboundGrid_credit.Tables(0).Rows(i).Item("pricenotaxvnd").ToString)
                     Catch ex As Exception
 
