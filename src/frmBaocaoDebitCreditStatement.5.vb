@@ -136,8 +136,8 @@ Partial Public Class frmBaocaoDebitCreditStatement
             worksheet.Range("e" & rowtu + 5).value2 = "Từ 61-90"
             worksheet.Range("f" & rowtu + 5).value2 = "Over 90 days"
             ' Both dates are taken at midnight, so the span is a whole number of days and only one
-            ' bucket below can match. A span of 0 or 1 day fills no bucket.
-            If dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate > 1 And dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate < 31 Then
+            ' bucket below can match. A span of 0 days fills no bucket.
+            If dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate >= 1 And dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate < 31 Then
                 worksheet.Range("c" & rowtu + 6).value2 = dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate
             End If
 
@@ -154,9 +154,8 @@ Partial Public Class frmBaocaoDebitCreditStatement
 
             ' save file
             filepath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & _
-                        "SOA " & Now.Second & ".xls"
-            ' Now.Second gives only 60 different file names, so exports made at the same second of
-            ' different minutes get the same name.
+                        "SOA " & Now.ToString("yyyyMMddHHmmss") & ".xls"
+            ' The date and time down to the second give each export its own file name.
             workbook.SaveAs(Filename:=filepath, AccessMode:=Excel.XlSaveAsAccessMode.xlShared)
         Catch ex As Exception
             MsgBox("Không xuất được file excel" & vbCrLf & " Tắt chương trình Excel nếu đang mở và chạy lại chừơng trình ")
