@@ -107,9 +107,13 @@ Partial Public Class frmBaocaoDebitCreditStatement
 
                         ' Adding a String to a Double makes VB parse the text with the current
                         ' culture. A DBNull cell gives "" and a non-numeric cell throws too. The
-                        ' Catch then skips that row, and if this first line throws, the row's
-                        ' pricenotaxvnd is skipped as well.
+                        ' Catch then skips only that amount, and the row's pricenotaxvnd is
+                        ' still added in its own Try.
                         tongsauthue += ds_debit.Tables(0).Rows(i).Item("pricetruocthue").ToString
+                    Catch ex As Exception
+
+                    End Try
+                    Try
                         TongThanhTienTruocThue += ds_debit.Tables(0).Rows(i).Item("pricenotaxvnd").ToString
                     Catch ex As Exception
 
@@ -163,6 +167,10 @@ Partial Public Class frmBaocaoDebitCreditStatement
                 For i = 0 To ds_credit.Tables(0).Rows.Count - 1
                     Try
                         ThanhTienSauThue += ds_credit.Tables(0).Rows(i).Item("pricetruocthue").ToString
+                    Catch ex As Exception
+
+                    End Try
+                    Try
                         ThanhTienTruocThue += ds_credit.Tables(0).Rows(i).Item("pricenotaxvnd").ToString
                     Catch ex As Exception
 
