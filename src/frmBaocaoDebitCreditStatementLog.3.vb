@@ -14,9 +14,9 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
     ''' and no record is removed, so each run adds to what earlier runs left.
     ''' </summary>
     Public Sub inbound()
+        Dim rsData As New ADODB.Recordset
         Try
             Dim rateUSD As Double
-            Dim rsData As New ADODB.Recordset
             Dim strSql, strSql1, strCheck As String
             ' These totals are not locals, so they are reset here to keep sums from a previous run
             ' out of this run's balance.
@@ -62,15 +62,15 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
             End If
 
             If chkFromTo.Checked Then
-                ' dtpto.Value.Date is midnight, so an ETA on the last day matches only when it has
-                ' no time part. Rows come back in ETA order, which fixes the order of every grid
-                ' filled below.
-                strSql = " select * from inbound where  convert(datetime,ETA) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,eta) "
+                ' The end date is passed without a time, so it is midnight, and an ETA on the last
+                ' day matches only when it has no time part. Rows come back in ETA order, which
+                ' fixes the order of every grid filled below.
+                strSql = " select * from inbound where  convert(datetime,ETA) between '" & dtpFrom.Value.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,eta) "
 
             Else
                 ' In agency mode the query is the same. The agency filter is applied per slot
                 ' further down by comparing customer ids.
-                strSql = " select * from inbound where  convert(datetime,ETA) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,eta) "
+                strSql = " select * from inbound where  convert(datetime,ETA) between '" & dtpFrom.Value.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,eta) "
 
             End If
 
@@ -163,7 +163,9 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                 With rsData
                                     .AddNew()
                                     .Fields("id").Value = uniqueidentifier.NewId()
-                                    .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                    If ndataET2.Tables(0).Rows.Count > 0 Then
+                                        .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                    End If
                                     .Fields("ref").Value = ndataIB.Tables(0).Rows(i)("ref").ToString
                                     .Fields("MBL").Value = ndataIB.Tables(0).Rows(i)("mbl").ToString
                                     .Fields("HBL").Value = ndataIB.Tables(0).Rows(i)("hbl").ToString
@@ -199,7 +201,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                     dgData4("billnoIB", number).Value = ndataIB.Tables(0).Rows(i)("mbl").ToString
                                     dgData4("filenoIB", number).Value = ndataIB.Tables(0).Rows(i)("ref").ToString
                                     dgData4("billnophuIB", number).Value = ndataIB.Tables(0).Rows(i)("hbl").ToString
-                                    dgData4("date_of_issueIB", number).Value = ndataIB.Tables(0).Rows(i)("sailingDate").ToString
+                                    dgData4("date_of_issueIB", number).Value = ndataIB.Tables(0).Rows(i)("eta").ToString
                                     dgData4("salenameIB", number).Value = ndataIB.Tables(0).Rows(i)("salecode").ToString
                                     dgData4("debitnoIB", number).Value = ndataIB.Tables(0).Rows(i)("nodebit").ToString
                                     dgData4("CustomerIDdebitIB", number).Value = ndataIB.Tables(0).Rows(i)("CustomerIDdebit" & n).ToString
@@ -240,7 +242,9 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                     With rsData
                                         .AddNew()
                                         .Fields("id").Value = uniqueidentifier.NewId()
-                                        .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                        If ndataET2.Tables(0).Rows.Count > 0 Then
+                                            .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                        End If
                                         .Fields("ref").Value = ndataIB.Tables(0).Rows(i)("ref").ToString
                                         .Fields("MBL").Value = ndataIB.Tables(0).Rows(i)("mbl").ToString
                                         .Fields("HBL").Value = ndataIB.Tables(0).Rows(i)("hbl").ToString
@@ -381,7 +385,9 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                 With rsData
                                     .AddNew()
                                     .Fields("id").Value = uniqueidentifier.NewId()
-                                    .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                    If ndataET2.Tables(0).Rows.Count > 0 Then
+                                        .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                    End If
                                     .Fields("ref").Value = ndataIB.Tables(0).Rows(i)("ref").ToString
                                     .Fields("MBL").Value = ndataIB.Tables(0).Rows(i)("mbl").ToString
                                     .Fields("HBL").Value = ndataIB.Tables(0).Rows(i)("hbl").ToString
@@ -453,7 +459,9 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                     With rsData
                                         .AddNew()
                                         .Fields("id").Value = uniqueidentifier.NewId()
-                                        .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                        If ndataET2.Tables(0).Rows.Count > 0 Then
+                                            .Fields("customer").Value = ndataET2.Tables(0).Rows(0)("company").ToString
+                                        End If
                                         .Fields("ref").Value = ndataIB.Tables(0).Rows(i)("ref").ToString
                                         .Fields("MBL").Value = ndataIB.Tables(0).Rows(i)("mbl").ToString
                                         .Fields("HBL").Value = ndataIB.Tables(0).Rows(i)("hbl").ToString
@@ -529,6 +537,10 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
             ' dalnorel_tamcongno records made before it stay as they are, and the balance boxes
             ' keep their previous text.
             DisplayMessage(True, Err.Description, "", 48)
+            If (rsData.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                If rsData.EditMode = EditModeEnum.adEditAdd Then rsData.CancelUpdate()
+                rsData.Close()
+            End If
         End Try
 
     End Sub
