@@ -63,12 +63,12 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
             ' Customer filtering is not done in SQL. Both branches read every shipment in the
             ' range, and the loops compare each slot's customer id instead.
             If chkFromTo.Checked = True Then
-                ' The dates are concatenated in their default string form, so the server must
-                ' parse the machine's short date format. SAILINGDATE is converted from text. Both
+                ' The dates are written as yyyyMMdd, which the server reads the same under any
+                ' date setting. SAILINGDATE is converted from text. Both
                 ' ends of the range are inclusive at midnight.
-                sSQL = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date & "' and  '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                sSQL = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
             Else
-                sSQL = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date & "' and  '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                sSQL = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
             End If
 
             Dim dtCN As New DataSet
@@ -95,6 +95,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                 dgData.Item("bl_id", row).Value = dt.Tables(0).Rows(i)("blob_id").ToString
                                 ' A failed customer lookup is swallowed, leaving the name cell
                                 ' blank while the charge is still listed.
+                                dtcustomer = New DataSet()
                                 Try
                                     If dt.Tables(0).Rows(i)("CustomerIDdebit" & ii).ToString <> "" Then
                                         sSQL = " select * from customer where customer_id='" & Replace(dt.Tables(0).Rows(i)("CustomerIDdebit" & ii).ToString, "'", "''") & "'"
@@ -130,9 +131,8 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                                 'debit
                                 dgdStatement.Rows.Add(1)
                                 Try
-                                    ' dtcustomer carries over between slots and is only replaced
-                                    ' by a successful lookup. When this slot has no customer id,
-                                    ' the name comes from the last lookup. Before any lookup the
+                                    ' dtcustomer is reset for each slot and only filled by a
+                                    ' successful lookup. When this slot has no customer id the
                                     ' DataSet has no tables, so Tables(0) throws and the catch
                                     ' leaves the cell empty.
                                     If dtcustomer.Tables(0).Rows.Count > 0 Then
@@ -373,6 +373,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                         ' quantity text is non-empty.
                         If dt.Tables(0).Rows(i)("Quantitycredit" & ii).ToString <> "" Then
                             If chkFromTo.Checked = True Then
+                                dtcustomer = New DataSet()
                                 dgData2.Rows.Add(1)
                                 dgData2.Item("bl_id2", row).Value = dt.Tables(0).Rows(i)("blob_id").ToString
                                 Try
@@ -626,7 +627,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                     ' Dates and remarks come from the first temp row with the same ref, mbl and
                     ' hbl. The query has no ORDER BY. Debit rows never set Ngaycredit and credit
                     ' rows never set Ngaydebit, so one of the two date cells can come out empty.
-                    str_ves = "select * from dalnorel_tamcongno where ref='" & Replace(dt_customer.Tables(0).Rows(i)("ref").ToString, "'", "''") & "' and mbl='" & Replace(dt_customer.Tables(0).Rows(i)("mbl").ToString, "'", "''") & "' and hbl='" & Replace(dt_customer.Tables(0).Rows(i)("hbl").ToString, "'", "''") & "' "
+                    str_ves = "select * from dalnorel_tamcongno where ref='" & Replace(dt_customer.Tables(0).Rows(i)("ref").ToString, "'", "''") & "' and mbl='" & Replace(dt_customer.Tables(0).Rows(i)("mbl").ToString, "'", "''") & "' and hbl='" & Replace(dt_customer.Tables(0).Rows(i)("hbl").ToString, "'", "''") & "' and userid='" & Replace(strUserId, "'", "''") & "' "
                     dt_Ves = ReadDataSet(str_ves)
                     If dt_Ves.Tables(0).Rows.Count > 0 Then
                         dgdStatement.Item("datedebit", rowO).Value = dt_Ves.Tables(0).Rows(0)("ngaydebit").ToString
