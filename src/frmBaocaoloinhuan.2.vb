@@ -165,7 +165,7 @@ Partial Public Class frmBaocaoloinhuan
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
