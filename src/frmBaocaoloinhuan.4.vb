@@ -1,6 +1,7 @@
 Imports excel = Microsoft.Office.Interop.Excel
 Imports System.Drawing.Printing
 Imports System.Data.SqlClient
+Imports System.Globalization
 Partial Public Class frmBaocaoloinhuan
     Inherits System.Windows.Forms.Form
 
@@ -32,7 +33,7 @@ Partial Public Class frmBaocaoloinhuan
                 ' to the old one.
                 DataGridView1.Rows.Clear()
                 'new select
-                Dim sselect As String = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                Dim sselect As String = "select DISTINCT REF from outbound where convert(datetime,datereport) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' "
                 ds = ReadDataSet(sselect)
                 dbl_DebitUSD = 0
                 dbl_CreditUSD = 0
@@ -377,9 +378,11 @@ Partial Public Class frmBaocaoloinhuan
 
                 ' The inbound pass uses the same layout as the outbound pass. It reads inbound for
                 ' the header, containerrepair for containers and inboundfreight for charges, all
-                ' keyed by blib_id. Each checked section appends its own row per ref, so with all
-                ' three checked every ref can appear three times.
+                ' keyed by blib_id. Each checked section appends one row per ref taken from its
+                ' own table for the date range.
                 If chkinbound.Checked = True Then
+                    ds = New DataSet
+                    ds.Tables.Add(ReadParams("select DISTINCT REF from inbound where convert(datetime,datereport) between @p0 and @p1", dtpFrom.Value.Date, dtpto.Value.Date))
                     If ds.Tables(0).Rows.Count > 0 Then
                         For i = 0 To ds.Tables(0).Rows.Count - 1
                             tm = tm - 100
@@ -624,6 +627,8 @@ Partial Public Class frmBaocaoloinhuan
                     ' The logistics pass reads logistics for the header, containerlogistics on
                     ' outboundid for containers and logisticsfreight on logisticsid for charges,
                     ' all keyed by blob_id.
+                    ds = New DataSet
+                    ds.Tables.Add(ReadParams("select DISTINCT REF from logistics where convert(datetime,datereport) between @p0 and @p1", dtpFrom.Value.Date, dtpto.Value.Date))
                     If ds.Tables(0).Rows.Count > 0 Then
                         For i = 0 To ds.Tables(0).Rows.Count - 1
                             tm = tm - 100
