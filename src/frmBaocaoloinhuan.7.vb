@@ -158,7 +158,7 @@ Partial Public Class frmBaocaoloinhuan
             ' literal. Empty text matches every row through '%%'.
             Dim _Find As String = Replace(txtfindCus.Text, "'", "''")
             ' The concatenation is aliased as company so the column name matches _Field1.
-            Dim _strSQL As String = "Select customer_id,taxcode + '-' + company as company From customer where continued=1 and company like '%" & _Find & "%' or taxcode like '%" & _Find & "%' order by company "
+            Dim _strSQL As String = "Select customer_id,taxcode + '-' + company as company From customer where continued=1 and (company like '%" & _Find & "%' or taxcode like '%" & _Find & "%') order by company "
             Call loadDataToObject(cbocusdebit, _strSQL, _Field, _Field1)
         Catch ex As Exception
         End Try
