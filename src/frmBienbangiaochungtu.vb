@@ -48,7 +48,7 @@ Public Class frmBienbangiaochungtu
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -102,9 +102,9 @@ Public Class frmBienbangiaochungtu
 
             End If
             Dim filename As String
-            ' Now.Second is 0 to 59, so at most 60 file names exist. For example, a save at
-            ' 10:15:07 and another at 10:16:07 both target Bienbanbangiao_7.xlsx.
-            filename = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Bienbanbangiao_" & Now.Second & ".xlsx"
+            ' The name carries the date and time down to the second, so exports made at
+            ' different times target different files.
+            filename = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Bienbanbangiao_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             ' 51 is Excel's Open XML workbook format, matching the .xlsx name even though the
             ' template is .xls. The template file itself is not overwritten.
             wBook.SaveAs(filename, 51, , , , , XlSaveAsAccessMode.xlExclusive)
@@ -161,7 +161,7 @@ Public Class frmBienbangiaochungtu
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -303,7 +303,7 @@ Public Class frmBienbangiaochungtu
 
             Call InsertAutoNumberToGrid(DataGridView1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
