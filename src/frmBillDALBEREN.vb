@@ -73,6 +73,7 @@ L0:
             oTableCustomerInfo.Clear()
         End If
         oAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        oConn.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -120,6 +121,7 @@ L0:
             oTableBillOfLading.Clear()
         End If
         oAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        oConn.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -162,6 +164,7 @@ L0:
             oTableCargoInfo.Clear()
         End If
         oAdapter.Fill(dsCargoInfo, "BillOfLadingList")
+        oConn.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -191,6 +194,7 @@ L0:
             oTableremarks.Clear()
         End If
         oAdapter.Fill(ds, "remarks")
+        oConn.Close()
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -407,6 +411,8 @@ L0:
                     TotalGross = TotalGross + IIf(oTableCargoInfo.Rows(i)("GrossWeight").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("GrossWeight"), 0)
                     TotalCBM = TotalCBM + IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
                     str = str & oTableCargoInfo.Rows(i)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(i)("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(i)("Seal").ToString
+                    strGrossUnit = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    strCBMUnit = oTableCargoInfo.Rows(i)("measUnit").ToString
                     str = str & "                                                                                                   "
                 Next
                 txtGross = rptDoc.ReportDefinition.ReportObjects("Gross")
@@ -735,8 +741,8 @@ L0:
                 ' Container data comes from numbered columns of row 0 (containerno1 to
                 ' containerno9, with seal, sokien, sokg and sokhoi carrying the same suffix), not
                 ' from separate rows, so at most nine containers print. i counts the slots filled
-                ' so far and supplies both the report object suffix and the column suffix it
-                ' reads.
+                ' so far and supplies the report object suffix; each block reads the columns of its
+                ' own slot.
                 If CStr((oTableCargoInfo.Rows(0)("containerno1").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
                     txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
@@ -759,146 +765,146 @@ L0:
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno2").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno2").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal2").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg2").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg2").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi2").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi2").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien2").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno3").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "     " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno3").ToString())) & "     " & CStr((oTableCargoInfo.Rows(0)("seal3").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg3").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg3").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi3").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi3").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien3").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno4").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno4").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal4").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg4").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg4").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi4").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi4").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien4").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno5").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno5").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal5").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg5").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg5").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi5").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi5").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien5").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno6").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno6").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal6").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg6").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg6").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi6").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi6").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien6").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno7").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno7").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal7").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg7").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg7").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi7").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi7").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien7").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno8").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno8").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal8").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg8").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg8").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi8").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi8").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien8").ToString())
                     i = i + 1
                 End If
                 If CStr((oTableCargoInfo.Rows(0)("containerno9").ToString())) <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno9").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal9").ToString()))
+                    If CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokg9").ToString())) <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg9").ToString())) & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If CStr((oTableCargoInfo.Rows(0)("sokhoi9").ToString())) <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi9").ToString())) & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien9").ToString())
                     i = i + 1
                 End If
                 ' totalp is the sum of sokien over the printed slots with the pkgs unit of row 0.
@@ -921,7 +927,12 @@ L0:
 
             Next
         End If
+        Dim oldDoc As Object = CrystalReportViewer1.ReportSource
         CrystalReportViewer1.ReportSource = rptDoc
+        If TypeOf oldDoc Is ReportDocument Then
+            CType(oldDoc, ReportDocument).Close()
+            CType(oldDoc, ReportDocument).Dispose()
+        End If
         Dim MarginV As Object
         If flag = 1 Then
             MarginV = rptDoc.PrintOptions.PageMargins
@@ -929,6 +940,7 @@ L0:
             MarginV.bottomMargin = gBottomM
             MarginV.leftMargin = gLeftM
             MarginV.rightMargin = gRightM
+            rptDoc.PrintOptions.ApplyPageMargins(CType(MarginV, PageMargins))
         End If
         If frmMain.mnuReportOrientationPortrait.Checked = True Then
             rptDoc.PrintOptions.PaperOrientation = PaperOrientation.Portrait
