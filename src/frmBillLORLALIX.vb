@@ -75,6 +75,7 @@ Err_Renamed:
         ' earlier refresh.
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         objDtAdap.Fill(dsCustomerInfo, "BillOfLadingList")
+        MyConnection.Close()
         ' The DataSet only ever holds the BillOfLadingList table, so Tables(0) is the table just
         ' filled.
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
@@ -133,6 +134,7 @@ Err_Renamed:
         ' one more copy of the row on each refresh.
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
         objDtAdap.Fill(dsBillOfLading, "BillOfLadingList")
+        MyConnection.Close()
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
@@ -188,6 +190,7 @@ Err_Renamed:
         ' refreshed.
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         objDtAdap.Fill(dsCargoInfo, "BillOfLadingList")
+        MyConnection.Close()
 
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
@@ -218,6 +221,7 @@ Err_Renamed:
         ' The remarks get a fresh DataSet on each call, so the Clear above only empties the
         ' previous call's table.
         objDtAdap.Fill(DsInbound, "remarks")
+        MyConnection.Close()
         oTableremarks = DsInbound.Tables(0)
         Cursor = Cursors.Default
         Exit Sub
@@ -793,9 +797,9 @@ Err_Renamed:
 
             If oTableCargoInfo.Rows.Count > 0 Then
                 ' Up to nine fixed container slots are read from row 0 only. countindex starts at
-                ' 1 and rises by one for each slot that is printed. It picks both the report
-                ' objects (containernoN, amountN, grossN, measN) and the columns read inside each
-                ' block.
+                ' 1 and rises by one for each slot that is printed. It picks the report objects
+                ' (containernoN, amountN, grossN, measN); each block reads the columns of its own
+                ' slot.
                 If oTableCargoInfo.Rows(0).Item("containerno1").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
@@ -826,25 +830,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno2").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno2").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal2").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien2").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien2").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg2").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg2").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi2").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi2").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien2").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien2").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -852,25 +856,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno3").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "     " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno3").ToString & "     " & oTableCargoInfo.Rows(0).Item("seal3").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien3").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien3").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg3").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg3").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi3").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi3").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien3").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien3").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -878,25 +882,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno4").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno4").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal4").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien4").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien4").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg4").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg4").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi4").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi4").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien4").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien4").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -904,25 +908,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno5").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno5").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal5").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien5").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien5").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg5").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg5").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi5").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi5").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien5").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien5").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -930,25 +934,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno6").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno6").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal6").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien6").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien6").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg6").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg6").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi6").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi6").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien6").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien6").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -956,25 +960,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno7").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno7").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal7").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien7").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien7").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg7").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg7").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi7").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi7").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien7").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien7").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -982,25 +986,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno8").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno8").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal8").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien8").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien8").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg8").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg8").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi8").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi8").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien8").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien8").ToString)
                     End If
                     countindex = countindex + 1
 
@@ -1008,25 +1012,25 @@ Err_Renamed:
                 If oTableCargoInfo.Rows(0).Item("containerno9").ToString <> "" Then
                     Dim rcontainerno1 As Object
                     rcontainerno1 = myReportDocument.ReportDefinition.ReportObjects("containerno" & countindex)
-                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno" & countindex).ToString & "    " & oTableCargoInfo.Rows(0).Item("seal" & countindex).ToString
+                    rcontainerno1.Text = oTableCargoInfo.Rows(0).Item("containerno9").ToString & "    " & oTableCargoInfo.Rows(0).Item("seal9").ToString
 
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokien9").ToString <> "" Then
                         Dim ramount1 As Object
                         ramount1 = myReportDocument.ReportDefinition.ReportObjects("amount" & countindex)
-                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
+                        ramount1.Text = oTableCargoInfo.Rows(0).Item("sokien9").ToString & " " & oTableCargoInfo.Rows(0).Item("pkgs").ToString
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokg9").ToString <> "" Then
                         Dim rgross1 As Object
                         rgross1 = myReportDocument.ReportDefinition.ReportObjects("gross" & countindex)
-                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg" & countindex).ToString & " KGS"
+                        rgross1.Text = oTableCargoInfo.Rows(0).Item("sokg9").ToString & " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0).Item("sokhoi9").ToString <> "" Then
                         Dim rmeas1 As Object
                         rmeas1 = myReportDocument.ReportDefinition.ReportObjects("meas" & countindex)
-                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi" & countindex).ToString & " CBM"
+                        rmeas1.Text = oTableCargoInfo.Rows(0).Item("sokhoi9").ToString & " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString <> "" Then
-                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien" & countindex).ToString)
+                    If oTableCargoInfo.Rows(0).Item("sokien9").ToString <> "" Then
+                        totalpackages = totalpackages + CDbl(oTableCargoInfo.Rows(0).Item("sokien9").ToString)
                     End If
                     countindex = countindex + 1
                 End If
@@ -1051,7 +1055,12 @@ Err_Renamed:
             Next
         End If
         '--------set report
+        Dim oldReportDocument As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = myReportDocument
+        If Not IsNothing(oldReportDocument) Then
+            oldReportDocument.Close()
+            oldReportDocument.Dispose()
+        End If
         If flag = 1 Then
             'padding
             Dim myPageMargins As Object
@@ -1060,6 +1069,7 @@ Err_Renamed:
             myPageMargins.bottomMargin = gBottomM
             myPageMargins.leftMargin = gLeftM
             myPageMargins.rightMargin = gRightM
+            myReportDocument.PrintOptions.ApplyPageMargins(myPageMargins)
         End If
         'end padding
         'Orientation
