@@ -100,10 +100,12 @@ ErrorHandler:
         adapter.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
+        cnn.Close()
 
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(cnn) Then cnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
@@ -167,10 +169,12 @@ ErrorHandler:
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
         Me.Cursor = Cursors.Default
+        cnn.Close()
 
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(cnn) Then cnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -229,10 +233,12 @@ ErrorHandler:
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
+        cnn.Close()
 
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(cnn) Then cnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -266,10 +272,12 @@ ErrorHandler:
         oTableremarks = ds.Tables(0)
 
         Me.Cursor = Cursors.Default
+        cnn.Close()
 
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(cnn) Then cnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -549,6 +557,9 @@ ErrorHandler:
                     prGross = prGross + IIf(oTableCargoInfo.Rows(i)("GrossWeight").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("GrossWeight"), 0)
 
                     prMeas = prMeas + IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
+
+                    strCurency = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    strCBMunit = oTableCargoInfo.Rows(i)("measUnit").ToString
 
 
                     prStrcontainer = prStrcontainer & oTableCargoInfo.Rows(i)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(i)("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(i)("Seal").ToString
@@ -895,10 +906,9 @@ ErrorHandler:
             prTotal = 0
             Dim pos As Integer
 
-            ' pos counts the container slots already written, and it addresses both the data
-            ' columns and the report objects. It advances only after a filled slot. The data read
-            ' and the report row written therefore match the tested containernoN column only while
-            ' every earlier slot was filled.
+            ' pos counts the container slots already written, and it addresses the report
+            ' objects. It advances only after a filled slot. The data is read from the tested
+            ' containernoN slot's columns and written to report row pos.
             pos = 1
             If oTableCargoInfo.Rows.Count > 0 Then
 
@@ -946,31 +956,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno2").ToString & "    " & oTableCargoInfo.Rows(0)("seal2").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien2").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg2").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg2").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi2").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi2").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien2").ToString
                     End If
                     pos = pos + 1
 
@@ -979,31 +989,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "     " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno3").ToString & "     " & oTableCargoInfo.Rows(0)("seal3").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien3").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg3").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg3").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi3").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi3").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien3").ToString
                     End If
                     pos = pos + 1
 
@@ -1012,31 +1022,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno4").ToString & "    " & oTableCargoInfo.Rows(0)("seal4").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien4").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg4").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg4").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi4").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi4").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien4").ToString
                     End If
                     pos = pos + 1
 
@@ -1045,31 +1055,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno5").ToString & "    " & oTableCargoInfo.Rows(0)("seal5").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien5").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg5").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg5").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi5").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi5").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien5").ToString
                     End If
                     pos = pos + 1
 
@@ -1079,31 +1089,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno6").ToString & "    " & oTableCargoInfo.Rows(0)("seal6").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien6").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg6").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg6").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi6").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi6").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien6").ToString
                     End If
                     pos = pos + 1
 
@@ -1112,31 +1122,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno7").ToString & "    " & oTableCargoInfo.Rows(0)("seal7").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien7").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg7").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg7").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi7").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi7").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien7").ToString
                     End If
                     pos = pos + 1
 
@@ -1145,31 +1155,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno8").ToString & "    " & oTableCargoInfo.Rows(0)("seal8").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien8").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg8").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg8").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi8").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi8").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien8").ToString
                     End If
                     pos = pos + 1
 
@@ -1178,31 +1188,31 @@ ErrorHandler:
 
                     ObjText = rpt.ReportDefinition.ReportObjects("containerno" & pos)
 
-                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno" & pos).ToString & "    " & oTableCargoInfo.Rows(0)("seal" & pos).ToString
+                    ObjText.Text = oTableCargoInfo.Rows(0)("containerno9").ToString & "    " & oTableCargoInfo.Rows(0)("seal9").ToString
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("amount" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien" & pos).ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokien9").ToString & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokg" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg9").ToString <> "" Then
 
                         ObjText = rpt.ReportDefinition.ReportObjects("gross" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg" & pos).ToString & " KGS"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokg9").ToString & " KGS"
 
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi9").ToString <> "" Then
 
 
                         ObjText = rpt.ReportDefinition.ReportObjects("meas" & pos)
-                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi" & pos).ToString & " CBM"
+                        ObjText.Text = oTableCargoInfo.Rows(0)("sokhoi9").ToString & " CBM"
                     End If
 
-                    If oTableCargoInfo.Rows(0)("sokien" & pos).ToString <> "" Then
-                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien" & pos).ToString
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString <> "" Then
+                        prTotal = prTotal + oTableCargoInfo.Rows(0)("sokien9").ToString
                     End If
                     pos = pos + 1
 
@@ -1230,6 +1240,11 @@ ErrorHandler:
         End If
 
 
+        Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        If Not IsNothing(oldRpt) Then
+            oldRpt.Close()
+            oldRpt.Dispose()
+        End If
         CrystalReportViewer1.ReportSource = rpt
 
         If flag = 1 Then
@@ -1241,6 +1256,7 @@ ErrorHandler:
             MarginProperty.bottomMargin = gBottomM
             MarginProperty.leftMargin = gLeftM
             MarginProperty.rightMargin = gRightM
+            rpt.PrintOptions.ApplyPageMargins(CType(MarginProperty, PageMargins))
 
         End If
 
