@@ -51,8 +51,10 @@ Public Class frmBookingWaiting
             dgdContianerOutboundNotify.CurrentCell = dgdContianerOutboundNotify.Rows(location).Cells("BookingNo")
         End If
         Module_CALTEZA.InsertAutoNumberToGrid(dgdContianerOutboundNotify)
+        conn.Close()
         Exit Sub
 err_Renamed:
+        conn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -149,6 +151,7 @@ err_Renamed:
         ShowForm(frmRptSupplyEmptyContainer, 0, Me)
         Exit Sub
 err_Renamed:
+        MsgBox(msgErr(Me, Err.Description))
 
     End Sub
 
@@ -162,13 +165,16 @@ err_Renamed:
             strSQL = "Update ContainerOutboundNotify "
             strSQL = strSQL + " Set Continued=1 , Wait=0 "
             strSQL = strSQL + " Where ContainerOutboundNotifyID=@id"
-            Dim conn As New SqlConnection(strconnDG)
+            Using conn As New SqlConnection(strconnDG)
             conn.Open()
-            Dim cm As New SqlCommand(strSQL, conn)
+            Using cm As New SqlCommand(strSQL, conn)
             cm.CommandType = CommandType.Text
             cm.CommandText = strSQL
             cm.Parameters.AddWithValue("@id", id)
             cm.ExecuteNonQuery()
+            End Using
+            End Using
+            BKNo = dgdContianerOutboundNotify.Item("BookingNo", RowIndex).Value.ToString
         Catch ex As Exception
             General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
