@@ -7,10 +7,11 @@ Partial Public Class frmCantruCongnoNhapXuat
         Dim SQLC, SQL, tentinh, sPayCheck As String
         Dim AmountUSDCreditNT, AmountUSDDebitNT, AmountVNDCreditNT, AmountVNDDebitNT, AmountUSDCreditOB, AmountUSDDebitOB, AmountVNDCreditOB, AmountVNDDebitOB, AmountUSDCreditIB, AmountUSDDebitIB, AmountVNDCreditIB, AmountVNDDebitIB As Double
 
+        ' One recordset is reused for every insert in the method. It is closed after each line
+        ' because an ADO recordset cannot be opened again while it is still open.
+        Dim rsU As New ADODB.Recordset
+
         Try
-            ' One recordset is reused for every insert in the method. It is closed after each line
-            ' because an ADO recordset cannot be opened again while it is still open.
-            Dim rsU As New ADODB.Recordset
 
             ' These form-level totals are zeroed on every run, before the early exit. Values from
             ' a previous run therefore never leak into this one.
@@ -170,17 +171,15 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With rsU
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            ' This reads Rows(0) without the row-count check used
-                                            ' for the grids above. The customer ID must therefore
-                                            ' exist in customer; otherwise the insert raises and
-                                            ' the method stops in the Catch.
-                                            .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                            ' As in the grids above, the customer is left unset
+                                            ' when the customer ID has no row in customer.
+                                            If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
                                             .Fields("vessel").Value = dsBl.Tables(0).Rows(i)("vessel").ToString + "/" + dsBl.Tables(0).Rows(i)("voyage").ToString
                                             .Fields("ngay").Value = dsBl.Tables(0).Rows(i)("sailingDate").ToString
-                                            .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("ItemsCredit" & iOB).ToString
+                                            .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("Itemsdebit" & iOB).ToString
                                             ' ToString turns a DBNull amount into an empty string
                                             ' before it reaches the field.
                                             .Fields("debit").Value = dsBl.Tables(0).Rows(i)("Pricetruocthuedebit" & iOB).ToString
@@ -217,7 +216,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             Me.dgData4.Item("billnoIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                             Me.dgData4.Item("filenoIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                             Me.dgData4.Item("billnophuIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("hbl").ToString
-                                            Me.dgData4.Item("date_of_issueIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("sailingDate").ToString
+                                            Me.dgData4.Item("date_of_issueIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("eta").ToString
                                             Me.dgData4.Item("salenameIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("salecode").ToString
                                             Me.dgData4.Item("debitnoIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("nodebit").ToString
                                             Me.dgData4.Item("CustomerIDdebitIB", rownguyente).Value = dsBl.Tables(0).Rows(i)("CustomerIDdebit" & iOB).ToString
@@ -255,13 +254,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With rsU
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                                If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
                                                 .Fields("vessel").Value = dsBl.Tables(0).Rows(i)("vessel").ToString + "/" + dsBl.Tables(0).Rows(i)("voyage").ToString
                                                 .Fields("ngay").Value = dsBl.Tables(0).Rows(i)("sailingDate").ToString
-                                                .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("ItemsCredit" & iOB).ToString
+                                                .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("Itemsdebit" & iOB).ToString
                                                 .Fields("debit").Value = dsBl.Tables(0).Rows(i)("Pricetruocthuedebit" & iOB).ToString
 
                                                 .Fields("cur").Value = dsBl.Tables(0).Rows(i)("Currencydebit" & iOB).ToString()
@@ -301,12 +300,11 @@ Partial Public Class frmCantruCongnoNhapXuat
                 ' covers only the charge lines, and the "Amount" label and any earlier total are
                 ' never added in.
                 For k As Integer = 0 To (Me.dgData4.Rows.Count - 3)
-                    ' Each price cell holds the text written from the inbound row. CDbl must be
-                    ' able to parse it, because a cell set to an empty string raises. The Catch
-                    ' then ends the method, with the grid left without totals.
-                    If Not IsNothing(Me.dgData4.Item("PricetruocthuedebitIB", k).Value) Then PricetruocthuedebitIB += CDbl(Me.dgData4.Item("PricetruocthuedebitIB", k).Value)
-                    If Not IsNothing(Me.dgData4.Item("taxpricedebitIB", k).Value) Then taxpricedebitIB += CDbl(Me.dgData4.Item("taxpricedebitIB", k).Value)
-                    If Not IsNothing(Me.dgData4.Item("pricedebitIB", k).Value) Then PricedebitIB += CDbl(Me.dgData4.Item("pricedebitIB", k).Value)
+                    ' Each price cell holds the text written from the inbound row. An empty cell,
+                    ' from a null price column, is skipped; any other text must parse with CDbl.
+                    If Not IsNothing(Me.dgData4.Item("PricetruocthuedebitIB", k).Value) AndAlso Me.dgData4.Item("PricetruocthuedebitIB", k).Value.ToString <> "" Then PricetruocthuedebitIB += CDbl(Me.dgData4.Item("PricetruocthuedebitIB", k).Value)
+                    If Not IsNothing(Me.dgData4.Item("taxpricedebitIB", k).Value) AndAlso Me.dgData4.Item("taxpricedebitIB", k).Value.ToString <> "" Then taxpricedebitIB += CDbl(Me.dgData4.Item("taxpricedebitIB", k).Value)
+                    If Not IsNothing(Me.dgData4.Item("pricedebitIB", k).Value) AndAlso Me.dgData4.Item("pricedebitIB", k).Value.ToString <> "" Then PricedebitIB += CDbl(Me.dgData4.Item("pricedebitIB", k).Value)
 
                 Next
                 ' Totals are written as text rounded to 2 places, while the unrounded Double is
@@ -393,13 +391,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With rsU
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                            If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
                                             .Fields("vessel").Value = dsBl.Tables(0).Rows(i)("vessel").ToString + "/" + dsBl.Tables(0).Rows(i)("voyage").ToString
                                             .Fields("ngay").Value = dsBl.Tables(0).Rows(i)("sailingDate").ToString
-                                            .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("ItemsCredit" & iOB).ToString
+                                            .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("Itemsdebit" & iOB).ToString
                                             ' In the table, VND debit amounts are stored in
                                             ' debitvnd rather than debit.
                                             .Fields("debitvnd").Value = dsBl.Tables(0).Rows(i)("Pricetruocthuedebit" & iOB).ToString
@@ -467,13 +465,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With rsU
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                                If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
                                                 .Fields("vessel").Value = dsBl.Tables(0).Rows(i)("vessel").ToString + "/" + dsBl.Tables(0).Rows(i)("voyage").ToString
                                                 .Fields("ngay").Value = dsBl.Tables(0).Rows(i)("sailingDate").ToString
-                                                .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("ItemsCredit" & iOB).ToString
+                                                .Fields("remarks").Value = dsBl.Tables(0).Rows(i)("Itemsdebit" & iOB).ToString
                                                 .Fields("debitvnd").Value = dsBl.Tables(0).Rows(i)("Pricetruocthuedebit" & iOB).ToString
 
                                                 .Fields("cur").Value = dsBl.Tables(0).Rows(i)("Currencydebit" & iOB).ToString()
@@ -502,9 +500,9 @@ Partial Public Class frmCantruCongnoNhapXuat
                 rDebit = Me.dgData5.RowCount - 2
                 Me.dgData5.Item("UnitPriceDebit1IB", rDebit).Value = "Amount"
                 For k As Integer = 0 To (Me.dgData5.Rows.Count - 3)
-                    If Not IsNothing(Me.dgData5.Item("Pricetruocthuedebit1IB", k).Value) Then Pricetruocthuedebit1OB += CDbl(Me.dgData5.Item("Pricetruocthuedebit1IB", k).Value)
-                    If Not IsNothing(Me.dgData5.Item("taxpricedebit1IB", k).Value) Then taxpricedebit1OB += CDbl(Me.dgData5.Item("taxpricedebit1IB", k).Value)
-                    If Not IsNothing(Me.dgData5.Item("pricedebit1IB", k).Value) Then Pricedebit1OB += CDbl(Me.dgData5.Item("pricedebit1IB", k).Value)
+                    If Not IsNothing(Me.dgData5.Item("Pricetruocthuedebit1IB", k).Value) AndAlso Me.dgData5.Item("Pricetruocthuedebit1IB", k).Value.ToString <> "" Then Pricetruocthuedebit1OB += CDbl(Me.dgData5.Item("Pricetruocthuedebit1IB", k).Value)
+                    If Not IsNothing(Me.dgData5.Item("taxpricedebit1IB", k).Value) AndAlso Me.dgData5.Item("taxpricedebit1IB", k).Value.ToString <> "" Then taxpricedebit1OB += CDbl(Me.dgData5.Item("taxpricedebit1IB", k).Value)
+                    If Not IsNothing(Me.dgData5.Item("pricedebit1IB", k).Value) AndAlso Me.dgData5.Item("pricedebit1IB", k).Value.ToString <> "" Then Pricedebit1OB += CDbl(Me.dgData5.Item("pricedebit1IB", k).Value)
                 Next
                 Me.dgData5.Item("Pricetruocthuedebit1IB", rDebit).Value = FormatNumber(Pricetruocthuedebit1OB, 2)
                 Me.dgData5.Item("taxpricedebit1IB", rDebit).Value = FormatNumber(taxpricedebit1OB, 2)
@@ -587,7 +585,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With rsU
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                            If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
@@ -660,7 +658,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With rsU
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                                If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
@@ -693,9 +691,9 @@ Partial Public Class frmCantruCongnoNhapXuat
                 rDebit = Me.dgData6.RowCount - 2
                 Me.dgData6.Item("UnitPricecredit2IB", rDebit).Value = "Amount"
                 For k As Integer = 0 To (Me.dgData6.Rows.Count - 3)
-                    If Not IsNothing(Me.dgData6.Item("Pricetruocthuecredit2IB", k).Value) Then Pricetruocthuecredit2IB += CDbl(Me.dgData6.Item("Pricetruocthuecredit2IB", k).Value)
-                    If Not IsNothing(Me.dgData6.Item("taxpricecredit2IB", k).Value) Then taxpricecredit2IB += CDbl(Me.dgData6.Item("taxpricecredit2IB", k).Value)
-                    If Not IsNothing(Me.dgData6.Item("pricecredit2IB", k).Value) Then Pricecredit2IB += CDbl(Me.dgData6.Item("pricecredit2IB", k).Value)
+                    If Not IsNothing(Me.dgData6.Item("Pricetruocthuecredit2IB", k).Value) AndAlso Me.dgData6.Item("Pricetruocthuecredit2IB", k).Value.ToString <> "" Then Pricetruocthuecredit2IB += CDbl(Me.dgData6.Item("Pricetruocthuecredit2IB", k).Value)
+                    If Not IsNothing(Me.dgData6.Item("taxpricecredit2IB", k).Value) AndAlso Me.dgData6.Item("taxpricecredit2IB", k).Value.ToString <> "" Then taxpricecredit2IB += CDbl(Me.dgData6.Item("taxpricecredit2IB", k).Value)
+                    If Not IsNothing(Me.dgData6.Item("pricecredit2IB", k).Value) AndAlso Me.dgData6.Item("pricecredit2IB", k).Value.ToString <> "" Then Pricecredit2IB += CDbl(Me.dgData6.Item("pricecredit2IB", k).Value)
                 Next
                 Me.dgData6.Item("Pricetruocthuecredit2IB", rDebit).Value = FormatNumber(Pricetruocthuecredit2IB, 2)
                 Me.dgData6.Item("taxpricecredit2IB", rDebit).Value = FormatNumber(taxpricecredit2IB, 2)
@@ -772,7 +770,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With rsU
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                            If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
@@ -843,7 +841,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With rsU
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
+                                                If dscustomer.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = dscustomer.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = dsBl.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = dsBl.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = dsBl.Tables(0).Rows(i)("hbl").ToString
@@ -875,9 +873,9 @@ Partial Public Class frmCantruCongnoNhapXuat
                 rDebit = Me.dgData7.RowCount - 2
                 Me.dgData7.Item("UnitPricecredit3IB", rDebit).Value = "Amount"
                 For k As Integer = 0 To (Me.dgData7.Rows.Count - 3)
-                    If Not IsNothing(Me.dgData7.Item("Pricetruocthuecredit3IB", k).Value) Then Pricetruocthuecredit3IB += CDbl(Me.dgData7.Item("Pricetruocthuecredit3IB", k).Value)
-                    If Not IsNothing(Me.dgData7.Item("taxpricecredit3IB", k).Value) Then taxpricecredit3IB += CDbl(Me.dgData7.Item("taxpricecredit3IB", k).Value)
-                    If Not IsNothing(Me.dgData7.Item("pricecredit3IB", k).Value) Then Pricecredit3IB += CDbl(Me.dgData7.Item("pricecredit3IB", k).Value)
+                    If Not IsNothing(Me.dgData7.Item("Pricetruocthuecredit3IB", k).Value) AndAlso Me.dgData7.Item("Pricetruocthuecredit3IB", k).Value.ToString <> "" Then Pricetruocthuecredit3IB += CDbl(Me.dgData7.Item("Pricetruocthuecredit3IB", k).Value)
+                    If Not IsNothing(Me.dgData7.Item("taxpricecredit3IB", k).Value) AndAlso Me.dgData7.Item("taxpricecredit3IB", k).Value.ToString <> "" Then taxpricecredit3IB += CDbl(Me.dgData7.Item("taxpricecredit3IB", k).Value)
+                    If Not IsNothing(Me.dgData7.Item("pricecredit3IB", k).Value) AndAlso Me.dgData7.Item("pricecredit3IB", k).Value.ToString <> "" Then Pricecredit3IB += CDbl(Me.dgData7.Item("pricecredit3IB", k).Value)
                 Next
                 Me.dgData7.Item("Pricetruocthuecredit3IB", rDebit).Value = FormatNumber(Pricetruocthuecredit3IB, 2)
                 Me.dgData7.Item("taxpricecredit3IB", rDebit).Value = FormatNumber(taxpricecredit3IB, 2)
@@ -900,6 +898,10 @@ Partial Public Class frmCantruCongnoNhapXuat
             ' Any failure ends the whole run at this point. Grid rows and table rows written
             ' before the failure stay as they are, and the net balances are not updated.
             DisplayMessage(True, Err.Description, "", 48)
+            If (rsU.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                If rsU.EditMode <> EditModeEnum.adEditNone Then rsU.CancelUpdate()
+                rsU.Close()
+            End If
         End Try
     End Sub
 
