@@ -11,8 +11,8 @@ Partial Public Class frmCantruCongnoNhapXuat
     ''' are shown. Only charges whose paycheck state matches chkThanhtoan are taken.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim cn2 As New ADODB.RecordsetClass
         Try
-            Dim cn2 As New ADODB.RecordsetClass
             Dim s1 As String
             Dim mycommand As New ADODB.[Command]
             mycommand.ActiveConnection = strconn
@@ -161,11 +161,10 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With cn2
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            ' This reads the first customer match without the row
-                                            ' check used for the grid cells above. Every charged
-                                            ' customer id must therefore exist in customer for the
-                                            ' row to be stored.
-                                            .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                            ' This reads the first customer match, as the grid cells
+                                            ' above do. A charged customer id with no customer row
+                                            ' is stored with no customer.
+                                            If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -243,7 +242,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With cn2
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                                If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -282,17 +281,17 @@ Partial Public Class frmCantruCongnoNhapXuat
                 ' rows 0 to 2, the total row at 3 and the placeholder at 4. RowCount is then 5,
                 ' row is 3, and the loop reads rows 0 to 2.
                 For i As Integer = 0 To dgData.Rows.Count - 3
-                    ' IsNothing skips only cells that were never assigned. Every listed charge row
-                    ' gets a string from ToString, so its price text must parse with CDbl under
-                    ' the current culture. Text that does not parse throws, and the catch ends the
-                    ' whole run.
-                    If Not IsNothing(dgData.Item("Pricetruocthuedebit", i).Value) = True Then
+                    ' IsNothing skips cells that were never assigned, and an empty cell, from a
+                    ' null price column, is skipped too. Any other price text must parse with CDbl
+                    ' under the current culture. Text that does not parse throws, and the catch
+                    ' ends the whole run.
+                    If Not IsNothing(dgData.Item("Pricetruocthuedebit", i).Value) = True AndAlso dgData.Item("Pricetruocthuedebit", i).Value.ToString <> "" Then
                         t1 = t1 + CDbl(dgData.Item("Pricetruocthuedebit", i).Value)
                     End If
-                    If Not IsNothing(dgData.Item("taxpricedebit", i).Value) = True Then
+                    If Not IsNothing(dgData.Item("taxpricedebit", i).Value) = True AndAlso dgData.Item("taxpricedebit", i).Value.ToString <> "" Then
                         t2 = t2 + CDbl(dgData.Item("taxpricedebit", i).Value)
                     End If
-                    If Not IsNothing(dgData.Item("pricedebit", i).Value) = True Then
+                    If Not IsNothing(dgData.Item("pricedebit", i).Value) = True AndAlso dgData.Item("pricedebit", i).Value.ToString <> "" Then
                         t3 = t3 + CDbl(dgData.Item("pricedebit", i).Value)
                     End If
                 Next
@@ -367,7 +366,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With cn2
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                            If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -434,7 +433,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With cn2
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                                If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -468,13 +467,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                 row = dgData1.RowCount - 2
                 dgData1.Item("UnitPriceDebit1", row).Value = "Amount"
                 For i As Integer = 0 To dgData1.Rows.Count - 3
-                    If Not IsNothing(dgData1.Item("Pricetruocthuedebit1", i).Value) = True Then
+                    If Not IsNothing(dgData1.Item("Pricetruocthuedebit1", i).Value) = True AndAlso dgData1.Item("Pricetruocthuedebit1", i).Value.ToString <> "" Then
                         t1 = t1 + CDbl(dgData1.Item("Pricetruocthuedebit1", i).Value)
                     End If
-                    If Not IsNothing(dgData1.Item("taxpricedebit1", i).Value) = True Then
+                    If Not IsNothing(dgData1.Item("taxpricedebit1", i).Value) = True AndAlso dgData1.Item("taxpricedebit1", i).Value.ToString <> "" Then
                         t2 = t2 + CDbl(dgData1.Item("taxpricedebit1", i).Value)
                     End If
-                    If Not IsNothing(dgData1.Item("pricedebit1", i).Value) = True Then
+                    If Not IsNothing(dgData1.Item("pricedebit1", i).Value) = True AndAlso dgData1.Item("pricedebit1", i).Value.ToString <> "" Then
                         t3 = t3 + CDbl(dgData1.Item("pricedebit1", i).Value)
                     End If
                 Next
@@ -548,7 +547,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With cn2
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                            If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -617,7 +616,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With cn2
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                                If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -652,13 +651,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                 row = dgData2.RowCount - 2
                 dgData2.Item("UnitPricecredit2", row).Value = "Amount"
                 For i As Integer = 0 To dgData2.Rows.Count - 3
-                    If Not IsNothing(dgData2.Item("Pricetruocthuecredit2", i).Value) = True Then
+                    If Not IsNothing(dgData2.Item("Pricetruocthuecredit2", i).Value) = True AndAlso dgData2.Item("Pricetruocthuecredit2", i).Value.ToString <> "" Then
                         t1 = t1 + CDbl(dgData2.Item("Pricetruocthuecredit2", i).Value)
                     End If
-                    If Not IsNothing(dgData2.Item("taxpricecredit2", i).Value) = True Then
+                    If Not IsNothing(dgData2.Item("taxpricecredit2", i).Value) = True AndAlso dgData2.Item("taxpricecredit2", i).Value.ToString <> "" Then
                         t2 = t2 + CDbl(dgData2.Item("taxpricecredit2", i).Value)
                     End If
-                    If Not IsNothing(dgData2.Item("pricecredit2", i).Value) = True Then
+                    If Not IsNothing(dgData2.Item("pricecredit2", i).Value) = True AndAlso dgData2.Item("pricecredit2", i).Value.ToString <> "" Then
                         t3 = t3 + CDbl(dgData2.Item("pricecredit2", i).Value)
                     End If
                 Next
@@ -726,7 +725,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                         With cn2
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                            If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -791,7 +790,7 @@ Partial Public Class frmCantruCongnoNhapXuat
                                             With cn2
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
+                                                If afds.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = afds.Tables(0).Rows(0).Item("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(u)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(u)("mblmawb").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(u)("hblhawb").ToString
@@ -824,13 +823,13 @@ Partial Public Class frmCantruCongnoNhapXuat
                 row = dgData3.RowCount - 2
                 dgData3.Item("UnitPricecredit3", row).Value = "Amount"
                 For i As Integer = 0 To dgData3.Rows.Count - 3
-                    If Not IsNothing(dgData3.Item("Pricetruocthuecredit3", i).Value) = True Then
+                    If Not IsNothing(dgData3.Item("Pricetruocthuecredit3", i).Value) = True AndAlso dgData3.Item("Pricetruocthuecredit3", i).Value.ToString <> "" Then
                         t1 = t1 + CDbl(dgData3.Item("Pricetruocthuecredit3", i).Value)
                     End If
-                    If Not IsNothing(dgData3.Item("taxpricecredit3", i).Value) = True Then
+                    If Not IsNothing(dgData3.Item("taxpricecredit3", i).Value) = True AndAlso dgData3.Item("taxpricecredit3", i).Value.ToString <> "" Then
                         t2 = t2 + CDbl(dgData3.Item("taxpricecredit3", i).Value)
                     End If
-                    If Not IsNothing(dgData3.Item("pricecredit3", i).Value) = True Then
+                    If Not IsNothing(dgData3.Item("pricecredit3", i).Value) = True AndAlso dgData3.Item("pricecredit3", i).Value.ToString <> "" Then
                         t3 = t3 + CDbl(dgData3.Item("pricecredit3", i).Value)
                     End If
                 Next
@@ -872,10 +871,10 @@ Partial Public Class frmCantruCongnoNhapXuat
                     dgdStatement.Item("remarks", i1).Value = dsbctong.Tables(0).Rows(v)("remarks").ToString
                     ' Values are formatted to two decimals for display only; the table keeps the
                     ' text as stored.
-                    dgdStatement.Item("debit", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("debit").ToString, 2)
-                    dgdStatement.Item("debitvnd", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("debitvnd").ToString, 2)
-                    dgdStatement.Item("credit", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("credit").ToString, 2)
-                    dgdStatement.Item("creditvnd", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("creditvnd").ToString, 2)
+                    If dsbctong.Tables(0).Rows(v)("debit").ToString <> "" Then dgdStatement.Item("debit", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("debit").ToString, 2)
+                    If dsbctong.Tables(0).Rows(v)("debitvnd").ToString <> "" Then dgdStatement.Item("debitvnd", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("debitvnd").ToString, 2)
+                    If dsbctong.Tables(0).Rows(v)("credit").ToString <> "" Then dgdStatement.Item("credit", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("credit").ToString, 2)
+                    If dsbctong.Tables(0).Rows(v)("creditvnd").ToString <> "" Then dgdStatement.Item("creditvnd", i1).Value = FormatNumber(dsbctong.Tables(0).Rows(v)("creditvnd").ToString, 2)
                     dgdStatement.Item("Curr", i1).Value = dsbctong.Tables(0).Rows(v)("cur").ToString
                     i1 = i1 + 1
                 Next
@@ -895,10 +894,10 @@ Partial Public Class frmCantruCongnoNhapXuat
                 For w = 0 To sumi.Tables(0).Rows.Count - 1
                     dgdTotal.Rows.Add(1)
                     dgdTotal.Item("customer_", k1).Value = sumi.Tables(0).Rows(w)("customer").ToString
-                    dgdTotal.Item("debit_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("debit").ToString, 2)
-                    dgdTotal.Item("debitvnd_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("debitvnd").ToString, 2)
-                    dgdTotal.Item("credit_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("credit").ToString, 2)
-                    dgdTotal.Item("creditvnd_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("creditvnd").ToString, 2)
+                    If sumi.Tables(0).Rows(w)("debit").ToString <> "" Then dgdTotal.Item("debit_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("debit").ToString, 2)
+                    If sumi.Tables(0).Rows(w)("debitvnd").ToString <> "" Then dgdTotal.Item("debitvnd_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("debitvnd").ToString, 2)
+                    If sumi.Tables(0).Rows(w)("credit").ToString <> "" Then dgdTotal.Item("credit_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("credit").ToString, 2)
+                    If sumi.Tables(0).Rows(w)("creditvnd").ToString <> "" Then dgdTotal.Item("creditvnd_", k1).Value = FormatNumber(sumi.Tables(0).Rows(w)("creditvnd").ToString, 2)
                     k1 = k1 + 1
                 Next
             End If
@@ -949,6 +948,10 @@ Partial Public Class frmCantruCongnoNhapXuat
             ' Any failure ends the run here with the grids partly filled. Rows already stored stay
             ' in dalnorel_tamcongno until the next click deletes them at 18.
             DisplayMessage(True, Err.Description, "", 48)
+            If cn2.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                If cn2.EditMode <> ADODB.EditModeEnum.adEditNone Then cn2.CancelUpdate()
+                cn2.Close()
+            End If
         End Try
     End Sub
 
