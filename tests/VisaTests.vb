@@ -186,6 +186,25 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub StatementVndTotalsKeepLinesWithNoForeignAmount()
+        Dim u = Unique(), job = NewJob(u)
+        Dim cus = Scalar("SELECT clientid FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'")
+        For Each l In {New Object() {"Debit", 500000}, New Object() {"Credit", 200000}}
+            ExecParams("INSERT INTO visa_debitcredit (debitcreditid, ServiceClientID, clientid, debitcredit, currency, pricenotaxvnd, taxprice, pricethue, price, ngayphatsinhphi) VALUES (@p0, @p1, @p2, @p3, 'VND', @p4, 0, 0, @p4, '05-Mar-2024')", Guid.NewGuid, job, cus, l(0), l(1))
+        Next
+        Dim f = Open(Of frmBaocaoDebitCreditStatement)(MenuItem(Main.MainMenu1.Items, "DebitCreditStatementToolStripMenuItem"))
+        f.cboagencyname.Text = "Visa client " & u : f.chkall.Checked = True
+        f.dtpFrom.Value = New Date(2024, 3, 1) : f.dtpto.Value = New Date(2024, 3, 31)
+        f.txtrefout.Text = "R" & u
+        For Each find In {f.Button2, f.Button1}
+            f.txttongVNDoutDebit.Text = "" : f.txttongvndoutcredit.Text = ""
+            Answer(Sub() find.PerformClick())
+            Assert.Equal({"500,000", "200,000"}, {f.txttongVNDoutDebit.Text, f.txttongvndoutcredit.Text})
+        Next
+        f.Close()
+    End Sub
+
     ''' <summary>List > Client, the client of u chosen.</summary>
     Private Shared Function ClientList(u As String) As frmListCustomer
         Dim f = Open(Of frmListCustomer)(Main.frmClient)
