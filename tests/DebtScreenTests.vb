@@ -48,6 +48,22 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub CantruTakesChargesWithNoPriceOrNoCustomerRowAndStoresTheDebitItem()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 9, 14), cus = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued, CustomerIDDebit1, itemsDebit1, currencyDebit1, QuantityDebit1, paycheckdebit1) VALUES (@p0, @p1, @p2, 1, @p3, 'NOPRICE', 'USD', 1, 0)", Guid.NewGuid.ToString, "RO" & u, day.ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO inbound (blib_id, ref, eta, continued, CustomerIDDebit1, Itemsdebit1, Itemscredit1, currencyDebit1, QuantityDebit1, paycheckdebit1, CustomerIDDebit2, Itemsdebit2, currencyDebit2, QuantityDebit2, Pricetruocthuedebit2, pricedebit2, paycheckdebit2) " &
+                   "VALUES (@p0, @p1, @p2, 1, @p3, 'NOPRICE', 'CREDIT ITEM', 'USD', 1, 0, @p4, 'D/O', 'USD', 1, 75, 75, 0)", Guid.NewGuid.ToString, "RI" & u, day.ToString("MM/dd/yyyy"), cus, Guid.NewGuid.ToString)
+        Dim f = Open(Of frmCantruCongnoNhapXuat)(Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem)
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("75.00", f.TXTSUMUSD.Text)
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM dalnorel_tamcongno WHERE ref = 'RI" & u & "' AND remarks IN ('NOPRICE', 'D/O')")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CheckPayTickMarksThatChargePaidAndShowsItTicked()
         Dim id = Guid.NewGuid.ToString, day = New Date(2200 + New Random().Next(5000), 6, 1)
         ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, CustomerIDDebit2, itemsDebit2, currencyDebit2, QuantityDebit2, pricedebit2, paycheckdebit2) VALUES (@p0, 'R', @p1, @p2, 'THC', 'USD', 1, 100, 0)", id, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString)

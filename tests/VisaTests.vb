@@ -205,6 +205,22 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub StatementLogKeepsAChargeWithNoCustomerApartAndReadsOnlyTheUsersOwnRows()
+        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 7, 9)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1, ngaydebit1, Itemsdebit2, currencyDebit2, QuantityDebit2, Pricetruocthuedebit2, tigiadebit2, ngaydebit2) " &
+                   "VALUES (@p0, @p1, 'M', 'H', @p2, 1, @p3, 'Trucking', 'USD', 1, 100, 1, 'D1', 'Unassigned', 'USD', 1, 7, 1, 'D1')", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO dalnorel_tamcongno (ref, mbl, hbl, ngay, ngaydebit, userid, baocao) VALUES (@p0, 'M', 'H', @p1, 'OTHER USER', 'someone', 'N')", "R" & u, day.ToString("MM/dd/yyyy"))
+        Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal({"|7.00", "Visa client " & u & "|100.00"}, f.dgdTotal.Rows.Cast(Of DataGridViewRow).Where(Function(r) System.Convert.ToString(r.Cells("ref_").Value) = "R" & u).Select(Function(r) r.Cells("customer_").Value.ToString & "|" & r.Cells("debit_").Value.ToString).ToArray)
+        Assert.Equal("D1", f.dgdStatement.Rows(0).Cells("datedebit").Value)
+        f.Close()
+    End Sub
+
     ''' <summary>List > Client, the client of u chosen.</summary>
     Private Shared Function ClientList(u As String) As frmListCustomer
         Dim f = Open(Of frmListCustomer)(Main.frmClient)
