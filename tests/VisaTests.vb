@@ -221,6 +221,52 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    ''' <summary>Processing > Report > Lợi nhuận, 1.Search from first to last (section: the pass to run); the refs it lists.</summary>
+    Private Shared Function ProfitRefs(first As Date, last As Date, Optional section As String = "chkoutbound") As String()
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        CType(f.Controls(section), RadioButton).Checked = True
+        f.dtpFrom.Value = first : f.dtpto.Value = last
+        Assert.Equal("", Click(f.Button1))
+        ProfitRefs = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells("Column2").Value)).ToArray
+        f.Close()
+    End Function
+
+    <Fact>
+    Public Sub ProfitReportTakesThePeriodOnADayFirstClient()
+        Dim u = Unique(), y = 2100 + New Random().Next(5000), culture = Threading.Thread.CurrentThread.CurrentCulture
+        For Each d In {New Date(y, 2, 28), New Date(y, 3, 1), New Date(y, 3, 31), New Date(y, 4, 1)}
+            ExecParams("INSERT INTO outbound (blob_id, ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", Guid.NewGuid, u & d.ToString("MMdd"), d.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal({u & "0301", u & "0331"}, ProfitRefs(New Date(y, 3, 1), New Date(y, 3, 31)).OrderBy(Function(r) r).ToArray)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportInboundAndLogisticsListTheirOwnJobs()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5)
+        For Each t In {"outbound (blob_id", "inbound (blib_id", "logistics (blob_id"}
+            ExecParams("INSERT INTO " & t & ", ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", Guid.NewGuid, t.Substring(0, 2) & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        Next
+        Assert.Equal({"in" & u}, ProfitRefs(day, day, "chkinbound"))
+        Assert.Equal({"lo" & u}, ProfitRefs(day, day, "chkLogistics"))
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportCustomerSearchLeavesOutInactiveCustomers()
+        Dim u = Unique()
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid, "Active " & u, "TX" & u & "1")
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 0)", Guid.NewGuid, "Gone " & u, "TX" & u & "2")
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.txtfindCus.Text = "TX" & u
+        Answer(Sub() f.Button27.PerformClick())
+        Assert.Equal({"TX" & u & "1-Active " & u}, Texts(f.cbocusdebit))
+        f.Close()
+    End Sub
+
     ''' <summary>List > Client, the client of u chosen.</summary>
     Private Shared Function ClientList(u As String) As frmListCustomer
         Dim f = Open(Of frmListCustomer)(Main.frmClient)
