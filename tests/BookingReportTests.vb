@@ -227,4 +227,28 @@ Public Class BookingReportTests
         f.Close()
         n.Close()
     End Sub
+
+    ''' <summary>Booking Waiting lists a cancelled booking; after Restore, closing it requeries the booking list on that booking, not on none ("No data.").</summary>
+    <Fact>
+    Public Sub BookingWaitingRestoresABooking()
+        Dim u = Unique()
+        Dim n = OpenBooking()
+        AddBookings(u)
+        Scalar("UPDATE ContainerOutboundNotify SET continued = 0, Wait = '1', BC = 'CL' WHERE BookingNo = 'B2" & u & "'")
+        Dim w = Open(Of frmBookingWaiting)(n.mnubookingwaiting), done = False
+        Answer(Sub() w.cmdSearch.PerformClick(), Function(f)
+                                                     Dim d = TryCast(f, frmFilter)
+                                                     If d Is Nothing OrElse done Then Return False
+                                                     done = True
+                                                     d.dbcField.SelectedIndex = d.dbcField.FindStringExact("BookingNo")
+                                                     d.txtValue.Text = "B2" & u
+                                                     d.BeginInvoke(New Action(AddressOf d.cmdOK.PerformClick))
+                                                     Return True
+                                                 End Function)
+        Assert.Equal(1, w.dgdContianerOutboundNotify.RowCount)
+        Assert.Equal("", Click(w.cmdrestore))
+        Assert.True(CBool(Scalar("SELECT continued FROM ContainerOutboundNotify WHERE BookingNo = 'B2" & u & "'")))
+        Assert.Equal("", Click(w.cmdCancel))
+        n.Close()
+    End Sub
 End Class
