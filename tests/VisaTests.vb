@@ -2,7 +2,7 @@ Imports DALNOREL
 
 ''' <summary>
 ''' The visa jobs: Services Client's Edit (its tabs, charge lists, applicants and cash loans, picture delete),
-''' Thêm khách vào Công văn's delete, the visa items and services lists, Report General, and the customer
+''' Thêm khách vào Công văn's delete, the visa items and services lists, Report General, the handover export, and the customer
 ''' cards that the Client list prints.
 ''' </summary>
 Public Class VisaTests
@@ -265,6 +265,23 @@ Public Class VisaTests
         Answer(Sub() f.Button27.PerformClick())
         Assert.Equal({"TX" & u & "1-Active " & u}, Texts(f.cbocusdebit))
         f.Close()
+    End Sub
+
+    ''' <summary>Biên bản bàn giao chứng từ: an export gets a name of its own, so the handover files made before stay as they were.</summary>
+    <Fact>
+    Public Sub HandoverExportKeepsTheEarlierHandoverFiles()
+        Dim docs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim earlier = Enumerable.Range(0, 60).Select(Function(s) IO.Path.Combine(docs, "Bienbanbangiao_" & s & ".xlsx")).Where(Function(p) Not IO.File.Exists(p)).ToList
+        earlier.ForEach(Sub(p) IO.File.WriteAllText(p, "earlier"))
+        StartupPath = AppDomain.CurrentDomain.BaseDirectory ' the template's folder, as frmMain's Load sets it
+        Try
+            Dim f = Open(Of frmBienbangiaochungtu)(MenuItem(Main.MainMenu1.Items, "frmBienbangiaochungtu"))
+            Assert.Equal("", Click(f.Button3))
+            f.Close()
+            Assert.All(earlier, Sub(p) Assert.Equal("earlier", IO.File.ReadAllText(p)))
+        Finally
+            earlier.ForEach(Sub(p) IO.File.Delete(p))
+        End Try
     End Sub
 
     ''' <summary>List > Client, the client of u chosen.</summary>
