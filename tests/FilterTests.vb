@@ -137,4 +137,52 @@ Public Class FilterTests
         Assert.Contains("1500000 " & u, listed)
         Assert.DoesNotContain("600,000 " & u, listed)
     End Sub
+
+    ''' <summary>An edit that takes the last listed item out of the search is saved; the shorter list shows, back in Normal.</summary>
+    <Fact>
+    Public Sub ContractItemEditedOutOfTheSearchLeavesTheShorterList()
+        Dim u = Unique(), contract = Guid.NewGuid, charge = Guid.NewGuid
+        ExecParams("INSERT INTO visa_contract (contractid, sohopdong) VALUES (@p0, @p1)", contract, "HD" & u)
+        ExecParams("INSERT INTO visa_charges (chargesid, nhomdichvu, tenphi) VALUES (@p0, 'Visa', @p1)", charge, "Fee " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO visa_details_contract_charges (contractid, chargesid, currencyVND, ghichu, dateupdate) VALUES (@p0, @p1, '100', @p2, @p3)", contract, charge, "G" & n & u, New Date(2026, 1, n))
+        Next
+        Dim f = Open(Of frmApplyItemstoContract)("ShipmentFollowDOToolStripMenuItem")
+        Try
+            Search(f.smnuSearch, "Ghi chú", "", u)
+            SelectRow(f.dgdterminal, "ghichu", "G2" & u)
+            Answer(Sub() f.smnuEdit.PerformClick())
+            f.txtghichu.Text = "moved"
+            Answer(Sub() f.cmdOk.PerformClick())
+            Assert.Empty(Messages)
+            Assert.Equal({"G1" & u}, Column(f.dgdterminal, "ghichu"))
+            Assert.Equal("Price_Contract ", f.Text)
+        Finally
+            Answer(Sub() f.Close())
+        End Try
+    End Sub
+
+    ''' <summary>After an edit is saved, the reloaded search keeps the edited supplier price current.</summary>
+    <Fact>
+    Public Sub SupplierPriceEditKeepsTheEditedRowCurrent()
+        Dim u = Unique(), supplier = Guid.NewGuid, charge = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", supplier, "SUP " & u)
+        ExecParams("INSERT INTO visa_charges (chargesid, nhomdichvu, tenphi) VALUES (@p0, 'Visa', @p1)", charge, "Fee " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO visa_nhacungcap_charges (nhacungcapid, chargesid, currencyVND, ghichu) VALUES (@p0, @p1, '100', @p2)", supplier, charge, "G" & n)
+        Next
+        Dim f = Open(Of frmApplyItemstoSupplier)("frmApplyItemsToSuppliers")
+        Try
+            Search(f.smnuSearch, "Nhà cung cấp", "", u)
+            f.dgdterminal.CurrentCell = f.dgdterminal.Rows(1).Cells("ghichu")
+            Dim edited = f.dgdterminal.CurrentCell.Value
+            Answer(Sub() f.smnuEdit.PerformClick())
+            f.txtgiatienVND.Text = "200"
+            Answer(Sub() f.cmdOk.PerformClick())
+            Assert.Empty(Messages)
+            Assert.Equal(edited, f.dgdterminal.CurrentRow.Cells("ghichu").Value)
+        Finally
+            Answer(Sub() f.Close())
+        End Try
+    End Sub
 End Class

@@ -221,6 +221,20 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>A delete that fails (the proposal was removed meanwhile) leaves the next delete working.</summary>
+    <Fact>
+    Public Sub ProposalLclDeletesAgainAfterAFailedDelete()
+        Dim gone = Proposal("Express_proposal_dtdLCL"), kept = Proposal("Express_proposal_dtdLCL")
+        Dim f = OpenByMenu(Of frmProposalLCL)("frmProposalLCL")
+        ExecParams("DELETE FROM Express_proposal_dtdLCL WHERE id = @p0", gone)
+        SelectRow(f.dgdCharge, "id", gone)
+        Confirm(f.smnuDelete)
+        SelectRow(f.dgdCharge, "id", kept)
+        Confirm(f.smnuDelete)
+        Assert.Equal(False, Scalar("SELECT continued FROM Express_proposal_dtdLCL WHERE id = '" & kept & "'"))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub ProposalOtherExportsIntoTheOtherSheet()
         Dim id = Proposal("Express_Proposal_other")
