@@ -232,8 +232,8 @@ Public Class OutboundTests
     <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
-        ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued) " &
-                   "VALUES (@p0, @p1, @p2, @p3, 'HOCHIMINH', 'HCM CY', 'ROTTERDAM CY', 'AS ARRANGED', 'PREPAID', 1)", Guid.NewGuid.ToString, "HB" & u, "MB" & u, "Ship " & u)
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued, pkgs, containerno1, seal1, sokien1, containerno3, seal3, sokien3) " &
+                   "VALUES (@p0, @p1, @p2, @p3, 'HOCHIMINH', 'HCM CY', 'ROTTERDAM CY', 'AS ARRANGED', 'PREPAID', 1, 'CTNS', 'CN1', 'SL1', 10, 'CN3', 'SL3', 15)", Guid.NewGuid.ToString, "HB" & u, "MB" & u, "Ship " & u)
         For Each old In Application.OpenForms.OfType(Of frmBillDALBEREN)().ToList()
             old.Close()
         Next
@@ -243,6 +243,9 @@ Public Class OutboundTests
         Assert.Contains("billNo: MB" & u, text)
         Assert.Contains("PlaceOfReceipt: HCM CY", text)
         Assert.Contains("PlaceOfDelivery: ROTTERDAM CY", text)
+        ' Container slot 2 is empty: slot 3 prints on the second line, and the total counts both slots.
+        Assert.Matches("containerno2: CN3 +SL3", text)
+        Assert.Contains("totalp: 25 CTNS", text)
         Application.OpenForms.OfType(Of frmBillDALBEREN)().Single().Close()
     End Sub
 
