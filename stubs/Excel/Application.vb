@@ -54,7 +54,7 @@ Namespace Microsoft.Office.Interop.Excel
                 If Not wb.Saved OrElse wb.FullName = "" Then
                     Dim dir = Folder
                     Directory.CreateDirectory(dir)
-                    Dim name = Path.GetFileNameWithoutExtension(wb.Name) & "-" & Now.ToString("yyyyMMdd-HHmmss") & If(wb.IsXlsx, ".xlsx", ".xls")
+                    Dim name = Path.GetFileNameWithoutExtension(wb.Name) & "-" & Now.ToString("yyyyMMdd-HHmmssfff") & If(wb.IsXlsx, ".xlsx", ".xls")
                     wb.WriteFile(Path.Combine(dir, name), wb.IsXlsx)
                     Shown(Path.Combine(dir, name))
                 Else
