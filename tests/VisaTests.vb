@@ -2,7 +2,7 @@ Imports DALNOREL
 
 ''' <summary>
 ''' The visa jobs: Services Client's Edit (its tabs, charge lists, applicants and cash loans, picture delete),
-''' Thêm khách vào Công văn's delete, the visa items and services lists, Report General, and the customer
+''' Thêm khách vào Công văn's delete, the visa items and services lists, Report General, the handover export, and the customer
 ''' cards that the Client list prints.
 ''' </summary>
 Public Class VisaTests
@@ -184,6 +184,104 @@ Public Class VisaTests
         Answer(Sub() f.Button2.PerformClick())
         Assert.Equal("R" & u, f.dgData.Rows(0).Cells("fileno").Value)
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StatementVndTotalsKeepLinesWithNoForeignAmount()
+        Dim u = Unique(), job = NewJob(u)
+        Dim cus = Scalar("SELECT clientid FROM visa_serviceclient WHERE ServiceClientID = '" & job.ToString & "'")
+        For Each l In {New Object() {"Debit", 500000}, New Object() {"Credit", 200000}}
+            ExecParams("INSERT INTO visa_debitcredit (debitcreditid, ServiceClientID, clientid, debitcredit, currency, pricenotaxvnd, taxprice, pricethue, price, ngayphatsinhphi) VALUES (@p0, @p1, @p2, @p3, 'VND', @p4, 0, 0, @p4, '05-Mar-2024')", Guid.NewGuid, job, cus, l(0), l(1))
+        Next
+        Dim f = Open(Of frmBaocaoDebitCreditStatement)(MenuItem(Main.MainMenu1.Items, "DebitCreditStatementToolStripMenuItem"))
+        f.cboagencyname.Text = "Visa client " & u : f.chkall.Checked = True
+        f.dtpFrom.Value = New Date(2024, 3, 1) : f.dtpto.Value = New Date(2024, 3, 31)
+        f.txtrefout.Text = "R" & u
+        For Each find In {f.Button2, f.Button1}
+            f.txttongVNDoutDebit.Text = "" : f.txttongvndoutcredit.Text = ""
+            Answer(Sub() find.PerformClick())
+            Assert.Equal({"500,000", "200,000"}, {f.txttongVNDoutDebit.Text, f.txttongvndoutcredit.Text})
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StatementLogKeepsAChargeWithNoCustomerApartAndReadsOnlyTheUsersOwnRows()
+        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 7, 9)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1, ngaydebit1, Itemsdebit2, currencyDebit2, QuantityDebit2, Pricetruocthuedebit2, tigiadebit2, ngaydebit2) " &
+                   "VALUES (@p0, @p1, 'M', 'H', @p2, 1, @p3, 'Trucking', 'USD', 1, 100, 1, 'D1', 'Unassigned', 'USD', 1, 7, 1, 'D1')", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO dalnorel_tamcongno (ref, mbl, hbl, ngay, ngaydebit, userid, baocao) VALUES (@p0, 'M', 'H', @p1, 'OTHER USER', 'someone', 'N')", "R" & u, day.ToString("MM/dd/yyyy"))
+        Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal({"|7.00", "Visa client " & u & "|100.00"}, f.dgdTotal.Rows.Cast(Of DataGridViewRow).Where(Function(r) System.Convert.ToString(r.Cells("ref_").Value) = "R" & u).Select(Function(r) r.Cells("customer_").Value.ToString & "|" & r.Cells("debit_").Value.ToString).ToArray)
+        Assert.Equal("D1", f.dgdStatement.Rows(0).Cells("datedebit").Value)
+        f.Close()
+    End Sub
+
+    ''' <summary>Processing > Report > Lợi nhuận, 1.Search from first to last (section: the pass to run); the refs it lists.</summary>
+    Private Shared Function ProfitRefs(first As Date, last As Date, Optional section As String = "chkoutbound") As String()
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        CType(f.Controls(section), RadioButton).Checked = True
+        f.dtpFrom.Value = first : f.dtpto.Value = last
+        Assert.Equal("", Click(f.Button1))
+        ProfitRefs = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells("Column2").Value)).ToArray
+        f.Close()
+    End Function
+
+    <Fact>
+    Public Sub ProfitReportTakesThePeriodOnADayFirstClient()
+        Dim u = Unique(), y = 2100 + New Random().Next(5000), culture = Threading.Thread.CurrentThread.CurrentCulture
+        For Each d In {New Date(y, 2, 28), New Date(y, 3, 1), New Date(y, 3, 31), New Date(y, 4, 1)}
+            ExecParams("INSERT INTO outbound (blob_id, ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", Guid.NewGuid, u & d.ToString("MMdd"), d.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal({u & "0301", u & "0331"}, ProfitRefs(New Date(y, 3, 1), New Date(y, 3, 31)).OrderBy(Function(r) r).ToArray)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportInboundAndLogisticsListTheirOwnJobs()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5)
+        For Each t In {"outbound (blob_id", "inbound (blib_id", "logistics (blob_id"}
+            ExecParams("INSERT INTO " & t & ", ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", Guid.NewGuid, t.Substring(0, 2) & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        Next
+        Assert.Equal({"in" & u}, ProfitRefs(day, day, "chkinbound"))
+        Assert.Equal({"lo" & u}, ProfitRefs(day, day, "chkLogistics"))
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportCustomerSearchLeavesOutInactiveCustomers()
+        Dim u = Unique()
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid, "Active " & u, "TX" & u & "1")
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 0)", Guid.NewGuid, "Gone " & u, "TX" & u & "2")
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.txtfindCus.Text = "TX" & u
+        Answer(Sub() f.Button27.PerformClick())
+        Assert.Equal({"TX" & u & "1-Active " & u}, Texts(f.cbocusdebit))
+        f.Close()
+    End Sub
+
+    ''' <summary>Biên bản bàn giao chứng từ: an export gets a name of its own, so the handover files made before stay as they were.</summary>
+    <Fact>
+    Public Sub HandoverExportKeepsTheEarlierHandoverFiles()
+        Dim docs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim earlier = Enumerable.Range(0, 60).Select(Function(s) IO.Path.Combine(docs, "Bienbanbangiao_" & s & ".xlsx")).Where(Function(p) Not IO.File.Exists(p)).ToList
+        earlier.ForEach(Sub(p) IO.File.WriteAllText(p, "earlier"))
+        StartupPath = AppDomain.CurrentDomain.BaseDirectory ' the template's folder, as frmMain's Load sets it
+        Try
+            Dim f = Open(Of frmBienbangiaochungtu)(MenuItem(Main.MainMenu1.Items, "frmBienbangiaochungtu"))
+            Assert.Equal("", Click(f.Button3))
+            f.Close()
+            Assert.All(earlier, Sub(p) Assert.Equal("earlier", IO.File.ReadAllText(p)))
+        Finally
+            earlier.ForEach(Sub(p) IO.File.Delete(p))
+        End Try
     End Sub
 
     ''' <summary>List > Client, the client of u chosen.</summary>
