@@ -155,13 +155,6 @@ ErrorHandler:
         CodeCharge = rsCheck.Fields("CountNo").Value
         rsCheck.Close()
     End Function
-    Private Sub CloseRecordset(ByVal rs As ADODB.Recordset)
-        On Error Resume Next
-        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
-            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
-            rs.Close()
-        End If
-    End Sub
     Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
         On Error GoTo ErrorHandler
         ' Adding needs both Normal mode and the Add right. Either failure shows the same access

@@ -226,4 +226,14 @@ Module Module_CSCL
         If v Is Nothing OrElse IsDBNull(v) Then Return ""
         Return v.ToString
     End Function
+
+    ''' <summary>Closes an ADODB recordset left open by an error, dropping any AddNew or edit not yet saved
+    ''' first (ADO refuses Close while one is pending). Errors here are ignored: it only cleans up.</summary>
+    Friend Sub CloseRecordset(ByVal rs As ADODB.Recordset)
+        On Error Resume Next
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
+    End Sub
 End Module

@@ -113,10 +113,7 @@ ErrorHandler:
 ErrorHandler:
         ' no error is expected in this case!
         MsgBox(msgErr(Me, Err.Description, ""))
-        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
-            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
-            rs.Close()
-        End If
+        CloseRecordset(rs)
     End Sub
 
     Private Sub frmTerminal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _

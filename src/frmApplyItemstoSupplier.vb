@@ -88,10 +88,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description))
-        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
-            If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
-            rs.Close()
-        End If
+        CloseRecordset(rs)
     End Sub
 
     Private Sub frmTerminal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -199,10 +196,7 @@ ErrorHandler:
         QueryTerminal(mFilter, 1, nRow)
         Exit Sub
 ErrorHandler:
-        If rsTerminalList.State <> ADODB.ObjectStateEnum.adStateClosed Then
-            If rsTerminalList.EditMode <> ADODB.EditModeEnum.adEditNone Then rsTerminalList.CancelUpdate()
-            rsTerminalList.Close()
-        End If
+        CloseRecordset(rsTerminalList)
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 

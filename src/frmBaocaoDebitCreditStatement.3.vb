@@ -208,10 +208,7 @@ Partial Public Class frmBaocaoDebitCreditStatement
 
         Catch ex As Exception
             General.DisplayMessage(True, Err.Description, "", 48)
-            If rs.State <> 0 Then
-                If rs.EditMode <> 0 Then rs.CancelUpdate()
-                rs.Close()
-            End If
+            CloseRecordset(rs)
         End Try
     End Sub
     ''' <summary>

@@ -537,10 +537,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
             ' dalnorel_tamcongno records made before it stay as they are, and the balance boxes
             ' keep their previous text.
             DisplayMessage(True, Err.Description, "", 48)
-            If (rsData.State And ObjectStateEnum.adStateOpen) <> 0 Then
-                If rsData.EditMode = EditModeEnum.adEditAdd Then rsData.CancelUpdate()
-                rsData.Close()
-            End If
+            CloseRecordset(rsData)
         End Try
 
     End Sub

@@ -898,10 +898,7 @@ Partial Public Class frmCantruCongnoNhapXuat
             ' Any failure ends the whole run at this point. Grid rows and table rows written
             ' before the failure stay as they are, and the net balances are not updated.
             DisplayMessage(True, Err.Description, "", 48)
-            If (rsU.State And ObjectStateEnum.adStateOpen) <> 0 Then
-                If rsU.EditMode <> EditModeEnum.adEditNone Then rsU.CancelUpdate()
-                rsU.Close()
-            End If
+            CloseRecordset(rsU)
         End Try
     End Sub
 

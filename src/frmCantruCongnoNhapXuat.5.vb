@@ -948,10 +948,7 @@ Partial Public Class frmCantruCongnoNhapXuat
             ' Any failure ends the run here with the grids partly filled. Rows already stored stay
             ' in dalnorel_tamcongno until the next click deletes them at 18.
             DisplayMessage(True, Err.Description, "", 48)
-            If cn2.State <> ADODB.ObjectStateEnum.adStateClosed Then
-                If cn2.EditMode <> ADODB.EditModeEnum.adEditNone Then cn2.CancelUpdate()
-                cn2.Close()
-            End If
+            CloseRecordset(cn2)
         End Try
     End Sub
 
