@@ -131,6 +131,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
     End Sub
 
     Private Sub frmListPort_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -202,6 +203,7 @@ ErrHandler:
 
         rs.Open("select Count(Port_Code) as CountNo from Port", strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
         CodePort = rs.Fields("CountNo").Value
+        rs.Close()
 
     End Function
 
@@ -311,6 +313,7 @@ ErrHandler:
         Me.Cursor = Cursors.WaitCursor
         Con.Open()
         adp.Fill(dsPort, "PortList")
+        Con.Close()
         oTable = dsPort.Tables(0)
         dgdPort.DataSource = dsPort.Tables("PortList")
         If dgdPort.Enabled = False Then
@@ -323,6 +326,7 @@ ErrHandler:
         InsertAutoNumberToGrid(dgdPort)
         Exit Sub
 ErrHandler:
+        Con.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
