@@ -74,7 +74,7 @@ Err_:
 
       ' Both date bounds are passed as dates at midnight and both are inclusive, so an ETA with a
       ' time part later on the To day falls outside the range.
-      Dim SQL As String = "select * from inbound left join inboundfreight on inbound.blib_id=inboundfreight.inboundid where itemid='" & Replace(FindValueID(cboCharge, cboCharge.Text), "'", "''") & "' and convert(datetime,eta) >= '" & dtpFromETD.Value.Date() & "' and convert(datetime,eta) <= '" & dtpToETD.Value.Date() & "' and inbound.continued=1 "
+      Dim SQL As String = "select * from inbound left join inboundfreight on inbound.blib_id=inboundfreight.inboundid where itemid='" & Replace(FindValueID(cboCharge, cboCharge.Text), "'", "''") & "' and convert(datetime,eta) >= '" & dtpFromETD.Value.Date().ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,eta) <= '" & dtpToETD.Value.Date().ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and inbound.continued=1 "
       i = 0
 
       rs = ReadDataSet(SQL)
