@@ -58,7 +58,7 @@ ErrorHandler:
         ' Because itemid is filtered in the WHERE clause, outbound rows without a matching freight
         ' line are dropped, so the left join behaves as an inner join. Both date bounds are
         ' inclusive, at midnight of the picked days.
-        strSQL = "select * from outbound left join outboundfreight on outbound.blob_id=outboundfreight.outboundid where itemid='" & Replace(FindValueID(cboCharge, cboCharge.Text), "'", "''") & "' and convert(datetime,sailingdate) >= '" & dtpFromETD.Value.Date & "' and convert(datetime,sailingdate) <= '" & dtpToETD.Value.Date & "' and outbound.continued=1 "
+        strSQL = "select * from outbound left join outboundfreight on outbound.blob_id=outboundfreight.outboundid where itemid='" & Replace(FindValueID(cboCharge, cboCharge.Text), "'", "''") & "' and convert(datetime,sailingdate) >= '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,sailingdate) <= '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and outbound.continued=1 "
         Dim ght As Integer = 0
         dsSale = ReadDataSet(strSQL)
         row = -65281
