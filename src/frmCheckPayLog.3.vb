@@ -12,8 +12,8 @@ Partial Public Class frmCheckPayLog
         Dim wasexist As Boolean
         Dim j1 As Integer
         Dim str, strCustomer, strRef, strsql As String
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             Dim cm As New ADODB.Command
             Dim usd, usdi, vnd, vndi As Double
             cm.ActiveConnection = strconn
@@ -78,9 +78,9 @@ Partial Public Class frmCheckPayLog
                 ' day only sailing dates with no time part fall inside. SAILINGDATE must convert
                 ' to datetime, or the query fails into the outer handler. Rows come out in
                 ' sailing-date order, and the grids keep that order.
-                str = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date & "' and  '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                str = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
             Else
-                str = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date & "' and  '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                str = " select * from logistics where  convert(datetime,SAILINGDATE) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
             End If
             Dim dsCustomer As New DataSet
 
@@ -102,6 +102,7 @@ Partial Public Class frmCheckPayLog
                             ' FindValueID is called again for each slot.
                             If chkFromTo.Checked = True Then
                                 Me.dgData.Rows.Add(1)
+                                dsCustomer = New DataSet
                                 Me.dgData.Item("bl_id", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
                                 Me.dgData.Rows(rowb1).Tag = j
                                 Try
@@ -371,6 +372,7 @@ Partial Public Class frmCheckPayLog
 
 
                                 Me.dgData2.Rows.Add(1)
+                                dsCustomer = New DataSet
                                 Me.dgData2.Item("bl_id2", rowb1).Value = ds.Tables(0).Rows(i)("blob_id").ToString()
                                 Me.dgData2.Rows(rowb1).Tag = j
                                 Try
@@ -617,10 +619,10 @@ Partial Public Class frmCheckPayLog
 
                     Me.dgdStatement.Rows.Add(1)
                     Dim kq1 As String
-                    ' The detail rows are matched by ref, mbl and hbl only. With no ORDER BY, the
+                    ' The detail rows are matched by ref, mbl, hbl and this user's id. With no ORDER BY, the
                     ' server decides which matching row comes first and supplies the dates and the
                     ' remark.
-                    kq1 = "select * from dalnorel_tamcongno where ref='" & Replace(dsSet.Tables(0).Rows(i1).Item("ref").ToString, "'", "''") & "' and mbl='" & Replace(dsSet.Tables(0).Rows(i1).Item("mbl").ToString, "'", "''") & "' and hbl='" & Replace(dsSet.Tables(0).Rows(i1).Item("hbl").ToString, "'", "''") & "' "
+                    kq1 = "select * from dalnorel_tamcongno where ref='" & Replace(dsSet.Tables(0).Rows(i1).Item("ref").ToString, "'", "''") & "' and mbl='" & Replace(dsSet.Tables(0).Rows(i1).Item("mbl").ToString, "'", "''") & "' and hbl='" & Replace(dsSet.Tables(0).Rows(i1).Item("hbl").ToString, "'", "''") & "' and userid='" & Replace(Variable.strUserId, "'", "''") & "' "
                     dsstatement = ReadDataSet(kq1)
                     If dsstatement.Tables(0).Rows.Count > 0 Then
                         Me.dgdStatement.Item("datedebit", c).Value = dsstatement.Tables(0).Rows(0)("ngaydebit").ToString
@@ -669,9 +671,9 @@ Partial Public Class frmCheckPayLog
             End If
             Dim dsbalance As New DataSet
             Dim strbalance As String
-            ' One balance per ref and ngay, computed as debit minus credit, both in USD and in
-            ' VND.
-            strbalance = "select ref,ngay, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd from dalnorel_tamcongno where userid ='" & Replace(Variable.strUserId, "'", "''") & "'  group by ref,ngay order by convert(datetime,ngay) desc  "
+            ' One balance per ref, across all its ngay values, computed as debit minus credit,
+            ' both in USD and in VND.
+            strbalance = "select ref, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd from dalnorel_tamcongno where userid ='" & Replace(Variable.strUserId, "'", "''") & "'  group by ref order by max(convert(datetime,ngay)) desc  "
             dsbalance = ReadDataSet(strbalance)
 
 
@@ -692,9 +694,8 @@ Partial Public Class frmCheckPayLog
                     End If
                 Next
                 ' The balance goes only on the first statement row of the ref, which is then
-                ' painted yellow. When one ref has several ngay groups, each group overwrites that
-                ' same row. Because the query orders newest first, the balance of the oldest ngay
-                ' group is what stays.
+                ' painted yellow. A ref with several ngay values comes back as one group, so that
+                ' row gets the balance across all of them.
                 If wasexist = True Then
                     ' Both sides are rounded to 2 decimals by FormatNumber and parsed back with
                     ' CDbl before subtracting. Example: debit 1234.567 and credit 0.004 give
@@ -819,6 +820,7 @@ Partial Public Class frmCheckPayLog
             ' Any error ends the whole run. Grids keep whatever had been filled so far, and the
             ' work table keeps the rows already inserted.
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+            CloseRecordset(rs)
         End Try
     End Sub
 
