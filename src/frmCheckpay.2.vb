@@ -49,10 +49,11 @@ Partial Public Class frmCheckpay
         Try
             Dim sql = "Select * "
             sql += " from ContainerOutboundNotify where ContainerOutboundNotifyid in(select ContainerOutboundNotifyid from billoflading_house  where blh_id='" & Replace(bl_id, "'", "''") & "' and continued=1)  "
-            ' If the query fails, the dataset keeps the previous shipment's data.
+            ' If the query fails, the dataset's rows are cleared so no earlier shipment's data remains.
             dsdataBookingInfor = ReadDataSet(sql)
 
         Catch ex As Exception
+            If dsdataBookingInfor IsNot Nothing Then dsdataBookingInfor.Clear()
             MsgBox(Err.Description)
         End Try
     End Sub
