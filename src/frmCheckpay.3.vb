@@ -13,9 +13,9 @@ Partial Public Class frmCheckpay
     ''' and nothing here removes rows inserted by earlier calls.
     ''' </summary>
     Public Sub inbound()
+        Dim rsInvoice As New ADODB.Recordset()
         Try
             Dim hbl, strsql, st, PaycheckChuyentien As String
-            Dim rsInvoice As New ADODB.Recordset()
             't1usd = THU USD; t1vnd = THU VND
             't2usd = chi USD; t2vnd = chi VND
             't1usd = THU USD; t1vnd = THU VND
@@ -61,11 +61,11 @@ Partial Public Class frmCheckpay
             ' the loops below, not in SQL.
             If chkFromTo.Checked = True Then
                 ' BETWEEN includes both ends, and each bound is midnight of the picked day. The
-                ' dates are inserted as text, so the server has to read them in the client's date
-                ' format.
-                st = " select * from inbound where  convert(datetime,ETA) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,eta) "
+                ' dates are sent as yyyyMMdd, which the server reads the same under any date
+                ' setting.
+                st = " select * from inbound where  convert(datetime,ETA) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,eta) "
             Else
-                st = " select * from inbound where  convert(datetime,ETA) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' and continued=1 order by convert(datetime,eta) "
+                st = " select * from inbound where  convert(datetime,ETA) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,eta) "
             End If
 
             Dim rserr As New DataSet
@@ -151,13 +151,13 @@ Partial Public Class frmCheckpay
                                     .AddNew()
 
                                     .Fields("id").Value = uniqueidentifier.NewId
-                                    .Fields("customer").Value = rs3.Tables(0).Rows(0)("company").ToString
+                                    .Fields("customer").Value = If(rs3.Tables(0).Rows.Count > 0, rs3.Tables(0).Rows(0)("company").ToString, "")
                                     .Fields("ref").Value = rs2.Tables(0).Rows(i)("ref").ToString
                                     .Fields("MBL").Value = rs2.Tables(0).Rows(i)("mbl").ToString
                                     .Fields("HBL").Value = rs2.Tables(0).Rows(i)("hbl").ToString
                                     .Fields("vessel").Value = rs2.Tables(0).Rows(i)("vessel").ToString & "/" & rs2.Tables(0).Rows(i)("voyage").ToString
                                     .Fields("ngay").Value = rs2.Tables(0).Rows(i)("sailingDate").ToString
-                                    .Fields("remarks").Value = rs2.Tables(0).Rows(i)("ItemsCredit" & j).ToString
+                                    .Fields("remarks").Value = rs2.Tables(0).Rows(i)("Itemsdebit" & j).ToString
                                     .Fields("debit").Value = rs2.Tables(0).Rows(i)("Pricetruocthuedebit" & j).ToString
                                     .Fields("tigiadebit").Value = rs2.Tables(0).Rows(i)("tigiadebit" & j).ToString
                                     .Fields("cur").Value = rs2.Tables(0).Rows(i)("Currencydebit" & j).ToString
@@ -242,7 +242,7 @@ Partial Public Class frmCheckpay
                                         .Fields("HBL").Value = rs2.Tables(0).Rows(i)("hbl").ToString
                                         .Fields("vessel").Value = rs2.Tables(0).Rows(i)("vessel").ToString & "/" & rs2.Tables(0).Rows(i)("voyage").ToString
                                         .Fields("ngay").Value = rs2.Tables(0).Rows(i)("sailingDate").ToString
-                                        .Fields("remarks").Value = rs2.Tables(0).Rows(i)("ItemsCredit" & j).ToString
+                                        .Fields("remarks").Value = rs2.Tables(0).Rows(i)("Itemsdebit" & j).ToString
                                         .Fields("debit").Value = rs2.Tables(0).Rows(i)("Pricetruocthuedebit" & j).ToString
                                         .Fields("tigiadebit").Value = rs2.Tables(0).Rows(i)("tigiadebit" & j).ToString
                                         .Fields("cur").Value = rs2.Tables(0).Rows(i)("Currencydebit" & j).ToString
@@ -380,7 +380,7 @@ Partial Public Class frmCheckpay
                                     .AddNew()
 
                                     .Fields("id").Value = uniqueidentifier.NewId
-                                    .Fields("customer").Value = rs3.Tables(0).Rows(0)("company").ToString
+                                    .Fields("customer").Value = If(rs3.Tables(0).Rows.Count > 0, rs3.Tables(0).Rows(0)("company").ToString, "")
                                     .Fields("ref").Value = rs2.Tables(0).Rows(i)("ref").ToString
                                     .Fields("MBL").Value = rs2.Tables(0).Rows(i)("mbl").ToString
                                     .Fields("HBL").Value = rs2.Tables(0).Rows(i)("hbl").ToString
@@ -525,6 +525,7 @@ Partial Public Class frmCheckpay
             ' Any failure ends the method here. Grid rows and table rows produced before the
             ' failure are not rolled back, and a grid may be left without its totals row.
             DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(rsInvoice)
             Exit Sub
         End Try
 
