@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Globalization
 Imports ADODB
 Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Excel
@@ -11,8 +12,8 @@ Partial Public Class frmCheckpay
     ''' and single-customer modes share this path.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
+        Dim RecAddTo As New ADODB.Recordset
         Try
-            Dim RecAddTo As New ADODB.Recordset
             Dim cmdDelete As New ADODB.Command
             cmdDelete.ActiveConnection = strconn
             ' Empties this user's part of the temporary ledger before refilling it. Every later
@@ -66,13 +67,13 @@ Partial Public Class frmCheckpay
             End If
             If Me.chkFromTo.Checked = True Then
                 ' Both modes run the same date-range query, and the customer filter is applied per
-                ' charge slot below. Value.Date drops the time part, so a sailing time later on
-                ' the end day falls outside BETWEEN.
-                strsql = " select * from outbound where  convert(datetime,SAILINGDATE) between '" & Me.dtpFrom.Value.Date & "' and  '" & Me.dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                ' charge slot below. The dates are sent as yyyyMMdd, which the server reads the
+                ' same under any date setting.
+                strsql = " select * from outbound where  convert(datetime,SAILINGDATE) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' and  '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
 
             Else
 
-                strsql = " select * from outbound where  convert(datetime,SAILINGDATE) between '" & Me.dtpFrom.Value.Date & "' and  '" & Me.dtpto.Value.Date & "' and continued=1 order by convert(datetime,SAILINGDATE) "
+                strsql = " select * from outbound where  convert(datetime,SAILINGDATE) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' and  '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", CultureInfo.InvariantCulture) & "' and continued=1 order by convert(datetime,SAILINGDATE) "
             End If
             Dim osCustomers As DataSet = New DataSet
             Dim strCustomers As String
@@ -99,13 +100,13 @@ Partial Public Class frmCheckpay
                                 ' when a row is added, and it addresses dgData and dgdStatement
                                 ' together because rows are added to both in step.
                                 dgData.Item("bl_id", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                osCustomers = New DataSet
                                 dgData.Rows(j2).Tag = i
                                 Try
 
 
-                                    ' When the id is empty or the lookup throws, osCustomers keeps
-                                    ' the previous charge's result. On the first charge it is
-                                    ' still the table-less DataSet from its declaration, so
+                                    ' When the id is empty or the lookup throws, osCustomers is
+                                    ' the table-less DataSet set just before this Try, so
                                     ' reading Tables(0) throws and the surrounding Try skips the
                                     ' name. The customer written to the statement and the ledger
                                     ' below comes from whatever osCustomers holds at that point.
@@ -216,6 +217,7 @@ Partial Public Class frmCheckpay
                                 If ds.Tables(0).Rows(j).Item("CustomerIDdebit" & i).ToString() = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     Me.dgData.Rows.Add(1)
                                     dgData.Item("bl_id", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                    osCustomers = New DataSet
                                     dgData.Rows(j2).Tag = i
                                     Try
 
@@ -387,6 +389,7 @@ Partial Public Class frmCheckpay
                             If chkFromTo.Checked = True Then
                                 Me.dgData2.Rows.Add(1)
                                 dgData2.Item("bl_id2", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                osCustomers = New DataSet
                                 dgData2.Rows(j2).Tag = i
                                 Try
 
@@ -480,6 +483,7 @@ Partial Public Class frmCheckpay
                                 If ds.Tables(0).Rows(j).Item("CustomerIDcredit" & i).ToString() = FindValueID(cboagencyname, cboagencyname.Text) Then
                                     Me.dgData2.Rows.Add(1)
                                     dgData2.Item("bl_id2", j2).Value = ds.Tables(0).Rows(j).Item("blob_id").ToString()
+                                    osCustomers = New DataSet
                                     dgData2.Rows(j2).Tag = i
                                     Try
 
@@ -639,7 +643,7 @@ Partial Public Class frmCheckpay
                     Me.dgdStatement.Rows.Add(1)
                     ' Only the first ledger row matching ref, mbl and hbl supplies the dates and
                     ' the remarks shown on this row.
-                    str = "select * from dalnorel_tamcongno where ref='" & Replace(ds2.Tables(0).Rows(j).Item("ref").ToString(), "'", "''") & "' and mbl='" & Replace(ds2.Tables(0).Rows(j).Item("mbl").ToString(), "'", "''") & "' and hbl='" & Replace(ds2.Tables(0).Rows(j).Item("hbl").ToString(), "'", "''") & "' "
+                    str = "select * from dalnorel_tamcongno where ref='" & Replace(ds2.Tables(0).Rows(j).Item("ref").ToString(), "'", "''") & "' and mbl='" & Replace(ds2.Tables(0).Rows(j).Item("mbl").ToString(), "'", "''") & "' and hbl='" & Replace(ds2.Tables(0).Rows(j).Item("hbl").ToString(), "'", "''") & "' and userid='" & Replace(strUserId, "'", "''") & "' "
                     ds3 = ReadDataSet(str) ' load rs vao so du
                     If ds3.Tables(0).Rows.Count > 0 Then
                         Me.dgdStatement.Item("datedebit", n).Value = ds3.Tables(0).Rows(0).Item("ngaydebit").ToString()
@@ -657,9 +661,8 @@ Partial Public Class frmCheckpay
                     Me.dgdStatement.Item("house", n).Value = ds2.Tables(0).Rows(j).Item("hbl").ToString()
                     Me.dgdStatement.Item("etd", n).Value = ds2.Tables(0).Rows(j).Item("ngay").ToString()
 
-                    ' A sum that comes back NULL reaches FormatNumber as an empty string, which it
-                    ' cannot convert. That error ends the rest of the click through the outer
-                    ' handler.
+                    ' The ledger's amount columns default to '0' and an empty amount converts to 0,
+                    ' so each sum reaches FormatNumber as a number.
                     Me.dgdStatement.Item("debit", n).Value = FormatNumber(ds2.Tables(0).Rows(j).Item("debit").ToString(), 2)
                     Me.dgdStatement.Item("debitvnd", n).Value = FormatNumber(ds2.Tables(0).Rows(j).Item("debitvnd").ToString(), 2)
                     ' A missing or non-numeric exchange rate shows as 0 instead of ending the
@@ -684,9 +687,9 @@ Partial Public Class frmCheckpay
 
             Dim ds4 As DataSet = New DataSet
 
-            ' Profit is taken per ref and sailing date as debit minus credit, in both the USD and
-            ' VND columns.
-            str1 = "select ref,ngay, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd from dalnorel_tamcongno where userid ='" & Replace(strUserId, "'", "''") & "'  group by ref,ngay order by convert(datetime,ngay) desc  "
+            ' Profit is taken per ref, across all its sailing dates, as debit minus credit, in
+            ' both the USD and VND columns.
+            str1 = "select ref, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd from dalnorel_tamcongno where userid ='" & Replace(strUserId, "'", "''") & "'  group by ref order by max(convert(datetime,ngay)) desc  "
             ds4 = ReadDataSet(str1)
             Dim row, B As Integer
             For j = 0 To ds4.Tables(0).Rows.Count - 1
@@ -695,8 +698,7 @@ Partial Public Class frmCheckpay
                 Dim b1 As Boolean
                 ' Only the first statement row whose ref matches gets the profit, and the
                 ' placeholder row is not searched. A ref with several sailing dates comes back as
-                ' several groups here, each written onto that same row. Because the order is
-                ' newest date first, the group for the oldest date is written last and stays.
+                ' one group here, so that row gets the profit across all of its dates.
                 For B = 0 To Me.dgdStatement.Rows.Count - 2
                     If Me.dgdStatement.Item("ref", B).Value.ToString = ds4.Tables(0).Rows(j).Item("ref").ToString() Then
                         b1 = True
@@ -835,6 +837,7 @@ Partial Public Class frmCheckpay
             ' Any error that reaches here ends the click after a message. Ledger rows already
             ' saved by Update stay in the table.
             DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(RecAddTo)
 
         End Try
     End Sub
