@@ -144,6 +144,7 @@ ErrHandler:
         End If
         Exit Sub
 ErrHandler:
+        CloseRecordset(rstList)
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -286,6 +287,7 @@ ErrHandler:
         Dim rstCount As New ADODB.Recordset
         rstCount.Open("select Count(Port_Code) as CountNo from Port", strconn, 2, 3, 1)
         CodePort = rstCount.Fields("CountNo").Value
+        rstCount.Close()
     End Function
 
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
@@ -350,6 +352,7 @@ ErrHandler:
         Exit Sub
 
 ErrHandler:
+        CloseRecordset(rsPortList)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -482,6 +485,7 @@ ErrHandler:
         Me.Cursor = Cursors.WaitCursor
         cnn.Open()
         da.Fill(ds, "PortList")
+        cnn.Close()
         oTable = ds.Tables(0)
         dgdPort.DataSource = ds.Tables(("PortList"))
 
@@ -498,6 +502,8 @@ ErrHandler:
 
         Exit Sub
 ErrHandler:
+        cnn.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
