@@ -145,6 +145,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsTemp)
     End Sub
     Sub QueryBillmaster()
         On Error GoTo ErrorHandler
@@ -292,6 +293,7 @@ ErrorHandler:
         Dim rst As New ADODB.Recordset
         rst.Open("select Count(Port_Code) as CountNo from Port", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         CodePort = rst.Fields("CountNo").Value
+        rst.Close()
 
     End Function
 
@@ -356,6 +358,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
     End Sub
 
     Public Sub DeleteRow(ByVal index As Integer)
@@ -381,7 +384,7 @@ ErrorHandler:
 
         Else
             Dim Strmess As String
-            Strmess = "Delete the Agency : " & dgdPort.Item("AgencyName", index).Value.ToString()
+            Strmess = "Delete the Commission : " & dgdPort.Item("bl_no", index).Value.ToString()
             If General.ConfirmMessage(True, Strmess) = 1 Then
 
                 strSQL = "Select * from Commissionoutbound where Commissionoutboundid= '" & dgdPort.Item("Commissionoutboundid", index).Value.ToString() & "'"
@@ -488,6 +491,7 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         mycn.Open()
         myda.Fill(dsPartner, "PortList")
+        mycn.Close()
 
         oTable = dsPartner.Tables(0)
         dgdPort.DataSource = dsPartner.Tables("PortList")
@@ -507,6 +511,8 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        If Not mycn Is Nothing Then mycn.Close()
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub SetMenu(ByRef argVisible As Boolean)
