@@ -89,6 +89,7 @@ ErrHandler:
             cmdhangdlingOK.Enabled = False
             fCongnoHandling()
         Catch ex As Exception
+            CloseRecordset(rsTemp)
             MsgBox(ex.Message)
         End Try
 
@@ -123,7 +124,7 @@ ErrHandler:
             ' row selection can swap the target record.
             mStatusHF = "Add"
             cmdhangdlingOK.Enabled = True
-            reText(mStatusKH)
+            reText(mStatusHF)
             dgCongnoHandling.Enabled = False
 
         Catch ex As Exception
@@ -134,7 +135,7 @@ ErrHandler:
 
     End Sub
     Private Sub txthandlingtigia_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txthandlingtigia.Leave
-        If Me.txthandlingsotien.Text <> "" And Me.txthandlingtigia.Text <> "" Then
+        If IsNumeric(Me.txthandlingsotien.Text) And IsNumeric(Me.txthandlingtigia.Text) Then
             ' The total is the amount times the rate. For example, 100 at rate 23000 gives 2300000
             ' before FormatString. Both boxes must hold text CDbl can read as a number.
             txthandlingthanhtien.Text = FormatString(CDbl(Me.txthandlingsotien.Text) * CDbl(Me.txthandlingtigia.Text))
@@ -146,7 +147,7 @@ ErrHandler:
     ''' Only the rate box triggers it, so editing the amount alone leaves the total as it was.
     ''' </summary>
     Private Sub txthandlingtigia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txthandlingtigia.TextChanged
-        If Me.txthandlingsotien.Text <> "" And Me.txthandlingtigia.Text <> "" Then
+        If IsNumeric(Me.txthandlingsotien.Text) And IsNumeric(Me.txthandlingtigia.Text) Then
             txthandlingthanhtien.Text = FormatString(CDbl(Me.txthandlingsotien.Text) * CDbl(Me.txthandlingtigia.Text))
         Else : txthandlingthanhtien.Text = "0"
         End If
@@ -206,6 +207,7 @@ ErrHandler:
             QueryContainerOutboundNotify(" " & mFilter, 1, 0)
             fCongnoHandling()
         Catch ex As Exception
+            CloseRecordset(r)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -277,6 +279,7 @@ ErrHandler:
             QueryContainerOutboundNotify(" " & mFilter, 1, 0)
             fCongnoCS()
         Catch ex As Exception
+            CloseRecordset(r)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -329,6 +332,7 @@ ErrHandler:
             cmdCSOK.Enabled = False
             fCongnoCS()
         Catch ex As Exception
+            CloseRecordset(rsTemp)
             MsgBox(ex.Message)
         End Try
 
@@ -365,7 +369,7 @@ ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Sub txtCSTigia_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCSTigia.Leave
-        If Me.txtCSSotien.Text <> "" And Me.txtCSTigia.Text <> "" Then
+        If IsNumeric(Me.txtCSSotien.Text) And IsNumeric(Me.txtCSTigia.Text) Then
             ' The commission-sale total is the amount times the rate, for example 50 at 23000
             ' gives 1150000. Both boxes need text CDbl can read.
             txtCSThanhtien.Text = FormatString(CDbl(Me.txtCSSotien.Text) * CDbl(Me.txtCSTigia.Text))
@@ -373,7 +377,7 @@ ErrHandler:
         End If
     End Sub
     Private Sub txtCSTigia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCSTigia.TextChanged
-        If Me.txtCSSotien.Text <> "" And Me.txtCSTigia.Text <> "" Then
+        If IsNumeric(Me.txtCSSotien.Text) And IsNumeric(Me.txtCSTigia.Text) Then
             txtCSThanhtien.Text = FormatString(CDbl(Me.txtCSSotien.Text) * CDbl(Me.txtCSTigia.Text))
         Else : txtCSThanhtien.Text = "0"
         End If
@@ -431,6 +435,7 @@ ErrHandler:
             cmdCCOK.Enabled = False
             fCongnoCC()
         Catch ex As Exception
+            CloseRecordset(rsTemp)
             MsgBox(ex.Message)
         End Try
 
