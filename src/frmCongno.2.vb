@@ -67,6 +67,7 @@ Partial Public Class frmCongno
         Me.Cursor = Cursors.WaitCursor
 
         objSqlMainDataAdapter.Fill(objDataSet, "ContainerOutboundNotifyList")
+        objSqlMainConnection.Close()
 
         oTable = objDataSet
         dgdContianerOutboundNotify.DataSource = objDataSet.Tables("ContainerOutboundNotifyList")
@@ -83,6 +84,8 @@ Partial Public Class frmCongno
         InsertAutoNumberToGrid(dgdContianerOutboundNotify)
         Exit Sub
 ErrHandler:
+        Me.Cursor = Cursors.Default
+        objSqlMainConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -114,7 +117,7 @@ ErrHandler:
             sql4 = sql4 + " Where ContaineroutboundNotifyID "
             sql4 = sql4 + " In (Select ContainerOutboundNotifyID "
             sql4 = sql4 + " from ContainerOutboundNotify Inner Join SailingSchedule On ContainerOutboundNotify.SailingScheduleID=SailingSchedule.SailingScheduleID "
-            sql4 = sql4 + " where ETD-'" & GetServerDate().Date & "'<=1)"
+            sql4 = sql4 + " where ETD-'" & GetServerDate().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'<=1)"
             objCommand = New SqlCommand("", Cn)
             objCommand.CommandType = CommandType.Text
 
