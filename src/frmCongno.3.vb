@@ -160,6 +160,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rec)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -406,6 +407,7 @@ ErrorHandler:
         End Try
     End Sub
     Private Sub cxtDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Re As ADODB.Recordset = Nothing
         Try
             If VB.IsNothing(dgdFreight.CurrentRow) Then
                 Exit Sub
@@ -413,7 +415,6 @@ ErrorHandler:
 
             Dim index As Integer = dgdFreight.CurrentRow.Index
             Dim mSql As String
-            Dim Re As ADODB.Recordset
             ' This is a soft delete. The row is kept with Continued set to 0, and the filter on
             ' Continued=1 means a row already removed returns no record. Writing the field then
             ' raises an error, which the Catch shows.
@@ -430,6 +431,7 @@ ErrorHandler:
             QueryContainerOutboundNotify(" " & mFilter, 1, 0)
 
         Catch ex As Exception
+            CloseRecordset(Re)
             MsgBox(ex.Message)
         End Try
     End Sub
