@@ -111,9 +111,9 @@ Partial Public Class frmCongno
 
             Dim fileName As String
 
-            ' The template path follows the process's current directory, which can differ from the
-            ' application folder.
-            fileName = CurDir() & "\FREIGHT INPUT FORM.xls"
+            ' The template path follows the application folder, whatever the process's current
+            ' directory is.
+            fileName = Application.StartupPath & "\FREIGHT INPUT FORM.xls"
 
             'Open mau chung tu xuat ra 
             Dim xlsBook As Excel._Workbook = xlsBooks.Open(fileName)
@@ -140,7 +140,7 @@ Partial Public Class frmCongno
             Dim refreshFreight As Integer = 13
 
             Dim meContent(), fieldName, fieldVal, freight As String
-            ReDim meContent(Me.dgdContianerOutboundNotify.RowCount - 1)
+            ReDim meContent(Me.dgdContianerOutboundNotify.ColumnCount - 1)
             For i = 0 To Me.dgdContianerOutboundNotify.ColumnCount - 1 Step 1
                 fieldName = Me.dgdContianerOutboundNotify.Columns(i).DataPropertyName
                 freight = Me.dgdContianerOutboundNotify.Columns(i).Name
@@ -261,6 +261,7 @@ Partial Public Class frmCongno
         Exit Sub
 Err_:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(RS)
     End Sub
 
     Private Sub dgdContianerOutboundNotify_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdContianerOutboundNotify.CellContentClick
@@ -307,6 +308,7 @@ Err_:
         Exit Sub
 Err_:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(RS)
     End Sub
 
     Private Sub dgdFreight_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdFreight.CellContentClick
