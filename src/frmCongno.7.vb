@@ -6,19 +6,20 @@ Partial Public Class frmCongno
     ''' ToBookingID, with a fresh FreightSale_ID. Running it twice creates the charges twice.
     ''' </summary>
     Public Function CopyFreight(ByVal FromBookingID As String, ByVal ToBookingID As String) As Boolean
+        Dim rsFrom As ADODB.Recordset = Nothing, rsTo As ADODB.Recordset = Nothing
         Try
             Dim sSQL As String
-            Dim rsFrom As ADODB.Recordset, rsTo As ADODB.Recordset
             ' Only live charges, with Continued=1, are copied. Rows soft-deleted on this screen
             ' have Continued=0 and are left behind.
             sSQL = "Select * from FreightSale " & _
                     "Where ContainerOutboundNotifyID='" & Replace(FromBookingID, "'", "''") & "' And Continued=1 "
             rsFrom = New ADODB.Recordset
             rsFrom.Open(sSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
-            ' False is returned only when the source booking has no live charges. Every other path
-            ' returns True.
+            ' False is returned when the source booking has no live charges or the copy fails.
+            ' Every other path returns True.
             If rsFrom.EOF Then
                 MsgBox("Chưa có Phí")
+                rsFrom.Close()
                 Return False
             End If
             rsFrom.MoveFirst()
@@ -54,6 +55,9 @@ Partial Public Class frmCongno
             rsFrom.Close()
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(rsTo)
+            CloseRecordset(rsFrom)
+            Return False
         End Try
         Return True
     End Function
@@ -175,6 +179,7 @@ ErrHandler:
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
+        Dim rs As ADODB.Recordset = Nothing
         Try
             If IsNothing(dgdCongNohangTau.CurrentRow) Then
                 Exit Sub
@@ -182,7 +187,6 @@ ErrHandler:
             Dim i As Integer
             i = dgdCongNohangTau.CurrentRow.Index
             Dim sSQL As String
-            Dim rs As ADODB.Recordset
             ' The filter on Continued=1 means a row already deleted yields an empty recordset.
             ' Assigning the field then raises an error, which the Catch shows.
             sSQL = "select * from congnoht where congnohtid='" & Replace(dgdCongNohangTau.Item("congnohtid", i).Value.ToString, "'", "''") & "' And Continued=1"
@@ -200,6 +204,7 @@ ErrHandler:
             fCongnoHT()
         Catch ex As Exception
             MsgBox(ex.Message)
+            CloseRecordset(rs)
         End Try
     End Sub
 
@@ -313,9 +318,9 @@ ErrHandler:
     ''' </summary>
     Private Sub txtsotien_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsotien.TextChanged, txttigia.TextChanged
         Dim ngay, churi As String
-        If txtsotien.Text <> "" And txttigia.Text <> "" Then
+        If IsNumeric(txtsotien.Text) And IsNumeric(txttigia.Text) Then
             ' The texts are multiplied through implicit string-to-number conversion. When either
-            ' box is empty, the total shows 0.
+            ' box is empty or not a number, the total shows 0.
             txtThanhtien.Text = FormatString(txtsotien.Text * txttigia.Text)
         Else
             txtThanhtien.Text = "0"
@@ -353,7 +358,7 @@ ErrHandler:
     ''' same formula.
     ''' </summary>
     Private Sub txtsotienkh_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsotienkh.TextChanged
-        If txtsotienkh.Text <> "" And TextBox9.Text <> "" Then
+        If IsNumeric(txtsotienkh.Text) And IsNumeric(TextBox9.Text) Then
             txtThanhtienKH.Text = FormatString(txtsotienkh.Text * TextBox9.Text)
         Else
             txtThanhtienKH.Text = "0"
@@ -374,7 +379,7 @@ ErrHandler:
     ''' TextBox9 holds the customer exchange rate, which is saved as tigia.
     ''' </summary>
     Private Sub TextBox9_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox9.TextChanged
-        If txtsotienkh.Text <> "" And TextBox9.Text <> "" Then
+        If IsNumeric(txtsotienkh.Text) And IsNumeric(TextBox9.Text) Then
             txtThanhtienKH.Text = FormatString(txtsotienkh.Text * TextBox9.Text)
         Else
             txtThanhtienKH.Text = "0"
