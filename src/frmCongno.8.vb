@@ -57,9 +57,12 @@ Partial Public Class frmCongno
             rsCC.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' If no row matched, for example because it was already closed, this raises and the
             ' Catch shows the message, so the lists are not refreshed.
-            rsCC("Continued").Value = 0
-            rsCC.Update()
-            rsCC.Close()
+            Try
+                rsCC("Continued").Value = 0
+                rsCC.Update()
+            Finally
+                CloseRecordset(rsCC)
+            End Try
             ' Refresh after the update so the closed entry drops out of the lists.
             QueryGridCc()
             QueryContainerOutboundNotify(" " & mFilter, 1, 0)
@@ -71,9 +74,9 @@ Partial Public Class frmCongno
     End Sub
 
     Private Sub txtCCTigia_Leave(sender As Object, e As System.EventArgs) Handles txtCCTigia.Leave
-        If txtCCSotien.Text <> "" And txtCCTigia.Text <> "" Then
+        If IsNumeric(txtCCSotien.Text) And IsNumeric(txtCCTigia.Text) Then
             ' Amount = sum × rate, for example 100 × 23000 = 2300000 before formatting. If either
-            ' field is empty, the amount is 0.
+            ' field is empty or not a number, the amount is 0.
             txtCCThanhtien.Text = FormatString(CDbl(txtCCSotien.Text) * CDbl(txtCCTigia.Text))
         Else
             txtCCThanhtien.Text = "0"
@@ -81,7 +84,7 @@ Partial Public Class frmCongno
     End Sub
 
     Private Sub txtCCTigia_TextChanged(sender As Object, e As System.EventArgs) Handles txtCCTigia.TextChanged
-        If txtCCSotien.Text <> "" And txtCCTigia.Text <> "" Then
+        If IsNumeric(txtCCSotien.Text) And IsNumeric(txtCCTigia.Text) Then
             txtCCThanhtien.Text = FormatString(CDbl(txtCCSotien.Text) * CDbl(txtCCTigia.Text))
         Else
             txtCCThanhtien.Text = "0"
