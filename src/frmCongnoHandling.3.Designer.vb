@@ -730,7 +730,7 @@ Partial Class frmCongnoHandling
         '
         Me.cmdCancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdCancel.ForeColor = System.Drawing.Color.Navy
-        Me.cmdCancel.Location = New System.Drawing.Point(449, 168)
+        Me.cmdCancel.Location = New System.Drawing.Point(530, 256)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(75, 23)
         Me.cmdCancel.TabIndex = 12
