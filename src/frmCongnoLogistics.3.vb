@@ -20,8 +20,8 @@ Partial Public Class frmCongnoLogistics
     ''' rows as far as they had got.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        Dim rsState As New ADODB.Recordset
         Try
-            Dim rsState As New ADODB.Recordset
 
             Dim cmd As New ADODB.Command
             cmd.ActiveConnection = strconn
@@ -84,13 +84,13 @@ Partial Public Class frmCongnoLogistics
 
             ' Both branches build the same query; the single-customer filter is applied per charge
             ' slot inside the loops. Both bounds are inclusive and taken at midnight, so a
-            ' SAILINGDATE with a later time on the end day falls outside. The dates go in as text
-            ' in the client's culture format. Every SAILINGDATE must convert to datetime or the
-            ' whole query fails.
+            ' SAILINGDATE with a later time on the end day falls outside. The dates go in as
+            ' yyyyMMdd text, which the server reads the same under any date setting. Every
+            ' SAILINGDATE must convert to datetime or the whole query fails.
             If chkFromTo.Checked = True Then
-                strSQL = " select * from logistics where  convert(datetime,SAILINGDATE) >= '" & dtpFrom.Value.Date & "' and  convert(datetime,SAILINGDATE) <= '" & dtpto.Value.Date & "' and continued=1 "
+                strSQL = " select * from logistics where  convert(datetime,SAILINGDATE) >= '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  convert(datetime,SAILINGDATE) <= '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 "
             Else
-                strSQL = " select * from logistics where  convert(datetime,SAILINGDATE) >= '" & dtpFrom.Value.Date & "' and  convert(datetime,SAILINGDATE) <= '" & dtpto.Value.Date & "' and continued=1 "
+                strSQL = " select * from logistics where  convert(datetime,SAILINGDATE) >= '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and  convert(datetime,SAILINGDATE) <= '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 "
             End If
             Dim ds_male As New DataSet
             ds = ReadDataSet(strSQL) 'kiem tra so billno
@@ -171,7 +171,7 @@ Partial Public Class frmCongnoLogistics
                                         With rsState
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                            If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -245,7 +245,7 @@ Partial Public Class frmCongnoLogistics
                                             With rsState
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                                If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -371,7 +371,7 @@ Partial Public Class frmCongnoLogistics
                                         With rsState
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                            If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -438,7 +438,7 @@ Partial Public Class frmCongnoLogistics
                                             With rsState
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                                If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -563,7 +563,7 @@ Partial Public Class frmCongnoLogistics
                                         With rsState
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                            If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -631,7 +631,7 @@ Partial Public Class frmCongnoLogistics
                                             With rsState
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                                If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -745,7 +745,7 @@ Partial Public Class frmCongnoLogistics
                                         With rsState
                                             .AddNew()
                                             .Fields("id").Value = uniqueidentifier.NewId
-                                            .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                            If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                             .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                             .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                             .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -810,7 +810,7 @@ Partial Public Class frmCongnoLogistics
                                             With rsState
                                                 .AddNew()
                                                 .Fields("id").Value = uniqueidentifier.NewId
-                                                .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
+                                                If ds_male.Tables(0).Rows.Count > 0 Then .Fields("customer").Value = ds_male.Tables(0).Rows(0)("company").ToString
                                                 .Fields("ref").Value = ds.Tables(0).Rows(i)("ref").ToString
                                                 .Fields("MBL").Value = ds.Tables(0).Rows(i)("mbl").ToString
                                                 .Fields("HBL").Value = ds.Tables(0).Rows(i)("hbl").ToString
@@ -967,6 +967,7 @@ Partial Public Class frmCongnoLogistics
         Catch ex As Exception
             ' After an error, rows already inserted stay in dalnorel_tamcongno for this user until
             ' the delete at the start of the next run.
+            CloseRecordset(rsState)
             DisplayMessage(True, Err.Description, "", MessageBoxIcon.Exclamation)
         End Try
     End Sub
