@@ -16,8 +16,8 @@ Public Class frmCongnoPhieuthu
     ''' and a red Sub Total row.
     ''' </summary>
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
-        ' Any exception ends the fill silently and leaves whatever rows were already added. For
-        ' example, a shipment whose summed price is NULL makes CDbl("") throw here.
+        ' Any exception ends the fill with a message and leaves whatever rows were already added.
+        ' For example, a shipment whose summed price is NULL makes CDbl("") throw here.
         Try
             Dim i As Integer
             Dim total, totalall As Double
@@ -31,9 +31,9 @@ Public Class frmCongnoPhieuthu
             Dim rowColor As Integer = &HFFFF00FF
             'Outbound
 
-            mysql = "select blob_id,mblmawb,sum(price) as tongdebit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where convert(datetime,sailingdate) between '" & dtpFromETD.Value.Date & "' and '" & dtpToETD.Value.Date & "' and debitcredit='Debit' group by blob_id,mblmawb "
-            ' The dates are joined in as text in the client's short-date format, so the server
-            ' must read that text in the same day/month order. BETWEEN includes both ends, and
+            mysql = "select blob_id,mblmawb,sum(price) as tongdebit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where convert(datetime,sailingdate) between '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and debitcredit='Debit' group by blob_id,mblmawb "
+            ' The dates are joined in as yyyyMMdd text, which the server reads the same way
+            ' whatever its day/month order. BETWEEN includes both ends, and
             ' .Date puts each bound at midnight.
             ds = ReadDataSet(mysql)
             ' The grid is cleared only here. The inbound and logistics sections append below the
@@ -118,7 +118,7 @@ Public Class frmCongnoPhieuthu
             End If
 
             'Inbound
-            mysql = "select blib_id,hbl,sum(price) as tongdebit from inboundfreight left join inbound on inbound.blib_id=inboundfreight.inboundid where convert(datetime,ETA) between '" & dtpFromETD.Value.Date & "' and '" & dtpToETD.Value.Date & "' and debitcredit='Debit' group by blib_id,hbl "
+            mysql = "select blib_id,hbl,sum(price) as tongdebit from inboundfreight left join inbound on inbound.blib_id=inboundfreight.inboundid where convert(datetime,ETA) between '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and debitcredit='Debit' group by blib_id,hbl "
             ' Inbound rows are filtered on ETA, not sailing date, even though the pickers are
             ' labelled ETD.
             ds = ReadDataSet(mysql)
@@ -185,7 +185,7 @@ Public Class frmCongnoPhieuthu
             End If
             'Logistics
 
-            mysql = "select blob_id,ref,sum(price) as tongdebit from Logisticsfreight left join Logistics on Logistics.blob_id=Logisticsfreight.Logisticsid where convert(datetime,sailingdate) between '" & dtpFromETD.Value.Date & "' and '" & dtpToETD.Value.Date & "' and debitcredit='Debit' group by blob_id,ref "
+            mysql = "select blob_id,ref,sum(price) as tongdebit from Logisticsfreight left join Logistics on Logistics.blob_id=Logisticsfreight.Logisticsid where convert(datetime,sailingdate) between '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and debitcredit='Debit' group by blob_id,ref "
             ' Logistics rows are grouped and shown by ref, since the bill column here holds the
             ' ref.
             ds = ReadDataSet(mysql)
@@ -251,6 +251,7 @@ Public Class frmCongnoPhieuthu
             End If
             InsertAutoNumberToGrid(dgData)
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
@@ -499,6 +500,7 @@ LoadAgency_err:
             End If
             InsertAutoNumberToGrid(dgData)
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 End Class
