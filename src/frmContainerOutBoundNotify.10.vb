@@ -29,6 +29,8 @@ Partial Public Class frmContainerOutBoundNotify
         End Try
     End Function
     Public Function CopyBooking(ByVal OldBookingID As String) As Boolean
+        Dim oldRecordtSet As ADODB.Recordset = Nothing
+        Dim RecordtSet As ADODB.Recordset = Nothing
         Try
             Dim aRow As Integer
             Dim strsql As String
@@ -36,13 +38,14 @@ Partial Public Class frmContainerOutBoundNotify
             ' Only an active source row can be copied. If no active row has this id, nothing is
             ' inserted.
             strsql = "select * from containerOutboundNotify Where ContainerOutboundNotifyID= '" & Replace(OldBookingID, "'", "''") & "' And Continued=1 "
-            Dim oldRecordtSet As New ADODB.Recordset
+            oldRecordtSet = New ADODB.Recordset
             oldRecordtSet.Open(strsql, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If (oldRecordtSet.EOF) Then
+                oldRecordtSet.Close()
                 Return False
             End If
 
-            Dim RecordtSet As New ADODB.Recordset
+            RecordtSet = New ADODB.Recordset
             With RecordtSet
                 ' Top 1 is enough here. This recordset only supplies an updatable cursor with the
                 ' table's columns for AddNew.
@@ -73,7 +76,10 @@ Partial Public Class frmContainerOutBoundNotify
                 mFilter = " and bookingno= '" & Replace(txtBookingNoNew.Text, "'", "''") & "' "
                 QueryContainerOutboundNotify(mFilter, 1, 0)
             End With
+            Return True
         Catch ex As Exception
+            CloseRecordset(RecordtSet)
+            CloseRecordset(oldRecordtSet)
             General.DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Function
@@ -135,6 +141,7 @@ Partial Public Class frmContainerOutBoundNotify
     End Sub
 
     Private Sub cmdOkRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOkRestore.Click
+        Dim rs As Recordset = Nothing
         Try
             Dim strsql As String
             ' The new number must not already belong to an active booking. This check runs before
@@ -149,7 +156,7 @@ Partial Public Class frmContainerOutBoundNotify
             ' The old number is looked up without a Continued filter. This is what lets a
             ' cancelled row be found and restored.
             strsql = "Select * from ContaineroutboundNotify Where BookingNo='" & Replace(Me.txtBookingRestoreOldNumber.Text, "'", "''") & "'"
-            Dim rs As New Recordset
+            rs = New Recordset
             rs.Open(strsql, strConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' The recordset is closed before leaving. On the success path it is closed after
             ' Update.
@@ -173,6 +180,7 @@ Partial Public Class frmContainerOutBoundNotify
             ' The grid is re-queried on the new number so the restored row is shown.
             QueryContainerOutboundNotify(" and BookingNo='" & Replace(Me.txtBookingRestoreNewo.Text, "'", "''") & "'", 1, 0)
         Catch ex As Exception
+            CloseRecordset(rs)
             General.DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
@@ -446,8 +454,8 @@ Err_er:
 
         ' UserRight returns an integer, and comparing it with False treats 0 as "no right".
         iAllow = UserRightForm.UserRight("mnuCustomerService", "Approve")
-        ' Without the Approve right only the message is shown. glockorder keeps its previous value
-        ' whatever the checkbox now displays.
+        ' Without the Approve right only the message is shown and glockorder keeps its previous
+        ' value; a user's click on the box is set back in chkCheckOrder_Click.
         If iAllow = False Then
             General.DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
         Else
@@ -459,6 +467,16 @@ Err_er:
             Else
                 glockorder = 0
             End If
+        End If
+    End Sub
+
+    Private Sub chkCheckOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCheckOrder.Click
+        ' A click without the Approve right is undone, so the box keeps showing (and saving) the
+        ' lock flag. The code's own settings of the box raise no Click.
+        If UserRightForm.UserRight("mnuCustomerService", "Approve") = False Then
+            RemoveHandler chkCheckOrder.CheckedChanged, AddressOf chkCheckOrder_CheckedChanged
+            chkCheckOrder.Checked = Not chkCheckOrder.Checked
+            AddHandler chkCheckOrder.CheckedChanged, AddressOf chkCheckOrder_CheckedChanged
         End If
     End Sub
 
@@ -513,6 +531,7 @@ Err_er:
     ''' Loads the booking's own active row into ds's "oTableFreight" table.
     ''' </summary>
     Public Sub QueryContainerType(ByVal BookingID As String)
+        Dim cnn_ As System.Data.SqlClient.SqlConnection = Nothing
         Try
             Dim strsql As String
 
@@ -521,7 +540,7 @@ Err_er:
             strsql = strsql & " from Containeroutboundnotify "
             strsql = strsql & " where Containeroutboundnotifyid=@BookingID  and continued=1"
 
-            Dim cnn_ As New System.Data.SqlClient.SqlConnection(strconnDG)
+            cnn_ = New System.Data.SqlClient.SqlConnection(strconnDG)
             cnn_.Open()
             Dim cmd_ As New System.Data.SqlClient.SqlCommand(strsql, cnn_)
             cmd_.Parameters.AddWithValue("@BookingID", If(BookingID, ""))
@@ -534,6 +553,8 @@ Err_er:
             Da_.Fill(ds.Tables("oTableFreight"))
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cnn_ IsNot Nothing Then cnn_.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -541,6 +562,7 @@ Err_er:
     ''' whatever QueryContainerType put there.
     ''' </summary>
     Public Sub QueryContainer(ByVal BookingID As String)
+        Dim cnn_ As System.Data.SqlClient.SqlConnection = Nothing
         Try
             Dim strsql As String
 
@@ -548,7 +570,7 @@ Err_er:
 
             strsql = strsql & " from loadingplanforvessel "
             strsql = strsql & " where Containeroutboundnotifyid=@BookingID and continued=1 "
-            Dim cnn_ As New System.Data.SqlClient.SqlConnection(strconnDG)
+            cnn_ = New System.Data.SqlClient.SqlConnection(strconnDG)
             cnn_.Open()
             Dim cmd_ As New System.Data.SqlClient.SqlCommand(strsql, cnn_)
             cmd_.Parameters.AddWithValue("@BookingID", If(BookingID, ""))
@@ -560,6 +582,8 @@ Err_er:
             Da_.Fill(ds.Tables("oTableFreight"))
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cnn_ IsNot Nothing Then cnn_.Dispose()
         End Try
     End Sub
 
