@@ -11,23 +11,23 @@ Partial Public Class frmContainerOutBoundNotify
     ''' screen and, when requested, notifies the online customer.
     ''' </summary>
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Dim adoCommand As New ADODB.Recordset
         Try
-            Dim adoCommand As New ADODB.Recordset
             Dim i As Integer = -1
             Dim fn As String = ""
             Dim fv As String = ""
             Dim rds As New DataSet
-            ' The company must match an existing customer. LIKE is used with the typed text, so %
-            ' or _ in it act as wildcards.
-            Dim ss As String = " select * from customer where company like N'" & cboCompany.Text.Replace("'", "''") & "'"
+            ' The company must match an existing customer. The typed text is compared for
+            ' equality, so % or _ in it are matched literally.
+            Dim ss As String = " select * from customer where company = N'" & cboCompany.Text.Replace("'", "''") & "'"
             rds = ReadDataSet(ss)
             If rds.Tables(0).Rows.Count = 0 Then
                 DisplayMessage(True, "Please check Company.!", "", 48) : Exit Sub
             End If
 
             Dim rdsSale As New DataSet
-            ' The salesperson code is checked the same way, so wildcards in the text also match.
-            Dim sql As String = " select * from sale where salecode like N'" & cbosale.Text.Replace("'", "''") & "'"
+            ' The salesperson code is checked the same way.
+            Dim sql As String = " select * from sale where salecode = N'" & cbosale.Text.Replace("'", "''") & "'"
             rdsSale = ReadDataSet(sql)
             If rdsSale.Tables(0).Rows.Count = 0 Then
                 DisplayMessage(True, "Please check Sale Man.!", "", 48) : Exit Sub
@@ -260,6 +260,7 @@ Partial Public Class frmContainerOutBoundNotify
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description, ""))
+            CloseRecordset(adoCommand)
         End Try
     End Sub
     ''' <summary>
