@@ -113,12 +113,13 @@ Err:
             Dim strSQL As String
             strSQL = "select * from Sale" & " Where " & "Sale_ID=@SaleID"
             Dim tabsale As New DataTable
-            Dim cnnsale As New SqlConnection(strconnDG)
+            Using cnnsale As New SqlConnection(strconnDG)
             cnnsale.Open()
             Dim cmdtype As New SqlCommand(strSQL, cnnsale)
             cmdtype.Parameters.AddWithValue("@SaleID", FindValueID(cbosale, CStr(cbosale.Text.Trim)))
             Dim sdtpNVCT As New SqlDataAdapter(cmdtype)
             sdtpNVCT.Fill(tabsale)
+            End Using
             ' When the sale is not found, the name box keeps its previous text.
             If tabsale.Rows.Count > 0 Then
                 txtSaleName.Text = tabsale.Rows(0).Item("SaleName").ToString
@@ -176,6 +177,7 @@ Err:
                 SetMenu(True)
             End If
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message))
         End Try
     End Sub
@@ -334,7 +336,7 @@ Err:
                 ' returned is used.
                 sSQL = sSQL & " Where BookingNo =@BookingNo And Continued=1"
 
-                Dim Cnn As New SqlConnection(strconnDG)
+                Using Cnn As New SqlConnection(strconnDG)
                 Cnn.Open()
                 Dim cmd As New SqlCommand(sSQL, Cnn)
                 cmd.Parameters.AddWithValue("@BookingNo", txtMainBookingNo.Text)
@@ -384,6 +386,7 @@ Err:
                     txtNguoiDaiDienNhanConatiner.Text = dt.Rows(0).Item("ReceiptContainer").ToString
                     txtCMNDSplit.Text = dt.Rows(0).Item("CMND").ToString
                 End If
+                End Using
 
                 fraReportSplitBooking.Visible = True
                 fraReportSplitBooking.BringToFront()
@@ -424,7 +427,7 @@ Err:
             ' first row supplies the date and the sums.
             sSQL = sSQL & " Where BookingNo=@BookingNo Group by BookingNo,OrderDate,Daidien,CMND "
 
-            Dim Cnn As New SqlConnection(strconnDG)
+            Using Cnn As New SqlConnection(strconnDG)
             Cnn.Open()
             Dim cmd As New SqlCommand(sSQL, Cnn)
             cmd.Parameters.AddWithValue("@BookingNo", txtMainBookingNo.Text.Trim)
@@ -440,13 +443,14 @@ Err:
                     mSoluong = dt.Rows(0).Item(filed(i))
                 End If
                 ' An empty textbox counts as zero.
-                mTong = mSoluong + IIf(ArrText(i).Text <> "", ArrText(i).Text, 0)
+                mTong = mTong + mSoluong + IIf(ArrText(i).Text <> "", ArrText(i).Text, 0)
             Next
 
             If dt.Rows.Count > 0 Then
                 mthongbao = mthongbao & " với số lượng : " & mTong
             End If
             checkorder = mthongbao
+            End Using
 
         Catch ex As Exception
             DisplayMessage(True, Err.Description)
@@ -481,7 +485,7 @@ Err:
             Dim fieldOder() As String = {"HC45", "RF20", "RF40", "GP20", "GP40", "HC40", "RH40"}
             Dim ArrText() As TextBox = {txtQuanTity45HC, txtQuanTity20RF, txtQuanTity40RF, txtQuanTity20gp, txtQuanTity40GP, txtQuanTity40HC, txtQuanTity40RH}
 
-            Dim Cnn As New SqlConnection(strconnDG)
+            Using Cnn As New SqlConnection(strconnDG)
             Cnn.Open()
             Dim cmd As New SqlCommand(sQL, Cnn)
             cmd.Parameters.AddWithValue("@BookingNo", txtMainBookingNo.Text.Trim)
@@ -504,6 +508,7 @@ Err:
                     Return False
                 End If
             Next
+            End Using
 
 
             Return True
