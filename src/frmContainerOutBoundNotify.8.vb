@@ -78,9 +78,9 @@ ErrHandler:
     Function getCusID() As String
         Dim dtTmp As DataTable
         Dim sSQL As String
-        ' The file number is the count of active bookings plus one. With 41 continued rows it
-        ' returns "42". Rows whose Continued is not 1 are not counted.
-        sSQL = "select count (*) as ID from containeroutboundnotify where continued=1 "
+        ' The file number is the count of all bookings plus one. With 41 rows it
+        ' returns "42". Rows whose Continued is not 1 are counted too.
+        sSQL = "select count (*) as ID from containeroutboundnotify "
         dtTmp = New DataTable
         dtTmp = ReadTable(sSQL)
         getCusID = CInt(dtTmp.Rows(0).Item(0).ToString) + 1
@@ -220,6 +220,7 @@ ErrHandler:
                 Dim cntOutboundNotify As SqlClient.SqlConnection
 
                 cntOutboundNotify = New SqlConnection(strconnDG)
+                Using cntOutboundNotify
                 cntOutboundNotify.Open()
 
                 ' Keeps the source booking's ID so the copy can be linked to it.
@@ -247,6 +248,7 @@ ErrHandler:
 
                     txtOldBookingNo.Text = dgdContianerOutboundNotify.Item("BookingNo", rIndex).Value.ToString.Trim
                 End If
+                End Using
 
             End If
 
