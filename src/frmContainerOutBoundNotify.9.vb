@@ -77,7 +77,7 @@ Partial Public Class frmContainerOutBoundNotify
                .Fields("PortOfUnLoading").Value = rsMaXacNhan.Fields("PortOfUnLoading").Value
                .Fields("Destination").Value = rsMaXacNhan.Fields("Destination").Value
                .Fields("BookingPerson").Value = rsMaXacNhan.Fields("BookingPerson").Value
-               .Fields("BookingDate").Value = rsMaXacNhan.Fields("LeavingDate").Value
+               .Fields("BookingDate").Value = rsMaXacNhan.Fields("BookingDate").Value
                .Fields("WeekOfYear").Value = rsMaXacNhan.Fields("WeekOfYear").Value
                .Fields("Ventilation").Value = rsMaXacNhan.Fields("Ventilation").Value
                .Fields("EmptyContainerPlace").Value = rsMaXacNhan.Fields("EmptyContainerPlace").Value
@@ -167,6 +167,9 @@ Partial Public Class frmContainerOutBoundNotify
          QueryContainerOutboundNotify(mFilter, 1)
       Catch ex As Exception
          General.DisplayMessage(True, Err.Description)
+      Finally
+         If Not rsMaXacNhan Is Nothing Then CloseRecordset(rsMaXacNhan)
+         If Not rsContainerOut Is Nothing Then CloseRecordset(rsContainerOut)
       End Try
 
    End Sub
@@ -328,6 +331,7 @@ Err_Handle:
 
    Private Sub cmdBookingCancelLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBookingCancelLog.Click
       Dim lCurrentRowIndex As Integer
+      If IsNothing(dgdContianerOutboundNotify.CurrentRow) Then Exit Sub
       lCurrentRowIndex = dgdContianerOutboundNotify.CurrentRow.Index
       If lCurrentRowIndex < 0 Then Exit Sub
       ' The grid is reloaded after the delete so it matches the database.
