@@ -32,9 +32,9 @@ Partial Public Class frmContainerOutBoundNotify
             sqlSelect = "SELECT * "
             sqlSelect = sqlSelect & "FROM ContainerOutBoundNotify "
             ' Only active rows (Continued=1) count, and the row with the current id is left out. A
-            ' match on either the booking number or the trimmed file number is a duplicate. LIKE
-            ' treats % and _ typed in the booking number as patterns, not plain characters.
-            sqlSelect = sqlSelect & "WHERE (BookingNo like '" & Replace(bookingnoStr, "'", "''") & "' or fileno='" & Replace(txtfileno.Text.Trim, "'", "''") & "') And Continued=1 And ContainerOutboundNotifyID <> '" & mContainerOutboundNotifyId & "'"
+            ' match on either the booking number or the trimmed file number is a duplicate. The
+            ' booking number is compared as plain text, so % and _ are ordinary characters.
+            sqlSelect = sqlSelect & "WHERE (BookingNo = '" & Replace(bookingnoStr, "'", "''") & "' or fileno='" & Replace(txtfileno.Text.Trim, "'", "''") & "') And Continued=1 And ContainerOutboundNotifyID <> '" & mContainerOutboundNotifyId & "'"
             rs.Open(sqlSelect, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
             If Not rs.EOF Then
                 blnRes = False
@@ -89,7 +89,7 @@ Partial Public Class frmContainerOutBoundNotify
         Exit Function
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
-        CheckData = blnRes
+        CheckData = False
     End Function
     Private Function CheckDataEDI() As Boolean
         On Error GoTo ErrHandler
@@ -189,10 +189,10 @@ ErrHandler:
         Dim str_disp As String = "value"
 
         sqlStr = "Select SailingScheduleID,Vessel + '-' + voyNo as value "
-        ' The date goes into the SQL as text in the machine's culture format, and only schedules
+        ' The date goes into the SQL as text in the yyyyMMdd format, and only schedules
         ' whose ETD equals that date are listed. The values here are SailingScheduleID, while
         ' QueryVessel fills the same combo with carrier names.
-        sqlStr = sqlStr & " From SailingSchedule,vessel where SailingSchedule.Vessel_ID=Vessel.Vessel_ID and  SailingSchedule.Continued=1  and ETD='" & dtpLeavingDate.Value.Date & "' Order By Vessel_Code desc"
+        sqlStr = sqlStr & " From SailingSchedule,vessel where SailingSchedule.Vessel_ID=Vessel.Vessel_ID and  SailingSchedule.Continued=1  and ETD='" & dtpLeavingDate.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' Order By Vessel_Code desc"
         loadDataToObject(cboVessel, sqlStr, str_val, str_disp)
         Exit Sub
 ErrHandler:
@@ -408,6 +408,7 @@ ErrHandler:
         ' COUNT on a column skips NULL codes, and inactive rows are counted too.
         rs.Open("select Count(ContainerOutboundNotify_Code) as CountNo from ContainerOutboundNotify", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         CodeContainerOutboundNotify = rs.Fields("CountNo").Value
+        rs.Close()
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 
