@@ -48,8 +48,11 @@ Partial Public Class frmContainerOutBoundNotify
        End If
 
        Dim bSQLString As String = ""
+       Dim bcn As SqlConnection = Nothing
+       Dim bcm As SqlCommand = Nothing
        If UserRightForm.UserRight("mnuCustomerService", "Delete") = False Then
            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), , MsgBoxStyle.Exclamation)
+           Exit Sub
        Else
            Dim msg As String = "Cancel the ContainerOutboundNotify: " & dgdContianerOutboundNotify.Item("Company", index).Value.ToString()
            If ConfirmMessage(True, msg) = 1 Then
@@ -57,8 +60,6 @@ Partial Public Class frmContainerOutBoundNotify
 
                bSQLString = "Update ContainerOutboundNotify Set Continued=0,BC='CL',Wait=" & Wait & " where BookingNo= @BookingNo" & " And Continued=1"
 
-               Dim bcn As SqlConnection
-               Dim bcm As SqlCommand
                bcn = New SqlConnection(strconnDG)
                bcn.Open()
                bcm = New SqlCommand(bSQLString, bcn)
@@ -71,6 +72,8 @@ Partial Public Class frmContainerOutBoundNotify
                bcm.Dispose()
 
                blnUpdated = True
+           Else
+               Exit Sub
            End If
        End If
        Dim rsContainerOutboundNotify As New ADODB.Recordset
@@ -88,6 +91,8 @@ Partial Public Class frmContainerOutBoundNotify
        rsContainerOutboundNotify.Close()
        Exit Sub
 ErrorHandler:
+       If Not bcm Is Nothing Then bcm.Dispose()
+       If Not bcn Is Nothing Then bcn.Dispose()
        MsgBox(msgErr(Me, Err.Description))
    End Sub
    Public Sub Revised(ByVal index As Integer)
@@ -135,13 +140,13 @@ ErrorHandler:
            Exit Sub
        End If
        Dim bSQLString As String = ""
+       Dim bcmContainerOutboundNotify As SqlCommand = Nothing
+       Dim bcnContainerOutboundNotify As SqlConnection = Nothing
 
        Dim msg As String = "Cancel the ContainerOutboundNotify: " & dgdContianerOutboundNotify.Item("Company", index).Value.ToString()
        If ConfirmMessage(True, msg) = 1 Then
 
            bSQLString = "Update ContainerOutboundNotify Set Continued=0,BC='RD' where BookingNo= @BookingNo" & " And Continued=1"
-           Dim bcmContainerOutboundNotify As SqlCommand
-           Dim bcnContainerOutboundNotify As SqlConnection
            bcnContainerOutboundNotify = New SqlConnection(strconnDG)
            bcnContainerOutboundNotify.Open()
            bcmContainerOutboundNotify = New SqlCommand(bSQLString, bcnContainerOutboundNotify)
@@ -156,6 +161,8 @@ ErrorHandler:
        End If
        Exit Sub
 ErrorHandler:
+       If Not bcmContainerOutboundNotify Is Nothing Then bcmContainerOutboundNotify.Dispose()
+       If Not bcnContainerOutboundNotify Is Nothing Then bcnContainerOutboundNotify.Dispose()
        MsgBox(msgErr(Me, Err.Description))
    End Sub
    Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -224,6 +231,7 @@ ErrorHandler:
        cmContainerOutboundNotifys = New SqlCommand(strSQL, cnContainerOutboundNotifys)
        daContainerOutboundNotifys = New SqlDataAdapter(cmContainerOutboundNotifys)
        daContainerOutboundNotifys.Fill(dsContainerOutboundNotifys, "ContainerOutboundNotifyList")
+       cnContainerOutboundNotifys.Close()
        oTable = dsContainerOutboundNotifys.Tables(0)
        dgdContianerOutboundNotify.DataSource = dsContainerOutboundNotifys.Tables("ContainerOutboundNotifyList")
        If Me.dgdContianerOutboundNotify.Enabled = False Then
@@ -243,6 +251,7 @@ ErrorHandler:
        End If
        Exit Sub
 ErrHandler:
+       cnContainerOutboundNotifys.Close()
        MsgBox(msgErr(Me, Err.Description))
    End Sub
    Private Sub SetMenu(ByRef argVisible As Boolean)
