@@ -39,15 +39,17 @@ Partial Public Class frmCourierDocumnet
                     ' "-" part, shown to two decimals.
                     txtpriceFixcredit.Text = FormatNumber(arrpro(0), 2)
                 End If
-
+            Else
+                txtKgfixcredit.Text = 0
+                txtpriceFixcredit.Text = 0
             End If
 
             Dim data As New DataSet
 
             Dim doc As String = "CND-end"
-            ' If the first query found no row, this read throws and the handler stops here, before
-            ' the tiers are reset.
-            If ds.Tables(0).Rows(0).Item("doc").ToString Like "*P*" Then
+            ' If the first query found no row, the fixed boxes were set to 0 above, the base charge
+            ' is skipped and the tiers are still reset below.
+            If ds.Tables(0).Rows.Count > 0 AndAlso ds.Tables(0).Rows(0).Item("doc").ToString Like "*P*" Then
                 ' The base charge row is the one whose doc is exactly "CND-end". It is matched on
                 ' the zone code (part 1) and on pwd (part 2).
                 Dim select2 As String = "select * from express_rate left join express_zone on express_rate.zoneid=express_zone.id where express_rate.code like '%" & pricecode.Replace("'", "''") & "%' and express_zone.code='" & arr(1).Replace("'", "''") & "' and pwd='" & arr(2).Replace("'", "''") & "' and doc like '" & doc & "'"
@@ -241,7 +243,9 @@ Partial Public Class frmCourierDocumnet
 
 
                 End If
-
+            Else
+                txtfixkgCredit.Text = 0
+                txtfixpricecredit.Text = 0
             End If
 
         Catch ex As Exception
