@@ -8,8 +8,8 @@ Partial Public Class frmCourierDocumnet
     ''' matching an existing courierid.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rs As New Recordset
         Try
-            Dim rs As New Recordset
             Dim iMsg As Integer = 0
             Dim sSQL, sSQL1, sSQL2, sSQL3 As String
             If mStatus = "Add" Or mStatus = "Edit" Then
@@ -98,7 +98,7 @@ Partial Public Class frmCourierDocumnet
                     .Update()
                 End With
             End If
-            rs.Close()
+            If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
             ' These steps run only after a save without an exception. They reload the list and
             ' return the form to "Normal" with saving disabled, the same end state as Button4.
             DataGridView1.Enabled = True
@@ -111,6 +111,8 @@ Partial Public Class frmCourierDocumnet
             ' Err.Description is used rather than ex.Message. VB sets both when the exception is
             ' caught.
             DisplayMessage(True, Err.Description, "", 48)
+        Finally
+            CloseRecordset(rs)
         End Try
     End Sub
 
@@ -178,8 +180,8 @@ Partial Public Class frmCourierDocumnet
     End Sub
 
     ''' <summary>
-    ''' Refills every lookup list. Any error is swallowed, which can leave later lists unfilled
-    ''' without a message.
+    ''' Refills every lookup list. Any error is shown in a message, and later lists may be left
+    ''' unfilled.
     ''' </summary>
     Public Sub QueryCombo()
         Try
@@ -219,7 +221,7 @@ Partial Public Class frmCourierDocumnet
             sSQL = "Select distinct salename from sale  Order by salename "
             Call loadDataToObject(cboSale, sSQL, colName, colValue)
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 
