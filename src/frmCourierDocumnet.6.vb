@@ -7,7 +7,7 @@ Partial Public Class frmCourierDocumnet
     ''' Works out the customer charge, surcharge, admin fee, VAT, total, commission and profit from
     ''' the form fields. Both branches compute the same figures. Only the "P" branch also takes the
     ''' commission rate from the supplier row when the customer row has none. Any error not caught
-    ''' by an inner Try abandons the rest silently, including the profit.
+    ''' by an inner Try abandons the rest, including the profit, and its message is shown.
     ''' </summary>
     Public Sub getPricedebit()
         Try
@@ -224,6 +224,7 @@ Partial Public Class frmCourierDocumnet
             End Try
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 #End Region
