@@ -102,7 +102,7 @@ Partial Public Class frmCourierDocumnet
             End Try
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -150,7 +150,7 @@ Partial Public Class frmCourierDocumnet
             End Try
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
