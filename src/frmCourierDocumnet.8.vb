@@ -148,6 +148,7 @@ L0:
         oda = New SqlDataAdapter(ocm)
         Cursor = Cursors.WaitCursor
         oda.Fill(dts, "ChargeList")
+        ocn.Dispose()
         oTable = dts.Tables(0)
         DataGridView1.DataSource = dts.Tables("ChargeList")
         If Not DataGridView1.Enabled Then
@@ -165,6 +166,8 @@ L0:
         InsertAutoNumberToGrid(DataGridView1)
         Exit Sub
 L0:
+        ocn.Dispose()
+        Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -201,7 +204,7 @@ L0:
                     mStatus = "Edit"
                     reText(mStatus)
                     RefreshData(index)
-                    Button1.Enabled = True
+                    Button1.Enabled = (mStatus = "Edit")
                 Else
                     DisplayMessage(True, IIf(gLang = "E", IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "Bạn cần được cấp quyền."), "", 48)
                 End If
@@ -283,7 +286,10 @@ L0:
             End Try
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
+            mStatus = "Normal"
+            reText(mStatus)
+            SetMenu(False)
         End Try
 
     End Sub
@@ -394,13 +400,13 @@ L0:
         Try
             Dim ds As New DataSet
 
-            Dim str As String = "select courierdocument.*, customer.company as khachhang,c.company as khachhangvat from courierDocument left join customer on courierdocument.khachhangid =customer.customer_id left join customer as c on  courierdocument.khachhangvatid =c.customer_id where KHACHHANGID='" & Replace(FindValueID(cbokhachhangDebit, cbokhachhangDebit.Text), "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(TextBox2.Text).Date & "' and '" & CDate(TextBox3.Text).Date & "' order by convert(datetime,ngayps) "
+            Dim str As String = "select courierdocument.*, customer.company as khachhang,c.company as khachhangvat from courierDocument left join customer on courierdocument.khachhangid =customer.customer_id left join customer as c on  courierdocument.khachhangvatid =c.customer_id where KHACHHANGID='" & Replace(FindValueID(cbokhachhangDebit, cbokhachhangDebit.Text), "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(TextBox2.Text).Date.ToString("yyyyMMdd") & "' and '" & CDate(TextBox3.Text).Date.ToString("yyyyMMdd") & "' order by convert(datetime,ngayps) "
             ds = ReadDataSet(str)
             DataGridView1.DataSource = ds.Tables(0)
 
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
