@@ -153,6 +153,7 @@ L0:
 
                 Catch ex As Exception
                     DisplayMessage(True, Err.Description, "", 48)
+                    CloseRecordset(rs)
 
                 End Try
             End If
@@ -189,6 +190,7 @@ L0:
 
                 Catch ex As Exception
                     DisplayMessage(True, Err.Description, "", 48)
+                    CloseRecordset(rs)
 
                 End Try
             End If
@@ -223,6 +225,7 @@ L0:
 
                 Catch ex As Exception
                     DisplayMessage(True, Err.Description, "", 48)
+                    CloseRecordset(rs)
 
                 End Try
             End If
