@@ -66,10 +66,9 @@ ErrorHandler:
                 If rsLoc.EOF Then
                     .AddNew()
                     .Fields("ID").Value = uniqueidentifier.NewId()
-                    ' The number is written only when the row is created. Later saves in Edit mode
-                    ' leave the stored number as it was.
-                    .Fields("no").Value = Trim(txtNo.Text)
                 End If
+                ' The number is written on every save, so an edited number is stored.
+                .Fields("no").Value = Trim(txtNo.Text)
                 Dim nId As String = .Fields("Id").Value
                 .Fields("date").Value = Trim(txtDate.Text)
                 ' The ID from FindValueID is wrapped in braces, matching the braced form used for
@@ -101,6 +100,7 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsLoc)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
     End Sub
 
@@ -211,7 +211,7 @@ ErrorHandler:
             Exit Sub
         End If
 
-        strTemp = "Select * from chicilonnhanvien where Id= '" & Replace(dgdNhanvien.Item("ID", index).Value.ToString, "'", "''") & "' and continued=1 "
+        strTemp = "Select * from dalnorel_Quotation where Id= '" & Replace(dgdNhanvien.Item("ID", index).Value.ToString, "'", "''") & "' and continued=1 "
         rsOfficeList.Open(strTemp, CALTEZAEnv.CALTEZAConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         ' This flips the stored value, so running it twice on the same row undoes the approval.
         blnCheck = Not rsOfficeList.Fields("Approve").Value
@@ -220,6 +220,7 @@ ErrorHandler:
         QueryNhanvien("", 1, index)
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsOfficeList)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
     End Sub
 	Public Sub DeleteRow(ByVal index As Integer)
@@ -275,6 +276,7 @@ ErrorHandler:
         blnUpdated = True
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsOfficeList)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
     End Sub
     Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
@@ -384,6 +386,7 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         conn.Open()
         objAdapter.Fill(objDataSet, "Office")
+        conn.Close()
         ' oTable keeps a reference to the loaded table alongside the grid binding.
         oTable = objDataSet.Tables(0)
         dgdNhanvien.DataSource = objDataSet.Tables("Office")
@@ -403,6 +406,8 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        If conn IsNot Nothing Then conn.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
     End Sub
 End Class
