@@ -47,7 +47,7 @@ Public Class frmDoichieuCongNoHoadon
             ' chiho :bang true thui
             Bill = "select * from taxinvoice left join customer on taxinvoice.Customer_ID=customer.customer_id" & _
                 " where taxinvoice.Customer_ID='" & Replace(FindValueID(cboCus, cboCus.Text), "'", "''") & _
-                "' and thanhtoan='" & chkpay.Checked & "' and convert(datetime,dateinvoice) < '" & DateTimePicker1.Value.Date & "' "
+                "' and thanhtoan='" & chkpay.Checked & "' and convert(datetime,dateinvoice) < '" & DateTimePicker1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             rs = ReadDataSet(Bill)
             If rs.Tables(0).Rows.Count > 0 Then
                 For i = 0 To rs.Tables(0).Rows.Count - 1
@@ -92,8 +92,8 @@ Public Class frmDoichieuCongNoHoadon
                     Gtrahang = 0
                     For j = 0 To tbcus.Tables(0).Rows.Count - 1
                         ' priceban text is converted to Double here; a value that will not convert
-                        ' throws, and the outer Catch silently ends the listing, leaving only the
-                        ' rows already added.
+                        ' throws, and the outer Catch ends the listing and shows the error, leaving
+                        ' only the rows already added.
                         Gtrahang = Gtrahang + tbcus.Tables(0).Rows(j).Item("priceban").ToString
                     Next
                     ' Each invoice's total goes into either the chiho column or the thanhtoan
@@ -110,7 +110,7 @@ Public Class frmDoichieuCongNoHoadon
                 Next
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -194,9 +194,8 @@ Public Class frmDoichieuCongNoHoadon
                 worksheet_Excel.Range("g" & curRowNumber + 1, "h" & curRowNumber + 1).Merge()
                 worksheet_Excel.Range("g" & curRowNumber + 1, "h" & curRowNumber + 1).HorizontalAlignment = 3
 
-                ' Now.Second only runs from 0 to 59, so file names repeat from one minute to the
-                ' next.
-                Outname = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\BangTheoDoiCongNo_" & Now.Second & ".xlsx"
+                ' The file name carries the full date and time down to the second.
+                Outname = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\BangTheoDoiCongNo_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
                 table_Excel.SaveAs(Outname, 51, Reflection.Missing.Value, Reflection.Missing.Value, Reflection.Missing.Value, Reflection.Missing.Value, Excel.XlSaveAsAccessMode.xlExclusive)
                 DisplayMessage(True, "File name : " & Outname & " saved.", "", 48)
             Catch ex As Exception
