@@ -19,22 +19,24 @@ Public Class frmExportCongvan
                 cborow3.Text = daloadall.Tables(0).Rows(0).Item("row3").ToString
             End If
         Catch ex As Exception
+            Button5.Enabled = False
+            DisplayMessage(True, ex.Message, "", MessageBoxIcon.Exclamation)
         End Try
     End Sub
     Public Sub exportExcel()
         Try
+            Dim xlApp As Excel.Application = Nothing
+            Dim xlBooks As Excel._Workbook = Nothing
             Try
 
                 Dim cotList As String() = _
                 {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", _
                  "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"}
-                Dim xlApp As Excel.Application
                 Dim iCreat As Integer
                 xlApp = New Excel.Application()
                 xlApp.Visible = False
                 Dim daloadall As DataSet = New DataSet
                 Dim xlBook As Excel.Workbooks = xlApp.Workbooks
-                Dim xlBooks As Excel._Workbook
                 ' The template form_cv.xls must be in the startup folder.
                 Dim xlFile As String = StartupPath & "\form_cv.xls"
                 xlBooks = xlBook.Open(xlFile)
@@ -83,8 +85,8 @@ Public Class frmExportCongvan
                 oSheet.Range("e40").Value2 = txtrow1.Text
                 oSheet.Range("e41").Value2 = txtrow2.Text
                 oSheet.Range("e42").Value2 = cborow3.Text
-                ' The file name varies only by the current second (0 to 59), e.g. form_cv_7.xlsx.
-                xlFile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\form_cv_" & Now.Second & ".xlsx"
+                ' The file name carries the current date and time, e.g. form_cv_20240305140709.xlsx.
+                xlFile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\form_cv_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
                 ' 51 is Excel's Open XML workbook format, matching the .xlsx extension.
                 xlBooks.SaveAs(xlFile, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
                 Dim _frm As String
@@ -94,6 +96,7 @@ Public Class frmExportCongvan
                     Dim _aPath As String
                     _aPath = xlFile
                     Dim objApp = New Microsoft.Office.Interop.Excel.Application
+                    Try
                     objApp.ScreenUpdating = False
                     Dim xlFormat As Microsoft.Office.Interop.Excel.XlFixedFormatType = Microsoft.Office.Interop.Excel.XlFixedFormatType.xlTypePDF
                     Dim xlQuality As Microsoft.Office.Interop.Excel.XlFixedFormatQuality = Microsoft.Office.Interop.Excel.XlFixedFormatQuality.xlQualityStandard
@@ -106,24 +109,32 @@ Public Class frmExportCongvan
                     Dim xlToPage = 2
                     Dim objBook As Microsoft.Office.Interop.Excel.Workbook = objApp.Workbooks.Open(_aPath, UpdateLinks:=False, ReadOnly:=False)
                     ' The PDF path comes from dropping "xlsx" and appending "pdf", e.g.
-                    ' form_cv_7.xlsx becomes form_cv_7.pdf.
+                    ' form_cv_20240305140709.xlsx becomes form_cv_20240305140709.pdf.
                     objBook.ExportAsFixedFormat(xlFormat, "" & _aPath.Replace("xlsx", "") & "pdf", _
                     xlQuality, xlIncludeDocProps, xlIgnorePrintAreas, xlFromPage, _
                     xlToPage, xlOpenAfterPublish)
                     objBook.Close(False)
-                    objApp.Quit()
+                    Finally
+                        objApp.Quit()
+                    End Try
                 End If
 
             Catch ex1 As Exception
                 DisplayMessage(True, Err.Description, "", MessageBoxIcon.Exclamation)
+            Finally
+                Try
+                    If xlBooks IsNot Nothing Then xlBooks.Close(False)
+                Finally
+                    If xlApp IsNot Nothing Then xlApp.Quit()
+                End Try
             End Try
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Dim rs As ADODB.Recordset = Nothing
         Try
-            Dim rs As ADODB.Recordset
             Dim strSql As String
             rs = New ADODB.Recordset
             strSql = "SELECT * "
@@ -148,6 +159,9 @@ Public Class frmExportCongvan
             ' and it writes the current box values.
             exportExcel()
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", MessageBoxIcon.Exclamation)
+        Finally
+            If rs IsNot Nothing Then CloseRecordset(rs)
         End Try
     End Sub
 
