@@ -26,7 +26,7 @@ Proc_Err:
 
 #Region " Non-Module Functions "
     Public Sub loadCombo()
-        ' A failure in any load skips the rest and is swallowed, so later combos keep their
+        ' A failure in any load skips the rest and is reported, so later combos keep their
         ' earlier items.
         Try
             ' Clearing first keeps repeated calls from duplicating entries.
@@ -61,6 +61,7 @@ Proc_Err:
 
 
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 
