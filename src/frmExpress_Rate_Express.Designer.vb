@@ -821,7 +821,7 @@ Partial Class frmExpress_Rate_Express
         'cboCurr
         '
         Me.cboCurr.FormattingEnabled = True
-        Me.cboCurr.Items.AddRange(New Object() {"Export", "Import"})
+        Me.cboCurr.Items.AddRange(New Object() {"USD"})
         Me.cboCurr.Location = New System.Drawing.Point(248, 156)
         Me.cboCurr.Name = "cboCurr"
         Me.cboCurr.Size = New System.Drawing.Size(51, 21)
