@@ -414,7 +414,7 @@ Partial Class frmFilter
         'optOr
         '
         Me.optOr.AutoSize = True
-        Me.optOr.Checked = True
+        Me.optOr.Checked = False
         Me.optOr.Location = New System.Drawing.Point(56, 13)
         Me.optOr.Name = "optOr"
         Me.optOr.Size = New System.Drawing.Size(36, 17)
