@@ -112,12 +112,11 @@ Friend Class frmFilter
                 Case 12 To 17
 
                     If tmpName = "C" Then
-                        ' For text, only "=" is an exact match. Any other operator chosen for a C
-                        ' field is turned into a contains match.
+                        ' For text, the chosen operator compares the whole value.
                         If cboPosition.Text = "=" Then
                             tmpValue0 = CType(dbcField.SelectedItem, PDSAListItemString).ID & IIf(cboPosition.Text = "=", "=", "Like") & "N'" & txtValue.Text.Replace("'", "''") & "' "
                         Else
-                            tmpValue0 = CType(dbcField.SelectedItem, PDSAListItemString).ID & " Like N'%" & txtValue.Text.Replace("'", "''") & "%' "
+                            tmpValue0 = CType(dbcField.SelectedItem, PDSAListItemString).ID & " " & cboPosition.Text.Trim & " N'" & txtValue.Text.Replace("'", "''") & "' "
 
                         End If
                     ElseIf tmpName = "V" Then
@@ -137,10 +136,9 @@ Friend Class frmFilter
 
                     ElseIf tmpName = "D" And chk1.Checked = True Then
                         ' The column is converted to datetime so the operator compares dates
-                        ' rather than text. The picker's date is concatenated as text, so it uses
-                        ' the current culture's date format and the server has to be able to parse
-                        ' that format.
-                        tmpValue0 = " convert(datetime," & CType(dbcField.SelectedItem, PDSAListItemString).ID & ")" & cboPosition.Text & "'" & dtp1.Value.Date & "'"
+                        ' rather than text. The picker's date is sent as yyyyMMdd, which the server
+                        ' reads the same way whatever its language.
+                        tmpValue0 = " convert(datetime," & CType(dbcField.SelectedItem, PDSAListItemString).ID & ")" & cboPosition.Text & "'" & dtp1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     End If
             End Select
         End If
@@ -195,7 +193,7 @@ Friend Class frmFilter
                         If cboPosition1.Text = "=" Then
                             tmpValue1 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & IIf(cboPosition1.Text = "=", "=", "Like") & "N'" & txtValue1.Text.Replace("'", "''") & "' "
                         Else
-                            tmpValue1 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & " Like N'%" & txtValue1.Text.Replace("'", "''") & "%' "
+                            tmpValue1 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & " " & cboPosition1.Text.Trim & " N'" & txtValue1.Text.Replace("'", "''") & "' "
 
                         End If
 
@@ -211,7 +209,7 @@ Friend Class frmFilter
                             Exit Sub
                         End If
                     ElseIf tmpName = "D" And chk2.Checked = True Then
-                        tmpValue1 = " convert(datetime," & CType(dbcField1.SelectedItem, PDSAListItemString).ID & ")" & cboPosition1.Text & "'" & dtp2.Value.Date & "'"
+                        tmpValue1 = " convert(datetime," & CType(dbcField1.SelectedItem, PDSAListItemString).ID & ")" & cboPosition1.Text & "'" & dtp2.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     End If
             End Select
 
@@ -266,7 +264,7 @@ Friend Class frmFilter
                         If cboPosition2.Text = "=" Then
                             tmpValue2 = CType(dbcField2.SelectedItem, PDSAListItemString).ID & IIf(cboPosition2.Text = "=", "=", "Like") & "N'" & txtValue2.Text.Replace("'", "''") & "' "
                         Else
-                            tmpValue2 = CType(dbcField2.SelectedItem, PDSAListItemString).ID & " Like N'%" & txtValue2.Text.Replace("'", "''") & "%' "
+                            tmpValue2 = CType(dbcField2.SelectedItem, PDSAListItemString).ID & " " & cboPosition2.Text.Trim & " N'" & txtValue2.Text.Replace("'", "''") & "' "
 
                         End If
 
@@ -282,7 +280,7 @@ Friend Class frmFilter
                             Exit Sub
                         End If
                     ElseIf tmpName = "D" And chk3.Checked = True Then
-                        tmpValue2 = " convert(datetime," & CType(dbcField2.SelectedItem, PDSAListItemString).ID & ")" & cboPosition2.Text & "'" & dtp3.Value.Date & "'"
+                        tmpValue2 = " convert(datetime," & CType(dbcField2.SelectedItem, PDSAListItemString).ID & ")" & cboPosition2.Text & "'" & dtp3.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     End If
 
             End Select
@@ -337,7 +335,7 @@ Friend Class frmFilter
                         If cboPosition3.Text = "=" Then
                             tmpValue3 = CType(dbcField3.SelectedItem, PDSAListItemString).ID & IIf(cboPosition3.Text = "=", "=", "Like") & "N'" & txtValue3.Text.Replace("'", "''") & "' "
                         Else
-                            tmpValue3 = CType(dbcField3.SelectedItem, PDSAListItemString).ID & " Like N'%" & txtValue3.Text.Replace("'", "''") & "%' "
+                            tmpValue3 = CType(dbcField3.SelectedItem, PDSAListItemString).ID & " " & cboPosition3.Text.Trim & " N'" & txtValue3.Text.Replace("'", "''") & "' "
 
                         End If
                     ElseIf tmpName = "V" Then
@@ -354,7 +352,7 @@ Friend Class frmFilter
                             Exit Sub
                         End If
                     ElseIf tmpName = "D" And chk4.Checked = True Then
-                        tmpValue3 = " convert(datetime," & CType(dbcField3.SelectedItem, PDSAListItemString).ID & ")" & cboPosition3.Text & "'" & dtp4.Value.Date & "'"
+                        tmpValue3 = " convert(datetime," & CType(dbcField3.SelectedItem, PDSAListItemString).ID & ")" & cboPosition3.Text & "'" & dtp4.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     End If
 
             End Select
@@ -363,13 +361,13 @@ Friend Class frmFilter
 
         'Make String
         If tmpValue0 <> "" And tmpValue1 <> "" And tmpValue2 <> "" And tmpValue3 <> "" Then
-            strQuery = " and " & tmpValue0 & " "
+            strQuery = " and (" & tmpValue0 & " "
             strQuery = strQuery & IIf(OptAnd.Checked = True, " AND ", " OR ")
             strQuery = strQuery & tmpValue1 & " "
             strQuery = strQuery & IIf(OptAnd1.Checked = True, " AND ", " OR ")
             strQuery = strQuery & " " & tmpValue2 & " "
             strQuery = strQuery & IIf(OptAnd2.Checked = True, " AND ", " OR ")
-            strQuery = strQuery & tmpValue3 & " "
+            strQuery = strQuery & tmpValue3 & ") "
         Else
             ' Otherwise rows one and two form one group, and any single filled row stands alone in
             ' its group.
@@ -387,7 +385,7 @@ Friend Class frmFilter
             ' Rows three and four form the second group in the same way.
             If tmpValue2 <> "" And tmpValue3 <> "" Then
                 TmpStringB = " " & tmpValue2 & " "
-                TmpStringB = TmpStringB & IIf(OptAnd.Checked = True, " AND ", " OR ")
+                TmpStringB = TmpStringB & IIf(OptAnd2.Checked = True, " AND ", " OR ")
                 TmpStringB = TmpStringB & tmpValue3 & " "
             ElseIf tmpValue2 <> "" And tmpValue3 = "" Then
                 TmpStringB = tmpValue2
@@ -402,9 +400,9 @@ Friend Class frmFilter
                 strQuery = strQuery & IIf(OptAnd1.Checked = True, " AND ", " OR ")
                 strQuery = strQuery & TmpStringB & ") "
             ElseIf tmpStringA <> "" And TmpStringB = "" Then
-                strQuery = " and " & tmpStringA
+                strQuery = " and (" & tmpStringA & ") "
             ElseIf tmpStringA = "" And TmpStringB <> "" Then
-                strQuery = " and " & TmpStringB
+                strQuery = " and (" & TmpStringB & ") "
             End If
         End If
         ' The first two rows' value and position are kept on the form after it closes.
