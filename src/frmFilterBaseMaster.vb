@@ -68,7 +68,7 @@ Friend Class frmFilterBaseMaster
 
             Case 12 To 17
                 If tfil = "C" Then
-                    strFil = CType(dbcField.SelectedItem, PDSAListItemString).ID & " Like N'%" & Replace(txtValue.Text, "'", "''") & "%' "
+                    strFil = CType(dbcField.SelectedItem, PDSAListItemString).ID & " " & cboPosition.Text.Trim & " N'" & Replace(txtValue.Text, "'", "''") & "' "
                 ElseIf tfil = "B" Then
                     ' Example: operator ">=" with value "closed" gives "col>=1 ".
                     strFil = CType(dbcField.SelectedItem, PDSAListItemString).ID & cboPosition.Text.Trim & mQuery5 & " "
@@ -123,7 +123,7 @@ Friend Class frmFilterBaseMaster
 
             Case 12 To 17
                 If tfil = "C" Then
-                    mQuery2 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & " Like N'%" & Replace(txtValue1.Text, "'", "''") & "%' "
+                    mQuery2 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & " " & cboPosition1.Text.Trim & " N'" & Replace(txtValue1.Text, "'", "''") & "' "
                 ElseIf tfil = "B" Then
                     mQuery2 = CType(dbcField1.SelectedItem, PDSAListItemString).ID & cboPosition1.Text.Trim & mQuery5 & " "
                 ElseIf tfil = "N" Then
@@ -146,7 +146,7 @@ Friend Class frmFilterBaseMaster
         Else
             If txtValue.Text.Trim <> "" Then
                 strQuery = "and " & strFil
-            ElseIf txtValue1.Text <> "" Then
+            ElseIf txtValue1.Text.Trim <> "" Then
                 strQuery = "and " & mQuery2
             Else
                 strQuery = ""
