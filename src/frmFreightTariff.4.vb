@@ -89,6 +89,7 @@ Partial Public Class frmFreightTariff
                 ' The final 1 tells ADO the source is SQL text. The optimistic dynamic cursor lets
                 ' the row be edited in place and written back by Update.
                 rs.Open(SQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
+                Try
                 With rs
                     ' When no Continued row has this ID, a new row is added with a fresh ID and
                     ' the tab's market. An existing row keeps its stored Market_ID.
@@ -118,7 +119,9 @@ Partial Public Class frmFreightTariff
                     .Fields("RH40").Value = grp.Controls(Tagpage & "txt40RH").Text
                     .Update()
                 End With
-                rs.Close()
+                Finally
+                    CloseRecordset(rs)
+                End Try
                 ' Reset the state and hide the panel before reloading, so every grid, including
                 ' this one, shows the saved row.
                 mStatus = "Normal"
@@ -142,6 +145,7 @@ Partial Public Class frmFreightTariff
         Dim X As Integer
         Dim RecNo As Integer
         Dim MsgItem As Integer
+        Dim rs As New ADODB.Recordset
         Dim dgd As New DataGridView
         dgd = TabControl1.SelectedTab.Controls("dgd" & TabControl1.SelectedTab.Text)
         ' An empty grid has no current row, so leave before CurrentRow is read.
@@ -157,7 +161,6 @@ Partial Public Class frmFreightTariff
         ' Only a click on this tab's Approve column (e.g. "EURApprove") in the current row toggles
         ' approval. Clicks elsewhere fall through to the reload below.
         If dgd.Columns(X).Name = TabControl1.SelectedTab.Text & "Approve" And dgd.CurrentCellAddress.Y = RecNo Then
-            Dim rs As New ADODB.Recordset
             Dim SQL As String
             Dim Temp As Boolean
 
@@ -189,6 +192,7 @@ Partial Public Class frmFreightTariff
         QueryData(TabControl1.SelectedTab.Text)
         Exit Sub
 EventError:
+        CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
