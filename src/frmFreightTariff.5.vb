@@ -4,6 +4,7 @@ Partial Public Class frmFreightTariff
     Inherits System.Windows.Forms.Form
 
 #Region "Declare"
+    Private mRefreshFailed As Boolean
 #End Region
 #Region "Refresh data of form"
     ''' <summary>
@@ -11,6 +12,7 @@ Partial Public Class frmFreightTariff
     ''' be a row of that same grid, because the grid is found again here from the selected tab.
     ''' </summary>
     Public Sub ReFreshData(ByVal index As Integer)
+        mRefreshFailed = False
         Try
             Dim TabPage As TabPage = TabControl1.SelectedTab
             Dim MarketdgName As String = TabPage.Text
@@ -38,12 +40,13 @@ Partial Public Class frmFreightTariff
             GRPTARIFF.Controls(MarketdgName + "txt40HC").Text = GrdData(MarketdgName + "HC40", index).Value
             GRPTARIFF.Controls(MarketdgName + "txt20RF").Text = GrdData(MarketdgName + "RF20", index).Value
             GRPTARIFF.Controls(MarketdgName + "txt40RF").Text = GrdData(MarketdgName + "RF40", index).Value
-            GRPTARIFF.Controls(MarketdgName + "txt40RH").Text = GrdData(MarketdgName + "RF40", index).Value
+            GRPTARIFF.Controls(MarketdgName + "txt40RH").Text = GrdData(MarketdgName + "RH40", index).Value
             GRPTARIFF.Controls(MarketdgName + "txt45HC").Text = GrdData(MarketdgName + "HC45", index).Value
 
         Catch ex As Exception
             ' Fields are filled in order, so a failure partway leaves the earlier boxes holding
             ' the new row and the later ones holding whatever they held before.
+            mRefreshFailed = True
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
 
@@ -69,6 +72,7 @@ Partial Public Class frmFreightTariff
                 mFreightTariffID = GrdData(MarketName + "FreightTariffID", r).Value.ToString
                 MarketID = FindMarketID(MarketName)
                 ReFreshData(r)
+                If mRefreshFailed Then Exit Sub
                 mStatus = "Edit"
                 VisibleFraUpdate(True)
             Else
@@ -120,6 +124,7 @@ Partial Public Class frmFreightTariff
         Exit Sub
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rst)
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
