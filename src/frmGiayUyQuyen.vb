@@ -35,9 +35,9 @@ Public Class frmGiayUyQuyen
                 rs.Open(str, strconn, 2, 3, 1)
                 If Not rs.EOF Then
                     CheckData = False
-                    rs.Close()
                     DisplayMessage(True, "Số giấy ủy quyền đã có, xin chon lại", "", vbExclamation)
                 End If
+                rs.Close()
             End If
         End If
         If ErrMsg <> "" Then
@@ -131,6 +131,7 @@ ErrorHandler:
         Dim rs As New ADODB.Recordset
         rs.Open("select Count(*) as CountNo from giayuyquyen ", strconn, 2, 3, 1)
         CodeMarket = rs("CountNo").Value
+        rs.Close()
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
         On Error GoTo ErrorHandler
@@ -176,6 +177,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsMarketList)
     End Sub
     Public Sub DeleteRow(ByVal index As Integer)
         On Error GoTo ErrorHandler
@@ -214,6 +216,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsMarketList)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
         Dim RowsSelected As Integer
@@ -313,6 +316,7 @@ ErrorHandler:
         da = New SqlClient.SqlDataAdapter(Cmd)
         Me.Cursor = Cursors.WaitCursor
         da.Fill(ds, "MarketList")
+        Conn.Close()
 
         oTable = ds.Tables(0)
 
@@ -323,13 +327,14 @@ ErrorHandler:
         If dgdMarket.RowCount = 0 Then
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", vbExclamation)
         End If
-        If location > 0 And location <= dgdMarket.Rows.Count And dgdMarket.Rows.Count > 0 Then
+        If location > 0 And location < dgdMarket.Rows.Count And dgdMarket.Rows.Count > 0 Then
             dgdMarket.Rows.Item(location).Selected = True
             dgdMarket.CurrentCell = dgdMarket.Rows(location).Cells(1)
         End If
         Call InsertAutoNumberToGrid(dgdMarket)
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(Conn) Then Conn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
@@ -633,6 +638,7 @@ ErrorHandler:
     End Sub
 
     Private Sub cboCustomerName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCustomerName.TextChanged
+        If cboCustomerName.Focused Then Exit Sub
         Dim dset As New DataSet
         Dim str As String
         str = "select * from customer where company like N'%" & cboCustomerName.Text.Trim.Replace("'", "''") & "%' "
@@ -680,7 +686,7 @@ ErrorHandler:
         Dim cr As Integer
         gSo = ""
         cr = dgdMarket.Rows.GetRowCount(DataGridViewElementStates.Selected)
-        If cr = 1 Then
+        If cr >= 1 Then
             index = dgdMarket.SelectedRows.Item(0).Index
         End If
         gSo = dgdMarket.Item("so", index).Value.ToString
@@ -688,6 +694,11 @@ ErrorHandler:
         f.Show()
 
     End Sub
+
+    Private Function CargoValue(ByVal v As Object) As Double
+        If IsDBNull(v) OrElse IsNothing(v) OrElse v.ToString.Trim = "" Then Return 0
+        Return CType(v.ToString, Double)
+    End Function
 
     Private Sub cmdLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoad.Click
 
@@ -716,9 +727,9 @@ ErrorHandler:
                 dset1 = ReadDataSet(str)
                 If dset1.Tables(0).Rows.Count > 0 Then
                     For i = 0 To dset1.Tables(0).Rows.Count - 1
-                        sum = sum + CType(dset1.Tables(0).Rows(i).Item("grossweight").ToString, Double)
-                        amount = amount + CType(dset1.Tables(0).Rows(i).Item("amount").ToString, Double)
-                        grossCharge = grossCharge + CType(dset1.Tables(0).Rows(i).Item("grosscharge").ToString, Double)
+                        sum = sum + CargoValue(dset1.Tables(0).Rows(i).Item("grossweight"))
+                        amount = amount + CargoValue(dset1.Tables(0).Rows(i).Item("amount"))
+                        grossCharge = grossCharge + CargoValue(dset1.Tables(0).Rows(i).Item("grosscharge"))
                     Next
                     txttrongluong.Text = sum.ToString & " " & dset1.Tables(0).Rows(0).Item("grossunit").ToString
                     txtKien.Text = amount.ToString & " " & dset1.Tables(0).Rows(0).Item("kind").ToString
@@ -726,6 +737,7 @@ ErrorHandler:
                 Else
                     txttrongluong.Text = "0"
                     txtKien.Text = "0"
+                    txttrongluongtinhcuoc.Text = "0"
                 End If
             End If
 
