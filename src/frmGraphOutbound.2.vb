@@ -82,10 +82,10 @@ L0:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub sum()
+        Dim rssumDebit As New ADODB.Recordset
         Try
 
             Dim rssumcredit As New ADODB.Recordset
-            Dim rssumDebit As New ADODB.Recordset
             Dim commdx As New ADODB.Command
             commdx.let_ActiveConnection(strconn)
             ' This user's old summary rows are deleted before the new ones are written, so
@@ -153,6 +153,8 @@ L0:
             ShowSum()
             InsertAutoNumberToGrid(dgdGrid_Sum)
         Catch ex As Exception
+            MsgBox(Err.Description)
+            CloseRecordset(rssumDebit)
         End Try
     End Sub
     Public Sub ShowSum()
@@ -168,8 +170,8 @@ L0:
             ' Grouping by company folds the debit and credit rows into one line per company. For
             ' example, debit 100/10/110 plus credit 50/5/55 for one company gives a single row
             ' that shows both sets.
-            strSQL = "select company,sum (thanhtiendebit) as thanhtiendebit,sum(tienthuedebit) as tienthuedebit,sum(tongtiendebit) as tongtiendebit," _
-                     & "sum (thanhtiencredit) as thanhtiencredit,sum(tienthuecredit) as tienthuecredit,sum(tongtiencredit) as tongtiencredit" _
+            strSQL = "select company,isnull(sum (thanhtiendebit),0) as thanhtiendebit,isnull(sum(tienthuedebit),0) as tienthuedebit,isnull(sum(tongtiendebit),0) as tongtiendebit," _
+                     & "isnull(sum (thanhtiencredit),0) as thanhtiencredit,isnull(sum(tienthuecredit),0) as tienthuecredit,isnull(sum(tongtiencredit),0) as tongtiencredit" _
                      & " from dalnorel_sum where userid='" & Replace(strUserId, "'", "''") & "' group by company"
 
             dssum = ReadDataSet(strSQL)
