@@ -157,8 +157,8 @@ Partial Public Class frmGraphOutbound
          If dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate > 90 Then
             Sheet.Range("f" & m + 6).Value2 = dtpto.Value.Date.ToOADate - dtpFrom.Value.Date.ToOADate
          End If
-         ' The file name varies only with the current second (0-59).
-         path = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\SOA " & Now.Second & ".xls"
+         ' The file name carries the current date and time down to the millisecond.
+         path = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\SOA " & Now.ToString("yyyyMMdd HHmmssfff") & ".xls"
          ' Saved with shared access mode in the user's documents folder.
          exBook.SaveAs(path, AccessMode:=Excel.XlSaveAsAccessMode.xlShared)
 
