@@ -58,6 +58,7 @@ PROC_EXIT:
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
     End Sub
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -153,6 +154,7 @@ PROC_ERR:
         Cursor = Cursors.WaitCursor
         cnDG.Open()
         da.Fill(dsPort, "PortList")
+        cnDG.Dispose()
         oTable = dsPort.Tables(0)
         dgdPort.DataSource = dsPort.Tables("PortList")
         ' Edit mode disables the grid, so any reload switches it back on.
@@ -167,10 +169,16 @@ PROC_ERR:
         ' because sorting reorders the rows.
         InsertAutoNumberToGrid(dgdPort)
 
+        If location > 0 And location < dgdPort.RowCount Then
+            Dim firstCol As DataGridViewColumn = dgdPort.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If Not IsNothing(firstCol) Then dgdPort.CurrentCell = dgdPort(firstCol.Index, location)
+        End If
+
 PROC_EXIT:
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""))
+        If cnDG IsNot Nothing Then cnDG.Dispose()
 
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
@@ -307,6 +315,7 @@ PROC_ERR:
                 SetMenu(True)
             End If
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
@@ -370,10 +379,10 @@ PROC_ERR:
         rowCurrent = dgdPort.CurrentRow.Index
         colCurrent = e.ColumnIndex
         sortColumn = e.RowIndex
-        If colCurrent < 0 Then Exit Sub
+        If colCurrent < 0 Or e.RowIndex < 0 Then Exit Sub
         pos = dgdPort.CurrentCellAddress
         ' ApprovePort runs only for a click in the Approve column on the current row. Header
-        ' clicks have column index -1 and were already rejected.
+        ' clicks have row index -1 and were already rejected.
         If UCase(dgdPort.Columns(colCurrent).Name) = "APPROVE" And pos.Y = rowCurrent Then
             ApprovePort()
         End If
