@@ -229,11 +229,12 @@ Partial Public Class frmHandlingOutbound
             mf_filing_type = ds.Tables(0).Rows(0).Item("mf_filing_type").ToString
         End If
 
-        ' cboCus text must hold a hyphen, or myArr(1) throws before anything is read. Only the
+        ' cboCus text must hold a hyphen, or the handler exits before anything is read. Only the
         ' first two parts are used, trimmed. For example, "ABC - XYZ" gives strAgency1 "ABC",
         ' which matches freightsale.note by prefix, and strAgency2 "XYZ", which matches note1 the
         ' same way.
         Dim myArr() As String = cboCus.Text.ToString.Split("-"c)
+        If myArr.Length < 2 Then Exit Sub
         strAgency1 = myArr(0).Trim
         strAgency2 = myArr(1).Trim
         strAC = "select * from freightsale where note  like N'" & strAgency1.Replace("'", "''") & "%' and note1 like N'" & strAgency2.Replace("'", "''") & "%' and containeroutboundnotifyid= '" & V_MAWB.Replace("'", "''") & "' and continued=1 "
@@ -320,6 +321,7 @@ Partial Public Class frmHandlingOutbound
                         .AddNew()
                         .Fields("handlingoutboundid").Value = uniqueidentifier.NewId()
                         .Fields("bl_id").Value = "{" & V_Bill & "}"
+                        .Fields("mf_filing_type").Value = mf_filing_type
                         .Fields("agencyname").Value = arlDataAc1.Tables(0).Rows(intCount).Item("note1").ToString
                         If arlDataAc1.Tables(0).Rows(intCount).Item("pricedebittruocthue").ToString = "" Then
                             .Fields("pricedebittruocthue").Value = 0
@@ -437,7 +439,7 @@ Partial Public Class frmHandlingOutbound
                     .Fields("priceCredittruocthue").Value = "0"
                     .Fields("taxpriceCredit").Value = "0"
                     .Fields("pricecredit").Value = "0"
-                    .Fields("tax").Value = "0"
+                    .Fields("tax").Value = arlDataAc1.Tables(0).Rows(intCount).Item("tax").ToString
                     .Fields("currency").Value = arlDataAc1.Tables(0).Rows(intCount).Item("unit").ToString
                     .Fields("remarks").Value = arlDataAc1.Tables(0).Rows(intCount).Item("remarks").ToString
                     .Fields("remarksCredit").Value = arlDataAc1.Tables(0).Rows(intCount).Item("remarkscredit").ToString
@@ -508,11 +510,11 @@ Partial Public Class frmHandlingOutbound
         If V_DataAc.Tables(0).Rows.Count > 0 Then
             txtLot.Text = V_DataAc.Tables(0).Rows(0).Item("bookingno").ToString
             ' This global receives the containeroutboundnotifyid of the bill's lot, not a customer
-            ' id. If the join returns no row, it keeps its previous value, and the check below
-            ' only rejects "".
+            ' id. If the join returns no row, it is cleared, and the check below rejects "".
             gCusIdInCantruTheoLot = V_DataAc.Tables(0).Rows(0).Item("containeroutboundnotifyid").ToString
         Else
             txtLot.Text = ""
+            gCusIdInCantruTheoLot = ""
         End If
         If gCusIdInCantruTheoLot = "" Then
             DisplayMessage(True, "Xin kiểm tra lại số LOT/Booking.", "", 48) : Exit Sub
