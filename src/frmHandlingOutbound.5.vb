@@ -52,9 +52,11 @@ Partial Public Class frmHandlingOutbound
         oTable = ds.Tables(0)
 
         dgdPort.DataSource = ds.Tables("PortList")
+        conn.Close()
 
         Exit Sub
 ErrHandler:
+        If conn IsNot Nothing Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
