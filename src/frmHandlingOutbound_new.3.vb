@@ -18,12 +18,12 @@ Partial Public Class frmHandlingOutbound_new
         If txtpricecredit.Text.Trim.Length = 0 Then txtpricecredit.Text = 0
         If txtPrice.Text.Trim.Length = 0 Then txtPrice.Text = 0
         If txttax.Text.Trim.Length = 0 Then txttax.Text = 0
-        ' Exactly one of debit and credit must be nonzero. The test compares text, so only the
-        ' exact text "0" counts as zero; "0.00" or "00" passes as an amount.
-        If txtpricecredit.Text <> "0" And txtPrice.Text <> "0" Then
+        ' Exactly one of debit and credit must be nonzero. The test compares values, so "0.00"
+        ' or "00" also counts as zero.
+        If Val(txtpricecredit.Text) <> 0 And Val(txtPrice.Text) <> 0 Then
             DisplayMessage(True, "Chỉ được nhập 1 loại Debit hay Credit cùng 1 thời điểm.", "", 48)
             Exit Sub
-        ElseIf txtpricecredit.Text = "0" And txtPrice.Text = "0" Then
+        ElseIf Val(txtpricecredit.Text) = 0 And Val(txtPrice.Text) = 0 Then
             DisplayMessage(True, "Kiểm tra lại số liệu Price.", "", 48)
             Exit Sub
         End If
@@ -77,9 +77,9 @@ Partial Public Class frmHandlingOutbound_new
                 .Fields("chungtu").Value = txtDoc.Text
                 .Fields("ngaythanhtoan").Value = txtDate.Text
                 .Fields("soptpc").Value = txtSoPTPC.Text
-                ' If Update raises an error, the handler only shows a message. mStatus stays "Add"
-                ' or "Edit" and the update frame stays open, so the user can correct the entry and
-                ' retry.
+                ' If Update raises an error, the handler shows a message and closes the recordset.
+                ' mStatus stays "Add" or "Edit" and the update frame stays open, so the user can
+                ' correct the entry and retry.
                 .Update()
 
             End With
@@ -102,6 +102,7 @@ Partial Public Class frmHandlingOutbound_new
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPort)
     End Sub
 
 
@@ -259,15 +260,16 @@ ErrorHandler:
         Dim obj As New ADODB.Recordset
         obj.Open("select Count(Port_Code) as CountNo from Port", strConn, 2, 3, 1)
         lCode = obj.Fields("CountNo").Value
+        obj.Close()
         Return lCode
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
 
         On Error GoTo ErrorHandler
 
-        ' Add, Approve and Delete rights are looked up under the form key "frmhandlingInbound".
-        ' Edit uses "frmhandlingOutbound".
-        If mStatus = "Normal" And UserRightForm.UserRight("frmhandlingInbound", "Add") Then
+        ' Add, Approve, Delete and Edit rights are looked up under the form key
+        ' "frmhandlingOutbound".
+        If mStatus = "Normal" And UserRightForm.UserRight("frmhandlingOutbound", "Add") Then
             dgdPort.Enabled = False
             fraUpdate.Visible = True
             ReFormat()
@@ -304,7 +306,7 @@ ErrorHandler:
         intIndex = dgdPort.CurrentRow.Index
         ' Approval is refused for a line whose Editable flag is off, as well as for a user without
         ' the Approve right. The grid is reloaded either way.
-        If (Not dgdPort("Editable", intIndex).Value) Or (Not UserRightForm.UserRight("frmhandlingInbound", "Approve")) Then
+        If (Not dgdPort("Editable", intIndex).Value) Or (Not UserRightForm.UserRight("frmhandlingOutbound", "Approve")) Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", 48)
             QueryPort(mFilter, 1, intIndex)
         Else
@@ -332,6 +334,7 @@ ErrorHandler:
 
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
 
     End Sub
 
@@ -361,7 +364,7 @@ ErrorHandler:
             End If
         End If
 
-        If Not UserRightForm.UserRight("frmhandlingInbound", "Delete") Then
+        If Not UserRightForm.UserRight("frmhandlingOutbound", "Delete") Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
             Exit Sub
         End If
@@ -390,6 +393,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
     End Sub
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -484,6 +488,7 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         objCnn.Open()
         objAdapter.Fill(objDataSet, "PortList")
+        objCnn.Close()
         oTable = objDataSet.Tables(0)
         dgdPort.DataSource = objDataSet.Tables("PortList")
         ' Re-enables the grid that Add and Edit disabled. cmdOK_Click depends on this after a
@@ -500,8 +505,14 @@ ErrorHandler:
         ' Row numbers are added after binding, because rebinding replaces the grid's rows.
         InsertAutoNumberToGrid(dgdPort)
 
+        If location > 0 And location < dgdPort.RowCount Then
+            Dim firstCol As DataGridViewColumn = dgdPort.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If Not IsNothing(firstCol) Then dgdPort.CurrentCell = dgdPort(firstCol.Index, location)
+        End If
+
         Exit Sub
 ErrorHandler:
+        If objCnn IsNot Nothing Then objCnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -529,6 +540,7 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         objCnn.Open()
         objAdapter.Fill(objDataSet, "PortList")
+        objCnn.Close()
         oTable = objDataSet.Tables(0)
         dgdNumber.DataSource = objDataSet.Tables("PortList")
         If dgdNumber.Enabled = False Then
@@ -543,6 +555,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        If objCnn IsNot Nothing Then objCnn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
