@@ -114,6 +114,7 @@ ErrorHandler:
                 SetMenu(True)
             End If
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
@@ -168,7 +169,7 @@ ErrorHandler:
         intcol = e.ColumnIndex
         introw = e.RowIndex
 
-        If intcol < 0 Then Exit Sub
+        If intcol < 0 Or introw < 0 Then Exit Sub
         If UCase(dgdPort.Columns(intcol).Name) = "APPROVE" And dgdPort.CurrentCellAddress.Y = intrecord Then
             ApprovePort()
         End If
@@ -302,7 +303,6 @@ ErrorHandler:
         If cboCustomerIn.Text = "" Then Exit Sub
         If gBillOutBoundDebit = "" Then Exit Sub
 
-        Dim rowIndex As Integer = dgdPort.CurrentRow.Index
         gIndebit1 = ""
         gCusIdOutboundDebit = FindValueID(cboCustomerIn, cboCustomerIn.Text)
         frmRPTDebitCreditcusOutbound.ShowDialog()
@@ -312,8 +312,8 @@ ErrorHandler:
     Private Sub cmdExitDebit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExitDebit.Click
         txtBillNoIn.Text = ""
         cboCustomerIn.Text = ""
-        gBillInBoundDebit = ""
-        gCusIdInboundDebit = ""
+        gBillOutBoundDebit = ""
+        gCusIdOutboundDebit = ""
         GroupBoxInDebit.Visible = False
     End Sub
 
@@ -370,8 +370,8 @@ ErrorHandler:
     Private Sub cmdExitCredit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExitCredit.Click
         txtBillNoInCredit.Text = ""
         cboCustomerInCredit.Text = ""
-        gBillInboundCredit = ""
-        gCusIdInboundCredit = ""
+        gBillOutboundCredit = ""
+        gCusIdOutboundCredit = ""
         GroupBoxInCredit.Visible = False
     End Sub
 
