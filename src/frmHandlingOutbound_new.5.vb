@@ -31,11 +31,12 @@ Partial Public Class frmHandlingOutbound_new
         ' for every value pasted into a query here.
         Dim sqlbill1 As String = " select * from billoflading_house where blh_id= '" & Replace(FindValueID(cbobillmaster, cbobillmaster.Text), "'", "''") & "' and continued=1 "
         dt2 = ReadDataSet(sqlbill1)
-        ' If no active house bill matches, blid stays Nothing. The later queries then use an empty
-        ' id, and the notes get "{}".
+        ' If no active house bill matches, nothing is written.
         If dt2.Tables(0).Rows.Count > 0 Then
             blid = dt2.Tables(0).Rows(0).Item("blh_id").ToString
             blno = dt2.Tables(0).Rows(0).Item("blh_no").ToString
+        Else
+            Exit Sub
         End If
 
         dt1 = New DataSet
@@ -293,6 +294,7 @@ Partial Public Class frmHandlingOutbound_new
         ' elsewhere.
         If gBillOutBoundDebit = "" Then Exit Sub
 
+        If dgdPort.CurrentRow Is Nothing Then Exit Sub
         Dim indexport As Integer = dgdPort.CurrentRow.Index
 
         ' The charge code of the selected row and the customer id reach the report through shared
