@@ -152,8 +152,8 @@ ErrHandler:
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Pgải Đựơc Cầp Quyền"), "", ePmsMsgBoxType.ePMSALERT)
             QueryCurrency(mFilter, 1, location)
         Else
-            Dim src As String = "Select * from Currency where CurrencyID= '" _
-                                        & Replace(dgdCurrency.Item("CurrencyID", location).Value.ToString(), "'", "''") & "'"
+            Dim src As String = "Select * from actualfreight where hoadonID= '" _
+                                        & Replace(dgdCurrency.Item("hoadonID", location).Value.ToString(), "'", "''") & "'"
             rsCurrencyList.Open(src, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
             Dim ToApprove As Boolean = Not (rsCurrencyList.Fields("Approve").Value)
             rsCurrencyList.Update("Approve", ToApprove)
@@ -163,6 +163,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description))
+        Call CloseRecordset(rsCurrencyList)
     End Sub
     Public Sub DeleteRow(ByVal index As Integer)
         On Error GoTo ErrHandler
@@ -200,6 +201,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description))
+        Call CloseRecordset(rsCurrencyList)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
         Dim i As Integer
@@ -273,6 +275,7 @@ ErrHandler:
         Me.Cursor = Cursors.WaitCursor
         objConn.Open()
         sdaCurrencyList.Fill(dsCurrencyList, "CurrencyList")
+        objConn.Close()
         oTable = dsCurrencyList.Tables(0)
         dgdCurrency.DataSource = dsCurrencyList.Tables("CurrencyList")
         If Not dgdCurrency.Enabled Then
@@ -282,13 +285,14 @@ ErrHandler:
         If dgdCurrency.RowCount = 0 Then
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", ePmsMsgBoxType.ePMSALERT)
         End If
-        If (location > 0 And location <= dgdCurrency.Rows.Count) And (dgdCurrency.Rows.Count > 0) Then
+        If (location > 0 And location < dgdCurrency.Rows.Count) And (dgdCurrency.Rows.Count > 0) Then
             dgdCurrency.Rows(location).Selected = True
             dgdCurrency.CurrentCell = dgdCurrency.Rows(location).Cells(1)
         End If
         InsertAutoNumberToGrid(dgdCurrency)
         Exit Sub
 ErrHandler:
+        If Not objConn Is Nothing Then objConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
