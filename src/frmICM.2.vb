@@ -28,6 +28,8 @@ Partial Public Class frmICM
             End Try
             '-------------------
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
