@@ -44,8 +44,11 @@ Partial Public Class frmICM
         ' numbers.
         InsertAutoNumberToGrid(dgdCustomer)
 
+        sqlConnection1.Close()
         Exit Sub
 ErrHandler:
+        sqlConnection1.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
