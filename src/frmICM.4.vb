@@ -358,6 +358,7 @@ Partial Public Class frmICM
             ' user sees. The method then returns normally, and the form keeps its current status
             ' and visible frames.
             General.DisplayMessage(True, Err.Description, "", CInt(MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly))
+            CloseRecordset(Adors)
         End Try
     End Sub
 
