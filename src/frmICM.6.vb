@@ -86,69 +86,80 @@ Partial Public Class frmICM
         TXTa53.Text = rs.Tables(0).Rows(0).Item("a53").ToString
 
 
-        ' From here on each field has its own Try with an empty Catch. A column missing from the
-        ' result (Item throws ArgumentException) or a value that will not convert skips only that
-        ' one control. Skipped controls are not cleared, so they keep whatever they showed before,
-        ' which can be an answer from a record loaded earlier.
+        ' From here on each field has its own Try. A column missing from the result (Item throws
+        ' ArgumentException) or a value that will not convert skips only that one control. A
+        ' skipped check box is cleared, so it shows nothing from a record loaded earlier; a skipped
+        ' text box keeps what it showed before.
         Try
             ' Checked is set from text through Visual Basic's implicit conversion. "True" or
             ' "False" in any letter case converts, and so does numeric text: "1" gives checked and
             ' "0" unchecked. An empty string, which is what a NULL column turns into, throws
-            ' InvalidCastException, the empty Catch swallows it, and the box keeps its previous
-            ' state.
+            ' InvalidCastException, and the Catch clears the box so it shows nothing from an
+            ' earlier record.
             chkb1.Checked = rs.Tables(0).Rows(0).Item("b1").ToString
         Catch ex As Exception
+            chkb1.Checked = False
         End Try
         Try
             chkb2.Checked = rs.Tables(0).Rows(0).Item("b2").ToString
         Catch ex As Exception
+            chkb2.Checked = False
         End Try
         Try
             chkb3.Checked = rs.Tables(0).Rows(0).Item("b3").ToString
         Catch ex As Exception
+            chkb3.Checked = False
         End Try
         Try
             chkb4.Checked = rs.Tables(0).Rows(0).Item("b4").ToString
         Catch ex As Exception
+            chkb4.Checked = False
         End Try
         Try
             chkb5.Checked = rs.Tables(0).Rows(0).Item("b5").ToString
         Catch ex As Exception
+            chkb5.Checked = False
         End Try
         Try
             chkb6.Checked = rs.Tables(0).Rows(0).Item("b6").ToString
         Catch ex As Exception
+            chkb6.Checked = False
         End Try
         Try
             chkb7.Checked = rs.Tables(0).Rows(0).Item("b7").ToString
         Catch ex As Exception
+            chkb7.Checked = False
         End Try
         Try
             chkb8.Checked = rs.Tables(0).Rows(0).Item("b8").ToString
         Catch ex As Exception
+            chkb8.Checked = False
         End Try
 
         Try
             chkb9.Checked = rs.Tables(0).Rows(0).Item("b9").ToString
         Catch ex As Exception
+            chkb9.Checked = False
         End Try
         Try
             chkb10.Checked = rs.Tables(0).Rows(0).Item("b10").ToString
         Catch ex As Exception
+            chkb10.Checked = False
         End Try
         Try
             chkb11.Checked = rs.Tables(0).Rows(0).Item("b11").ToString
         Catch ex As Exception
+            chkb11.Checked = False
         End Try
         Try
             chkb12.Checked = rs.Tables(0).Rows(0).Item("b12").ToString
         Catch ex As Exception
+            chkb12.Checked = False
         End Try
         ' In the b section check boxes and text boxes are interleaved. b1 to b12 are check boxes,
         ' most columns from b13 to b31 are text boxes, b32 is a check box, b33 is text, b34 to b54
         ' are check boxes, b55 and b56 are text, and b57 to b59 are check boxes. A column bound to
-        ' a check box must hold text that converts to Boolean, otherwise that box is silently
-        ' skipped.
+        ' a check box must hold text that converts to Boolean, otherwise that box is cleared.
         Try
             txtb13.Text = rs.Tables(0).Rows(0).Item("b13").ToString
         Catch ex As Exception
@@ -230,6 +241,7 @@ Partial Public Class frmICM
         Try
             CHKB32.Checked = rs.Tables(0).Rows(0).Item("b32").ToString
         Catch ex As Exception
+            CHKB32.Checked = False
         End Try
         Try
 
@@ -246,90 +258,111 @@ Partial Public Class frmICM
         Try
             chkb34.Checked = rs.Tables(0).Rows(0).Item("b34").ToString
         Catch ex As Exception
+            chkb34.Checked = False
         End Try
         Try
             chkb35.Checked = rs.Tables(0).Rows(0).Item("b35").ToString
         Catch ex As Exception
+            chkb35.Checked = False
         End Try
         Try
             chkb36.Checked = rs.Tables(0).Rows(0).Item("b36").ToString
         Catch ex As Exception
+            chkb36.Checked = False
         End Try
         Try
 
             chkb37.Checked = rs.Tables(0).Rows(0).Item("b37").ToString
         Catch ex As Exception
+            chkb37.Checked = False
         End Try
         Try
             chkb38.Checked = rs.Tables(0).Rows(0).Item("b38").ToString
         Catch ex As Exception
+            chkb38.Checked = False
         End Try
         Try
 
             chkb39.Checked = rs.Tables(0).Rows(0).Item("b39").ToString
         Catch ex As Exception
+            chkb39.Checked = False
         End Try
         Try
             chkb40.Checked = rs.Tables(0).Rows(0).Item("b40").ToString
         Catch ex As Exception
+            chkb40.Checked = False
         End Try
         Try
 
             chkb41.Checked = rs.Tables(0).Rows(0).Item("b41").ToString
         Catch ex As Exception
+            chkb41.Checked = False
         End Try
         Try
             chkb42.Checked = rs.Tables(0).Rows(0).Item("b42").ToString
         Catch ex As Exception
+            chkb42.Checked = False
         End Try
         Try
             chkb43.Checked = rs.Tables(0).Rows(0).Item("b43").ToString
         Catch ex As Exception
+            chkb43.Checked = False
         End Try
         Try
             chkb44.Checked = rs.Tables(0).Rows(0).Item("b44").ToString
         Catch ex As Exception
+            chkb44.Checked = False
         End Try
         Try
             chkb45.Checked = rs.Tables(0).Rows(0).Item("b45").ToString
         Catch ex As Exception
+            chkb45.Checked = False
         End Try
         Try
             chkb46.Checked = rs.Tables(0).Rows(0).Item("b46").ToString
         Catch ex As Exception
+            chkb46.Checked = False
         End Try
         Try
             chkb47.Checked = rs.Tables(0).Rows(0).Item("b47").ToString
         Catch ex As Exception
+            chkb47.Checked = False
         End Try
         Try
             chkb48.Checked = rs.Tables(0).Rows(0).Item("b48").ToString
         Catch ex As Exception
+            chkb48.Checked = False
         End Try
         Try
             chkb49.Checked = rs.Tables(0).Rows(0).Item("b49").ToString
         Catch ex As Exception
+            chkb49.Checked = False
         End Try
         Try
             chkb50.Checked = rs.Tables(0).Rows(0).Item("b50").ToString
         Catch ex As Exception
+            chkb50.Checked = False
         End Try
         Try
             chkb51.Checked = rs.Tables(0).Rows(0).Item("b51").ToString
         Catch ex As Exception
+            chkb51.Checked = False
         End Try
         Try
             chkb52.Checked = rs.Tables(0).Rows(0).Item("b52").ToString
         Catch ex As Exception
+            chkb52.Checked = False
         End Try
 
         Try
             chkb53.Checked = rs.Tables(0).Rows(0).Item("b53").ToString
         Catch ex As Exception
+            chkb53.Checked = False
         End Try
         Try
             CHKB54.Checked = rs.Tables(0).Rows(0).Item("b54").ToString
         Catch ex As Exception
+            CHKB54.Checked = False
         End Try
         Try
             txtb55.Text = rs.Tables(0).Rows(0).Item("b55").ToString
@@ -342,64 +375,79 @@ Partial Public Class frmICM
         Try
             chkb57.Checked = rs.Tables(0).Rows(0).Item("b57").ToString
         Catch ex As Exception
+            chkb57.Checked = False
         End Try
         Try
             chkb58.Checked = rs.Tables(0).Rows(0).Item("b58").ToString
         Catch ex As Exception
+            chkb58.Checked = False
         End Try
         Try
             CHKB59.Checked = rs.Tables(0).Rows(0).Item("b59").ToString
         Catch ex As Exception
+            CHKB59.Checked = False
         End Try
         ' In the c section, c1 to c12 go to check boxes and c13 to c19 to text boxes.
         Try
             chkc1.Checked = rs.Tables(0).Rows(0).Item("c1").ToString
         Catch ex As Exception
+            chkc1.Checked = False
         End Try
         Try
             chkc2.Checked = rs.Tables(0).Rows(0).Item("c2").ToString
         Catch ex As Exception
+            chkc2.Checked = False
         End Try
         Try
             chkc3.Checked = rs.Tables(0).Rows(0).Item("c3").ToString
         Catch ex As Exception
+            chkc3.Checked = False
         End Try
         Try
             chkc4.Checked = rs.Tables(0).Rows(0).Item("c4").ToString
         Catch ex As Exception
+            chkc4.Checked = False
         End Try
         Try
             chkc5.Checked = rs.Tables(0).Rows(0).Item("c5").ToString
         Catch ex As Exception
+            chkc5.Checked = False
         End Try
         Try
             chkc6.Checked = rs.Tables(0).Rows(0).Item("c6").ToString
         Catch ex As Exception
+            chkc6.Checked = False
         End Try
         Try
             chkc7.Checked = rs.Tables(0).Rows(0).Item("c7").ToString
         Catch ex As Exception
+            chkc7.Checked = False
         End Try
         Try
             chkc8.Checked = rs.Tables(0).Rows(0).Item("c8").ToString
         Catch ex As Exception
+            chkc8.Checked = False
         End Try
 
         Try
             chkc9.Checked = rs.Tables(0).Rows(0).Item("c9").ToString
         Catch ex As Exception
+            chkc9.Checked = False
         End Try
         Try
             chkc10.Checked = rs.Tables(0).Rows(0).Item("c10").ToString
         Catch ex As Exception
+            chkc10.Checked = False
         End Try
         Try
             chkc11.Checked = rs.Tables(0).Rows(0).Item("c11").ToString
         Catch ex As Exception
+            chkc11.Checked = False
         End Try
         Try
             CHKC12.Checked = rs.Tables(0).Rows(0).Item("c12").ToString
         Catch ex As Exception
+            CHKC12.Checked = False
         End Try
         Try
             txtc13.Text = rs.Tables(0).Rows(0).Item("c13").ToString
@@ -908,17 +956,20 @@ Partial Public Class frmICM
 
             chkf7.Checked = rs.Tables(0).Rows(0).Item("f7").ToString
         Catch ex As Exception
+            chkf7.Checked = False
         End Try
         Try
 
             chkf8.Checked = rs.Tables(0).Rows(0).Item("f8").ToString
         Catch ex As Exception
+            chkf8.Checked = False
         End Try
 
         Try
 
             chkf9.Checked = rs.Tables(0).Rows(0).Item("f9").ToString
         Catch ex As Exception
+            chkf9.Checked = False
         End Try
         Try
 
