@@ -22,6 +22,7 @@ errHandle:
 #Region " Menu Strip and Tool Strip or Tool bar "
 
     Private Sub smnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles smnuEdit.Click
+        Dim started As Boolean = False
         Try
             If dgdCustomer.Rows.Count = 0 Then
                 Exit Sub
@@ -32,6 +33,7 @@ errHandle:
                 ' Editing starts only from Normal; during Add or Edit the rights message is shown
                 ' instead.
                 If mStatus = "Normal" Then
+                    started = True
                     dgdCustomer.Height = 306
                     dgdCustomer.Enabled = False
                     fraUpdate.Visible = True
@@ -50,7 +52,15 @@ errHandle:
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
+            If started Then
+                fraUpdate.Visible = False
+                ReFormat()
+                dgdCustomer.Enabled = True
+                SetMenu(True)
+                mStatus = "Normal"
+                reText(mStatus)
+            End If
         End Try
     End Sub
     ''' <summary>
