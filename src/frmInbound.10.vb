@@ -54,8 +54,8 @@ Partial Public Class frmInbound
             txttaxcredit.Text = mtytax
             txtpricenotaxvndcredit.Text = Math.Round(CDbl(mPriceNoTaxcredit))
 
-            txtpricetaxcredit.Text = Math.Round(CDbl(txtpricetaxcredit.Text))
-            txtpricenotaxvndcredit.Text = CDbl(txtpricecredit.Text) - CDbl(txtpricetaxcredit.Text)
+            txtpricetaxcredit.Text = Math.Round(mPriceTaxCredit)
+            txtpricenotaxvndcredit.Text = mpricevnd - CDbl(txtpricetaxcredit.Text)
             ' Dividing by the exchange rate gives the amount before conversion, e.g. 1,000,000 /
             ' 25,000 = 40. Double division never throws, so a zero rate or zero quantity gives
             ' Infinity or NaN rather than reaching the Catch.
@@ -199,6 +199,7 @@ Partial Public Class frmInbound
             cboitems.Text = dgdtheodoi.Item("items", index).Value.ToString()
             txtRemarks_theodoi.Text = dgdtheodoi.Item("remarks", index).Value.ToString()
             txtTimer.Text = dgdtheodoi.Item("timer", index).Value.ToString()
+            txtValidUser.Text = dgdtheodoi.Item("validUser", index).Value.ToString()
             ' The last three columns sit in their own Try, so a missing column or a null check
             ' value leaves the first three fields filled.
             Try
@@ -257,6 +258,7 @@ Partial Public Class frmInbound
         cmpTmp.ActiveConnection = strconn
         cmpTmp.CommandText = "delete from theodoilohanginbound where theodoilohanginboundid= '" + dgdtheodoi.Item("theodoilohanginboundid", index).Value.ToString().Replace("'", "''") + "' "
         cmpTmp.Execute(, , ADODB.CommandTypeEnum.adCmdText)
+        cmpTmp.ActiveConnection.Close()
 
 
         Exit Sub
@@ -353,6 +355,7 @@ ErrMessage:
                 Querytheodoi()
 
             Catch ex As Exception
+                MsgBox(msgErr(Me, ex.Message, ""))
             End Try
         Catch ex As Exception
         End Try
@@ -425,10 +428,10 @@ ErrMessage:
                 Dim Approved As Boolean = dgdHBL.Item("Approve", index).Value
                 Dim Editable As Boolean = dgdHBL.Item("Editable", index).Value
 
-                ' Editing needs Normal state, a bill not approved, marked Editable, and View
+                ' Editing needs Normal state, a bill not approved, marked Editable, and Edit
                 ' right. A null in Approve or Editable fails the Boolean conversion and lands in
                 ' the Catch.
-                If mStatus = "Normal" And Not Approved And Editable And UserRightForm.UserRight("mnuinbound", "View") Then
+                If mStatus = "Normal" And Not Approved And Editable And UserRightForm.UserRight("mnuinbound", "Edit") Then
                     mInboundID = dgdHBL.Item("BLIB_ID", index).Value.ToString
                     Dim strsql As String = "select * from billonline where id='" + CStr(mInboundID).Replace("'", "''") + "'"
                     otbl = ReadDataSet(strsql)
