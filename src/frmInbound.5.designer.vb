@@ -279,7 +279,8 @@ Partial Class frmInbound
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.DefaultExt = " Image (.jpg)|*.jpg"
+        Me.OpenFileDialog1.DefaultExt = "jpg"
+        Me.OpenFileDialog1.Filter = " Image (.jpg)|*.jpg"
         Me.OpenFileDialog1.FileName = "*.jpg"
         '
         'frmInbound
