@@ -63,6 +63,7 @@ Partial Public Class frmInbound
             strSql = "Select distinct Shipper from inbound where CONTINUED=1 Order by shipper "
             loadDataToObject(cboShipper, strSql, idItem, displayItem)
 
+            cboConsignee.Items.Clear()
             idItem = "consignee"
             displayItem = "consignee"
 
@@ -90,6 +91,7 @@ Partial Public Class frmInbound
             loadDataToObject(cbocuscredit, strSql, idItem, displayItem)
 
             cboitemdebit.Items.Clear()
+            cboitemcredit.Items.Clear()
             valueItem = "charge_id"
             Dim valueDisplay As String = "charge_code"
             sqlCharge = "Select charge_id,charge_code from charge where CONTINUED=1 Order by charge_code "
@@ -103,6 +105,7 @@ Partial Public Class frmInbound
 
             '---------pol-----------
             cboPOL.Items.Clear()
+            cbopodCode.Items.Clear()
             idItem = "port_code"
             displayItem = "port_code"
             ' This port query has no Continued filter, so every port is offered, and the same list
@@ -198,6 +201,10 @@ ErrHandler:
                 oCMD.Execute(, , CommandTypeEnum.adCmdText)
             Catch ex As Exception
 
+            Finally
+                If oCMD.ActiveConnection IsNot Nothing AndAlso oCMD.ActiveConnection.State = ObjectStateEnum.adStateOpen Then
+                    oCMD.ActiveConnection.Close()
+                End If
             End Try
 
         Catch ex As Exception

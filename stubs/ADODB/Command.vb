@@ -5,7 +5,24 @@ Namespace ADODB
 
     Public Class Command
 
+        Private mActiveConnection As Object
+
+        ' As in ADO, a connection string given here makes an open Connection of the Command's own,
+        ' which ActiveConnection then returns (so a caller can close it).
         Public Property ActiveConnection As Object
+            Get
+                Return mActiveConnection
+            End Get
+            Set(value As Object)
+                If TypeOf value Is String Then
+                    Dim cn As New Connection
+                    cn.Open(CStr(value))
+                    mActiveConnection = cn
+                Else
+                    mActiveConnection = value
+                End If
+            End Set
+        End Property
         Public Property CommandText As String
         Public Property CommandType As CommandTypeEnum = CommandTypeEnum.adCmdText
         Public ReadOnly Property Parameters As New Parameters
