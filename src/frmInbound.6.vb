@@ -8,9 +8,9 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmInbound
     Inherits System.Windows.Forms.Form
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        Dim adoNew As Recordset
+        adoNew = New Recordset
         Try
-            Dim adoNew As Recordset
-            adoNew = New Recordset
             Dim strOpcode As String
             Dim strBL As String
             Dim strLCLCODE As String
@@ -252,6 +252,7 @@ Partial Public Class frmInbound
                     ' literals.
                     Cmd.CommandText = "delete from billonline where id= '" & Replace(mInboundID, "'", "''") & "' and userupdate='" & Replace(Variable.strUserId, "'", "''") & "' "
                     Cmd.Execute(, , 1)
+                    Cmd.ActiveConnection.Close()
                 Catch ex As Exception
                 End Try
             Else
@@ -261,6 +262,8 @@ Partial Public Class frmInbound
 
         Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description, ""))
+        Finally
+            CloseRecordset(adoNew)
         End Try
     End Sub
 
@@ -413,6 +416,7 @@ ErrorHandler:
         Dim adoCodePortType As New Recordset
         adoCodePortType.Open("select Count(Port_Code) as CountNo from Port", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
         CurPortCode = adoCodePortType.Fields("CountNo").Value
+        adoCodePortType.Close()
         CodePort = CurPortCode
     End Function
 
@@ -446,13 +450,14 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         Connect.Open()
         Adp.Fill(ds, "PortList")
+        Connect.Close()
         oTable = ds.Tables(0)
         ' oTable refers to the same table that is bound to the grid.
         dgdHBL.DataSource = ds.Tables("PortList")
         If (dgdHBL.Enabled = False) Then dgdHBL.Enabled = True
         ' Index 0 is never re-selected, so an edit on the first row leaves the grid's default
         ' selection after the refresh.
-        If location > 0 And location <= dgdHBL.Rows.Count And dgdHBL.Rows.Count > 0 Then
+        If location > 0 And location < dgdHBL.Rows.Count And dgdHBL.Rows.Count > 0 Then
             dgdHBL.Rows(location).Selected = True
             ' The current cell is placed in the third column of the rebound grid.
             dgdHBL.CurrentCell = dgdHBL.Rows(location).Cells(2)
@@ -465,6 +470,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        If Connect IsNot Nothing Then Connect.Close()
     End Sub
     Private Sub UpdateFrame()
         On Error GoTo ErrorHandler
