@@ -378,6 +378,7 @@ errorHandler:
             ' The row is removed from inbound outright, not marked with continued=0.
             .CommandText = "delete from inbound where BLib_Id= '" & Replace(dgdHBL.Item("blib_id", index).Value.ToString, "'", "''") & "' "
             .Execute()
+            .ActiveConnection.Close()
         End With
 
         Exit Sub
@@ -509,6 +510,7 @@ errorHandler:
         Exit Sub
 errorHandler:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+        CloseRecordset(rs)
     End Sub
 
     Private Sub dgdHBL_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdHBL.CellContentClick
