@@ -26,7 +26,7 @@ Partial Public Class frmInbound
             Dim dsChk As DataSet
             dsChk = New DataSet
             Dim strSQLChk As String
-            strSQLChk = "select blib_id from inbound where ref='" & Replace(Me.cboMBL.Text, "'", "''") & "' "
+            strSQLChk = "select blib_id from inbound where ref='" & Replace(Me.cboMBL.Text, "'", "''") & "' and continued=1 "
             dsChk = ReadDataSet(strSQLChk)
             Dim strMsg As String
             strMsg = " Chú ý các Bill House sẽ được copy dữ liệu. Bạn thật sự muốn làm ?"
@@ -40,6 +40,7 @@ Partial Public Class frmInbound
                             strSQL = strSQL & "FROM inbound "
                             strSQL = strSQL & "WHERE BLIB_ID = '" & dsChk.Tables(0).Rows(rowindex).Item("blib_id").ToString & "' and continued=1 "
                             rs.Open(strSQL, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
+                            Try
                             With rs
                                 If rs.EOF Then
                                     .AddNew()
@@ -127,10 +128,14 @@ Partial Public Class frmInbound
 
 
                             End With
-                            rs.Close()
+                            Finally
+                                CloseRecordset(rs)
+                            End Try
                         End If
                     Next
                 End If
+            Else
+                Exit Sub
             End If
             dgdHBL.Enabled = True
             ReFormat()
@@ -145,6 +150,7 @@ Partial Public Class frmInbound
                 cmd.ActiveConnection = strconn
                 cmd.CommandText = "delete from billonline where id= '" & Replace(mInboundID, "'", "''") & "' and userupdate='" & Replace(Variable.strUserId, "'", "''") & "' "
                 cmd.Execute()
+                cmd.ActiveConnection.Close()
 
             Catch ex As Exception
 
