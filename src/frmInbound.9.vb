@@ -92,6 +92,7 @@ Partial Public Class frmInbound
                 Querydebit()
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", MessageBoxIcon.Warning)
+                CloseRecordset(rs)
             End Try
 
             ' This runs even when the save failed, but not when the debt limit stopped it.
@@ -389,6 +390,7 @@ Partial Public Class frmInbound
             comm.ActiveConnection = strconn
             comm.CommandText = "delete from inboundfreight where inboundfreightid= '" & Replace(dgdCreditGrid.Item("inboundfreightid_credit", index).Value.ToString(), "'", "''") & "' "
             comm.Execute()
+            comm.ActiveConnection.Close()
         End If
         Exit Sub
 err_bp:
@@ -423,8 +425,8 @@ err_bp:
     End Sub
 
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rs As New Recordset
         Try
-            Dim rs As New Recordset
             Dim Ssql As String
             ' In any other state nothing is written; the form is just reset and reloaded.
             If mStatusCredit = "Add" Or mStatusCredit = "Edit" Then
@@ -473,6 +475,7 @@ err_bp:
             Call profit()
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", MessageBoxIcon.Warning)
+            CloseRecordset(rs)
         End Try
     End Sub
 
