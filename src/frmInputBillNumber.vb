@@ -97,6 +97,7 @@ ErrorHandler:
                     If arrHouseBill(i).Text.Trim = arrHouseBill(k).Text.Trim And Not arrHouseBill(k).Text.Trim = "" Then
                         DisplayMessage(True, "The House Bill Is Not Allow Repeat Value ", "", vbExclamation)
                         arrHouseBill(k).Focus()
+                        oRS.Close()
                         Exit Sub
                     End If
                 Next
@@ -104,10 +105,12 @@ ErrorHandler:
             ' Only the first box must be filled; later blanks are skipped when saving.
             If palBillHouse.Controls.Count = 0 Then
                 DisplayMessage(True, "Bạn chưa nhận Số Bill.", "", vbExclamation)
+                oRS.Close()
                 Exit Sub
             End If
             If arrHouseBill(0).Text = "" Then
                 DisplayMessage(True, "Bạn chưa nhận Số Bill.", "", vbExclamation)
+                oRS.Close()
                 Exit Sub
             End If
 
@@ -261,8 +264,11 @@ ErrorHandler:
         lblTotal.Text = oTable.Rows.Count
         Me.Cursor = Cursors.Default
         InsertAutoNumberToGrid(Me.dgdBillNumber)
+        oConn.Close()
         Exit Sub
 ErrorHandler:
+        Me.Cursor = Cursors.Default
+        If oConn IsNot Nothing Then oConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -296,10 +302,11 @@ ErrorHandler:
 
         If IsNothing(oTable) Then Exit Sub
 
-        nRow = Me.BindingContext.Item(oTable).Position
+        nRow = e.RowIndex
+        If nRow < 0 Then Exit Sub
         If oTable.Rows.Count > 0 Then
-            If oTable.Rows(nRow).Item("BL_NO") <> "" Then
-                txtBillNumber.Text = oTable.Rows(nRow).Item("BL_NO")
+            If dgdBillNumber.Item("bl_no", nRow).Value <> "" Then
+                txtBillNumber.Text = dgdBillNumber.Item("bl_no", nRow).Value
             End If
         End If
         Exit Sub
@@ -312,10 +319,11 @@ ErrorHandler:
 
         If IsNothing(oTable) Then Exit Sub
 
-        nRow = Me.BindingContext.Item(oTable).Position
+        nRow = e.RowIndex
+        If nRow < 0 Then Exit Sub
         If oTable.Rows.Count > 0 Then
-            If oTable.Rows(nRow).Item("BL_NO") <> "" Then
-                txtBillNumber.Text = oTable.Rows(nRow).Item("BL_NO")
+            If dgdBillNumber.Item("bl_no", nRow).Value <> "" Then
+                txtBillNumber.Text = dgdBillNumber.Item("bl_no", nRow).Value
             End If
         End If
         Exit Sub
@@ -330,10 +338,11 @@ ErrorHandler:
 
         If IsNothing(oTable) Then Exit Sub
 
-        nRow = Me.BindingContext.Item(oTable).Position
+        nRow = e.RowIndex
+        If nRow < 0 Then Exit Sub
         If oTable.Rows.Count > 0 Then
-            If oTable.Rows(nRow).Item("BL_NO") <> "" Then
-                txtBillNumber.Text = oTable.Rows(nRow).Item("BL_NO")
+            If dgdBillNumber.Item("bl_no", nRow).Value <> "" Then
+                txtBillNumber.Text = dgdBillNumber.Item("bl_no", nRow).Value
             End If
         End If
         Exit Sub
