@@ -35,8 +35,8 @@ Public Class frmInsertCongvan
     Dim Total As Double
 #Region "Booking - Group"
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Dim rsDNYC As New ADODB.Recordset
         Try
-            Dim rsDNYC As New ADODB.Recordset
             Dim mSQL As String
             If txtsocv.Text = "" Then
                 DisplayMessage(2, "Số công văn ?")
@@ -107,6 +107,7 @@ Public Class frmInsertCongvan
             End If
         Catch ex As Exception
             DisplayMessage(2, Err.Description)
+            CloseRecordset(rsDNYC)
         End Try
     End Sub
     Private Function MakeQueryCustomer(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -117,7 +118,7 @@ Public Class frmInsertCongvan
         If chkall.Checked Then
             sSQL = sSQL & " Continued = 1  "
         Else
-            sSQL = sSQL & " Continued = 1 "
+            sSQL = sSQL & " 1 = 1 "
         End If
 
         If Not IsNothing(argCriteria) And argCriteria <> "" Then
@@ -168,9 +169,11 @@ PROC_ERR:
         If dgdContianerOutboundNotify.Enabled = False Then dgdContianerOutboundNotify.Enabled = True
         Me.Cursor = System.Windows.Forms.Cursors.Default
         InsertAutoNumberToGrid(dgdContianerOutboundNotify)
+        aCnn.Close()
         Exit Sub
 PROC_ERR:
         DisplayMessage(2, Err.Description & ", bạn nên dùng menu View để hiển thị hết toàn bộ thông tin trong Bảng dữ liệu, ")
+        aCnn.Close()
     End Sub
 
     Private Sub frmBookingAgent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -421,6 +424,10 @@ PROC_ERR:
             cboNoinhanthithuc.Text = ""
             cboloaicv.Text = ""
             cboGiatrithithuc.Text = ""
+            cbodonviguikhach.Text = ""
+            txtghichucv.Text = ""
+            txttrangthai.Text = ""
+            txtngaycv.Value = Date.Today
         Catch ex As Exception
         End Try
     End Sub
@@ -526,6 +533,7 @@ PROC_ERR:
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rs)
     End Sub
     Public Function getCusID_byNumber() As String
         Dim ds As New DataSet
@@ -536,7 +544,7 @@ PROC_ERR:
         If ds.Tables(0).Rows.Count > 0 Then
             Dim strcurrentID As String
             strcurrentID = ds.Tables(0).Rows(0).Item("customer_code").ToString
-            strcurrentID = strcurrentID.Replace("0", "")
+            strcurrentID = strcurrentID.TrimStart("0"c)
             Try
                 mID = CInt(strcurrentID)
             Catch ex As Exception
