@@ -117,7 +117,8 @@ ErrFind_Renamed:
 
         Exit Sub
 ErrOK_Renamed:
-        DisplayMessage(True, "The Code :" & txtCode.Text & " have been added.", "", 48)
+        DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rs)
     End Sub
 
 
@@ -253,6 +254,7 @@ ErrMake_Renamed:
                 newCode = newCode & Code
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", 48)
+                Exit Function
             End Try
 
             Ma_the1 = "select* from Consignee Where Consignee_ID='{00000000-0000-0000-0000-000000000000}'"
@@ -263,6 +265,8 @@ ErrMake_Renamed:
             rs.Close()
             Me.txtCode.Text = newCode
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", 48)
+            CloseRecordset(rs)
         End Try
 
 
@@ -291,6 +295,7 @@ ErrMake_Renamed:
         Exit Sub
 ErrApprove_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsConsigneeList)
     End Sub
 
     Public Sub DeleteRow(ByVal index As Integer)
@@ -353,6 +358,8 @@ ErrApprove_Renamed:
         Exit Sub
 ErrDel_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rs)
+        CloseRecordset(rsConsigneeList)
     End Sub
 
     Public Sub smnuDelete_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
@@ -425,6 +432,7 @@ ErrDel_Renamed:
         Me.Cursor = Cursors.WaitCursor
         objConn.Open()
         objDa.Fill(dsReport, "ConsigneeList")
+        objConn.Close()
 
         oTable = dsReport.Tables(0)
         dgdConsignee.DataSource = dsReport.Tables("ConsigneeList")
@@ -444,6 +452,7 @@ ErrDel_Renamed:
         Exit Sub
 ErrQuery_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        If objConn IsNot Nothing Then objConn.Dispose()
     End Sub
 
     Private Sub SetMenu(ByRef argVisible As Boolean)
