@@ -423,8 +423,9 @@ ErrorHandler:
     End Sub
 
     Private Sub cmdOKCharge_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOKCharge.Click
+        Dim rsCharge As New Recordset
         Try
-            Dim oSqlcharge As String, ods As New DataSet, rsCharge As New Recordset, rsMaster As Recordset, nIndex As Integer = 0
+            Dim oSqlcharge As String, ods As New DataSet, rsMaster As Recordset, nIndex As Integer = 0
             If mID = "{00000000-0000-0000-0000-000000000000}" Then
                 DisplayMessage(True, "Bạn chưa lưu báo giá.!, nên không thể thêm Thông tin cập nhật.", "", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 Exit Sub
@@ -468,6 +469,7 @@ ErrorHandler:
                 mStatusCharge = "Normal"
             End If
         Catch ex As Exception
+            CloseRecordset(rsCharge)
             MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
