@@ -273,6 +273,50 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>A number changed in Edit is the number the quotation is saved under.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationEditSavesTheChangedNumber()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO DALNOREL_Quotation (id, [no], khachhangid, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "DQ" & U, Cus)
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        SelectRow(f.dgdNhanvien, "ID", q)
+        Click(f.smnuEdit)
+        f.txtNo.Text = "DR" & U
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal("DR" & U, Scalar("SELECT [no] FROM DALNOREL_Quotation WHERE id = '" & q & "'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>Approve (the grid's Approve box) approves the chosen quotation.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationApproveApprovesTheChosenQuotation()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO DALNOREL_Quotation (id, [no], khachhangid, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "DQ" & U, Cus)
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        SelectRow(f.dgdNhanvien, "ID", q)
+        Messages.Clear()
+        Answer(Sub() f.ApproveOffice())
+        Assert.Empty(Messages)
+        Assert.True(CBool(Scalar("SELECT Approve FROM DALNOREL_Quotation WHERE id = '" & q & "'")))
+        f.Close()
+    End Sub
+
+    ''' <summary>An ICM whose check-box answers are empty shows them unticked, not the ticks of the ICM edited before.</summary>
+    <Fact>
+    Public Sub IcmEditShowsNoTickLeftFromTheIcmBefore()
+        ExecParams("INSERT INTO ICM (icmid, customerid, icmno, continued, b1, b2) VALUES (@p0, @p1, @p2, 1, 1, 1)", Guid.NewGuid.ToString, Cus, "I1" & U)
+        ExecParams("INSERT INTO ICM (icmid, customerid, icmno, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, Cus, "I2" & U)
+        Dim f = OpenByMenu(Of frmICM)("frmICM")
+        SelectRow(f.dgdCustomer, "icmno", "I1" & U)
+        Click(f.smnuEdit)
+        Assert.True(f.chkb1.Checked)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdCustomer, "icmno", "I2" & U)
+        Click(f.smnuEdit)
+        Assert.Equal({False, False}, {f.chkb1.Checked, f.chkb2.Checked})
+        f.Close()
+    End Sub
+
     ''' <summary>Phiếu chi's Print > Cash Loan ALVARA prints the chosen payment on the cash-loan slip.</summary>
     <Fact>
     Public Sub CashLoanAlvaraPrintsTheChosenPayment()
