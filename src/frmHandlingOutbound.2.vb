@@ -105,16 +105,16 @@ End Sub
         If txtpricecredit.Text.Trim.Length = 0 Then txtpricecredit.Text = 0
         If txtPrice.Text.Trim.Length = 0 Then txtPrice.Text = 0
         If txttax.Text.Trim.Length = 0 Then txttax.Text = 0
-        ' The test compares text, so only the exact string "0" counts as no amount and "0.00"
-        ' counts as entered. An entry carries a debit or a credit, never both.
-        If txtpricecredit.Text <> "0" And txtPrice.Text <> "0" Then ' nhap ca qua hai
+        ' The test compares values, so "0.00" also counts as no amount. An entry carries a
+        ' debit or a credit, never both.
+        If Val(txtpricecredit.Text) <> 0 And Val(txtPrice.Text) <> 0 Then ' nhap ca qua hai
             DisplayMessage(True, "Chỉ được nhập 1 loại Debit hay Credit cùng 1 thời điểm.", "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             Exit Sub
 
         End If
         ' An entry with neither amount is refused. MakeQueryPort would hide it anyway, because it
         ' lists only rows where one price is not '0'.
-        If txtpricecredit.Text = "0" And txtPrice.Text = "0" Then
+        If Val(txtpricecredit.Text) = 0 And Val(txtPrice.Text) = 0 Then
             DisplayMessage(True, "Kiểm tra lại số liệu Price.", "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             Exit Sub
 
@@ -194,6 +194,7 @@ ExitProc:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsQuery)
         Resume ExitProc
     End Sub
     Public Sub QueryBooking()
@@ -401,6 +402,7 @@ ErrorHandler:
         ' COUNT of a column skips nulls, so ports with no Port_Code are not counted.
         rsResult.Open("select Count(Port_Code) as CountNo from Port", strconn, 2, 3, 1)
         CodePort = rsResult.Fields("CountNo").Value
+        rsResult.Close()
 
     End Function
 
@@ -468,6 +470,7 @@ ExitProc:
         Exit Sub
 ErrorHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
         Resume ExitProc
     End Sub
 
