@@ -93,6 +93,83 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Auto writes a credit and a debit line per sale price of the bill's booking, the first time and again when confirmed; every line takes the price's tax and the bill's filing type.</summary>
+    <Fact>
+    Public Sub AutoDebitCreditLinesTakeTheTaxAndTheFilingType()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString, bk = Booking(u, Customer(u))
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, mf_filing_type, continued) VALUES (@p0, @p1, @p2, 'AMS', 1)", bill, "HB" & u, bk)
+        ExecParams("INSERT INTO freightsale (ContainerOutBoundNotifyId, continued, chargecode, unit, freight, freightsale, tax, note, note1) VALUES (@p0, 1, 'OF', 'USD', '1000', '1200', 10, @p1, 'S01')", bk, "Cus " & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cboBooking.Text = "BK" & u
+        Answer(Sub() f.cmdView.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboCus, "Cus " & u & " - S01") : f.chkA1.Checked = True
+        Answer(Sub() f.cmdAuto.PerformClick())
+        Confirm(f.cmdAuto)
+        Dim lines = ReadParams("SELECT h.tax, h.mf_filing_type FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)
+        Assert.Equal(4, lines.Rows.Count)
+        For Each r As DataRow In lines.Rows
+            Assert.Equal("10|AMS", r(0).ToString & "|" & r(1).ToString)
+        Next
+        f.Close()
+    End Sub
+
+    ''' <summary>Cấn trừ theo LOT on a line whose bill has since left its booking is refused, not shown with the booking seen before.</summary>
+    <Fact>
+    Public Sub OffsetByLotRefusesABillNoLongerOnABooking()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CấnTrừDebitCreditTheoLOTBoookingToolStripMenuItem.PerformClick())
+        Assert.True(f.GroupBoxInCantruTheoLOT.Visible)
+        Answer(Sub() f.Button3.PerformClick())
+        ExecParams("UPDATE billoflading_house SET ContainerOutBoundNotifyId = NULL WHERE blh_id = @p0", bill)
+        Assert.Contains("LOT/Booking", Click(f.CấnTrừDebitCreditTheoLOTBoookingToolStripMenuItem))
+        Assert.False(f.GroupBoxInCantruTheoLOT.Visible)
+        f.Close()
+    End Sub
+
+    ''' <summary>Freight Charges Outbound saves a credit line whose debit, worked out from a price of 0, shows 0.00.</summary>
+    <Fact>
+    Public Sub HandlingFeeSavesACreditLineWhoseDebitShowsZero()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Handling', 1)", Guid.NewGuid.ToString, "T" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "T" & u)
+        f.txtngay.Text = "12/15/2026" : f.txtQuantity.Text = "1" : f.txtTaxPricedebit.Text = "0" : f.txtTaxPriceCredit.Text = "0"
+        f.txtPriceDebitTruocthue.Text = "5" : f.txtPriceDebitTruocthue.Text = "0" : f.txtPriceCreditTruocThue.Text = "80"
+        Assert.Equal("0.00", f.txtPrice.Text)
+        Answer(Sub() f.cmdOK.PerformClick())
+        Assert.Equal(80.0, CDbl(ScalarParams("SELECT h.pricecredit FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)))
+        f.Close()
+    End Sub
+
+    ''' <summary>A user given the rights of Freight &amp; Charges (Outbound), and of no other screen, adds a line on Freight Charges Outbound.</summary>
+    <Fact>
+    Public Sub HandlingFeeAddTakesTheOutboundRights()
+        Dim usr = "ho" & Unique().ToLower
+        ExecParams("EXEC sp_addlogin @p0, @p1", usr, "pw")
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, Discontinued) VALUES (@p0, 'frmHandlingOutbound', 1, 1, 1, 1, 0)", usr)
+        Try
+            Assert.True(Login(usr, "pw"))
+            Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+            Assert.Equal("", Click(f.smnuAdd))
+            Assert.True(f.fraUpdate.Visible)
+            Answer(Sub() f.Close())
+        Finally
+            Assert.True(Login()) ' back to dbo for the tests after
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TrackingListsOutboundAndInboundContainers()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, ib = Guid.NewGuid.ToString
