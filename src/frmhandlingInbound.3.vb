@@ -13,14 +13,14 @@ Partial Public Class frmhandlingInbound
         If txtpricecredit.Text.Trim.Length = 0 Then txtpricecredit.Text = 0
         If txtPrice.Text.Trim.Length = 0 Then txtPrice.Text = 0
         If txttax.Text.Trim.Length = 0 Then txttax.Text = 0
-        ' This is a text comparison, so only the literal "0" counts as empty. One of Debit or
-        ' Credit must be non-zero, and not both: "5" and "0" passes, "5" and "5" is refused, "0"
-        ' and "0" is refused.
-        If txtpricecredit.Text <> "0" And txtPrice.Text <> "0" Then
+        ' This compares values, so "0.00" also counts as empty. One of Debit or Credit must be
+        ' non-zero, and not both: "5" and "0" passes, "5" and "5" is refused, "0" and "0" is
+        ' refused.
+        If Val(txtpricecredit.Text) <> 0 And Val(txtPrice.Text) <> 0 Then
             DisplayMessage(True, "Chỉ được nhập 1 loại Debit hay Credit cùng 1 thời điểm.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        If txtpricecredit.Text = "0" And txtPrice.Text = "0" Then
+        If Val(txtpricecredit.Text) = 0 And Val(txtPrice.Text) = 0 Then
             DisplayMessage(True, "Kiểm tra lại số liệu Price.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -89,6 +89,7 @@ Partial Public Class frmhandlingInbound
         Exit Sub
 err_trap:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(mrsMain)
     End Sub
     Public Sub QueryBillmaster()
         On Error GoTo err_trap
@@ -229,6 +230,7 @@ err_trap:
         ' COUNT(Port_Code) skips rows whose Port_Code is null.
         rsMail.Open("select Count(Port_Code) as CountNo from Port", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         CountNo = rsMail.Fields("CountNo").Value
+        rsMail.Close()
         Return CountNo
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
@@ -292,6 +294,7 @@ err_trap:
         Exit Sub
 err_trap:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
     End Sub
     Public Sub DeleteRow(ByVal index As Integer)
         On Error GoTo err_trap
@@ -334,6 +337,7 @@ err_trap:
         Exit Sub
 err_trap:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rndom)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
@@ -413,6 +417,7 @@ err_trap:
 
         cnDataGrid.Open()
         adDataGrid.Fill(dsDataGrid, "PortList")
+        cnDataGrid.Close()
         ' QueryPortNumber also assigns oTable, so it holds whichever table was loaded last.
         oTable = dsDataGrid.Tables(0)
         dgdPort.DataSource = dsDataGrid.Tables("PortList")
@@ -425,8 +430,14 @@ err_trap:
         End If
         ' Row numbers are added after binding, because rebinding replaces the grid contents.
         InsertAutoNumberToGrid(dgdPort)
+
+        If location > 0 And location < dgdPort.RowCount Then
+            Dim firstCol As DataGridViewColumn = dgdPort.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If Not IsNothing(firstCol) Then dgdPort.CurrentCell = dgdPort(firstCol.Index, location)
+        End If
         Exit Sub
 err_trap:
+        If cnDataGrid IsNot Nothing Then cnDataGrid.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Sub QueryPortNumber(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -450,6 +461,7 @@ err_trap:
 
         cnDataGrid.Open()
         adDataGrid.Fill(dsDataGrid, "PortList")
+        cnDataGrid.Close()
         oTable = dsDataGrid.Tables(0)
         dgdNumber.DataSource = dsDataGrid.Tables("PortList")
 
@@ -462,6 +474,7 @@ err_trap:
         InsertAutoNumberToGrid(dgdNumber)
         Exit Sub
 err_trap:
+        If cnDataGrid IsNot Nothing Then cnDataGrid.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 

@@ -146,6 +146,7 @@ ErrHandler:
                 Call SetMenu(True)
             End If
         Catch ex As Exception
+            Call SetMenu(True)
             MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
@@ -210,8 +211,9 @@ ErrHandler:
         Dim iToado As Integer
         iToado = e.RowIndex
 
-        ' A negative column index means the row header was clicked, and that has no action.
-        If mCol < 0 Then Exit Sub
+        ' A negative column index means the row header was clicked, a negative row index the
+        ' column header, and neither has an action.
+        If mCol < 0 Or iToado < 0 Then Exit Sub
         ' The column name is compared upper-cased, so any casing of "Approve" matches.
         bHA = UCase(dgdPort.Columns(mCol).Name) = "APPROVE"
         If bHA And dgdPort.CurrentCellAddress.Y = iRow Then
