@@ -13,7 +13,7 @@ Partial Public Class frmGraphOutbound
             End If
             Dim sWhere As String = " where outbound.continued=1 and isnull(outboundfreight.paycheck,0)=" & IIf(chkThanhtoan.Checked, "1", "0")
             If chkFromTo.Checked Then
-                sWhere &= " and convert(datetime,outbound.sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'"
+                sWhere &= " and convert(datetime,outbound.sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "'"
             End If
             If cboagencyname.Text <> "" Then
                 sWhere &= " and outboundfreight.customerid='" & Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "'"
