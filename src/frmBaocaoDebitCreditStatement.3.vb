@@ -228,7 +228,7 @@ Partial Public Class frmBaocaoDebitCreditStatement
             Dim summoneytotalcredit As Double = 0
             ' Groups by company name only, so rows with different customerid but the same company
             ' text are merged into one line.
-            sql = "select company,sum (thanhtiendebit) as thanhtiendebit,sum(tienthuedebit) as tienthuedebit,sum(tongtiendebit) as tongtiendebit,sum (thanhtiencredit) as thanhtiencredit,sum(tienthuecredit) as tienthuecredit,sum(tongtiencredit) as tongtiencredit from dalnorel_sum where userid='" + Replace(Variable.strUserId, "'", "''") + "' group by company"
+            sql = "select company,isnull(sum (thanhtiendebit),0) as thanhtiendebit,isnull(sum(tienthuedebit),0) as tienthuedebit,isnull(sum(tongtiendebit),0) as tongtiendebit,isnull(sum (thanhtiencredit),0) as thanhtiencredit,isnull(sum(tienthuecredit),0) as tienthuecredit,isnull(sum(tongtiencredit),0) as tongtiencredit from dalnorel_sum where userid='" + Replace(Variable.strUserId, "'", "''") + "' group by company"
             ds = Module_CSCL.ReadDataSet(sql)
             If ds.Tables(0).Rows.Count > 0 Then
                 For i = 0 To ds.Tables(0).Rows.Count - 1
