@@ -671,11 +671,11 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
 
             Dim dt_ref As New DataSet
             Dim str_ref As String
-            ' This groups by ref and ngay only. The balance per file spans every customer and
-            ' every rate on that file.
-            str_ref = "select ref,ngay, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd" _
+            ' This groups by ref only. The balance per file spans every customer, every rate and
+            ' every ngay on that file.
+            str_ref = "select ref, sum(convert(float,debit)) as debit,sum(convert(float,debitvnd)) as debitvnd,sum(convert(float,credit)) as credit,sum(convert(float,creditvnd)) as creditvnd" _
                    & " from dalnorel_tamcongno where userid ='" & Replace(strUserId, "'", "''") & "' " _
-                    & " group by ref,ngay order by convert(datetime,ngay) desc  "
+                    & " group by ref order by max(convert(datetime,ngay)) desc  "
             dt_ref = ReadDataSet(str_ref)
             Dim daThanhToan As Boolean
             Dim j As Integer
@@ -684,8 +684,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 thanhtoan2 = 0
                 ' Finds the first statement row with the same ref. The list is ordered by ref, so
                 ' that is the first line of the file. The balance goes on that row, which is
-                ' coloured yellow. A ref with several ngay groups writes to the same row each
-                ' time, so the last group read wins.
+                ' coloured yellow. A ref with several ngay values comes back as one group.
                 For j = 0 To dgdStatement.Rows.Count - 2
                     If dgdStatement.Item("ref", j).Value.ToString = dt_ref.Tables(0).Rows(i)("ref").ToString Then
                         daThanhToan = True
