@@ -85,6 +85,60 @@ Public Class DebtScreenTests
         Assert.Equal(False, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
     End Sub
 
+    ''' <summary>The rows of grid whose refCol holds r, each as its cols' texts joined by "|".</summary>
+    Private Shared Function Lines(grid As DataGridView, r As String, refCol As String, ParamArray cols As String()) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(x) System.Convert.ToString(x.Cells(refCol).Value) = r).Select(Function(x) String.Join("|", cols.Select(Function(c) System.Convert.ToString(x.Cells(c).Value)))).ToArray
+    End Function
+
+    <Fact>
+    Public Sub CheckPayKeepsAChargeWithNoCustomerApartAndGivesAFileOneProfitOverItsDates()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString, day = New Date(2100 + New Random().Next(5000), 3, 9)
+        ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1, ngaydebit1, Itemsdebit2, currencyDebit2, QuantityDebit2, Pricetruocthuedebit2, tigiadebit2, ngaydebit2) " &
+                   "VALUES (@p0, @p1, 'M', 'H', @p2, 1, @p3, 'OF', 'USD', 1, 100, 1, 'D1', 'Unassigned', 'USD', 1, 7, 1, 'D1')", Guid.NewGuid.ToString, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDcredit1, Itemscredit1, currencycredit1, Quantitycredit1, Pricetruocthuecredit1, tigiacredit1) " &
+                   "VALUES (@p0, @p1, 'M2', 'H2', @p2, 1, @p3, 'OF COST', 'USD', 1, 40, 1)", Guid.NewGuid.ToString, "R" & u, day.AddDays(1).ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO dalnorel_tamcongno (ref, mbl, hbl, ngay, ngaydebit, userid, baocao) VALUES (@p0, 'M', 'H', @p1, 'OTHER USER', 'someone', 'N')", "R" & u, day.ToString("MM/dd/yyyy"))
+        Dim f = Open(Of frmCheckpay)(Main.mnuPayment.DropDownItems("frmCheckpay"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day.AddDays(1)
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Contains("|7.00|0.00", Lines(f.dgdTotal, "R" & u, "ref_", "customer_", "debit_", "credit_"))
+        Assert.Equal({"67.00"}, Lines(f.dgdStatement, "R" & u, "ref", "profit").Where(Function(x) x <> "").ToArray)
+        Assert.Equal({"D1", "D1"}, Lines(f.dgdStatement, "R" & u, "ref", "master", "datedebit").Where(Function(x) x.StartsWith("M|")).Select(Function(x) x.Substring(2)).ToArray)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CheckPayTakesAnInboundChargeOfAnUnknownCustomerAndStoresTheDebitItem()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 4, 11)
+        ExecParams("INSERT INTO inbound (blib_id, ref, eta, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, Itemscredit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1, CustomerIDDebit2, Itemsdebit2, currencyDebit2, QuantityDebit2, Pricetruocthuedebit2, tigiadebit2) " &
+                   "VALUES (@p0, @p1, @p2, @p2, 1, @p3, 'NOCUS', 'CREDIT ITEM', 'USD', 1, 5, 1, @p4, 'D/O', 'USD', 1, 75, 1)", Guid.NewGuid.ToString, "RI" & u, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString, Guid.NewGuid.ToString)
+        Dim f = Open(Of frmCheckpay)(Main.mnuPayment.DropDownItems("frmCheckpay"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM dalnorel_tamcongno WHERE ref = 'RI" & u & "' AND remarks IN ('NOCUS', 'D/O')")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CheckPayLogKeepsACreditWithNoCustomerApartAndGivesAFileOneBalanceOverItsDates()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString, day = New Date(2100 + New Random().Next(5000), 5, 13)
+        ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1, Itemscredit1, currencycredit1, Quantitycredit1, Pricetruocthuecredit1, tigiacredit1) " &
+                   "VALUES (@p0, @p1, 'M', 'H', @p2, 1, @p3, 'Trucking', 'USD', 1, 100, 1, 'Toll', 'USD', 1, 30, 1)", Guid.NewGuid.ToString, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        ExecParams("INSERT INTO logistics (blob_id, ref, mblmawb, hblhawb, sailingdate, continued, CustomerIDDebit1, Itemsdebit1, currencyDebit1, QuantityDebit1, Pricetruocthuedebit1, tigiadebit1) " &
+                   "VALUES (@p0, @p1, 'M2', 'H2', @p2, 1, @p3, 'Trucking', 'USD', 1, 50, 1)", Guid.NewGuid.ToString, "R" & u, day.AddDays(1).ToString("MM/dd/yyyy"), cus)
+        Dim f = Open(Of frmCheckPayLog)(Main.mnuPayment.DropDownItems("frmCheckPayLog"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day.AddDays(1)
+        Answer(Sub() f.Button2.PerformClick())
+        Assert.Contains("|0.00|30.00", Lines(f.dgdTotal, "R" & u, "ref_", "customer_", "debit_", "credit_"))
+        Assert.Equal({"120.00"}, Lines(f.dgdStatement, "R" & u, "ref", "profit").Where(Function(x) x <> "").ToArray)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub CheckPayLogisticsTickMarksThatChargePaid()
         Dim id = Guid.NewGuid.ToString, day = New Date(2200 + New Random().Next(5000), 6, 1)
