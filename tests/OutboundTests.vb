@@ -327,6 +327,33 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub GraphOutboundSumsACustomerWithDebitsOnly()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u), day = New Date(2100 + New Random().Next(5000), 8, 17)
+        ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued) VALUES (@p0, @p1, @p2, 1)", ob, "R" & u, day.ToString("MM/dd/yyyy"))
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price, pricetruocthue, pricenotaxvnd, taxprice, pricethue, paycheck) VALUES (@p0, @p1, 'Debit', 'USD', 1000, 1000, '1000', '0', '0', 0)", ob, cus)
+        Dim f = Open(Of frmGraphOutbound)("frmGraphOutbound")
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("Cus " & u & "|1,000|0", String.Join("|", f.dgdGrid_Sum.Rows(0).Cells("company").Value, f.dgdGrid_Sum.Rows(0).Cells("thanhtiendebit").Value, f.dgdGrid_Sum.Rows(0).Cells("thanhtiencredit").Value))
+        Assert.Equal({"1,000", "0"}, {f.txttong1.Text, f.txttong4.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CommissionOutboundDeletesTheChosenLine()
+        Dim u = Unique()
+        Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cbobillmaster.Text = "BL" & u : f.txtPrice.Text = "10"
+        Assert.Equal("", Click(f.cmdOK))
+        SelectRow(f.dgdPort, "bl_no", "BL" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BL" & u & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ShipmentReportTakesTheShipmentAndItsCustomer()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, continued) VALUES (@p0, @p1, 1)", ob, "HB" & u)
