@@ -263,7 +263,7 @@ Partial Public Class frmCourierDocumnet
         Dim query As String
         Try
             Dim tg() As String
-            ' If the selected text has no "-", tg(1) throws and the outer catch exits quietly,
+            ' If the selected text has no "-", tg(1) throws and the outer catch shows the error,
             ' leaving every field unchanged.
             tg = cboPricedebit.Text.Split(New [Char]() {"-"c})
             txtzonedebit.Text = tg(1)
@@ -338,7 +338,7 @@ Partial Public Class frmCourierDocumnet
             End Try
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
