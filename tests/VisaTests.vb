@@ -318,4 +318,20 @@ Public Class VisaTests
         Assert.Equal("MARKET " & u, f.oTableMarket.Rows.Cast(Of DataRow).Single()("Market"))
         l.Close()
     End Sub
+
+    <Fact>
+    Public Sub LetterAddedAfterAnEditKeepsNoneOfTheEditedLettersValues()
+        Dim u = Unique()
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, ngaycongvan, donViGuiKhach, ghichu, trangthai, continued, Approve) VALUES (@p0, @p1, '03/05/2024', 'ACME', 'first letter', 'Da nop', 1, 0)", Guid.NewGuid, "CV-" & u)
+        Dim f = Open(Of frmInsertCongvan)(Main.ThêmCôngVănToolStripMenuItem)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdContianerOutboundNotify, "socongvan", "CV-" & u)
+        Click(f.EditToolStripMenuItem)
+        Click(f.cmdCancel)
+        Click(f.InsertToolStripMenuItem)
+        f.txtsocv.Text = "CV2-" & u
+        Click(f.cmdOK)
+        Assert.Equal("||", Scalar("SELECT ISNULL(donViGuiKhach, '') + '|' + ISNULL(ghichu, '') + '|' + ISNULL(trangthai, '') FROM visa_congvan WHERE socongvan = 'CV2-" & u & "'"))
+        f.Close()
+    End Sub
 End Class
