@@ -249,4 +249,18 @@ Public Class InboundLogisticsTests
         Assert.Equal("B" & u, CStr(xl.Workbooks.Open(file).Worksheets(1).Range("c5").Value2))
         xl.Quit()
     End Sub
+
+    <Fact>
+    Public Sub AuthorizationLetterLoadsTheBillsCargoWhenALineHasNoGrossCharge()
+        Dim u = Unique(), ib = Guid.NewGuid
+        ExecParams("INSERT INTO billofladingib (blib_id, blib_no, hbl, pol, pod, voyage, eta, continued) VALUES (@p0, @p1, @p1, 'SHANGHAI', 'HO CHI MINH', 'V1', '10-Jan-2026', 1)", ib, "H" & u)
+        ExecParams("INSERT INTO cargoib (blib_id, grossweight, amount, grossunit, kind, grosscharge, continued) VALUES (@p0, 100, 2, 'KGS', 'CTNS', '120', 1)", ib)
+        ExecParams("INSERT INTO cargoib (blib_id, grossweight, amount, grossunit, kind, continued) VALUES (@p0, 50, 1, 'KGS', 'CTNS', 1)", ib)
+        Dim f = Open(Of frmGiayUyQuyen)(Main.giayUyQuyenToolStripMenuItem)
+        Click(f.smnuAdd)
+        f.cbobillno.Text = "H" & u
+        Assert.Equal("", Click(f.cmdLoad))
+        Assert.Equal("150 KGS|120 KGS", f.txttrongluong.Text & "|" & f.txttrongluongtinhcuoc.Text)
+        f.Close()
+    End Sub
 End Class
