@@ -355,4 +355,19 @@ Public Class QuotationAccountingTests
         Assert.Equal(False, Scalar("SELECT continued FROM CustomerTax WHERE customer_id = '" & Cus & "'"))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub InvoiceInOrOutIsApprovedFromItsGrid()
+        Dim f = OpenByMenu(Of frmHoadonvaora)("frmHoadonvaora")
+        Click(f.smnuAdd)
+        f.txtsohoadon.Text = "H" & U : f.txttennguoi.Text = "Seller " & U : f.txtdoanhsochuathue.Text = "1000000" : f.txtthuesuat.Text = "10"
+        Assert.Equal("", Click(f.cmdOk))
+        Dim row = f.dgdCurrency.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells("sohoadon").Value) = "H" & U)
+        f.dgdCurrency.CurrentCell = row.Cells("Approve")
+        Messages.Clear()
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgdCurrency, {New DataGridViewCellEventArgs(row.Cells("Approve").ColumnIndex, row.Index)}))
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Equal(True, Scalar("SELECT Approve FROM actualfreight WHERE sohoadon = 'H" & U & "'"))
+        f.Close()
+    End Sub
 End Class
