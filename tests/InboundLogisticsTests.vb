@@ -263,4 +263,31 @@ Public Class InboundLogisticsTests
         Assert.Equal("150 KGS|120 KGS", f.txttrongluong.Text & "|" & f.txttrongluongtinhcuoc.Text)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub EditedFollowUpNoteKeepsItsUsers()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        ExecParams("INSERT INTO theodoilohanginbound (theodoilohanginboundid, inboundid, items, remarks, validuser) SELECT @p0, blib_id, 'DOCS', 'N1', 'ann,' FROM inbound WHERE hbl = @p1", Guid.NewGuid, "H" & u)
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage2
+        SelectRow(f.dgdtheodoi, "remarks", "N1")
+        Click(f.EditToolStripMenuItem4)
+        f.txtRemarks_theodoi.Text = "N2"
+        Click(f.cmdoktheodoi)
+        Assert.Equal("N2|ann,", Scalar("SELECT t.remarks + '|' + t.validuser FROM theodoilohanginbound t JOIN inbound i ON i.blib_id = t.inboundid WHERE i.hbl = 'H" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CreditWorkedBackFromTotalAndTaxGivesTheUnitPrice()
+        Dim f = OpenInbound(Unique())
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage13
+        Click(f.AddToolStripMenuItem2)
+        f.txtquantitycredit.Text = "2" : f.txtexcredit.Text = "25000" : f.txtunitpricecredit.Text = "10"
+        f.txtpricecredit.Text = "1100000" : f.txtpricetaxcredit.Text = "100000"
+        Click(f.cmdnguoccredit)
+        Assert.Equal(20.0, CDbl(f.txtunitpricecredit.Text))
+        Assert.Equal(10.0, CDbl(f.txttaxcredit.Text))
+    End Sub
 End Class
