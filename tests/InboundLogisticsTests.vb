@@ -290,4 +290,18 @@ Public Class InboundLogisticsTests
         Assert.Equal(20.0, CDbl(f.txtunitpricecredit.Text))
         Assert.Equal(10.0, CDbl(f.txttaxcredit.Text))
     End Sub
+
+    <Fact>
+    Public Sub BillEditIsRefusedWithoutTheEditRight()
+        Dim f = OpenInbound(Unique())
+        ExecParams("UPDATE UserRightForm SET UREdit = 0 WHERE Usr = 'dbo' AND FormId = 'mnuInbound'")
+        Try
+            objUserRightForm = New clsUserRightForm
+            Assert.Contains("access rigth", Click(f.EditToolStripMenuItem5))
+            Assert.False(f.cmdOK.Enabled)
+        Finally
+            ExecParams("UPDATE UserRightForm SET UREdit = 1 WHERE Usr = 'dbo' AND FormId = 'mnuInbound'")
+            objUserRightForm = New clsUserRightForm
+        End Try
+    End Sub
 End Class
