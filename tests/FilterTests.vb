@@ -100,6 +100,49 @@ Public Class FilterTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two rows of the search join with And unless Or is chosen, and an Or stays inside the screen's own
+    ''' filter: a retired tariff (continued=0) is never listed.
+    ''' </summary>
+    <Fact>
+    Public Sub FreightTariffSearchOfTwoRowsJoinsThemInsideTheScreensFilter()
+        Dim u = Unique(), market = Guid.NewGuid
+        ExecParams("INSERT INTO Market (Market_ID, Market, MarketCode, continued) VALUES (@p0, 'Africa', 'AFR', 1)", market)
+        For Each t In {({"TA-", "PA-", "1"}), ({"TB-", "PB-", "1"}), ({"TC-", "PB-", "0"})}
+            ExecParams("INSERT INTO FreightTariff (Market_ID, TariffREF, POL, continued) VALUES (@p0, @p1, @p2, @p3)", market, t(0) & u, t(1) & u, CInt(t(2)))
+        Next
+        Dim f = Open(Of frmFreightTariff)("frmFreightTariff"), dlg As frmFilter = Nothing
+        Try
+            f.TabControl1.SelectedTab = f.TabAFR
+            For Each chooseOr In {False, True}
+                Dim done = False
+                Answer(Sub() f.SearchToolStripMenuItem.PerformClick(), Function(w As Form)
+                                                                         Dim d = TryCast(w, frmFilter)
+                                                                         If d Is Nothing OrElse done Then Return False
+                                                                         done = True : dlg = d
+                                                                         d.dbcField.SelectedIndex = d.dbcField.FindStringExact("Tariff Ref")
+                                                                         d.txtValue.Text = u
+                                                                         d.dbcField1.SelectedIndex = d.dbcField1.FindStringExact("POL")
+                                                                         d.txtValue1.Text = "PB-" & u
+                                                                         If chooseOr Then d.optOr.Checked = True
+                                                                         d.BeginInvoke(New Action(AddressOf d.cmdOK.PerformClick))
+                                                                         Return True
+                                                                     End Function)
+                Assert.Empty(Messages)
+                Dim refs = Column(f.dgdAFR, "AFRTariffREF")
+                refs.Sort()
+                Assert.Equal(If(chooseOr, {"TA-" & u, "TB-" & u}, {"TB-" & u}), refs)
+            Next
+        Finally
+            If dlg IsNot Nothing Then ' the dialog is kept: the searches of later tests fill row one only
+                dlg.OptAnd.Checked = True
+                dlg.txtValue1.Text = ""
+            End If
+            Answer(Sub() f.Close())
+            ExecParams("DELETE FROM Market WHERE Market_ID = @p0", market)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub VisaContractSearchListsJustTheMatchingContracts()
         Dim u = Unique()

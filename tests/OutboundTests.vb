@@ -258,6 +258,31 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>A text field searched with the operator "<>" lists the other bills, not the one typed.</summary>
+    <Fact>
+    Public Sub MasterBillListSearchWithNotEqualLeavesOutTheBillTyped()
+        Dim u = Unique()
+        For Each no In {"MF-" & u, "MG-" & u}
+            ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid.ToString, no)
+        Next
+        Dim f = Open(Of frmListBaseMaster)("mnuListBillOfLadingMasterBase")
+        Messages.Clear()
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d)
+                                                       Dim dlg = TryCast(d, frmFilterBaseMaster)
+                                                       If dlg Is Nothing Then Return False
+                                                       dlg.dbcField.SelectedIndex = dlg.dbcField.FindStringExact("Bill No.")
+                                                       dlg.cboPosition.SelectedIndex = dlg.cboPosition.FindStringExact("<>")
+                                                       dlg.txtValue.Text = "MF-" & u
+                                                       dlg.cmdOK.PerformClick()
+                                                       Return True
+                                                   End Function)
+        Assert.Empty(Messages)
+        Dim listed = f.dgdList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("BL_NO").Value.ToString).ToList
+        Assert.Contains("MG-" & u, listed)
+        Assert.DoesNotContain("MF-" & u, listed)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub MasterBillListSearchesASecondTimeWithTheFieldsChosenBefore()
         Dim u = Unique(), shown = ""

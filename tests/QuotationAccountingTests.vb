@@ -133,6 +133,21 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit fills the 40RH box from the row's RH40 (not RF40), so OK saves the 40RH rate back unchanged.</summary>
+    <Fact>
+    Public Sub TariffEditShowsThe40RHRateAndSavesItBack()
+        Dim t = Tariff()
+        ExecParams("UPDATE FreightTariff SET [Date] = @p1, DateExp = @p1, DateREF = @p1, GP40 = '', HC40 = '', HC45 = '', RF20 = '', RF40 = '900', RH40 = '950' WHERE FreightTariffID = @p0", t, #1/5/2031#)
+        Dim f = OpenByMenu(Of frmFreightTariff)("frmFreightTariff")
+        f.TabControl1.SelectedTab = f.TabControl1.TabPages.Cast(Of TabPage).First(Function(p) p.Text = "AFR")
+        SelectRow(f.dgdAFR, "AFRFreightTariffID", t)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal("950", f.AFRtxt40RH.Text)
+        Assert.Equal("", Click(f.cmdAFROk))
+        Assert.Equal("950", Scalar("SELECT RH40 FROM FreightTariff WHERE FreightTariffID = '" & t & "'"))
+        f.Close()
+    End Sub
+
     ''' <summary>The menu bar's Export Excel exports the grid of the tab shown.</summary>
     <Fact>
     Public Sub TariffMenuBarExportWritesTheShownMarketsGrid()
