@@ -153,6 +153,17 @@ Public Class FilterTests
     End Sub
 
     <Fact>
+    Public Sub VisaContractSearchWithNotEqualLeavesOutTheContractTyped()
+        Dim u = Unique()
+        For Each no In {"HA" & u, "HB" & u}
+            ExecParams("INSERT INTO visa_contract (contractid, sohopdong) VALUES (@p0, @p1)", Guid.NewGuid, no)
+        Next
+        Dim listed = Searched(Of frmVisaContract)("ChargeDetailsToolStripMenuItem", Function(f) f.smnuSearch, Function(f) f.dgdterminal, "sohopdong", "Số hợp đồng", "<>", "HA" & u)
+        Assert.Contains("HB" & u, listed)
+        Assert.DoesNotContain("HA" & u, listed)
+    End Sub
+
+    <Fact>
     Public Sub InboundChargesSearchNarrowsTheListOfNumbersToo()
         Dim u = Unique()
         For Each no In {"NA" & u, "NB" & u}
