@@ -6,9 +6,9 @@ Public Class frmReportSoluongkhach
             Dim dsvisa As New DataSet
             ' Clearing first keeps a repeated search from adding to the old results.
             DataGridView1.Rows.Clear()
-            ' Both ends of BETWEEN are included. The dates are joined as text, so the server has
-            ' to parse the client culture's date format.
-            Dim sql As String = "select * from visa_visa where convert(datetime,ngaycv) between '" & dtpfrom.Value.Date & "' and '" & dtpTo.Value.Date & "' "
+            ' Both ends of BETWEEN are included. The dates are joined as yyyyMMdd text, which
+            ' the server reads the same way whatever its language.
+            Dim sql As String = "select * from visa_visa where convert(datetime,ngaycv) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             dsvisa = ReadDataSet(sql)
             If dsvisa.Tables(0).Rows.Count > 0 Then
                 For i = 0 To dsvisa.Tables(0).Rows.Count - 1
