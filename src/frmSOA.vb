@@ -14,8 +14,8 @@ Public Class frmSOA
             RowColor = &HFFFF00FF
             row = 0
             dgdView.Rows.Clear()
-            SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-            dtpto.Value.Date & "' order by convert(datetime,ngay),company"
+            SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+            dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngay),company"
             ' With no job type and no range option checked, the query is limited to one customer.
             ' If no customer is picked, the message is shown and the date-only query built above
             ' runs.
@@ -26,44 +26,44 @@ Public Class frmSOA
                     ' Single quotes in the customer id are doubled so the id stays inside the SQL
                     ' literal.
                     SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where customerid='" & _
-                    Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                    dtpto.Value.Date & "'   order by convert(datetime,ngay) ,company "
+                    Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                    dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'   order by convert(datetime,ngay) ,company "
                 End If
             End If
             If chkI.Checked = False And chkO.Checked = False And chkL.Checked = False And chkfromTo.Checked = True Then
-                SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where  convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                    dtpto.Value.Date & "'   order by convert(datetime,ngay) ,company "
+                SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where  convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                    dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'   order by convert(datetime,ngay) ,company "
             End If
 
             ' The type checks are exclusive in this order: Inbound wins over Outbound, and
             ' Outbound wins over Logistics.
             If chkI.Checked = True Then
                 If chkfromTo.Checked = True Then
-                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                         dtpto.Value.Date & "' and iol='I' order by convert(datetime,ngay), company "
+                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                         dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and iol='I' order by convert(datetime,ngay), company "
                 Else
                     SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where customerid='" & _
-                        Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                        dtpto.Value.Date & "'  and iol='I' order by convert(datetime,ngay) ,company "
+                        Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                        dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and iol='I' order by convert(datetime,ngay) ,company "
                 End If
             ElseIf chkO.Checked = True Then
                 If chkfromTo.Checked = True Then
-                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                           dtpto.Value.Date & "' and iol='O' order by convert(datetime,ngay) ,company "
+                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                           dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and iol='O' order by convert(datetime,ngay) ,company "
                 Else
                     SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where customerid='" & _
-                       Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                       dtpto.Value.Date & "'  and iol='O' order by convert(datetime,ngay),company "
+                       Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                       dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and iol='O' order by convert(datetime,ngay),company "
                 End If
 
             ElseIf chkL.Checked = True Then
                 If chkfromTo.Checked = True Then
-                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                           dtpto.Value.Date & "' and iol='L' order by convert(datetime,ngay) ,company "
+                    SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                           dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and iol='L' order by convert(datetime,ngay) ,company "
                 Else
                     SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where customerid='" & _
-                      Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date & "' and '" & _
-                      dtpto.Value.Date & "'  and iol='L' order by convert(datetime,ngay) ,company "
+                      Replace(FindValueID(cboagencyname, cboagencyname.Text), "'", "''") & "' and convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
+                      dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and iol='L' order by convert(datetime,ngay) ,company "
                 End If
 
             End If
