@@ -48,19 +48,19 @@ Public Class frmShipmentFollowUp
             DataGridView1.Rows.Clear()
             If UCase(cboChinhanh.Text) = "ALL" Then
                 If chkoutbound.Checked Then
-                    ' The dates are joined into the SQL as text in the client's current culture
-                    ' format, so the server's date setting must read that format the same way.
+                    ' The dates are joined into the SQL as yyyyMMdd text, which the server reads
+                    ' the same way whatever its date setting.
                     ' Both ends are midnight and BETWEEN includes both, so a value on the last day
                     ' counts only if its time part is midnight. If From is later than To, no rows
                     ' come back. Outbound filters on sailingdate, while inbound and logistics
                     ' filter on eta.
-                    strSql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                    strSql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
                 End If
                 If chkinbound.Checked Then
-                    strSql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                    strSql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
                 End If
                 If chkLogistics.Checked Then
-                    strSql = "select * from logistics where convert(datetime,eta) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                    strSql = "select * from logistics where convert(datetime,eta) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
                 End If
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
@@ -69,13 +69,13 @@ Public Class frmShipmentFollowUp
                     ' contains HCM anywhere. The combo accepts typed text, and UCase makes all,
                     ' All and ALL equivalent. Any other typed text is used as the filter as it
                     ' stands.
-                    strSql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                    strSql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
                 End If
                 If chkinbound.Checked Then
-                    strSql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                    strSql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
                 End If
                 If chkLogistics.Checked Then
-                    strSql = "select * from logistics where convert(datetime,eta) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                    strSql = "select * from logistics where convert(datetime,eta) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
                 End If
             End If
             d = ReadDataSet(strSql)
