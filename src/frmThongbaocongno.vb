@@ -448,7 +448,7 @@ Public Class frmThongbaocongno
             SoDong = 0
             dgdListCongno.Rows.Clear()
             Dim sql, sqlOutFre, sqlCharge As String
-            sql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  "
+            sql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  "
             dttOut = ReadDataSet(sql)
             For i As Integer = 0 To dttOut.Tables(0).Rows.Count - 1
 
@@ -540,7 +540,7 @@ Public Class frmThongbaocongno
             SoDong = 0
             dgdListCongno.Rows.Clear()
             Dim sql, sqlInFre, sqlCharge As String
-            sql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'"
+            sql = "select * from inbound where convert(datetime,eta) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             dttin = ReadDataSet(sql)
             For i As Integer = 0 To dttin.Tables(0).Rows.Count - 1
                 sqlInFre = " select * from inboundfreight where inboundid='" & dttin.Tables(0).Rows(i).Item("blib_id").ToString & "' and debitcredit='Debit'"
@@ -999,7 +999,7 @@ Public Class frmThongbaocongno
             SoDong = 0
             dgdListCongno.Rows.Clear()
             Dim sql, sqlOutFre, sqlCharge As String
-            sql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFromcredit.Value.Date & "' and '" & dtptocredit.Value.Date & "'  "
+            sql = "select * from outbound where convert(datetime,sailingdate) between '" & dtpFromcredit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtptocredit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  "
             dttOut = ReadDataSet(sql)
             For i As Integer = 0 To dttOut.Tables(0).Rows.Count - 1
 
@@ -1091,7 +1091,7 @@ Public Class frmThongbaocongno
             SoDong = 0
             dgdListCongno.Rows.Clear()
             Dim sql, sqlInFre, sqlCharge As String
-            sql = "select * from inbound where convert(datetime,eta) between '" & dtpFromcredit.Value.Date & "' and '" & dtptocredit.Value.Date & "'"
+            sql = "select * from inbound where convert(datetime,eta) between '" & dtpFromcredit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtptocredit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             dttin = ReadDataSet(sql)
             For i As Integer = 0 To dttin.Tables(0).Rows.Count - 1
                 sqlInFre = " select * from inboundfreight where inboundid='" & dttin.Tables(0).Rows(i).Item("blib_id").ToString & "' and debitcredit='Credit'"
