@@ -83,12 +83,12 @@ Partial Public Class frmreportOutbound
 
             If chkSale.Checked = True Then
                 ' Salesperson filter is a substring match on salecode; single quotes are doubled
-                ' so the name stays inside the SQL literal. Dates are joined in as text, so their
-                ' format follows the current culture and must be one the server can read. Rows are
-                ' ordered by ref with its first three characters removed.
-                ETD = "select * from Outbound where salecode like '%" + txtsale.Text.Replace("'", "''") + "%' and convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date & "' and continued=1 order by stuff(ref,1,3,'') "
+                ' so the name stays inside the SQL literal. Dates are joined in as yyyyMMdd text,
+                ' which the server reads whatever its language. Rows are ordered by ref with its
+                ' first three characters removed.
+                ETD = "select * from Outbound where salecode like '%" + txtsale.Text.Replace("'", "''") + "%' and convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by stuff(ref,1,3,'') "
             Else
-                ETD = "select * from Outbound where convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date & "' and continued=1 order by stuff(ref,1,3,'') "
+                ETD = "select * from Outbound where convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by stuff(ref,1,3,'') "
             End If
             DsOutBound = ReadDataSet(ETD)
             ' With no matching shipments nothing is written per row and only the totals row is
