@@ -61,17 +61,16 @@ Public Class frmweeklyreportOutboundToHO
 
             '<><><><><><>FCL<><><><><><><>
             If UCase(cboChinhanh.Text) = "ALL" Then
-                ' Dates are inserted as text in the current culture's short date format and
-                ' compared with sailingdate converted by the server, so both sides must parse the
-                ' same date order. Both bounds are midnight of the chosen days and BETWEEN
+                ' Dates are inserted as yyyyMMdd text and compared with sailingdate converted by
+                ' the server. Both bounds are midnight of the chosen days and BETWEEN
                 ' includes both ends.
-                sSQL = "select * from outbound where shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                sSQL = "select * from outbound where shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
                 ' The branch is matched as a substring of ref, so HCM picks any reference
                 ' containing those letters anywhere. The combo accepts typed text, and anything
                 ' other than ALL, in any letter case, is used as this filter the same way.
-                sSQL = "select * from outbound where  shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpTo.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                sSQL = "select * from outbound where  shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
             End If
 
             ' Block accumulators are reset so each row reports on its own; tongcuocchung and
@@ -196,10 +195,10 @@ Public Class frmweeklyreportOutboundToHO
             '<><><><><><><><><><><><><><><><><><><><><><><><><><><><><>
 
             If UCase(cboChinhanh.Text) = "ALL" Then
-                sSQL = "select * from outbound where shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                sSQL = "select * from outbound where shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                sSQL = "select * from outbound where  shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpTo.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                sSQL = "select * from outbound where  shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
             End If
 
             tongcuoc = 0
@@ -302,10 +301,10 @@ Public Class frmweeklyreportOutboundToHO
             '<><><><><><><><><><><><><><><><><><><><><><><><><><><><><>
 
             If UCase(cboChinhanh.Text) = "ALL" Then
-                sSQL = "select * from outbound where  LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                sSQL = "select * from outbound where  LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                sSQL = "select * from outbound where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpTo.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
+                sSQL = "select * from outbound where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'"
             End If
 
             tongcuoc = 0
@@ -463,10 +462,10 @@ Public Class frmweeklyreportOutboundToHO
                 ' with both Debit and other freight yields two consecutive rows, sorted by port.
                 ' Each freight line is joined to its outbound record so the branch and date
                 ' filters apply to it.
-                sSQL = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline='ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "'  group by podcode,debitcredit order by podcode"
+                sSQL = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline='ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  group by podcode,debitcredit order by podcode"
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                sSQL = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline='ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'  group by podcode,debitcredit  order by podcode"
+                sSQL = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline='ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'  group by podcode,debitcredit  order by podcode"
             End If
 
             tongbird1 = 0
@@ -526,10 +525,10 @@ Public Class frmweeklyreportOutboundToHO
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         ' This volume query does not filter by debitcredit, so both rows of the
                         ' same port would get the same figure.
-                        sSQL1 = "select sum(convert(float,sokhoi)) as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline='ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "'  "
+                        sSQL1 = "select sum(convert(float,sokhoi)) as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline='ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  "
                     End If
                     If UCase(cboChinhanh.Text) <> "ALL" Then
-                        sSQL1 = "select sum(convert(float,sokhoi))  as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline='ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%' "
+                        sSQL1 = "select sum(convert(float,sokhoi))  as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline='ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%' "
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
                     If Ds2.Tables(0).Rows.Count > 0 Then
@@ -557,10 +556,10 @@ Public Class frmweeklyreportOutboundToHO
 
             rowColor = -300
             If UCase(cboChinhanh.Text) = "ALL" Then
-                sSQL = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline<>'ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "'  group by podcode,debitcredit order by podcode"
+                sSQL = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline<>'ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  group by podcode,debitcredit order by podcode"
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                sSQL = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline<>'ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'  group by podcode,debitcredit order by podcode"
+                sSQL = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from outboundfreight left join outbound on outbound.blob_id=outboundfreight.outboundid where  shippingline<>'ALVARA' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%'  group by podcode,debitcredit order by podcode"
             End If
 
 
@@ -611,11 +610,11 @@ Public Class frmweeklyreportOutboundToHO
                     '<><><><><>
                     Ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
-                        sSQL1 = "select sum(convert(float,sokhoi)) as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline<>'ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                        sSQL1 = "select sum(convert(float,sokhoi)) as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline<>'ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
                     End If
                     If UCase(cboChinhanh.Text) <> "ALL" Then
-                        sSQL1 = "select sum(convert(float,sokhoi))  as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline<>'ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%' "
+                        sSQL1 = "select sum(convert(float,sokhoi))  as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline<>'ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & SqlText(cboChinhanh.Text) & "%' "
 
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
