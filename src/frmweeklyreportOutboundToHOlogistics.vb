@@ -39,13 +39,13 @@ Public Class frmweeklyreportOutboundToHOlogistics
             If UCase(cboChinhanh.Text) = "ALL" Then
                 ' "ALL" is matched case-insensitively. Any other text, including text typed into
                 ' the box, becomes a substring match on ref, with quotes doubled. The dates are
-                ' inserted as text in the current culture. Because .Date drops the time, the upper
+                ' inserted as yyyyMMdd text. Because .Date drops the time, the upper
                 ' bound is midnight at the start of the To day, and BETWEEN includes both ends.
-                SQLStr = "select * from logistics where shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                SQLStr = "select * from logistics where shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
 
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                SQLStr = "select * from logistics where  shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                SQLStr = "select * from logistics where  shippingline='ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
             End If
 
             AmountIncome = 0
@@ -155,11 +155,11 @@ Public Class frmweeklyreportOutboundToHOlogistics
             '================================ FCL=TRUE OTHER CARRIERS=================================
             If UCase(cboChinhanh.Text) = "ALL" Then
                 ' Same steps as the ALVARA section, but for every other shipping line with FCL set.
-                SQLStr = "select * from logistics where shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                SQLStr = "select * from logistics where shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
 
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                SQLStr = "select * from logistics where  shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                SQLStr = "select * from logistics where  shippingline<>'ALVARA' and FCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
             End If
 
             ' Every accumulator is reset so this section's totals exclude the ALVARA figures.
@@ -249,11 +249,11 @@ Public Class frmweeklyreportOutboundToHOlogistics
             If UCase(cboChinhanh.Text) = "ALL" Then
                 ' This section has no shipping-line filter, so it takes LCL records from every
                 ' carrier.
-                SQLStr = "select * from logistics where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                SQLStr = "select * from logistics where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
 
             If UCase(cboChinhanh.Text) <> "ALL" Then
-                SQLStr = "select * from logistics where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
+                SQLStr = "select * from logistics where  LCL='True' and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%'"
             End If
 
             AmountIncome = 0
@@ -369,11 +369,11 @@ Public Class frmweeklyreportOutboundToHOlogistics
                 ' and by debitcredit, ordered by podcode, so a port with both sides takes two
                 ' consecutive rows.
                 SQLStrPort = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from logisticsfreight left join logistics on logistics.blob_id=logisticsfreight.logisticsid where  shippingline='ALVARA' " & _
-                           " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  group by podcode,debitcredit order by podcode"
+                           " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  group by podcode,debitcredit order by podcode"
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
                 SQLStrPort = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from logisticsfreight left join logistics on logistics.blob_id=logisticsfreight.logisticsid where  shippingline='ALVARA' " & _
-                        " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' " & _
+                        " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' " & _
                         " group by podcode,debitcredit  order by podcode"
             End If
 
@@ -437,13 +437,13 @@ Public Class frmweeklyreportOutboundToHOlogistics
                         ' same podcode get the same value. The alternating flag below keeps a
                         ' port's volume from being written or added twice.
                         SQLStr = "select sum(convert(float,sokhoi)) as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline='ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
-                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  "
+                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  "
                     End If
 
 
                     If UCase(cboChinhanh.Text) <> "ALL" Then
                         SQLStr = "select sum(convert(float,sokhoi))  as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline='ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
-                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' "
+                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' "
                     End If
                     ds2 = ReadDataSet(SQLStr)
                     If ds2.Tables(0).Rows.Count > 0 Then
@@ -472,11 +472,11 @@ Public Class frmweeklyreportOutboundToHOlogistics
             If UCase(cboChinhanh.Text) = "ALL" Then
 
                 SQLStrPort = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from logisticsfreight left join logistics on logistics.blob_id=logisticsfreight.logisticsid where  shippingline<>'ALVARA' " & _
-                           " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "'  group by podcode,debitcredit order by podcode"
+                           " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  group by podcode,debitcredit order by podcode"
             End If
             If UCase(cboChinhanh.Text) <> "ALL" Then
                 SQLStrPort = "select sum(pricetruocthue)  as sumfreight,podcode,debitcredit from logisticsfreight left join logistics on logistics.blob_id=logisticsfreight.logisticsid where  shippingline<>'ALVARA' " & _
-                        " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' " & _
+                        " and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' " & _
                         " group by podcode,debitcredit order by podcode"
             End If
             ds = ReadDataSet(SQLStrPort)
@@ -527,13 +527,13 @@ Public Class frmweeklyreportOutboundToHOlogistics
                     ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         SQLStr = "select sum(convert(float,sokhoi)) as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline<>'ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
-                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' "
+                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
                     End If
 
 
                     If UCase(cboChinhanh.Text) <> "ALL" Then
                         SQLStr = "select sum(convert(float,sokhoi))  as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline<>'ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
-                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' "
+                                & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ref like '%" & Replace(cboChinhanh.Text, "'", "''") & "%' "
                     End If
                     ds2 = ReadDataSet(SQLStr)
                     If ds2.Tables(0).Rows.Count > 0 Then
