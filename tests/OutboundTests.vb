@@ -393,4 +393,79 @@ Public Class OutboundTests
         Ask("frmReportCanTru", "HB" & u, "X" & u)
         Assert.Contains(Messages, Function(m) m.Contains("X" & u & " has no charge"))
     End Sub
+
+    ''' <summary>The booking screen from frmMain's menu on all bookings, the row of booking bk current and selected.</summary>
+    Private Shared Function OpenBookingOn(bk As String) As frmContainerOutBoundNotify
+        Dim f = Open(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
+        Answer(Sub() f.smnuRefesh.PerformClick())
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = bk)
+        f.dgdContianerOutboundNotify.ClearSelection()
+        f.dgdContianerOutboundNotify.CurrentCell = row.Cells("BookingNo")
+        row.Selected = True
+        Return f
+    End Function
+
+    ''' <summary>Edit > Cancel on a booking, its confirmation answered Cancel: the booking stays and no cancel is logged.</summary>
+    <Fact>
+    Public Sub DeclinedBookingCancelLogsNoCancel()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("UPDATE ContainerOutboundNotify SET UserId = 'sam' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        Dim f = OpenBookingOn(bk)
+        Answer(Sub() f.smnuCancel.PerformClick())
+        f.txtBookingCancelCustomer.Text = "Cus " & u
+        Assert.Contains("Cancel the ContainerOutboundNotify: Cus " & u, Click(f.cmdBookingCancelLog))
+        Assert.True(CBool(ScalarParams("SELECT continued FROM ContainerOutboundNotify WHERE ContainerOutBoundNotifyId = @p0", bk)))
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM BookingCancelLog WHERE BookingNo = @p0", "BK" & u)))
+        f.Close()
+    End Sub
+
+    ''' <summary>New booking after a cancelled one: the file number it proposes is none of an active booking's.</summary>
+    <Fact>
+    Public Sub NewBookingAfterACancelTakesAFreeFileNumber()
+        Dim u = Unique(), cus = Customer(u)
+        Dim active = CInt(Scalar("SELECT COUNT(*) FROM ContainerOutboundNotify WHERE continued = 1"))
+        ExecParams("UPDATE ContainerOutboundNotify SET continued = 0, BC = 'CL' WHERE ContainerOutBoundNotifyId = @p0", Booking(u & "C", cus))
+        ExecParams("UPDATE ContainerOutboundNotify SET fileno = @p0 WHERE ContainerOutBoundNotifyId = @p1", CStr(active + 2), Booking(u, cus))
+        Dim f = Open(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
+        Answer(Sub() f.smnuNew.PerformClick())
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM ContainerOutboundNotify WHERE fileno = @p0 AND continued = 1", f.txtfileno.Text)))
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
+
+    ''' <summary>A user without the Approve right edits a locked booking: the Lock box shows it locked, and a click on the box is undone.</summary>
+    <Fact>
+    Public Sub LockBoxKeepsTheLockForAUserWithoutApprove()
+        Dim u = Unique(), bk = Booking(u, Customer(u)), usr = "lk" & u.ToLower
+        ExecParams("UPDATE ContainerOutboundNotify SET lockorder = 1, LocalCargo = 'False', EmptyMoving = 'False', TransiteCargo = 'False', SlotExchange = 'False', FOBCargo = 'False', SOC = 'False', FullReturnContainerPlace = '' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        ExecParams("EXEC sp_addlogin @p0, @p1", usr, "pw")
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URApprove, Discontinued) VALUES (@p0, 'mnuCustomerService', 1, 1, 1, 1, 0, 0)", usr)
+        Try
+            Assert.True(Login(usr, "pw"))
+            Dim f = OpenBookingOn(bk)
+            Click(f.smnuEdit)
+            Assert.True(f.chkCheckOrder.Checked)
+            Answer(Sub() GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.chkCheckOrder, {EventArgs.Empty}))
+            Assert.True(f.chkCheckOrder.Checked)
+            f.Close()
+        Finally
+            Assert.True(Login())
+        End Try
+    End Sub
+
+    ''' <summary>Delay moves a booking to the next vessel: the new row keeps the booking's date, not its leaving date.</summary>
+    <Fact>
+    Public Sub DelayedBookingKeepsItsBookingDate()
+        Dim u = Unique(), bk = Booking(u, Customer(u)), v = Guid.NewGuid.ToString, ss = Guid.NewGuid.ToString
+        ExecParams("UPDATE ContainerOutboundNotify SET LeavingDate = @p0 WHERE ContainerOutBoundNotifyId = @p1", Today.AddDays(9), bk)
+        ExecParams("INSERT INTO Vessel (Vessel_ID, vessel, continued) VALUES (@p0, @p1, 1)", v, "NEXT " & u)
+        ExecParams("INSERT INTO SailingSchedule (SailingScheduleID, Vessel_ID, VoyNo, continued) VALUES (@p0, @p1, 'N1', 1)", ss, v)
+        Dim f = OpenBookingOn(bk)
+        Answer(Sub() f.DelayToolStripMenuItem.PerformClick())
+        f.cboNextVessel.SelectedIndex = f.cboNextVessel.FindStringExact("NEXT " & u & " - N1")
+        Answer(Sub() f.cmdOkDelay.PerformClick())
+        Assert.Equal(Today, CDate(ScalarParams("SELECT BookingDate FROM ContainerOutboundNotify WHERE BookingNo = @p0 AND continued = 1", "BK" & u)).Date)
+        f.Close()
+    End Sub
 End Class
