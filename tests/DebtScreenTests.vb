@@ -247,4 +247,51 @@ Public Class DebtScreenTests
         Assert.Equal("USD (650)", f.txtsotienTraHT.Text)
         Assert.Equal(350.0, CDbl(Scalar("SELECT sotien FROM congnoht WHERE sohoadon = 'HT" & u & "'")))
     End Sub
+
+    <Fact>
+    Public Sub CongnoHandlingRateTakesARateTypedFromItsDot()
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        c.txthandlingsotien.Text = "100"
+        c.txthandlingtigia.Text = "."
+        Assert.Equal("0", c.txthandlingthanhtien.Text)
+        c.txthandlingtigia.Text = ".5"
+        Assert.Equal(FormatString(50), c.txthandlingthanhtien.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CongnoExportFillsTheFreightFormOfTheOneBookingListed()
+        Dim u = Unique(), id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno, SoLuong20GP, SoLuong40GP, SoLuong40HC, SoLuong45HC, SoLuong20RF, SoLuong40RF, SoLuong40RH, SoLuong20OT, SoLuong40OT, SoLuong20FR, SoLuong40FR, SoluongCBM) VALUES (@p0, @p1, 1, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)", id, CStr(CLng("&H" & Left(u, 6))))
+        ExecParams("INSERT INTO billoflading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "BL" & u, id)
+        ExecParams("INSERT INTO Surcharge (ContainerOutBoundNotifyId, BookingNo) VALUES (@p0, @p1)", id, "BK" & u)
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        ' A search that finds one booking lists only it.
+        c.QueryContainerOutboundNotify(" and CONTAINEROUTBOUNDNOTIFY.ContainerOutBoundNotifyId = '" & id & "'")
+        Assert.Equal(1, c.dgdContianerOutboundNotify.RowCount)
+        Assert.EndsWith("Complete", Click(c.smnuExportExcel))
+    End Sub
+
+    <Fact>
+    Public Sub CongnoLogisticsStatementTakesAChargeOfNoListedCustomer()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 9)
+        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDdebit1, itemsdebit1, currencydebit1, QuantityDebit1, Pricetruocthuedebit1, taxpricedebit1, pricedebit1, paycheckdebit1) VALUES (@p0, @p1, @p2, 1, @p3, 'TRUCK', 'USD', 1, 100, 0, 100, 0)", Guid.NewGuid.ToString, "RL" & u, day.ToString("MM/dd/yyyy"), Guid.NewGuid.ToString)
+        Dim f = Open(Of frmCongnoLogistics)(Main.CôngNợLogisticsToolStripMenuItem)
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("100.00", f.TXTSUMUSD.Text)
+        Assert.Equal("RL" & u, f.dgdStatement("ref", 0).Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CongnoHandlingBookingCancelTakesTheClick()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        Dim f = Open(Of frmCongnoHandling)(Main.HandlingComToolStripMenuItem)
+        SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() f.smnuEdit.PerformClick())
+        f.fraUpdate.SelectedTab = f.tab
+        Dim b = f.cmdCancel.Bounds
+        Assert.Same(f.cmdCancel, f.tab.GetChildAtPoint(New Drawing.Point(b.X + b.Width \ 2, b.Y + b.Height \ 2)))
+    End Sub
 End Class
