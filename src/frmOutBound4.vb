@@ -135,9 +135,8 @@ Partial Public Class frmOutbound
                 exeCellWorksheet.Range("e41").Value2 = txtrow2.Text
                 exeCellWorksheet.Range("e42").Value2 = cborow3.Text
 
-                ' The name varies only by the current second (0–59), so two exports made at the
-                ' same second of different minutes get the same path.
-                Dim appPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\form_cv_" & Now.Second & ".xlsx"
+                ' The name carries the date and time down to the second.
+                Dim appPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\form_cv_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
 
                 ' 51 is the Excel workbook (.xlsx) format. The result is saved under a new name,
                 ' so the opened form_cv.xls is not written over by this call.
@@ -158,8 +157,8 @@ Partial Public Class frmOutbound
                     Dim xlvalue2 As Object = 2
                     Dim _xlWb As Microsoft.Office.Interop.Excel.Workbook
                     _xlWb = xlApp.Workbooks.Open(FILE_NAME, UpdateLinks:=False, ReadOnly:=False)
-                    ' Every "xlsx" in the path is replaced, so "C:\Docs\form_cv_7.xlsx" becomes
-                    ' "C:\Docs\form_cv_7.pdf". Only pages 1 to 2 are exported, and the PDF is not
+                    ' Every "xlsx" in the path is replaced, so "C:\Docs\form_cv_20261217101542.xlsx" becomes
+                    ' "C:\Docs\form_cv_20261217101542.pdf". Only pages 1 to 2 are exported, and the PDF is not
                     ' opened afterwards.
                     _xlWb.ExportAsFixedFormat(paperType, FILE_NAME.Replace("xlsx", "") & "pdf", paperQuality, after, ignorePrintAreas, xlvalue1, xlvalue2, ScreenReadOnly)
                     _xlWb.Close(False)

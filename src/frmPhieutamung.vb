@@ -82,9 +82,8 @@ Public Class FrmPhieutamung
 
             End If
 
-            ' The name uses only the current second, e.g. "Phieutamung-37.xlsx", so at most 60
-            ' distinct names exist.
-            Dim strFile As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\Phieutamung-" & Now.Second & ".xlsx"
+            ' The name carries the date and time down to the second.
+            Dim strFile As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\Phieutamung-" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             ' xlOpenXMLWorkbook is the format that matches the .xlsx extension.
             pXlApp.SaveAs(strFile, Excel.XlFileFormat.xlOpenXMLWorkbook, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
             Dim strFilename = strFile
@@ -107,8 +106,8 @@ Public Class FrmPhieutamung
             _IncludeDocProps = True
             _OpenAfterPublish = True
             _FromPage = 1
-            ' Only the first page goes into the PDF. Replace turns "Phieutamung-37.xlsx" into
-            ' "Phieutamung-37.pdf".
+            ' Only the first page goes into the PDF. Replace turns "Phieutamung-20261217101542.xlsx" into
+            ' "Phieutamung-20261217101542.pdf".
             _ToPage = 1
 
             'Open file that will be converted to pdf.

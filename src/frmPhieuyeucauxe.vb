@@ -531,7 +531,7 @@ ErrorHandler:
                 exlsheet.Range("e19").Value2 = dgdterminal.Item("nguoiyeucau", numbver).Value.ToString
                 exlsheet.Range("h19").Value2 = dgdterminal.Item("truongbophan", numbver).Value.ToString
 
-                BuffStr = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Phieuyeucauxe " & Now.Second & ".xls"
+                BuffStr = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Phieuyeucauxe " & Now.ToString("yyyyMMddHHmmss") & ".xls"
                 exlbook.SaveAs(BuffStr, , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
 
             End If

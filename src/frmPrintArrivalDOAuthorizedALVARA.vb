@@ -246,7 +246,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                 End If
             End If
 
-            tmpStr = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\ArrivalDOAuthorized-" & tmpDS.Tables(0).Rows(0).Item("ref").ToString & "_" & CStr(Now.Second) & ".xlsx"
+            tmpStr = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\ArrivalDOAuthorized-" & tmpDS.Tables(0).Rows(0).Item("ref").ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
 
             IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA")
             xlsWB.SaveAs(tmpStr, 51)

@@ -118,7 +118,7 @@ Friend Class frmPrintBookingALVARA
             End If
 
 
-            sNewFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\" & "Booking-" & ds0.Tables(0).Rows(0)("fileno").ToString & "_" & Now.Second & ".xlsx"
+            sNewFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\" & "Booking-" & ds0.Tables(0).Rows(0)("fileno").ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             oBook.SaveAs(sNewFileName, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
             '_____________________________________________________________________________
             Dim Msg As String

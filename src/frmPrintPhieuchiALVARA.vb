@@ -93,7 +93,7 @@ Public Class frmPrintPhieuchiALVARA
 
 
             Dim FileName As String
-            FileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\CashLoan-" & Now.Second & ".xlsx"
+            FileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA\CashLoan-" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             ' Format 51 is the .xlsx workbook format, matching the file extension.
             IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ALVARA")
             xlsBook.SaveAs(FileName, 51)

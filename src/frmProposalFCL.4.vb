@@ -155,10 +155,8 @@ Partial Public Class frmProposalFCL
 
             End If
 
-            ' The suffix is only the current second, so it runs 0 to 59. An export at 10:15:42 is
-            ' saved as "ProposalFCL 42.xls", and any later export in second 42 of some minute gets
-            ' that same name.
-            path = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalFCL " & Now.Second & ".xls"
+            ' The name carries the date and time down to the second.
+            path = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalFCL " & Now.ToString("yyyyMMddHHmmss") & ".xls"
             ' SaveAs writes the filled copy to the new path, so proposal.xls in the startup folder
             ' is not overwritten. The copy is saved in shared access mode.
             wbook.SaveAs(path, , , , , , Excel.XlSaveAsAccessMode.xlShared)

@@ -60,7 +60,7 @@ Partial Public Class frmProposalOther
                     End If
                 Next
             End If
-            wbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalOther " & Now.Second & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlShared)
+            wbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ProposalOther " & Now.ToString("yyyyMMddHHmmss") & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlShared)
         Catch ex As Exception
             DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try

@@ -90,9 +90,8 @@ Public Class frmReportSoluongkhach
                     r = r + 1
                 Next
 
-                ' The suffix is the current second, 0 to 59. An export at 10:15:42 gives
-                ' Report_So_Luong_Khach_42.xlsx.
-                filepath = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Report_So_Luong_Khach_" & Now.Second & ".xlsx"
+                ' The name carries the date and time down to the second.
+                filepath = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Report_So_Luong_Khach_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
                 ' The format argument must match the .xlsx extension chosen above. Because SaveAs
                 ' writes to a new path, the template stays unchanged.
                 book.SaveAs(filepath, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)

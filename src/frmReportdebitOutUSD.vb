@@ -804,10 +804,10 @@ Public Class frmReportdebitOutUSD
 
             Dim Exported As String
             '/* 1. Save copy to local machine */
-            Path = OpenDlg(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & filename & "_" & Now.Second & ".xlsx")
+            Path = OpenDlg(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & filename & "_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx")
             ' An empty dialog result falls back to the proposed default path instead of
             ' cancelling.
-            If Path = "" Then Path = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & filename & "_" & Now.Second & ".xlsx"
+            If Path = "" Then Path = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & filename & "_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             ' FileFormat 51 is the Open XML workbook format, matching the .xlsx extension. The
             ' .xls template opened from StartupPath is never written back.
             wB.SaveAs(Path, FileFormat:=51, AccessMode:=Excel.XlSaveAsAccessMode.xlExclusive)
@@ -855,7 +855,7 @@ Public Class frmReportdebitOutUSD
 
                 wrBook = ExcelApp.Workbooks.Open(localPath, UpdateLinks:=False, ReadOnly:=False)
                 ' The PDF name is the saved path with every "xlsx" removed and "pdf" appended.
-                ' Example: "BOARDING_PASS_42.xlsx" becomes "BOARDING_PASS_42.pdf". A folder name
+                ' Example: "BOARDING_PASS_20261217101542.xlsx" becomes "BOARDING_PASS_20261217101542.pdf". A folder name
                 ' containing "xlsx" would also be altered.
                 wrBook.ExportAsFixedFormat(xlFixedFormat, localPath.Replace("xlsx", "") & "pdf", xlFixedFormatQua, IncludeDocProperties, IgnorePrintAreas, PageTo, PageFrom, NumberOfPages)
                 wrBook.Close(False)

@@ -176,9 +176,8 @@ Public Class frmThongkeCongvan
 
                     Dim strFileName As String = ""
                     strFileName = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-                    ' Now.Second runs 0 to 59, for example Theodoi_form_cv_37.xlsx, so exports in
-                    ' the same second of different minutes get the same name.
-                    fileName = strFileName & "\Theodoi_form_cv_" & Now.Second & ".xlsx"
+                    ' The name carries the date and time down to the second.
+                    fileName = strFileName & "\Theodoi_form_cv_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
                     ' Format 51 is the Open XML workbook format that matches the .xlsx name.
                     ' Saving under a new name leaves the template unchanged.
                     exBook.SaveAs(fileName, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
@@ -197,7 +196,7 @@ Public Class frmThongkeCongvan
                         Dim FromPage As Object = 1
                         Dim ToPage As Object = 2
                         objWB = objPXL.Workbooks.Open(xlsFileName, UpdateLinks:=False, ReadOnly:=False)
-                        ' Replace turns Theodoi_form_cv_37.xlsx into Theodoi_form_cv_37.pdf,
+                        ' Replace turns Theodoi_form_cv_20261217101542.xlsx into Theodoi_form_cv_20261217101542.pdf,
                         ' keeping the dot; it replaces every "xlsx" in the path. Only pages 1 to 2
                         ' are published, and isView opens the PDF afterwards.
                         objWB.ExportAsFixedFormat(TypeDoc, xlsFileName.Replace("xlsx", "") & "pdf", Quality, Overwrite, isView, FromPage, ToPage, isIgnorePrintAreas)

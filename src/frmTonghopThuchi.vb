@@ -355,9 +355,9 @@ L0:
 
 
             Dim style As Excel.XlSaveAsAccessMode = Excel.XlSaveAsAccessMode.xlShared
-            ' The name carries only the current second. Example: an export at 10:15:42 saves
-            ' c:\thuchi 42.xls.
-            EofL = "c:\thuchi " & Now.Second & ".xls"
+            ' The name carries the date and time down to the second. Example: an export on
+            ' 17 Dec 2026 at 10:15:42 saves c:\thuchi 20261217101542.xls.
+            EofL = "c:\thuchi " & Now.ToString("yyyyMMddHHmmss") & ".xls"
             xlbook.SaveAs(EofL, , , , , , style)
 
 

@@ -414,9 +414,8 @@ Partial Public Class frmreportOutbound
             objsheet.Range("av" & sumrow).Value2 = tongAV
             objsheet.Range("aw" & sumrow).Value2 = FormatNumber(tongAW, 0)
 
-            ' The file name ends with only the seconds field of the current time (0 to 59), so the
-            ' same name can come up again in a later run.
-            objbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ReportOutbound_" & strUserName.ToString() & "_" & Now.Second & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+            ' The file name ends with the date and time down to the second.
+            objbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ReportOutbound_" & strUserName.ToString() & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
         Catch ex As Exception
             ' Opening or saving fails while the template or an earlier report is open in Excel, so
             ' the user is asked to close Excel and retry.

@@ -386,10 +386,9 @@ Partial Public Class frmreportOutbound
             oSheet.Range("aw" & dongtonghop).Value2 = FormatNumber(LOCAL, 0)
 
 
-            ' The file name carries the user name and the current second, 0 to 59. Names therefore
-            ' repeat from minute to minute, e.g. ReportOutbound_user_37.xls.
+            ' The file name carries the user name and the date and time down to the second.
             strFileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\ReportOutbound_" & _
-strUserName.ToString & "_" & Now.Second() & ".xls"
+strUserName.ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls"
             ' The workbook is saved with exclusive access mode.
             oBook.SaveAs(strFileName, , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
 

@@ -396,10 +396,9 @@ Partial Public Class frmreportOutbound
             oSheet.Range("av" & vrowsum).Value2 = tongAV
             oSheet.Range("aw" & vrowsum).Value2 = FormatNumber(tongAW, 0)
 
-            ' Only the current second (0 to 59) distinguishes the file names. An export by the
-            ' same user in the same second of a later minute reuses an existing name.
+            ' The file name ends with the date and time down to the second.
             filename = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\ReportOutbound_" & _
-            Variable.strUserName.ToString & "_" & Now.Second & ".xls"
+            Variable.strUserName.ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls"
             ' The filled template is saved under a new name, so the template file at StartupPath
             ' is not overwritten.
             oBook.SaveAs(filename, , , , , , Excel.XlSaveAsAccessMode.xlExclusive)

@@ -415,8 +415,8 @@ Partial Public Class frmreportOutbound
             xldSheet.Range("av" & sumrow).Value2 = sumlvhd
             xldSheet.Range("aw" & sumrow).Value2 = FormatNumber(sumlggop, 0)
 
-            ' The file name ends with the current second (0–59), not a full timestamp.
-            xlWorkBook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\ReportOutbound" & "_" & Variable.strUserName.ToString & "_" & Now.Second & ".xls", AccessMode:=Excel.XlSaveAsAccessMode.xlExclusive)
+            ' The file name ends with the date and time down to the second.
+            xlWorkBook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\ReportOutbound" & "_" & Variable.strUserName.ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls", AccessMode:=Excel.XlSaveAsAccessMode.xlExclusive)
 
         Catch ex As Exception
             ' Every failure in the export lands here, whatever its cause, and the second box shows

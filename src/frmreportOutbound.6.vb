@@ -425,9 +425,9 @@ Partial Public Class frmreportOutbound
             xlWorkSheet1.Range("av" & totalRows).Value2 = q3
             xlWorkSheet1.Range("aw" & totalRows).Value2 = FormatNumber(s3, 0)
 
-            ' The saved file name is the user name plus Now.Second, which is 0 to 59, in the
-            ' Documents folder.
-            strOriginalFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ReportOutbound_" & strUserName.ToString & "_" & Now.Second & ".xls"
+            ' The saved file name is the user name plus the date and time down to the second, in
+            ' the Documents folder.
+            strOriginalFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ReportOutbound_" & strUserName.ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls"
 
             ' Saved with exclusive access mode under the new name, so the template file itself
             ' stays unchanged.
