@@ -6,9 +6,9 @@ Public Class frmReportSoluongkhach
             Dim dsvisa As New DataSet
             ' Clearing first keeps a repeated search from adding to the old results.
             DataGridView1.Rows.Clear()
-            ' Both ends of BETWEEN are included. The dates are joined as text, so the server has
-            ' to parse the client culture's date format.
-            Dim sql As String = "select * from visa_visa where convert(datetime,ngaycv) between '" & dtpfrom.Value.Date & "' and '" & dtpTo.Value.Date & "' "
+            ' Both ends of BETWEEN are included. The dates are joined as yyyyMMdd text, which
+            ' the server reads the same way whatever its language.
+            Dim sql As String = "select * from visa_visa where convert(datetime,ngaycv) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
             dsvisa = ReadDataSet(sql)
             If dsvisa.Tables(0).Rows.Count > 0 Then
                 For i = 0 To dsvisa.Tables(0).Rows.Count - 1
@@ -90,9 +90,8 @@ Public Class frmReportSoluongkhach
                     r = r + 1
                 Next
 
-                ' The suffix is the current second, 0 to 59. An export at 10:15:42 gives
-                ' Report_So_Luong_Khach_42.xlsx.
-                filepath = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Report_So_Luong_Khach_" & Now.Second & ".xlsx"
+                ' The name carries the date and time down to the second.
+                filepath = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Report_So_Luong_Khach_" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
                 ' The format argument must match the .xlsx extension chosen above. Because SaveAs
                 ' writes to a new path, the template stays unchanged.
                 book.SaveAs(filepath, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)

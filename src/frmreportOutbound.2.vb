@@ -83,12 +83,12 @@ Partial Public Class frmreportOutbound
 
             If chkSale.Checked = True Then
                 ' Salesperson filter is a substring match on salecode; single quotes are doubled
-                ' so the name stays inside the SQL literal. Dates are joined in as text, so their
-                ' format follows the current culture and must be one the server can read. Rows are
-                ' ordered by ref with its first three characters removed.
-                ETD = "select * from Outbound where salecode like '%" + txtsale.Text.Replace("'", "''") + "%' and convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date & "' and continued=1 order by stuff(ref,1,3,'') "
+                ' so the name stays inside the SQL literal. Dates are joined in as yyyyMMdd text,
+                ' which the server reads whatever its language. Rows are ordered by ref with its
+                ' first three characters removed.
+                ETD = "select * from Outbound where salecode like '%" + txtsale.Text.Replace("'", "''") + "%' and convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by stuff(ref,1,3,'') "
             Else
-                ETD = "select * from Outbound where convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date & "' and continued=1 order by stuff(ref,1,3,'') "
+                ETD = "select * from Outbound where convert(datetime,SailingDate) >= '" & dtpFromETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and convert(datetime,SailingDate) <= '" & dtpToETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 order by stuff(ref,1,3,'') "
             End If
             DsOutBound = ReadDataSet(ETD)
             ' With no matching shipments nothing is written per row and only the totals row is
@@ -414,9 +414,8 @@ Partial Public Class frmreportOutbound
             objsheet.Range("av" & sumrow).Value2 = tongAV
             objsheet.Range("aw" & sumrow).Value2 = FormatNumber(tongAW, 0)
 
-            ' The file name ends with only the seconds field of the current time (0 to 59), so the
-            ' same name can come up again in a later run.
-            objbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ReportOutbound_" & strUserName.ToString() & "_" & Now.Second & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+            ' The file name ends with the date and time down to the second.
+            objbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ReportOutbound_" & strUserName.ToString() & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls", , , , , , Excel.XlSaveAsAccessMode.xlExclusive)
         Catch ex As Exception
             ' Opening or saving fails while the template or an earlier report is open in Excel, so
             ' the user is asked to close Excel and retry.

@@ -249,4 +249,59 @@ Public Class InboundLogisticsTests
         Assert.Equal("B" & u, CStr(xl.Workbooks.Open(file).Worksheets(1).Range("c5").Value2))
         xl.Quit()
     End Sub
+
+    <Fact>
+    Public Sub AuthorizationLetterLoadsTheBillsCargoWhenALineHasNoGrossCharge()
+        Dim u = Unique(), ib = Guid.NewGuid
+        ExecParams("INSERT INTO billofladingib (blib_id, blib_no, hbl, pol, pod, voyage, eta, continued) VALUES (@p0, @p1, @p1, 'SHANGHAI', 'HO CHI MINH', 'V1', '10-Jan-2026', 1)", ib, "H" & u)
+        ExecParams("INSERT INTO cargoib (blib_id, grossweight, amount, grossunit, kind, grosscharge, continued) VALUES (@p0, 100, 2, 'KGS', 'CTNS', '120', 1)", ib)
+        ExecParams("INSERT INTO cargoib (blib_id, grossweight, amount, grossunit, kind, continued) VALUES (@p0, 50, 1, 'KGS', 'CTNS', 1)", ib)
+        Dim f = Open(Of frmGiayUyQuyen)(Main.giayUyQuyenToolStripMenuItem)
+        Click(f.smnuAdd)
+        f.cbobillno.Text = "H" & u
+        Assert.Equal("", Click(f.cmdLoad))
+        Assert.Equal("150 KGS|120 KGS", f.txttrongluong.Text & "|" & f.txttrongluongtinhcuoc.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditedFollowUpNoteKeepsItsUsers()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        ExecParams("INSERT INTO theodoilohanginbound (theodoilohanginboundid, inboundid, items, remarks, validuser) SELECT @p0, blib_id, 'DOCS', 'N1', 'ann,' FROM inbound WHERE hbl = @p1", Guid.NewGuid, "H" & u)
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage2
+        SelectRow(f.dgdtheodoi, "remarks", "N1")
+        Click(f.EditToolStripMenuItem4)
+        f.txtRemarks_theodoi.Text = "N2"
+        Click(f.cmdoktheodoi)
+        Assert.Equal("N2|ann,", Scalar("SELECT t.remarks + '|' + t.validuser FROM theodoilohanginbound t JOIN inbound i ON i.blib_id = t.inboundid WHERE i.hbl = 'H" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CreditWorkedBackFromTotalAndTaxGivesTheUnitPrice()
+        Dim f = OpenInbound(Unique())
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage13
+        Click(f.AddToolStripMenuItem2)
+        f.txtquantitycredit.Text = "2" : f.txtexcredit.Text = "25000" : f.txtunitpricecredit.Text = "10"
+        f.txtpricecredit.Text = "1100000" : f.txtpricetaxcredit.Text = "100000"
+        Click(f.cmdnguoccredit)
+        Assert.Equal(20.0, CDbl(f.txtunitpricecredit.Text))
+        Assert.Equal(10.0, CDbl(f.txttaxcredit.Text))
+    End Sub
+
+    <Fact>
+    Public Sub BillEditIsRefusedWithoutTheEditRight()
+        Dim f = OpenInbound(Unique())
+        ExecParams("UPDATE UserRightForm SET UREdit = 0 WHERE Usr = 'dbo' AND FormId = 'mnuInbound'")
+        Try
+            objUserRightForm = New clsUserRightForm
+            Assert.Contains("access rigth", Click(f.EditToolStripMenuItem5))
+            Assert.False(f.cmdOK.Enabled)
+        Finally
+            ExecParams("UPDATE UserRightForm SET UREdit = 1 WHERE Usr = 'dbo' AND FormId = 'mnuInbound'")
+            objUserRightForm = New clsUserRightForm
+        End Try
+    End Sub
 End Class

@@ -93,6 +93,83 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Auto writes a credit and a debit line per sale price of the bill's booking, the first time and again when confirmed; every line takes the price's tax and the bill's filing type.</summary>
+    <Fact>
+    Public Sub AutoDebitCreditLinesTakeTheTaxAndTheFilingType()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString, bk = Booking(u, Customer(u))
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, mf_filing_type, continued) VALUES (@p0, @p1, @p2, 'AMS', 1)", bill, "HB" & u, bk)
+        ExecParams("INSERT INTO freightsale (ContainerOutBoundNotifyId, continued, chargecode, unit, freight, freightsale, tax, note, note1) VALUES (@p0, 1, 'OF', 'USD', '1000', '1200', 10, @p1, 'S01')", bk, "Cus " & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cboBooking.Text = "BK" & u
+        Answer(Sub() f.cmdView.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboCus, "Cus " & u & " - S01") : f.chkA1.Checked = True
+        Answer(Sub() f.cmdAuto.PerformClick())
+        Confirm(f.cmdAuto)
+        Dim lines = ReadParams("SELECT h.tax, h.mf_filing_type FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)
+        Assert.Equal(4, lines.Rows.Count)
+        For Each r As DataRow In lines.Rows
+            Assert.Equal("10|AMS", r(0).ToString & "|" & r(1).ToString)
+        Next
+        f.Close()
+    End Sub
+
+    ''' <summary>Cấn trừ theo LOT on a line whose bill has since left its booking is refused, not shown with the booking seen before.</summary>
+    <Fact>
+    Public Sub OffsetByLotRefusesABillNoLongerOnABooking()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CấnTrừDebitCreditTheoLOTBoookingToolStripMenuItem.PerformClick())
+        Assert.True(f.GroupBoxInCantruTheoLOT.Visible)
+        Answer(Sub() f.Button3.PerformClick())
+        ExecParams("UPDATE billoflading_house SET ContainerOutBoundNotifyId = NULL WHERE blh_id = @p0", bill)
+        Assert.Contains("LOT/Booking", Click(f.CấnTrừDebitCreditTheoLOTBoookingToolStripMenuItem))
+        Assert.False(f.GroupBoxInCantruTheoLOT.Visible)
+        f.Close()
+    End Sub
+
+    ''' <summary>Freight Charges Outbound saves a credit line whose debit, worked out from a price of 0, shows 0.00.</summary>
+    <Fact>
+    Public Sub HandlingFeeSavesACreditLineWhoseDebitShowsZero()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Handling', 1)", Guid.NewGuid.ToString, "T" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "T" & u)
+        f.txtngay.Text = "12/15/2026" : f.txtQuantity.Text = "1" : f.txtTaxPricedebit.Text = "0" : f.txtTaxPriceCredit.Text = "0"
+        f.txtPriceDebitTruocthue.Text = "5" : f.txtPriceDebitTruocthue.Text = "0" : f.txtPriceCreditTruocThue.Text = "80"
+        Assert.Equal("0.00", f.txtPrice.Text)
+        Answer(Sub() f.cmdOK.PerformClick())
+        Assert.Equal(80.0, CDbl(ScalarParams("SELECT h.pricecredit FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)))
+        f.Close()
+    End Sub
+
+    ''' <summary>A user given the rights of Freight &amp; Charges (Outbound), and of no other screen, adds a line on Freight Charges Outbound.</summary>
+    <Fact>
+    Public Sub HandlingFeeAddTakesTheOutboundRights()
+        Dim usr = "ho" & Unique().ToLower
+        ExecParams("EXEC sp_addlogin @p0, @p1", usr, "pw")
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, Discontinued) VALUES (@p0, 'frmHandlingOutbound', 1, 1, 1, 1, 0)", usr)
+        Try
+            Assert.True(Login(usr, "pw"))
+            Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+            Assert.Equal("", Click(f.smnuAdd))
+            Assert.True(f.fraUpdate.Visible)
+            Answer(Sub() f.Close())
+        Finally
+            Assert.True(Login()) ' back to dbo for the tests after
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TrackingListsOutboundAndInboundContainers()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, ib = Guid.NewGuid.ToString
@@ -181,6 +258,31 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>A text field searched with the operator "<>" lists the other bills, not the one typed.</summary>
+    <Fact>
+    Public Sub MasterBillListSearchWithNotEqualLeavesOutTheBillTyped()
+        Dim u = Unique()
+        For Each no In {"MF-" & u, "MG-" & u}
+            ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid.ToString, no)
+        Next
+        Dim f = Open(Of frmListBaseMaster)("mnuListBillOfLadingMasterBase")
+        Messages.Clear()
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d)
+                                                       Dim dlg = TryCast(d, frmFilterBaseMaster)
+                                                       If dlg Is Nothing Then Return False
+                                                       dlg.dbcField.SelectedIndex = dlg.dbcField.FindStringExact("Bill No.")
+                                                       dlg.cboPosition.SelectedIndex = dlg.cboPosition.FindStringExact("<>")
+                                                       dlg.txtValue.Text = "MF-" & u
+                                                       dlg.cmdOK.PerformClick()
+                                                       Return True
+                                                   End Function)
+        Assert.Empty(Messages)
+        Dim listed = f.dgdList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("BL_NO").Value.ToString).ToList
+        Assert.Contains("MG-" & u, listed)
+        Assert.DoesNotContain("MF-" & u, listed)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub MasterBillListSearchesASecondTimeWithTheFieldsChosenBefore()
         Dim u = Unique(), shown = ""
@@ -250,6 +352,33 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub GraphOutboundSumsACustomerWithDebitsOnly()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u), day = New Date(2100 + New Random().Next(5000), 8, 17)
+        ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued) VALUES (@p0, @p1, @p2, 1)", ob, "R" & u, day.ToString("MM/dd/yyyy"))
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price, pricetruocthue, pricenotaxvnd, taxprice, pricethue, paycheck) VALUES (@p0, @p1, 'Debit', 'USD', 1000, 1000, '1000', '0', '0', 0)", ob, cus)
+        Dim f = Open(Of frmGraphOutbound)("frmGraphOutbound")
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("Cus " & u & "|1,000|0", String.Join("|", f.dgdGrid_Sum.Rows(0).Cells("company").Value, f.dgdGrid_Sum.Rows(0).Cells("thanhtiendebit").Value, f.dgdGrid_Sum.Rows(0).Cells("thanhtiencredit").Value))
+        Assert.Equal({"1,000", "0"}, {f.txttong1.Text, f.txttong4.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CommissionOutboundDeletesTheChosenLine()
+        Dim u = Unique()
+        Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cbobillmaster.Text = "BL" & u : f.txtPrice.Text = "10"
+        Assert.Equal("", Click(f.cmdOK))
+        SelectRow(f.dgdPort, "bl_no", "BL" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BL" & u & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ShipmentReportTakesTheShipmentAndItsCustomer()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, continued) VALUES (@p0, @p1, 1)", ob, "HB" & u)
@@ -263,5 +392,80 @@ Public Class OutboundTests
         ' A customer with no charge on the bill: a message.
         Ask("frmReportCanTru", "HB" & u, "X" & u)
         Assert.Contains(Messages, Function(m) m.Contains("X" & u & " has no charge"))
+    End Sub
+
+    ''' <summary>The booking screen from frmMain's menu on all bookings, the row of booking bk current and selected.</summary>
+    Private Shared Function OpenBookingOn(bk As String) As frmContainerOutBoundNotify
+        Dim f = Open(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
+        Answer(Sub() f.smnuRefesh.PerformClick())
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = bk)
+        f.dgdContianerOutboundNotify.ClearSelection()
+        f.dgdContianerOutboundNotify.CurrentCell = row.Cells("BookingNo")
+        row.Selected = True
+        Return f
+    End Function
+
+    ''' <summary>Edit > Cancel on a booking, its confirmation answered Cancel: the booking stays and no cancel is logged.</summary>
+    <Fact>
+    Public Sub DeclinedBookingCancelLogsNoCancel()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("UPDATE ContainerOutboundNotify SET UserId = 'sam' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        Dim f = OpenBookingOn(bk)
+        Answer(Sub() f.smnuCancel.PerformClick())
+        f.txtBookingCancelCustomer.Text = "Cus " & u
+        Assert.Contains("Cancel the ContainerOutboundNotify: Cus " & u, Click(f.cmdBookingCancelLog))
+        Assert.True(CBool(ScalarParams("SELECT continued FROM ContainerOutboundNotify WHERE ContainerOutBoundNotifyId = @p0", bk)))
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM BookingCancelLog WHERE BookingNo = @p0", "BK" & u)))
+        f.Close()
+    End Sub
+
+    ''' <summary>New booking after a cancelled one: the file number it proposes is none of an active booking's.</summary>
+    <Fact>
+    Public Sub NewBookingAfterACancelTakesAFreeFileNumber()
+        Dim u = Unique(), cus = Customer(u)
+        Dim active = CInt(Scalar("SELECT COUNT(*) FROM ContainerOutboundNotify WHERE continued = 1"))
+        ExecParams("UPDATE ContainerOutboundNotify SET continued = 0, BC = 'CL' WHERE ContainerOutBoundNotifyId = @p0", Booking(u & "C", cus))
+        ExecParams("UPDATE ContainerOutboundNotify SET fileno = @p0 WHERE ContainerOutBoundNotifyId = @p1", CStr(active + 2), Booking(u, cus))
+        Dim f = Open(Of frmContainerOutBoundNotify)("BookingOrderToolStripMenuItem")
+        Answer(Sub() f.smnuNew.PerformClick())
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM ContainerOutboundNotify WHERE fileno = @p0 AND continued = 1", f.txtfileno.Text)))
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
+
+    ''' <summary>A user without the Approve right edits a locked booking: the Lock box shows it locked, and a click on the box is undone.</summary>
+    <Fact>
+    Public Sub LockBoxKeepsTheLockForAUserWithoutApprove()
+        Dim u = Unique(), bk = Booking(u, Customer(u)), usr = "lk" & u.ToLower
+        ExecParams("UPDATE ContainerOutboundNotify SET lockorder = 1, LocalCargo = 'False', EmptyMoving = 'False', TransiteCargo = 'False', SlotExchange = 'False', FOBCargo = 'False', SOC = 'False', FullReturnContainerPlace = '' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        ExecParams("EXEC sp_addlogin @p0, @p1", usr, "pw")
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URApprove, Discontinued) VALUES (@p0, 'mnuCustomerService', 1, 1, 1, 1, 0, 0)", usr)
+        Try
+            Assert.True(Login(usr, "pw"))
+            Dim f = OpenBookingOn(bk)
+            Click(f.smnuEdit)
+            Assert.True(f.chkCheckOrder.Checked)
+            Answer(Sub() GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.chkCheckOrder, {EventArgs.Empty}))
+            Assert.True(f.chkCheckOrder.Checked)
+            f.Close()
+        Finally
+            Assert.True(Login())
+        End Try
+    End Sub
+
+    ''' <summary>Delay moves a booking to the next vessel: the new row keeps the booking's date, not its leaving date.</summary>
+    <Fact>
+    Public Sub DelayedBookingKeepsItsBookingDate()
+        Dim u = Unique(), bk = Booking(u, Customer(u)), v = Guid.NewGuid.ToString, ss = Guid.NewGuid.ToString
+        ExecParams("UPDATE ContainerOutboundNotify SET LeavingDate = @p0 WHERE ContainerOutBoundNotifyId = @p1", Today.AddDays(9), bk)
+        ExecParams("INSERT INTO Vessel (Vessel_ID, vessel, continued) VALUES (@p0, @p1, 1)", v, "NEXT " & u)
+        ExecParams("INSERT INTO SailingSchedule (SailingScheduleID, Vessel_ID, VoyNo, continued) VALUES (@p0, @p1, 'N1', 1)", ss, v)
+        Dim f = OpenBookingOn(bk)
+        Answer(Sub() f.DelayToolStripMenuItem.PerformClick())
+        f.cboNextVessel.SelectedIndex = f.cboNextVessel.FindStringExact("NEXT " & u & " - N1")
+        Answer(Sub() f.cmdOkDelay.PerformClick())
+        Assert.Equal(Today, CDate(ScalarParams("SELECT BookingDate FROM ContainerOutboundNotify WHERE BookingNo = @p0 AND continued = 1", "BK" & u)).Date)
+        f.Close()
     End Sub
 End Class

@@ -133,6 +133,21 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit fills the 40RH box from the row's RH40 (not RF40), so OK saves the 40RH rate back unchanged.</summary>
+    <Fact>
+    Public Sub TariffEditShowsThe40RHRateAndSavesItBack()
+        Dim t = Tariff()
+        ExecParams("UPDATE FreightTariff SET [Date] = @p1, DateExp = @p1, DateREF = @p1, GP40 = '', HC40 = '', HC45 = '', RF20 = '', RF40 = '900', RH40 = '950' WHERE FreightTariffID = @p0", t, #1/5/2031#)
+        Dim f = OpenByMenu(Of frmFreightTariff)("frmFreightTariff")
+        f.TabControl1.SelectedTab = f.TabControl1.TabPages.Cast(Of TabPage).First(Function(p) p.Text = "AFR")
+        SelectRow(f.dgdAFR, "AFRFreightTariffID", t)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal("950", f.AFRtxt40RH.Text)
+        Assert.Equal("", Click(f.cmdAFROk))
+        Assert.Equal("950", Scalar("SELECT RH40 FROM FreightTariff WHERE FreightTariffID = '" & t & "'"))
+        f.Close()
+    End Sub
+
     ''' <summary>The menu bar's Export Excel exports the grid of the tab shown.</summary>
     <Fact>
     Public Sub TariffMenuBarExportWritesTheShownMarketsGrid()
@@ -273,6 +288,50 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>A number changed in Edit is the number the quotation is saved under.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationEditSavesTheChangedNumber()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO DALNOREL_Quotation (id, [no], khachhangid, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "DQ" & U, Cus)
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        SelectRow(f.dgdNhanvien, "ID", q)
+        Click(f.smnuEdit)
+        f.txtNo.Text = "DR" & U
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal("DR" & U, Scalar("SELECT [no] FROM DALNOREL_Quotation WHERE id = '" & q & "'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>Approve (the grid's Approve box) approves the chosen quotation.</summary>
+    <Fact>
+    Public Sub DalnorelQuotationApproveApprovesTheChosenQuotation()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO DALNOREL_Quotation (id, [no], khachhangid, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "DQ" & U, Cus)
+        Dim f = OpenByMenu(Of frmDALNOREL_Quotation)("frmDALNOREL_Quotation")
+        SelectRow(f.dgdNhanvien, "ID", q)
+        Messages.Clear()
+        Answer(Sub() f.ApproveOffice())
+        Assert.Empty(Messages)
+        Assert.True(CBool(Scalar("SELECT Approve FROM DALNOREL_Quotation WHERE id = '" & q & "'")))
+        f.Close()
+    End Sub
+
+    ''' <summary>An ICM whose check-box answers are empty shows them unticked, not the ticks of the ICM edited before.</summary>
+    <Fact>
+    Public Sub IcmEditShowsNoTickLeftFromTheIcmBefore()
+        ExecParams("INSERT INTO ICM (icmid, customerid, icmno, continued, b1, b2) VALUES (@p0, @p1, @p2, 1, 1, 1)", Guid.NewGuid.ToString, Cus, "I1" & U)
+        ExecParams("INSERT INTO ICM (icmid, customerid, icmno, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, Cus, "I2" & U)
+        Dim f = OpenByMenu(Of frmICM)("frmICM")
+        SelectRow(f.dgdCustomer, "icmno", "I1" & U)
+        Click(f.smnuEdit)
+        Assert.True(f.chkb1.Checked)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdCustomer, "icmno", "I2" & U)
+        Click(f.smnuEdit)
+        Assert.Equal({False, False}, {f.chkb1.Checked, f.chkb2.Checked})
+        f.Close()
+    End Sub
+
     ''' <summary>Phiếu chi's Print > Cash Loan ALVARA prints the chosen payment on the cash-loan slip.</summary>
     <Fact>
     Public Sub CashLoanAlvaraPrintsTheChosenPayment()
@@ -309,6 +368,21 @@ Public Class QuotationAccountingTests
         SelectRow(f.dgdShipper, "customer_id", Cus)
         Confirm(f.DelateToolStripMenuItem)
         Assert.Equal(False, Scalar("SELECT continued FROM CustomerTax WHERE customer_id = '" & Cus & "'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceInOrOutIsApprovedFromItsGrid()
+        Dim f = OpenByMenu(Of frmHoadonvaora)("frmHoadonvaora")
+        Click(f.smnuAdd)
+        f.txtsohoadon.Text = "H" & U : f.txttennguoi.Text = "Seller " & U : f.txtdoanhsochuathue.Text = "1000000" : f.txtthuesuat.Text = "10"
+        Assert.Equal("", Click(f.cmdOk))
+        Dim row = f.dgdCurrency.Rows.Cast(Of DataGridViewRow).First(Function(r) System.Convert.ToString(r.Cells("sohoadon").Value) = "H" & U)
+        f.dgdCurrency.CurrentCell = row.Cells("Approve")
+        Messages.Clear()
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgdCurrency, {New DataGridViewCellEventArgs(row.Cells("Approve").ColumnIndex, row.Index)}))
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Equal(True, Scalar("SELECT Approve FROM actualfreight WHERE sohoadon = 'H" & U & "'"))
         f.Close()
     End Sub
 End Class
