@@ -432,8 +432,7 @@ err_trap:
         InsertAutoNumberToGrid(dgdPort)
 
         If location > 0 And location < dgdPort.RowCount Then
-            Dim firstCol As DataGridViewColumn = dgdPort.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
-            If Not IsNothing(firstCol) Then dgdPort.CurrentCell = dgdPort(firstCol.Index, location)
+            dgdPort.CurrentCell = dgdPort.Item("Charge_Code", location)
         End If
         Exit Sub
 err_trap:
