@@ -37,15 +37,16 @@ Public Class frmListCharge
                 rs.Open(strSQL, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
                 If Not rs.EOF Then
                     CheckData = False
-                    rs.Close()
                     DisplayMessage(True, IIf(gLang = "E", "This code had already in database", "Mã Này Đã Có Trong Cơ Sở Dữ Liệu"), , vbExclamation + vbOKOnly)
                 End If
+                rs.Close()
             End If
         End If
         If strTemp <> "" Then DisplayMessage(True, strTemp, , vbExclamation + vbOKOnly)
 
         Exit Function
 ErrorHandler:
+        CheckData = False
         MsgBox(msgErr(Me, Err.Description))
     End Function
 
@@ -90,7 +91,7 @@ ErrorHandler:
         cboFind.Text = objUserSetting.GetCParm("frmListCharge.cboFind", "Charge")
 
         Me.mFilter = objUserSetting.GetCParm("frmListCharge.mFilter")
-        Me.txtform.Text = objUserSetting.GetCParm("frmListCharge.txtCharge_CODE")
+        Me.txtform.Text = objUserSetting.GetCParm("frmListCharge.txtChargeCODE")
 
         If Me.txtCharge.Text <> "" Then
             QueryCharge("AND Charge_CODE LIKE '" & Replace(MakeFilter(Me.txtCharge.Text, " "), "'", "''") & "' " & mFilter)
@@ -166,6 +167,7 @@ ErrorHandler:
         rs.Open("select Count(Charge_CODE) as CountNo from Charge", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         Dim cou As Integer
         cou = rs.Fields("CountNo").Value
+        rs.Close()
         Return cou
     End Function
 
@@ -213,6 +215,7 @@ L0:
         QueryCharge()
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -263,6 +266,7 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description))
         Exit Sub
     End Sub
@@ -377,6 +381,7 @@ L0:
         ' Fill data into grid
         Me.Cursor = Cursors.WaitCursor
         sqlDA.Fill(dsCharge, "ChargeList")
+        sqlconAse.Close()
 
         oTable = dsCharge.Tables(0)
 
@@ -399,6 +404,7 @@ L0:
         End If
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(sqlconAse) Then sqlconAse.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -579,6 +585,7 @@ ErrorHandler:
             SetMenu(True)
 
             mStatus = "Normal"
+            reText(mStatus)
             blnUpdated = True
         End If
         Exit Sub
