@@ -116,6 +116,8 @@ Err_Renamed:
                     QueryNotify(" and Notify_Code='" & txtCode.Text.Trim.Replace("'", "''") & "' ", 1, i)
                 End If
             End If
+        Else
+            Exit Sub
         End If
         fraUpdate.Visible = False
         ReFormat()
@@ -124,6 +126,7 @@ Err_Renamed:
         blnUpdated = True
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsADD)
         DisplayMessage(True, "The Code :" & txtCode.Text & " have been added.", "", 48)
     End Sub
 #End Region
@@ -238,8 +241,8 @@ Err_Renamed:
         Dim strSQL, tmpsave As String
         Dim tmpNotifyCode As New System.Data.DataTable
         Dim sSQl As String
+        Dim RsNotify As New ADODB.Recordset
         Try
-            Dim RsNotify As New ADODB.Recordset
             tmpsave = "N"
             Try
                 sSQl = "Select Notify_CODE From Notify Where Notify_ID='{00000000-0000-0000-0000-000000000000}'"
@@ -259,7 +262,9 @@ Err_Renamed:
             RsNotify.Close()
             txtCode.Text = tmpsave
         Catch ex As Exception
-
+            CloseRecordset(RsNotify)
+            DisplayMessage(True, ex.Message, "", 48)
+            If mStatus = "Add" Then cmdCancel_Click(Me, EventArgs.Empty)
         End Try
     End Function
 #End Region
@@ -285,6 +290,7 @@ Err_Renamed:
         rsNotifyList.Close()
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 #End Region
@@ -444,6 +450,7 @@ Err_Renamed:
         Cursor = Cursors.WaitCursor
         thisConnection.Open()
         odaDataAdapter.Fill(ds, "NotifyList")
+        thisConnection.Close()
 
 
         oTable = ds.Tables(0)
@@ -467,6 +474,7 @@ Err_Renamed:
         InsertAutoNumberToGrid(dgdNotify)
         Exit Sub
 Err_Renamed:
+        If thisConnection IsNot Nothing Then thisConnection.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 
