@@ -29,8 +29,8 @@ Partial Public Class frmListPreVessel
       objItem.Value = IIf(gLang = "E", "NATIONALITY", "NATIONALITY")
       cboFind.Items.Add(objItem)
 
-      cboFind.Text = objUserSetting.GetCParm("frmListShipper.cboFind", "NAME")
-      mFilter = objUserSetting.GetCParm("frmListShipper.mFilter")
+      cboFind.Text = objUserSetting.GetCParm("frmListPreVessel.cboFind", "NAME")
+      mFilter = objUserSetting.GetCParm("frmListPreVessel.mFilter")
 
       txtPreVesselCode.Text = objUserSetting.GetCParm("frmListPreVessel.txtPreVesselCode")
       TxtPreVesselName.Text = objUserSetting.GetCParm("frmListPreVessel.txtPreVesselName")
@@ -100,6 +100,7 @@ Partial Public Class frmListPreVessel
       Exit Sub
 
 ErrorHandler:
+      Me.Cursor = Cursors.Default
       MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
    End Sub
 
@@ -132,8 +133,8 @@ ErrorHandler:
       cmdCancel.Left = fraUpdate.Width - cmdCancel.Width - 10
       cmdOK.Left = cmdCancel.Left - cmdOK.Width - 10
 
-      cmdFind.Left = txtPreVessel.Left + txtPreVessel.Width + 10
       txtPreVessel.Width = Me.Width - 297
+      cmdFind.Left = txtPreVessel.Left + txtPreVessel.Width + 10
 
       Exit Sub
 ErrorHandler:
