@@ -34,6 +34,7 @@ Partial Public Class frmListPreVessel
         dgdPreVessel.Columns("DRAFT").Visible = smnuDisplayDRAFT.Checked
         dgdPreVessel.Columns("TEL").Visible = smnuDisplayTEL.Checked
         dgdPreVessel.Columns("FAX").Visible = smnuDisplayFAX.Checked
+        dgdPreVessel.Columns("TELEX").Visible = smnuDisplayTELEX.Checked
         dgdPreVessel.Columns("MOBILE").Visible = smnuDisplayMOBIL.Checked
         dgdPreVessel.Columns("NUMOFTRANSACTION").Visible = True
         dgdPreVessel.Columns("EMAIL").Visible = smnuDisplayEMAIL.Checked
@@ -70,6 +71,7 @@ ErrorHandler:
 
         cn.Open()
         da.Fill(ds, "List")
+        cn.Close()
         ' oTable is kept so that cmdOK can read the current position from this form's
         ' BindingContext.
         oTable = ds.Tables(0)
@@ -95,6 +97,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        Me.Cursor = Cursors.Default
+        If Not cn Is Nothing Then cn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -249,8 +253,10 @@ ErrorHandler:
             If Not rs.EOF Then
                 CheckData = False
                 DisplayMessage(True, "This Prevessel Code Had Already In Database", "", 48)
+                rs.Close()
                 Exit Function
             End If
+            rs.Close()
         End If
 
         ' Code, name and voyage are all required. Every failing check is gathered into one message
@@ -344,12 +350,15 @@ ErrorHandler:
                 QueryPreVessel("", 15, index)
             End If
 
+        ElseIf mStatus = "Add" Or mStatus = "Edit" Then
+            Exit Sub
         End If
 
         fraUpdate.Visible = False
         ReFormat()
         SetMenu(True)
         mStatus = "Normal"
+        reText(mStatus)
         blnUpdated = True
 
     End Sub
