@@ -130,6 +130,8 @@ ErrHandler:
 
 
             End If
+        Else
+            Exit Sub
         End If
 
         ' Tat cac khung nhap lieu.
@@ -145,6 +147,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsListShipper)
 
 
     End Sub
@@ -296,6 +299,7 @@ ErrHandler:
                 strCodeShipp &= intCode
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", 48)
+                Exit Function
             End Try
             strShipp = "select* from Shipper Where Shipper_ID='{00000000-0000-0000-0000-000000000000}'"
 
@@ -305,6 +309,8 @@ ErrHandler:
             rs.Close()
             txtCode.Text = strCodeShipp
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", 48)
+            CloseRecordset(rs)
         End Try
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -330,6 +336,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsShipperList)
 
     End Sub
     Sub DeleteRow(ByVal index As Integer)
@@ -392,6 +399,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsShipperList)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 
@@ -481,6 +489,7 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
 
         cn.Open()
         da.Fill(ds, "ShipperList")
+        cn.Close()
         oTable = ds.Tables(0)
         dgdShipper.DataSource = ds.Tables("ShipperList")
         If dgdShipper.Enabled = False Then
@@ -503,6 +512,7 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        If Not cn Is Nothing Then cn.Close()
     End Sub
 
     Private Sub SetMenu(ByRef argVisible As Boolean)
