@@ -906,7 +906,8 @@ Partial Class frmLogistics
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.DefaultExt = " Image (.jpg)|*.jpg"
+        Me.OpenFileDialog1.DefaultExt = "jpg"
+        Me.OpenFileDialog1.Filter = "Image (.jpg)|*.jpg"
         Me.OpenFileDialog1.FileName = "*.jpg"
         '
         'Label169
