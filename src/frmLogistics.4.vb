@@ -243,6 +243,7 @@ local_error:
                     strSql_Renamed = strSql_Renamed & "FROM Logistics "
                     strSql_Renamed = strSql_Renamed & "WHERE BLOB_ID = '" & Replace(mLogisticsID, "'", "''") & "' and continued=1 "
                     rsData.Open(strSql_Renamed, strconn, 2, 3, 1) ' ket noi voi cach dong
+                    Try
 
                     'Truong hop la them moi
                     With rsData
@@ -330,7 +331,9 @@ local_error:
 
                     End With
 
-                    rsData.Close()
+                    Finally
+                        CloseRecordset(rsData)
+                    End Try
 
                     dgdHBL.Enabled = True
                     ReFormat()
@@ -477,6 +480,7 @@ local_error:
                     & " from Port", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
 
         CodePort = rsList.Fields("CountNo").Value
+        rsList.Close()
     End Function
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
