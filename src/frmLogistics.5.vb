@@ -32,6 +32,7 @@ Partial Public Class frmLogistics
         Me.Cursor = Cursors.WaitCursor
         cnnDataGrid.Open()
         da.Fill(ds, "PortList")
+        cnnDataGrid.Close()
         oTable = ds.Tables(0)
         dgdHBL.DataSource = ds.Tables("PortList")
         If Not dgdHBL.Enabled Then dgdHBL.Enabled = True
@@ -42,12 +43,14 @@ Partial Public Class frmLogistics
             dgdHBL.Rows(vitri).Selected = True
             dgdHBL.CurrentCell = dgdHBL.Rows(vitri).Cells(2)
         End If
-        ' The wait cursor is reset only on the success path.
+        ' The wait cursor is reset here on success and in the handler on error.
         Me.Cursor = Cursors.Default
         ' Numbering runs after binding, since a new DataSource replaces the rows.
         InsertAutoNumberToGrid(dgdHBL)
         Exit Sub
 ErrorHandler:
+        cnnDataGrid.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -123,12 +126,11 @@ ErrorHandler:
             tongkg.Text = ds.Tables(0).Rows(0).Item("tongkg").ToString
             tongkhoi.Text = ds.Tables(0).Rows(0).Item("tongkhoi").ToString
             txtRemarks.Text = ds.Tables(0).Rows(0).Item("remarks").ToString
-            ' ToString on a null column gives an empty string, which cannot convert to Boolean and
-            ' raises.
-            chkfcl.Checked = ds.Tables(0).Rows(0).Item("FCL").ToString
-            chklcl.Checked = ds.Tables(0).Rows(0).Item("LCL").ToString
-            chkconsol.Checked = ds.Tables(0).Rows(0).Item("Consol").ToString
-            chkair.Checked = ds.Tables(0).Rows(0).Item("air").ToString
+            ' A null column leaves the box unchecked, since it cannot convert to Boolean.
+            chkfcl.Checked = Not IsDBNull(ds.Tables(0).Rows(0).Item("FCL")) AndAlso CBool(ds.Tables(0).Rows(0).Item("FCL"))
+            chklcl.Checked = Not IsDBNull(ds.Tables(0).Rows(0).Item("LCL")) AndAlso CBool(ds.Tables(0).Rows(0).Item("LCL"))
+            chkconsol.Checked = Not IsDBNull(ds.Tables(0).Rows(0).Item("Consol")) AndAlso CBool(ds.Tables(0).Rows(0).Item("Consol"))
+            chkair.Checked = Not IsDBNull(ds.Tables(0).Rows(0).Item("air")) AndAlso CBool(ds.Tables(0).Rows(0).Item("air"))
 
             txtMBLCarrier.Text = ds.Tables(0).Rows(0).Item("MBLCarrier").ToString
             txtManifest.Text = ds.Tables(0).Rows(0).Item("ManifestDate").ToString
@@ -297,13 +299,16 @@ ErrorHandler:
                     ' Takes the lock by adding a billonline row with a new editid. The id is
                     ' stored wrapped in braces, while the check above matches the bare id.
                     oRec.Open(sSQL, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
-                    With oRec
-                        .AddNew()
-                        .Fields("editid").Value = uniqueidentifier.NewId()
-                        .Fields("id").Value = "{" & mLogisticsID & "}"
-                        .Update()
-                    End With
-                    oRec.Close()
+                    Try
+                        With oRec
+                            .AddNew()
+                            .Fields("editid").Value = uniqueidentifier.NewId()
+                            .Fields("id").Value = "{" & mLogisticsID & "}"
+                            .Update()
+                        End With
+                    Finally
+                        CloseRecordset(oRec)
+                    End Try
                     ' Edit mode is entered only after the lock row is written, so a failed insert
                     ' leaves the form in Normal mode with the grid still enabled.
                     mStatus = "Edit"
@@ -492,10 +497,11 @@ ErrorHandler:
         ApproveVal = Not recTemp.Fields("Approve").Value
 
         recTemp.Update("Approve", ApproveVal)
-        ' Closes the recordset only on success; an error goes straight to the handler.
+        ' Closes the recordset on success; on an error the handler closes it.
         recTemp.Close()
         Exit Sub
 ErrorHandler:
+        CloseRecordset(recTemp)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -524,13 +530,11 @@ ErrorHandler:
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOKCopy.Click
         If chkbill.Checked Then
-            ' The bill copy below runs whichever box is checked, so with chkbill checked it runs a
-            ' second time.
+            ' The bill copy runs only when chkbill is checked.
             CopyHBLOut("Logistics", "BLOB_ID", FindValueID(cboCopyHBL, cboCopyHBL.Text), "BLOB_ID", FindValueID(cboMBLTo, cboMBLTo.Text))
         ElseIf chkfreight.Checked Then
             CopyHBLFreight("Logisticsfreight", "Logisticsid", FindValueID(cboCopyHBL, cboCopyHBL.Text), "outboundid", FindValueID(cboMBLTo, cboMBLTo.Text))
         End If
-        CopyHBLOut("Logistics", "BLOB_ID", FindValueID(cboCopyHBL, cboCopyHBL.Text), "BLOB_ID", FindValueID(cboMBLTo, cboMBLTo.Text))
         QueryPort()
     End Sub
 
