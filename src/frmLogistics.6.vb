@@ -34,7 +34,7 @@ Partial Public Class frmLogistics
 
 
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -54,6 +54,7 @@ Partial Public Class frmLogistics
 
                 mSQL = "Select * From containerlogistics Where outboundcontainersid='" & Replace(mLogisticsContainerID, "'", "''") & "'"
                 oRsConnect.Open(mSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                Try
                 With oRsConnect
                     ' When no row has this id, a new row is added with a freshly generated
                     ' outboundContainersID. Otherwise the matched row is updated in place.
@@ -76,7 +77,9 @@ Partial Public Class frmLogistics
                     .Update()
 
                 End With
-                oRsConnect.Close()
+                Finally
+                    CloseRecordset(oRsConnect)
+                End Try
             End If
 
             mStatusContainer = "Normal"
@@ -293,7 +296,6 @@ Err:
                         DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " & ds.Tables(0).Rows(0).Item("userupdate").ToString, "", MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If
-                    TabControl1.Enabled = True
                     Dim mSQL As String
                     Dim oRsConnect As ADODB.Recordset
                     oRsConnect = New ADODB.Recordset
@@ -301,6 +303,7 @@ Err:
                     mSQL = strCarrierSelect
                     mSQL = mSQL + "FROM billonline  "
                     oRsConnect.Open(mSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                    Try
                     With oRsConnect
                         ' This inserts the billonline marker that makes the check above refuse the
                         ' same bill to others. The recordset is opened dynamic and optimistic so
@@ -310,7 +313,10 @@ Err:
                         .Fields("id").Value = "{" & mLogisticsID & "}"
                         .Update()
                     End With
-                    oRsConnect.Close()
+                    Finally
+                        CloseRecordset(oRsConnect)
+                    End Try
+                    TabControl1.Enabled = True
 
                     Me.cmdOK.Enabled = False
                     ' The bill grid and cmdOK stay disabled while editing so the selected bill,
@@ -323,7 +329,7 @@ Err:
                 End If
             End If
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
     ''' <summary>
@@ -353,7 +359,6 @@ Err:
                         DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " & ds.Tables(0).Rows(0).Item("userupdate").ToString, "", MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If
-                    TabControl1.Enabled = True
                     Dim mSQL As String
                     Dim oRsConnect As ADODB.Recordset
                     oRsConnect = New ADODB.Recordset
@@ -361,13 +366,17 @@ Err:
                     mSQL = strCarrierSelect
                     mSQL = mSQL + "FROM billonline  "
                     oRsConnect.Open(mSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                    Try
                     With oRsConnect
                         .AddNew()
                         .Fields("editid").Value = uniqueidentifier.NewId
                         .Fields("id").Value = "{" & mLogisticsID & "}"
                         .Update()
                     End With
-                    oRsConnect.Close()
+                    Finally
+                        CloseRecordset(oRsConnect)
+                    End Try
+                    TabControl1.Enabled = True
 
                     Me.cmdOK.Enabled = False
                     dgdHBL.Enabled = False
@@ -378,7 +387,7 @@ Err:
                 End If
             End If
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -442,10 +451,11 @@ Err:
             Me.txtpricetaxdebit.Text = dgddebitGrid.Item("pricethue_debit", index).Value.ToString
             Me.txtpricedebit.Text = dgddebitGrid.Item("price_debit", index).Value.ToString
             Me.txtremarksdebit.Text = dgddebitGrid.Item("note_debit", index).Value.ToString
-            ' CBool of the text form needs "True" or "False". An empty or other value throws, and
-            ' the catch then leaves the invoice fields below with their previous text.
-            Me.chkosdebit.Checked = CBool(dgddebitGrid.Item("Os_debit", index).Value.ToString)
-            Me.chkpaydebit.Checked = CBool(dgddebitGrid.Item("paycheck_debit", index).Value.ToString)
+            ' A null flag leaves its box unchecked. Otherwise CBool of the text form needs "True" or
+            ' "False". Another value throws, and the catch then leaves the invoice fields below with
+            ' their previous text.
+            Me.chkosdebit.Checked = Not IsDBNull(dgddebitGrid.Item("Os_debit", index).Value) AndAlso CBool(dgddebitGrid.Item("Os_debit", index).Value.ToString)
+            Me.chkpaydebit.Checked = Not IsDBNull(dgddebitGrid.Item("paycheck_debit", index).Value) AndAlso CBool(dgddebitGrid.Item("paycheck_debit", index).Value.ToString)
             Me.txtinvoicedebit.Text = dgddebitGrid.Item("ngay_debit", index).Value.ToString
             Me.txtinvoicenodebit.Text = dgddebitGrid.Item("ngayhoadon_debit", index).Value.ToString
         Catch ex As Exception
