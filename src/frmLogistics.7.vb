@@ -54,8 +54,8 @@ Partial Public Class frmLogistics
     End Sub
 
     Private Sub cmdok_debit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_debit.Click
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             Dim dSet As New DataSet
             Dim Sql As String
             Dim strSql As String
@@ -133,6 +133,8 @@ Partial Public Class frmLogistics
 
             profit()
         Catch ex As Exception
+            CloseRecordset(rs)
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
@@ -236,9 +238,8 @@ Partial Public Class frmLogistics
         End Try
     End Sub
     ''' <summary>
-    ''' This fills the credit inputs from the grid row at index. An exception, such as a null
-    ''' check-box value, stops the fill at that field and leaves the later fields with their old
-    ''' values.
+    ''' This fills the credit inputs from the grid row at index. An exception stops the fill at
+    ''' that field and leaves the later fields with their old values.
     ''' </summary>
     Private Sub RefreshDataCreditgrid(ByVal index As Integer)
         Try
@@ -258,8 +259,8 @@ Partial Public Class frmLogistics
             txtpricecredit.Text = dgdCreditGrid.Item("price_Credit", index).Value.ToString
             txtremarkscredit.Text = dgdCreditGrid.Item("note_Credit", index).Value.ToString
 
-            chkoscredit.Checked = dgdCreditGrid.Item("Os_Credit", index).Value.ToString
-            chkpaycredit.Checked = dgdCreditGrid.Item("paycheck_Credit", index).Value.ToString
+            chkoscredit.Checked = Not IsDBNull(dgdCreditGrid.Item("Os_Credit", index).Value) AndAlso CBool(dgdCreditGrid.Item("Os_Credit", index).Value)
+            chkpaycredit.Checked = Not IsDBNull(dgdCreditGrid.Item("paycheck_Credit", index).Value) AndAlso CBool(dgdCreditGrid.Item("paycheck_Credit", index).Value)
             ' A null bank value cannot be assigned to Checked. The inner Try keeps that failure
             ' from skipping the two invoice fields after it.
             Try
