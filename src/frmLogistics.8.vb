@@ -12,8 +12,8 @@ Partial Public Class frmLogistics
 
 
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rsData As New ADODB.Recordset
         Try
-            Dim rsData As New ADODB.Recordset
             Dim strSql As String
             If mStatusCredit = "Add" Or mStatusCredit = "Edit" Then
                 Try
@@ -74,6 +74,8 @@ Partial Public Class frmLogistics
             QueryCredit(0)
             profit()
         Catch ex As Exception
+            CloseRecordset(rsData)
+            MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
         End Try
     End Sub
 
@@ -124,7 +126,7 @@ Partial Public Class frmLogistics
 
             ' A zero exchange rate or quantity here gives a non-numeric unit price instead of
             ' throwing.
-            dblprice_notax = CDbl(txtpricenotaxvndcredit.Text) / CDbl(txtexcredit.Text)
+            dblprice_notax = dbl_pricevnd_notax / CDbl(txtexcredit.Text)
             dbl_pricevnd = dblprice_notax / CDbl(txtquantitycredit.Text)
 
             ' This fires the unit-price chain and rewrites every total, so the original tax, net
@@ -359,6 +361,7 @@ Err_Renamed:
                 cmdcanceltheodoi_Click(sender, e)
                 Querytheodoi(0)
             Catch ex As Exception
+                MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
             End Try
 
         Catch ex As Exception
