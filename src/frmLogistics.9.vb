@@ -74,6 +74,7 @@ Partial Public Class frmLogistics
                 ' A dynamic cursor with optimistic locking is needed so each fetched row can be
                 ' written back through the recordset.
                 rs.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                Try
                 With rs
                     ' An empty recordset skips the loop, so no rows change and the grids are still
                     ' reloaded.
@@ -87,7 +88,9 @@ Partial Public Class frmLogistics
                         .MoveNext()
                     Loop
                 End With
-                rs.Close()
+                Finally
+                    CloseRecordset(rs)
+                End Try
 
                 'Update cho debit
                 Call Querydebit(0)
