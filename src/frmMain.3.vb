@@ -8,10 +8,10 @@ Partial Friend Class frmMain
 
             StartupPath = CurDir()
             ' Height is 98% of the primary screen, converted through twips: at 96 DPI, 1080 px is
-            ' 16200 twips, times 0.98 is 15876, which gives 1058 px. CShort overflows above 32767
-            ' twips, and the outer Catch then handles it.
-            Me.Height = VB6.TwipsToPixelsY(CShort(VB6.PixelsToTwipsY(Screen.PrimaryScreen.Bounds.Height) * 0.98))
-            Me.Width = VB6.TwipsToPixelsX(CShort(VB6.PixelsToTwipsX(Screen.PrimaryScreen.Bounds.Width) * 0.98))
+            ' 16200 twips, times 0.98 is 15876, which gives 1058 px. CInt holds the twip value
+            ' for large screens as well.
+            Me.Height = VB6.TwipsToPixelsY(CInt(VB6.PixelsToTwipsY(Screen.PrimaryScreen.Bounds.Height) * 0.98))
+            Me.Width = VB6.TwipsToPixelsX(CInt(VB6.PixelsToTwipsX(Screen.PrimaryScreen.Bounds.Width) * 0.98))
             Me.Show()
 
             GetParm()
