@@ -202,7 +202,7 @@ ErrorHandler:
             End Try
 
         Catch ex As Exception
-
+            Call DisplayMessage(True, ex.Message, "frmMain:Logout", 48)
         End Try
 
     End Sub
@@ -335,16 +335,18 @@ ErrorHandler:
                                         End If
                                         objRecordset.Close()
 
-                                        ' From here on errors are skipped rather than sent to
-                                        ' ErrorHandler, for the remaining menu items too.
+                                        ' Errors setting the visibility are skipped rather
+                                        ' than sent to ErrorHandler.
                                         On Error Resume Next
                                         'Check user for accessing window item
                                         mnuItem.Visible = blnVisible
+                                        On Error GoTo ErrorHandler
                                     Else
                                         ' On logout every menu listed in FormList is hidden
                                         ' whatever the user's rights.
                                         On Error Resume Next
                                         mnuItem.Visible = False
+                                        On Error GoTo ErrorHandler
                                     End If
                                 End If
                             Next
@@ -358,6 +360,7 @@ ErrorHandler:
 
 ErrorHandler:
         Call DisplayMessage(True, Err.Description, "frmMain:SetMenu", 48)
+        CloseRecordset(objRecordset)
     End Sub
 
     Public Sub OPENMENUMANAGEMENT(ByVal chk As Boolean)
@@ -490,10 +493,12 @@ ErrorHandler:
         rstTemp.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
         If rstTemp.EOF Then
             GetUserVersion = ""
+            rstTemp.Close()
             Exit Function
         End If
         ' A missing row and a NULL version both come back as "".
         GetUserVersion = IIf(IsDBNull(rstTemp.Fields("CurVersion").Value), "", rstTemp.Fields("CurVersion").Value)
+        rstTemp.Close()
         Exit Function
 ErrorHandler:
         Call DisplayMessage(True, Err.Description, "frmMain:GetUserVersion", 48)
@@ -532,6 +537,7 @@ ErrorHandler:
         If Not objRecordset.EOF Then
             GetRequiredVersion = IIf(IsDBNull(objRecordset.Fields("CParm").Value), "", objRecordset.Fields("CParm").Value)
         End If
+        objRecordset.Close()
         Exit Function
 ErrorHandler:
         Call DisplayMessage(True, Err.Description, "frmMain:GetRequiredVersion", 48)
