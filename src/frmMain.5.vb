@@ -522,6 +522,7 @@ ErrHandler:
             Dim frm As New frmThongbao
             frm.txtnoidung.Text = " Xin download theo đường dẫn http://vendor.example/ServiceDetail.aspx?sid=14"
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             ' Entering a Catch block in VB sets the Err object, so Err.Description here carries
             ' the caught exception's message.
@@ -624,6 +625,7 @@ ErrHandler:
             ' and the main window stays blocked until it closes. ShowForm is not used here.
             Dim frm As New frmListShipper
             frm.ShowDialog(Me)
+            frm.Dispose()
         End If
 
         Exit Sub
