@@ -37,6 +37,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmApplyItemstoContract, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -148,6 +149,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmModify, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -156,6 +158,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmInputDataEmptyContainerIB, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -210,13 +213,13 @@ Partial Friend Class frmMain
 #End Region
 #Region "Import Rates to SER1 - SERVER1"
     ''' <summary>
-    ''' Unlike the other rate screens in this region, a failure here is swallowed rather than
-    ''' reported.
+    ''' Like the other rate screens in this region, a failure here is reported to the user.
     ''' </summary>
     Private Sub ImportRatesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportRatesToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmExpress_Rate_Express, 0, Me)
         Catch ex As Exception
+            MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
 
         End Try
     End Sub
@@ -293,6 +296,7 @@ err_:
         Try
             VB6.ShowForm(frmlistQuoctich, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -301,6 +305,7 @@ err_:
         Try
             VB6.ShowForm(frmlistCoquanphathanhthithuc, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -309,6 +314,7 @@ err_:
         Try
             VB6.ShowForm(frmlistMucdichnhapcanh, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -317,6 +323,7 @@ err_:
         Try
             VB6.ShowForm(frmSearchVisa, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -329,6 +336,7 @@ err_:
         Try
             VB6.ShowForm(frmReportSoluongkhach, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -350,6 +358,7 @@ err_:
         Try
             VB6.ShowForm(frmInsertCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -358,6 +367,7 @@ err_:
         Try
             VB6.ShowForm(frmCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -366,6 +376,7 @@ err_:
         Try
             VB6.ShowForm(frmThongkeCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
