@@ -70,6 +70,7 @@ Partial Public Class frmOutbound
             loadDataToObject(cboitemcredit, sqlStr, "chargesid", "tenphi")
             loadDataToObject(cboitemdebit, sqlStr, "chargesid", "tenphi")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -111,8 +112,8 @@ ErrHandle:
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        Dim recSet As New ADODB.Recordset
         Try
-            Dim recSet As New ADODB.Recordset
             Dim i As Integer
             i = 0
             If mStatus = "Edit" Then
@@ -207,6 +208,7 @@ ErrHandle:
 
         Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description, ""))
+            CloseRecordset(recSet)
         End Try
     End Sub
 
@@ -331,8 +333,12 @@ ErrHandle:
 
         rst.Open("select Count(Port_Code) as CountNo from Port", strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
 
-        ' COUNT of Port_Code counts only rows where Port_Code is not null.
-        CodePort = rst.Fields("CountNo").Value
+        Try
+            ' COUNT of Port_Code counts only rows where Port_Code is not null.
+            CodePort = rst.Fields("CountNo").Value
+        Finally
+            rst.Close()
+        End Try
     End Function
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
