@@ -564,9 +564,10 @@ ErrHandler:
     End Sub
     Private Sub cmdOKHinh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOKHinh.Click
 
+        Dim adoRes As New Recordset
+        Dim adoRes1 As New Recordset
         Try
             Dim ds As New DataSet
-            Dim adoRes As New Recordset
             Dim strQuery As String
             Dim position As Integer = 0
 
@@ -574,7 +575,6 @@ ErrHandler:
             If dgdThemhinh.RowCount > 0 Then
                 position = dgdThemhinh.CurrentRow.Index
             End If
-            Dim adoRes1 As New Recordset
             Dim chuoi As String = "0"
             strQuery = strCarrierSelect
             strQuery = strQuery & "FROM [option] "
@@ -616,6 +616,8 @@ ErrHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            CloseRecordset(adoRes1)
+            CloseRecordset(adoRes)
         End Try
     End Sub
 
