@@ -139,8 +139,8 @@ Partial Public Class frmOutbound
                 txtpricecredit.Text = .Item("price_Credit", index).Value.ToString
                 txtremarkscredit.Text = .Item("note_Credit", index).Value.ToString
 
-                ' The same text-to-Boolean conversion as on the debit side. Failures are swallowed
-                ' silently here, and the remaining fields stay stale.
+                ' The same text-to-Boolean conversion as on the debit side: any other text throws,
+                ' and the outer Catch shows the error while every later field keeps its old value.
                 chkoscredit.Checked = .Item("Os_Credit", index).Value.ToString
                 chkpaycredit.Checked = .Item("paycheck_Credit", index).Value.ToString
                 txtinvoicecredit.Text = .Item("ngay_Credit", index).Value.ToString
@@ -159,6 +159,7 @@ Partial Public Class frmOutbound
             Exit Sub
 
         Catch ex As Exception
+            DisplayMessage(True, Err.Description)
         End Try
     End Sub
     Public Sub Querydebit(Optional ByVal location As Integer = 0)
@@ -323,7 +324,7 @@ ErrHandle:
 
                 ' And does not short-circuit, so UserRight is called even when an earlier
                 ' condition is already false. A DBNull Approve or Editable cell fails the Boolean
-                ' cast, the Catch swallows it, and nothing happens.
+                ' cast, and the Catch shows the error.
                 If mStatus = "Normal" And statusApprove = False And KeyEdit = True And UserRight("frmService", "Edit") Then
                     Dim rsHAWB As ADODB.Recordset
                     Dim strSQL As String
@@ -339,7 +340,6 @@ ErrHandle:
                         DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " & dsCarrier.Tables(0).Rows(0).Item("userupdate").ToString)
                         Exit Sub
                     End If
-                    TabControl1.Enabled = True
 
                     rsHAWB = New ADODB.Recordset
 
@@ -372,6 +372,7 @@ ErrHandle:
 
                     rsHAWB.Close()
 
+                    TabControl1.Enabled = True
                     cmdOK.Enabled = False
                     dgdHBL.Enabled = False
 
@@ -387,7 +388,7 @@ ErrHandle:
                 End If
             End If
         Catch ex As Exception
-
+            DisplayMessage(True, ex.Message)
         End Try
     End Sub
 
