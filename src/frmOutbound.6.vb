@@ -19,11 +19,16 @@ Partial Public Class frmOutbound
                 reText(mStatus)
                 ReFormat()
                 Dim ds As New DataSet
-                Dim sql As String = "select count(*) as dem from visa_serviceclient "
+                Dim sql As String = "select ref from visa_serviceclient "
                 ds = ReadDataSet(sql)
-                ' The new ref is the row count of visa_serviceclient plus one. For example, 41
-                ' existing rows gives ref "42".
-                txtref.Text = CStr(CInt(ds.Tables(0).Rows(0)("dem").ToString()) + 1)
+                ' The new ref is the highest numeric ref in visa_serviceclient plus one; refs that
+                ' are not whole numbers are passed over. A highest ref of 41 gives ref "42".
+                Dim dem As Integer = 0
+                For Each r As DataRow In ds.Tables(0).Rows
+                    Dim n As Integer
+                    If Integer.TryParse(r("ref").ToString(), n) AndAlso n > dem Then dem = n
+                Next
+                txtref.Text = CStr(dem + 1)
                 QueryItem()
                 QueryHinhanh(0)
                 Querythemhinh(0)
@@ -310,7 +315,7 @@ Partial Public Class frmOutbound
                 Queryvisa(0)
                 hidetext(False)
             Catch ex As Exception
-
+                CloseRecordset(odReS)
             End Try
         Catch ex As Exception
 
