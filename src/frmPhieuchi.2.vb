@@ -17,8 +17,8 @@ Partial Public Class frmPhieuchi
 #Region "Functions & Subs"
 
 	''' <summary>
-	''' Validates the voucher form before saving. Returns False only when the voucher number is
-	''' empty; a duplicate number is renamed instead of rejected.
+	''' Validates the voucher form before saving. Returns False when the voucher number is
+	''' empty, when the renamed number also exists, or when the check fails; a duplicate number is renamed.
 	''' </summary>
 	Private Function CheckData() As Boolean
 		On Error GoTo ErrorHandler
@@ -36,9 +36,10 @@ Partial Public Class frmPhieuchi
             ds = ReadDataSet(strsql1)
 			If ds.Tables(0).Rows.Count > 0 Then
                 DisplayMessage(True, "Số phiếu chi đã có !, Số này sẽ tự động thêm -1 phía sau.", "", 48)
-                ' The result stays True, so the caller carries on with the suffixed number, e.g.
-                ' PC001 becomes PC001-1.
+                ' The result stays True unless the suffixed number also exists, so the caller carries
+                ' on with the suffixed number, e.g. PC001 becomes PC001-1.
                 txtSophieuchi.Text = txtSophieuchi.Text & "-1"
+                If ReadParams("select soPhieuchi from Phieuchi where soPhieuchi=@p0", txtSophieuchi.Text).Rows.Count > 0 Then CheckData = False
                 Exit Function
 			End If
 		End If
@@ -62,6 +63,7 @@ Partial Public Class frmPhieuchi
 		End If
 		Exit Function
 ErrorHandler:
+		CheckData = False
 		DisplayMessage(True, Err.Description, "", 48)
 
 	End Function
