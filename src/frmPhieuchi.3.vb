@@ -159,6 +159,7 @@ Partial Public Class frmPhieuchi
                                 .MoveNext()
                             Loop
                         End With
+                        rsin.Close()
                     End If
 
                 Else
@@ -190,6 +191,7 @@ Partial Public Class frmPhieuchi
                                     .MoveNext()
                                 Loop
                             End With
+                            rsin.Close()
                         End If
 
                     End If
@@ -203,8 +205,10 @@ Partial Public Class frmPhieuchi
                 Else
                     QueryShipper()
                 End If
+            ElseIf mStatus = "Add" Or mStatus = "Edit" Then
+                Exit Sub
             End If
-            ' These resets run even when CheckData fails or the mode is neither Add nor Edit. The
+            ' These resets run even when the mode is neither Add nor Edit. The
             ' form then returns to Normal without saving.
             fraUpdate.Visible = False
             ReFormat()
@@ -216,6 +220,7 @@ Partial Public Class frmPhieuchi
             Exit Sub
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+            CloseRecordset(rsM)
         End Try
     End Sub
 #End Region
@@ -400,6 +405,7 @@ L0:
         Exit Sub
 L0:
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        CloseRecordset(rsShipperList)
     End Sub
 
 End Class
