@@ -75,6 +75,7 @@ ErrorCancel:
         Me.Cursor = Cursors.WaitCursor
         oConnect.Open()
         oAdapter.Fill(ds, "ShipperList")
+        oConnect.Close()
         oTable = ds.Tables(0)
         dgdTaxInvoice.DataSource = ds.Tables("ShipperList")
         If dgdTaxInvoice.Enabled = False Then dgdTaxInvoice.Enabled = True
@@ -98,6 +99,8 @@ ErrorCancel:
         ToolStripStatusLabel5.Text = "USD"
         Exit Sub
 ErrorCancel:
+        Me.Cursor = Cursors.Default
+        oConnect.Close()
         DisplayMessage(True, Err.Description, , vbExclamation)
     End Sub
 
@@ -172,7 +175,7 @@ ErrorCancel:
                     DeleteRow(dgdTaxInvoice.SelectedRows(i).Index)
                 Next
             End If
-            QueryShipper("", 1, 0)
+            QueryShipper(" " & mFilter)
         End If
     End Sub
 
@@ -322,6 +325,7 @@ ErrorCancel:
             End If
             Exit Sub
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message))
         End Try
 
