@@ -105,6 +105,8 @@ Partial Public Class frmPhieuchi
         billID = ""
         BillobID = ""
         txtmblcarrier.Text = ""
+        oRef.Text = ""
+        txtvesselVoy.Text = ""
         Dim i As Integer = 0
         cboKhachhang.Items.Clear()
         If cbobillnumber.Text.Trim = "" Then
