@@ -416,7 +416,7 @@ Partial Public Class frmPhieuchi
         End If
 
 
-        txtnoidungthu.Text = id
+        If Not String.IsNullOrEmpty(id) Then txtnoidungthu.Text = id
         ' The Double total is converted to text implicitly using the current culture, with no
         ' digit grouping. For example, 2,760,000 plus 500,000 appears as 3260000.
         txtsotien.Text = a
