@@ -36,6 +36,7 @@ Err:
             ' Resets the running amount before reloading, because ticked rows add to it and
             ' unticked rows subtract from it.
             txtsotien.Text = "0"
+            giatruocthue = 0
             Dim index As Integer = 0
 
             ' FindValueID is called on cboCustomer, so the name chosen in cboKhachhang is copied
@@ -210,13 +211,13 @@ Err:
         ' Compares with the text "True" because the grid is filled with ToString of the payCheck
         ' field, and a ticked checkbox cell also converts to "True".
         If dgdCus.Item("PayCheckCredit", index).Value = "True" Then
+            Dim rs1 As New ADODB.Recordset
             Try
                 hbl = dgdCus.Item("hbl", index).Value
                 customer = dgdCus.Item("CustomerIDcredit", index).Value
                 item = dgdCus.Item("itemscredit", index).Value
                 quantity = dgdCus.Item("quantitycredit", index).Value
                 Dim sSQL As String
-                Dim rs1 As New ADODB.Recordset
                 ' The row's id is looked up in all three freight tables and each matching row is
                 ' written, because the grid does not record which table the charge came from.
                 ' Every tick or untick is written to the database at once; there is no separate
@@ -255,6 +256,7 @@ Err:
                 rs1.Close()
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+                CloseRecordset(rs1)
             End Try
 
             Try
@@ -270,13 +272,13 @@ Err:
 
             End Try
         Else
+            Dim rs1 As New ADODB.Recordset
             Try
                 hbl = dgdCus.Item("hbl", index).Value
                 customer = dgdCus.Item("CustomerIDcredit", index).Value
                 item = dgdCus.Item("itemscredit", index).Value
                 quantity = dgdCus.Item("quantitycredit", index).Value
                 Dim sSQL As String
-                Dim rs1 As New ADODB.Recordset
                 sSQL = " select * from inboundfreight where inboundfreightid='" & SqlText(dgdCus.Item("blib_id", index).Value) & "'"
                 rs1.Open(sSQL, strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
                 If Not rs1.EOF Then
@@ -307,6 +309,7 @@ Err:
                 rs1.Close()
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+                CloseRecordset(rs1)
             End Try
             Try
                 giatruocthue = giatruocthue - CDbl(dgdCus.Item("Pricetruocthuecredit", index).Value)
@@ -377,10 +380,10 @@ Err:
                             thang = "12"
                     End Select
                     Try
-                        ' The sequence restarts at 1 when the current month differs from the month
-                        ' of the latest voucher, otherwise it continues. For example, after
+                        ' The sequence restarts at 1 when the current month or year differs from
+                        ' those of the latest voucher, otherwise it continues. For example, after
                         ' "PC-7-dd03yy" a voucher in month 03 gets 8 and one in month 04 gets 1.
-                        If thang <> thang3 Then
+                        If thang <> thang3 Or CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2) <> Mid(infor(2), 5, 2) Then
                             ID = 1
                         Else
                             ID = CInt(SOTT) + 1
