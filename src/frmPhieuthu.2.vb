@@ -37,11 +37,11 @@ Partial Public Class frmPhieuthu
         End If
         CheckData = bCheckData
         Exit Function
-' Returns bCheckData as it stood when the error happened; an error in the duplicate lookup leaves
-' it True.
+' Returns False when an error happens, including an error in the duplicate lookup, so the
+' record is not saved.
 ErrHandler:
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
-        CheckData = bCheckData
+        CheckData = False
         Exit Function
     End Function
 
