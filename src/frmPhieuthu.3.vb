@@ -12,8 +12,8 @@ Partial Public Class frmPhieuthu
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        Dim obs As New ADODB.Recordset
         Try
-            Dim obs As New ADODB.Recordset
             Dim tam As Integer = 0
             Dim dem As Integer
             Dim strID As String
@@ -58,7 +58,11 @@ Partial Public Class frmPhieuthu
             End Try
 
 
-            If CheckData() = True And (mStatus = "Add" Or mStatus = "Edit") Then
+            If CheckData() = False Then
+                Exit Sub
+            End If
+
+            If (mStatus = "Add" Or mStatus = "Edit") Then
 
                 strsql = "SELECT * "
                 strsql = strsql + "FROM phieuthu "
@@ -119,6 +123,7 @@ Partial Public Class frmPhieuthu
             reText(mStatus)
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(obs)
         End Try
     End Sub
 
@@ -411,6 +416,7 @@ ErrorHandler:
 
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(Me.rsShipperList)
 
     End Sub
 
@@ -467,6 +473,7 @@ ErrorHandler:
 
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(Me.rsShipperList)
 
     End Sub
 
@@ -513,6 +520,7 @@ ErrorHandler:
         cnShipperList.Open()
 
         dtagShipperList.Fill(dstShipperList, "ShipperList")
+        cnShipperList.Close()
 
         oTable = dstShipperList.Tables(0)
 
@@ -546,6 +554,7 @@ ErrorHandler:
 
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        cnShipperList.Close()
 
     End Sub
     Public Sub QueryShipper_tax(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -566,6 +575,7 @@ ErrorHandler:
         cnShipperList.Open()
 
         dtagShipperList.Fill(dstShipperList, "ShipperList")
+        cnShipperList.Close()
 
         oTable = dstShipperList.Tables(0)
 
@@ -584,6 +594,7 @@ ErrorHandler:
 
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        cnShipperList.Close()
 
     End Sub
 
