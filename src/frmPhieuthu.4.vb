@@ -46,7 +46,7 @@ Error_Handling:
         If tmpIndextCol < 0 Then Exit Sub
         ' Only a click in the Approve column of the current row approves. The reload keeps mFilter
         ' and passes the same row index.
-        If dgdTaxInvoice.Columns(tmpIndextCol).Name = "Approve" And dgdTaxInvoice.CurrentCellAddress.Y = tmpIndexRow Then
+        If dgdTaxInvoice.Columns(tmpIndextCol).Name = "Approve" And tmpRowIndex = tmpIndexRow Then
             ApproveShipper()
             QueryShipper(mFilter, 1, tmpIndexRow)
         End If
@@ -173,6 +173,7 @@ Error_Handling:
             cboCurrency.Text = ""
             txttienchu.Text = ""
             cbobillnumber.Text = ""
+            txtTigia.Text = "1"
             txtSophieuthu.Text = ""
             QueryBank()
         Else
