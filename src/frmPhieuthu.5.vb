@@ -14,7 +14,7 @@ Partial Public Class frmPhieuthu
             cboCustomer.Text = cboKhachhang.Text
             Dim ds As New DataSet
 
-            Dim M_Text As String
+            Dim M_Text As String = txtnoidungthu.Text
             Dim A As String
             ' Running total in VND. It is a Double, so a fractional rate can leave decimals in the
             ' displayed amount.
