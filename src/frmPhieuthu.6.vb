@@ -231,6 +231,7 @@ ErrHandler:
             ' Any failure while loading empties the grid, so no partly filled list is left on
             ' screen.
             Dgdcus.Rows.Clear()
+            Call DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -310,14 +311,16 @@ ErrHandler:
                 ' A database error is reported here, but the totals below are still adjusted. The
                 ' screen can then show a row as counted while its stored flag did not change.
                 Call DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+                CloseRecordset(rs)
             End Try
             Try
 
-                giatruocthue = giatruocthue + CDbl(Dgdcus.Item("Pricetruocthuedebit", index).Value)
                 ' Adds this row's Price to the total. For example, "1500000" plus 500000 gives
                 ' "2000000", and the amount in words is then rewritten by txtsotien_TextChanged.
                 ' An empty or non-numeric price is ignored silently.
                 Me.txtsotien.Text = CDbl(Me.txtsotien.Text) + CDbl(Dgdcus.Item("Pricedebit", index).Value)
+                Dgdcus.Rows(index).Tag = True
+                giatruocthue = giatruocthue + CDbl(Dgdcus.Item("Pricetruocthuedebit", index).Value)
             Catch ex As Exception
 
             End Try
@@ -357,12 +360,16 @@ ErrHandler:
                 rs.Close()
             Catch ex As Exception
                 Call DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+                CloseRecordset(rs)
             End Try
             Try
-                giatruocthue = giatruocthue - CDbl(Dgdcus.Item("Pricetruocthuedebit", index).Value)
-                ' Reverses the addition made when the row was ticked. The total is always kept as
-                ' the sum of rows toggled since the last load.
-                Me.txtsotien.Text = CDbl(Me.txtsotien.Text) - CDbl(Dgdcus.Item("Pricedebit", index).Value)
+                If Dgdcus.Rows(index).Tag IsNot Nothing Then
+                    ' Reverses the addition made when the row was ticked since the last load. Rows
+                    ' that loaded already ticked were never added, so nothing is taken off for them.
+                    Me.txtsotien.Text = CDbl(Me.txtsotien.Text) - CDbl(Dgdcus.Item("Pricedebit", index).Value)
+                    Dgdcus.Rows(index).Tag = Nothing
+                    giatruocthue = giatruocthue - CDbl(Dgdcus.Item("Pricetruocthuedebit", index).Value)
+                End If
             Catch ex As Exception
 
             End Try
@@ -456,6 +463,9 @@ ErrHandler:
                 Catch ex As Exception
 
                 End Try
+            Else
+                J = 1
+                thangg = CDate(Getdate).Month.ToString("00")
             End If
 
             ' Builds "PT-<J>-<dd><MM><yy>". The day is padded to two digits, and Remove(0, 2)
