@@ -69,6 +69,9 @@ Partial Public Class frmPhieuthu
                     End Try
                 Catch ex As Exception
                 End Try
+            Else
+                Stt = 1
+                thangNay = CDate(uniqueidentifier.Getdate()).Month.ToString("00")
             End If
             ' The day is padded to two digits and the year is cut to two. On 5 March 2024 with Stt
             ' 8 this gives "VCGBC-8-050324".
