@@ -86,8 +86,10 @@ L0:
         ' pointing at it.
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Cursor = Cursors.Default
+        conn.Close()
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -117,8 +119,10 @@ L0:
         adapter.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Cursor = Cursors.Default
+        conn.Close()
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
@@ -160,8 +164,10 @@ L0:
         adapter.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Cursor = Cursors.Default
+        conn.Close()
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
@@ -187,8 +193,10 @@ L0:
         adapter.Fill(objBillOfLadingList, "remarks")
         oTableremarks = objBillOfLadingList.Tables(0)
         Cursor = Cursors.Default
+        conn.Close()
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -251,7 +259,7 @@ L0:
             ' inclusive as dates, and ngayps is converted to datetime on the server, so the rows
             ' sort by date rather than as text.
             Dim strSQL As String = "select * from courierdocument " _
-            & "where checkprint='1' and KHACHHANGID='" & Replace(gCourierCusID, "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date & "' order by convert(datetime,ngayps) "
+            & "where checkprint='1' and KHACHHANGID='" & Replace(gCourierCusID, "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngayps) "
 
 
             Dim FilePath As String, ReportName As String
@@ -514,7 +522,12 @@ L0:
             Catch ex As Exception
 
             End Try
+            Dim oldReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
             CrystalReportViewer1.ReportSource = rptInvoice
+            If oldReport IsNot Nothing AndAlso oldReport IsNot rptInvoice Then
+                oldReport.Close()
+                oldReport.Dispose()
+            End If
 
             ' Global margins are applied only when the caller has set flag to 1. Other values keep
             ' the template margins.
@@ -1314,7 +1327,7 @@ L0:
         ' closes the form.
         totalUSDVND1.text = "Sub Total:   VND " & FormatNumber(tongphi, 2) & "  VND " & FormatNumber(tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString), 2)
 
-        Dim tien As Double = CDbl(tongphi) + tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("eta").ToString) + tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+        Dim tien As Double = CDbl(tongphi) + tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("sailingdate").ToString) + tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
         Dim tongcong As Object = d.ReportDefinition.ReportObjects("tongcong")
         tongcong.text = FormatNumber(tien, 0).ToString
 
