@@ -79,8 +79,10 @@ L0:
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
+        objConn.Close()
         Exit Sub
 L0:
+        objConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -133,9 +135,11 @@ L0:
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
         Me.Cursor = Cursors.Default
+        objConn.Close()
 
         Exit Sub
 L0:
+        objConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -185,9 +189,11 @@ L0:
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
+        objConn.Close()
 
         Exit Sub
 L0:
+        objConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -220,9 +226,11 @@ L0:
         ' Create data table:
         oTableremarks = dSet.Tables(0)
         Me.Cursor = Cursors.Default
+        objConn.Close()
 
         Exit Sub
 L0:
+        objConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Sub QueryCountContainer()
@@ -244,8 +252,8 @@ L0:
             strSQL = "select Top 1 Container_No "
             strSQL = strSQL & " From ((CargoIb Inner Join BillOfLadingIb On CargoIB.BLIB_ID=BillOfLadingIB.BLIB_ID) "
             strSQL = strSQL & " INNER Join Container On Container.CTN_ID=CargoIb.CTN_ID)"
-            ' Quotes in the bill number are doubled so it can sit inside the SQL string literal.
-            strSQL = strSQL & " Where Vessel='" & Vessel & "' And VoyAge='" & VoyAge & "' And CargoIB.Continued=1 And BLIB_NO <>'" & Replace(gBillNoInBound, "'", "''") & "'"
+            ' Quotes in the vessel, voyage and bill number are doubled so each can sit inside its SQL string literal.
+            strSQL = strSQL & " Where Vessel='" & Replace(Vessel, "'", "''") & "' And VoyAge='" & Replace(VoyAge, "'", "''") & "' And CargoIB.Continued=1 And BLIB_NO <>'" & Replace(gBillNoInBound, "'", "''") & "'"
             strSQL = strSQL & " And Container_No In "
             'Container_NO cung dang chuyen o bill khac
             strSQL = strSQL & "(Select Container_No From ((CargoIb Inner Join BillOfLadingIb On CargoIB.BLIB_ID=BillOfLadingIB.BLIB_ID) "
@@ -361,6 +369,8 @@ L0:
             OceanVessel.Text = oTableBillOfLading.Rows(0)("OCeanVessel").ToString
             VoyNo = oReport.ReportDefinition.ReportObjects("VoyNo")
             VoyNo.Text = oTableBillOfLading.Rows(0)("VoyAge").ToString
+            Vessel = OceanVessel.Text
+            VoyAge = VoyNo.Text
             'print PLACE OF RECEIPT info
             strPOR = oReport.ReportDefinition.ReportObjects("POR")
             strPOR.Text = oTableBillOfLading.Rows(0)("POR").ToString
@@ -475,6 +485,8 @@ L0:
                     GrossValue = GrossValue + IIf(oTableCargoInfo.Rows(i)("GrossWeight").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("GrossWeight"), 0)
                     MeasValue = MeasValue + IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
                     strContainer = strContainer & oTableCargoInfo.Rows(i)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(i)("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(i)("Seal").ToString
+                    GrossUnitName = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    MeansUnitName = oTableCargoInfo.Rows(i)("measUnit").ToString
                     strContainer = strContainer & "                                                                                                   "
                 Next
                 FieldGrooseValue = oReport.ReportDefinition.ReportObjects("Gross")
@@ -895,7 +907,12 @@ L0:
 
         End If
 
+        Dim oOldReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = oReport
+        If Not IsNothing(oOldReport) Then
+            oOldReport.Close()
+            oOldReport.Dispose()
+        End If
         If flag = 1 Then
             Dim pm = oReport.PrintOptions.PageMargins
             'Set new page margins for the report.
@@ -903,6 +920,8 @@ L0:
             pm.bottomMargin = gBottomM
             pm.leftMargin = gLeftM
             pm.rightMargin = gRightM
+            'Apply new page margins to the report.
+            oReport.PrintOptions.ApplyPageMargins(pm)
         End If
         If frmMain.mnuReportOrientationPortrait.Checked Then
             oReport.PrintOptions.PaperOrientation = PaperOrientation.Portrait
