@@ -90,9 +90,11 @@ L0:
         End If
         da.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        con.Close()
         Cursor = Cursors.Default
         Exit Sub
 L0:
+        If con IsNot Nothing Then con.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -144,10 +146,12 @@ L0:
         End If
         da.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
+        con.Close()
 
         Cursor = Cursors.Default
         Exit Sub
 L0:
+        If con IsNot Nothing Then con.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -202,9 +206,11 @@ L0:
 
         da.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
+        con.Close()
         Cursor = Cursors.Default
         Exit Sub
 L0:
+        If con IsNot Nothing Then con.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -239,10 +245,12 @@ L0:
         ' table. The Clear above only empties the previous one.
         da.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
+        con.Close()
 
         Cursor = Cursors.Default
         Exit Sub
 L0:
+        If con IsNot Nothing Then con.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -514,6 +522,8 @@ L0:
             Else
                 ' Reached only with 20 rows or fewer, so this loop covers every row.
                 For i As Integer = 0 To nLine
+                    UnitGross = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    MeasUnit = oTableCargoInfo.Rows(i)("measUnit").ToString
                     sokg += IIf(oTableCargoInfo.Rows(i)("GrossWeight").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("GrossWeight"), 0)
                     soKhoi += IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
                     strCont &= oTableCargoInfo.Rows(i)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(i)("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(i)("Seal").ToString
@@ -1120,6 +1130,10 @@ L0:
             End If
 
 
+            If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
+                CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
+                CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
+            End If
             CrystalReportViewer1.ReportSource = RpDoc1
             'Apply PageMargins          
             If flag = 1 Then
@@ -1130,6 +1144,7 @@ L0:
                     .leftMargin = gLeftM
                     .rightMargin = gRightM
                 End With
+                RpDoc1.PrintOptions.ApplyPageMargins(Margins)
             End If
             If My.Forms.frmMain.mnuReportOrientationPortrait.Checked = True Then
                 RpDoc1.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
