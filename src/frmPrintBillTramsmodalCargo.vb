@@ -82,10 +82,12 @@ ErrorHandler:
         oda.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
+        Conn.Close()
         Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        Conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -140,10 +142,12 @@ ErrorHandler:
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
+        Conn.Close()
         Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        Conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -193,10 +197,12 @@ ErrorHandler:
         oda.Fill(dsCargoInfo, "BillOfLadingList")
 
         oTableCargoInfo = dsCargoInfo.Tables(0)
+        Conn.Close()
         Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        Conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -227,10 +233,12 @@ ErrorHandler:
         oda.Fill(oDs, "remarks")
 
         oTableremarks = oDs.Tables(0)
+        Conn.Close()
         Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        Conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Sub QueryCountContainer()
@@ -391,6 +399,8 @@ ErrorHandler:
                 s = ""
                 ' A True result puts "Part Of Containers" and its trailing spaces before the
                 ' description.
+                Vessel = oTableBillOfLading.Rows(0).Item("OCeanVessel").ToString
+                VoyAge = oTableBillOfLading.Rows(0).Item("VoyAge").ToString
                 If CheckLCLCargo() Then
                     s = " Part Of Containers                                                      "
                 End If
@@ -1049,6 +1059,7 @@ ErrorHandler:
             End If
 
             'Load file report vào crystal viewer 
+            ReleaseViewerReport()
             CrystalReportViewer1.ReportSource = oRpt
 
             Dim nocopy As Object
@@ -1058,6 +1069,8 @@ ErrorHandler:
                 nocopy.bottomMargin = gBottomM
                 nocopy.leftMargin = gLeftM
                 nocopy.rightMargin = gRightM
+
+                oRpt.PrintOptions.ApplyPageMargins(CType(nocopy, PageMargins))
             End If
 
             If frmMain.mnuReportOrientationPortrait.Checked Then
@@ -1083,6 +1096,17 @@ ErrorHandler:
         End If
         PrintRpt()
 
+    End Sub
+
+    Private Sub ReleaseViewerReport()
+        If TypeOf CrystalReportViewer1.ReportSource Is ReportDocument Then
+            CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
+            CType(CrystalReportViewer1.ReportSource, ReportDocument).Dispose()
+        End If
+    End Sub
+
+    Private Sub frmPrintBillTramsmodalCargo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ReleaseViewerReport()
     End Sub
 
     Private Sub cmdprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
