@@ -79,8 +79,10 @@ L0:
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Cursor = Cursors.Default
+        cnDB.Dispose()
         Exit Sub
 L0:
+        If Not IsNothing(cnDB) Then cnDB.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -136,8 +138,10 @@ L0:
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
         Cursor = Cursors.Default
+        cnDB.Dispose()
         Exit Sub
 L0:
+        If Not IsNothing(cnDB) Then cnDB.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -193,8 +197,10 @@ L0:
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Cursor = Cursors.Default
+        cnDB.Dispose()
         Exit Sub
 L0:
+        If Not IsNothing(cnDB) Then cnDB.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -228,8 +234,10 @@ L0:
         oTableremarks = dsIBRemark.Tables(0)
 
         Cursor = Cursors.Default
+        cnDB.Dispose()
         Exit Sub
 L0:
+        If Not IsNothing(cnDB) Then cnDB.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -415,6 +423,8 @@ L0:
 
             sArr1 = Split(s1, Chr(13))
             QueryCountContainer()
+            Vessel = oTableBillOfLading.Rows(0)("OCeanVessel").ToString()
+            VoyAge = oTableBillOfLading.Rows(0)("VoyAge").ToString()
             s1 = ""
             ' Prefixes the description when CheckLCLCargo finds this bill's containers shared with
             ' other bills, padded so the real description starts after it.
@@ -504,6 +514,8 @@ L0:
                     MEASSUBTOTAL = MEASSUBTOTAL + IIf(oTableCargoInfo.Rows(i)("Meas").ToString().Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
 
                     chuoi = chuoi & oTableCargoInfo.Rows(i)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(i)("CTN_SIZE_TYPE").ToString + " /" + oTableCargoInfo.Rows(i)("Seal").ToString
+                    Strunit = oTableCargoInfo.Rows(i)("GrossUnit").ToString()
+                    check_t = oTableCargoInfo.Rows(i)("measUnit").ToString()
                     chuoi = chuoi & "                                                                                                   "
 
                 Next
@@ -1134,6 +1146,10 @@ L0:
             End If
 
 
+            If TypeOf CrystalReportViewer1.ReportSource Is ReportDocument Then
+                CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
+                CType(CrystalReportViewer1.ReportSource, ReportDocument).Dispose()
+            End If
             CrystalReportViewer1.ReportSource = crpt
             If flag = 1 Then
                 Dim margins = crpt.PrintOptions.PageMargins
@@ -1141,6 +1157,7 @@ L0:
                 margins.bottomMargin = gBottomM
                 margins.leftMargin = gLeftM
                 margins.rightMargin = gRightM
+                crpt.PrintOptions.ApplyPageMargins(margins)
             End If
 
             If frmMain.mnuReportOrientationPortrait.Checked Then
