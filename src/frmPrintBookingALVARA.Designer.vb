@@ -436,7 +436,7 @@ Partial Class frmPrintBookingALVARA
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.DefaultExt = " Image (.jpg)|*.jpg"
+        Me.OpenFileDialog1.DefaultExt = "jpg"
         Me.OpenFileDialog1.FileName = "*.jpg"
         '
         'frmPrintBookingALVARA
