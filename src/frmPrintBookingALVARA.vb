@@ -12,6 +12,7 @@ Friend Class frmPrintBookingALVARA
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim objExcel As Excel.Application = Nothing
+        Dim oExcel As Microsoft.Office.Interop.Excel.ApplicationClass = Nothing
         Try
 
             If gPrintBookingID = "" Then Exit Sub
@@ -130,7 +131,7 @@ Friend Class frmPrintBookingALVARA
                 '============================================================================================================================================
                 ' Converting the current workbook into a .PDF file
                 Dim strFileToConvert As String = sNewFileName
-                Dim oExcel As New Microsoft.Office.Interop.Excel.ApplicationClass
+                oExcel = New Microsoft.Office.Interop.Excel.ApplicationClass
                 'Hide the screen update otherwise you will see the workbook popping
                 oExcel.GetType.InvokeMember("ScreenUpdating", System.Reflection.BindingFlags.SetProperty, Nothing, oExcel, New Object() {False})
 
@@ -154,6 +155,7 @@ Friend Class frmPrintBookingALVARA
                 oBooks.ExportAsFixedFormat(oFormat, strFileToConvert.Replace("xlsx", "") & "pdf", oQuality, bIncludeDocProp, bOpenAfterPublish, lFromPage, lToPage, bIgnorePrintAreas)
                 oBooks.Close(False)
                 oExcel.Quit()
+                oExcel = Nothing
                 Me.Height = 600
                 Me.Width = 900
                 txtSFileName.Text = strFileToConvert.Replace("xlsx", "") & "pdf"
@@ -168,6 +170,7 @@ Friend Class frmPrintBookingALVARA
             MsgBox("Không xuất được file excel" & Chr(13) & " Tắt chương trình Excel nếu đang mở và chạy lại chừơng trình ")
             MsgBox(Err.Description)
         Finally
+            If oExcel IsNot Nothing Then oExcel.Quit()
             If objExcel IsNot Nothing Then objExcel.Quit()
         End Try
     End Sub
@@ -184,8 +187,8 @@ Friend Class frmPrintBookingALVARA
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             Dim sSQL As String
 
             sSQL = "SELECT * "
@@ -218,6 +221,8 @@ Friend Class frmPrintBookingALVARA
             rs.Close()
 
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", 48)
+            CloseRecordset(rs)
         End Try
     End Sub
 
@@ -246,7 +251,7 @@ Friend Class frmPrintBookingALVARA
 
                 End If
             Catch ex As Exception
-
+                DisplayMessage(True, ex.Message, "", 48)
             End Try
 
         Catch ex As Exception
@@ -254,7 +259,7 @@ Friend Class frmPrintBookingALVARA
     End Sub
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Try
-            If True Then
+            If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 txtSFileName.Text = OpenFileDialog1.FileName
             End If
             If txtSFileName.Text = "" Then
@@ -300,7 +305,7 @@ Friend Class frmPrintBookingALVARA
                 If body <> "" Then
                     SendMailBookingALVARA(senders, body, "", "", txtSubject.Text, noidung, txtSFileName.Text)
 
-                    Threading.Thread.Sleep(CInt(txtGiay.Text))
+                    If IsNumeric(txtGiay.Text) Then Threading.Thread.Sleep(CInt(txtGiay.Text))
                 End If
 
             End If
