@@ -74,11 +74,13 @@ ErrorHandler:
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
 
         MyDataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        connection.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        connection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -113,6 +115,7 @@ ErrorHandler:
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
 
         MyDataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        connection.Close()
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
@@ -120,6 +123,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        connection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -168,6 +172,7 @@ ErrorHandler:
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
 
         MyDataAdapter.Fill(dsCargoInfo, "BillOfLadingList")
+        connection.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
@@ -175,6 +180,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        connection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -202,6 +208,7 @@ ErrorHandler:
         ' before the reference is replaced.
         If Not IsNothing(oTableremarks) Then oTableremarks.Clear()
         MyDataAdapter.Fill(objdata, "remarks")
+        connection.Close()
 
         oTableremarks = objdata.Tables(0)
 
@@ -209,6 +216,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        connection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -273,7 +281,7 @@ ErrorHandler:
 
             ' BETWEEN includes both bounds. Rows are ordered by the converted ngayps, so report
             ' row 1 is the earliest shipment in the range.
-            SQL = "select * from courierdocument where KHACHHANGVATID='" & Replace(gCourierCusID, "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox5.Text).Date & "' and '" & CDate(frmCourierDocumnet.TextBox4.Text).Date & "' order by convert(datetime,ngayps) "
+            SQL = "select * from courierdocument where KHACHHANGVATID='" & Replace(gCourierCusID, "'", "''") & "' AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox5.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & CDate(frmCourierDocumnet.TextBox4.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngayps) "
             objdata = ReadDataSet(SQL)
             Dim strReport As String
 
@@ -1259,9 +1267,9 @@ ErrorHandler:
         Dim tongcong As Object
         Dim tamso As Double
 
-        ' The USD part is converted at the rate for eta and the other-currency part at the rate
-        ' for sailingdate. The result is shown rounded to whole VND.
-        tamso = (tong1 + tong2 * tigia("USD", OUT.Tables(0).Rows(0).Item("eta").ToString) + tong * tigia(monny5, OUT.Tables(0).Rows(0).Item("sailingdate").ToString))
+        ' The USD part and the other-currency part are converted at the rate for sailingdate.
+        ' The result is shown rounded to whole VND.
+        tamso = (tong1 + tong2 * tigia("USD", OUT.Tables(0).Rows(0).Item("sailingdate").ToString) + tong * tigia(monny5, OUT.Tables(0).Rows(0).Item("sailingdate").ToString))
 
         tongcong = rpt.ReportDefinition.ReportObjects.Item("tongcong")
 
