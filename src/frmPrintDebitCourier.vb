@@ -65,6 +65,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -103,6 +104,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -150,6 +152,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -181,6 +184,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -481,7 +485,12 @@ PROC_ERR:
 
             End With
 
+            Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
             CrystalReportViewer1.ReportSource = r
+            If oldRpt IsNot Nothing AndAlso oldRpt IsNot r Then
+                oldRpt.Close()
+                oldRpt.Dispose()
+            End If
             ' Stored margins apply only when flag is 1. Otherwise the template's own margins stay.
             If flag = 1 Then
                 With r.PrintOptions.PageMargins
