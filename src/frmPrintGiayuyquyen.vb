@@ -27,6 +27,7 @@ Public Class frmPrintGiayuyquyen
         strReportFileName = Application.StartupPath & "\" & strRpt & ".rpt"
         If Not File.Exists(strReportFileName) Then
             DisplayMessage(True, "Không có file Report:" & vbCrLf & strReportFileName, "", 48)
+            rptDoc.Dispose()
             Exit Sub
         End If
         rptDoc.Load(strReportFileName)
@@ -118,6 +119,7 @@ Public Class frmPrintGiayuyquyen
             oTemp.bottomMargin = gBottomM
             oTemp.leftMargin = gLeftM
             oTemp.rightMargin = gRightM
+            rptDoc.PrintOptions.ApplyPageMargins(CType(oTemp, PageMargins))
         End If
 
         If frmMain.mnuReportOrientationPortrait.Checked Then
@@ -133,6 +135,11 @@ Public Class frmPrintGiayuyquyen
 ' Any runtime error, including a report object name missing from the template, closes the form
 ' before the message is shown.
 ErrProc:
+        CrystalReportViewer1.ReportSource = Nothing
+        If Not rptDoc Is Nothing Then
+            rptDoc.Close()
+            rptDoc.Dispose()
+        End If
         Me.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
@@ -142,6 +149,15 @@ ErrProc:
     ''' </summary>
     Private Sub frmRptArrival_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PrintRpt()
+    End Sub
+
+    Private Sub frmPrintGiayuyquyen_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If rpt IsNot Nothing Then
+            rpt.Close()
+            rpt.Dispose()
+        End If
     End Sub
 
 End Class
