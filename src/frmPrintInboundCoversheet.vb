@@ -83,10 +83,12 @@ Err:
         ' Fill adds rows to the existing BillOfLadingList table in this reused dataset. Clearing
         ' it first keeps a refresh from doubling the rows.
         odadSum.Fill(dsCustomerInfo, "BillOfLadingList")
+        ocnnDong.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(ocnnDong) Then ocnnDong.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryBillOfLading( _
@@ -144,10 +146,12 @@ Err:
         ' The same clear-then-fill order applies here. Tables(0) is the table Fill just loaded,
         ' because this dataset only ever receives BillOfLadingList.
         odadSum.Fill(dsBillOfLading, "BillOfLadingList")
+        ocnnDong.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(ocnnDong) Then ocnnDong.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryCargo( _
@@ -197,10 +201,12 @@ Err:
             oTableCargoInfo.Clear()
         End If
         odadSum.Fill(dsCargoInfo, "BillOfLadingList")
+        ocnnDong.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(ocnnDong) Then ocnnDong.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Sub QueryRemark( _
@@ -231,10 +237,12 @@ Err:
         ' This dataset is new on every call, so the earlier Clear only empties the previous table
         ' and does not affect this fill.
         odadSum.Fill(odsSum, "remarks")
+        ocnnDong.Close()
         oTableremarks = odsSum.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(ocnnDong) Then ocnnDong.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -492,6 +500,8 @@ Err:
                     doubGrossWeight = doubGrossWeight + IIf(oTableCargoInfo.Rows(inti)("GrossWeight").ToString.Trim.Length > 0, oTableCargoInfo.Rows(inti)("GrossWeight"), 0)
                     doubMeas = doubMeas + IIf(oTableCargoInfo.Rows(inti)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(inti)("Meas"), 0)
                     strCont = strCont & oTableCargoInfo.Rows(inti)("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(inti)("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(inti)("Seal").ToString
+                    strGrossWeight = oTableCargoInfo.Rows(inti)("GrossUnit").ToString
+                    strMeasUnit = oTableCargoInfo.Rows(inti)("measUnit").ToString
                     ' The 99 spaces pad each container entry in place of a line break.
                     strCont = strCont & Space(99)
                 Next
@@ -858,6 +868,7 @@ Err:
                 PageMargins.bottomMargin = gBottomM
                 PageMargins.leftMargin = gLeftM
                 PageMargins.rightMargin = gRightM
+                ReportDocument1.PrintOptions.ApplyPageMargins(PageMargins)
             End If
 
             If frmMain.mnuReportOrientationPortrait.Checked Then
