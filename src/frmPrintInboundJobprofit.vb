@@ -71,6 +71,7 @@ L0:
             oTableCustomerInfo.Clear()
         End If
         DataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        Connect.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -127,6 +128,7 @@ L0:
             oTableBillOfLading.Clear()
         End If
         DataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        Connect.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -180,6 +182,7 @@ L0:
             oTableCargoInfo.Clear()
         End If
         DataAdapter.Fill(dsCargoInfo, "BillOfLadingList")
+        Connect.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Return
@@ -209,6 +212,7 @@ L0:
             oTableremarks.Clear()
         End If
         DataAdapter.Fill(ds, "remarks")
+        Connect.Close()
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
         Return
@@ -457,22 +461,19 @@ L0:
                 sokhoi = 0
 
                 ' The totals run over every cargo row. A cell that CDbl cannot parse, including an
-                ' empty one, sets that running total back to 0, and later rows add from there.
+                ' empty one, adds nothing to that running total, and later rows add from there.
                 For i = 0 To oTableCargoInfo.Rows.Count - 1
                     Try
                         sokien = sokien + CDbl(oTableCargoInfo.Rows(i)("sokien").ToString)
                     Catch ex As Exception
-                        sokien = 0
                     End Try
                     Try
                         sokg = sokg + CDbl(oTableCargoInfo.Rows(i)("sokg").ToString)
                     Catch ex As Exception
-                        sokg = 0
                     End Try
                     Try
                         sokhoi = sokhoi + CDbl(oTableCargoInfo.Rows(i)("sokhoi").ToString)
                     Catch ex As Exception
-                        sokhoi = 0
                     End Try
                     Try
                         ' Entries read "number / type; ". A missing ContainerNo or Containertype
@@ -508,11 +509,11 @@ L0:
             If oTableremarks.Rows.Count > 0 Then
                 Dim txtArival As TextObject
                 txtArival = rpt.ReportDefinition.ReportObjects.Item("Arrival")
-                txtPOD.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
+                txtPOL.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
 
                 Dim txtngaynhanlenh As TextObject
                 txtngaynhanlenh = rpt.ReportDefinition.ReportObjects.Item("txtngaynhanlenh")
-                txtPOL.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
+                txtPOD.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
 
                 Dim txtbooking As TextObject
                 txtbooking = rpt.ReportDefinition.ReportObjects.Item("Payment")
@@ -600,7 +601,12 @@ L0:
             Dim txtyear As TextObject
             txtyear = rpt.ReportDefinition.ReportObjects.Item("Year")
             txtyear.Text = oDate.Year
+            Dim oldRpt As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
             Me.CrystalReportViewer1.ReportSource = rpt
+            If oldRpt IsNot Nothing AndAlso oldRpt IsNot rpt Then
+                oldRpt.Close()
+                oldRpt.Dispose()
+            End If
             ' When flag = 1, the global margins replace the ones stored in the .rpt file. Any
             ' other value keeps the file's margins.
             If flag = 1 Then
@@ -1390,7 +1396,7 @@ L0:
         totalUSDVND1.Text = "Sub Total:   VND " & FormatNumber(tongthanhtienVND, 2) & "  VND " & FormatNumber(thanhtienUSD * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(thanhtienkhac * tigia(loaitiennhap, ds.Tables(0).Rows(0)("sailingdate").ToString), 2)
 
         Dim tongcong As Double
-        tongcong = tongthanhtienVND + (thanhtienUSD * tigia("USD", ds.Tables(0).Rows(0)("eta").ToString) + thanhtienkhac * tigia(loaitiennhap, ds.Tables(0).Rows(0)("sailingdate").ToString))
+        tongcong = tongthanhtienVND + (thanhtienUSD * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString) + thanhtienkhac * tigia(loaitiennhap, ds.Tables(0).Rows(0)("sailingdate").ToString))
         Dim txttongcong As TextObject
         txttongcong = rpt.ReportDefinition.ReportObjects.Item("tongcong")
         ' The grand total is rounded to whole units for display. The words below are built from
@@ -1513,9 +1519,9 @@ L0:
     ''' "I". It uses strconn through ADODB, not strconnDG.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rs As New ADODB.Recordset
         Try
 
-            Dim rs As New ADODB.Recordset
             Dim query As String
             query = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
 
@@ -1534,7 +1540,7 @@ L0:
                 .Fields("chiho").Value = chiho
                 .Fields("total").Value = total
                 .Fields("iol").Value = "I"
-                ' Failures are caught and dropped without a message; only a successful Update
+                ' Failures are caught and reported with a message; only a successful Update
                 ' shows "Complete.!(SOA)".
                 .Update()
             End With
@@ -1543,8 +1549,8 @@ L0:
             rs.Close()
             DisplayMessage(True, "Complete.!(SOA)", "", 48)
         Catch ex As Exception
-
-
+            MsgBox(msgErr(Me, Err.Description))
+            CloseRecordset(rs)
         End Try
     End Sub
 End Class
