@@ -38,6 +38,7 @@ Public Class frmPrintLogisticsJobprofit
     ''' These hold the values Button1_Click writes to soa; PrintRpt sets them.
     ''' </summary>
     Private sochungtu, ngay, customerid, amountdebit, amountcredit, chiho, total As String
+    Private lastReport As ReportDocument
     Private Function MakeQueryCustomerInfo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
 
         On Error GoTo L0
@@ -89,6 +90,7 @@ L0:
         ' Clearing the previous table first is what stops a refresh from doubling the rows.
         da.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        cn.Close()
         Me.Cursor = Cursors.Default
 
         Exit Sub
@@ -146,6 +148,7 @@ L0:
         ' not stack rows.
         da.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
+        cn.Close()
         Me.Cursor = Cursors.Default
 
         Exit Sub
@@ -202,6 +205,7 @@ L0:
         ' Cleared before Fill for the same reason; dsCargoInfo keeps its table between calls.
         da.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
+        cn.Close()
         Me.Cursor = Cursors.Default
 
         Exit Sub
@@ -235,6 +239,7 @@ L0:
         ' refilled.
         da.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
+        cn.Close()
         Me.Cursor = Cursors.Default
 
         Exit Sub
@@ -389,7 +394,7 @@ L0:
 
                 txthbl = myReport.ReportDefinition.ReportObjects("txthbl")
                 txthbl.Text = oTableBillOfLading.Rows(0)("mblmawb").ToString
-                If oTableBillOfLading.Rows(0)("mblmawb").ToString.Trim <> "" Then txthbl.Text = oTableBillOfLading.Rows(0)("mblmawb").ToString
+                If oTableBillOfLading.Rows(0)("hblhawb").ToString.Trim <> "" Then txthbl.Text = oTableBillOfLading.Rows(0)("hblhawb").ToString
                 ' Unchecking HBL hides the txthbl object but keeps its text set.
                 If chkHBL.Checked = False Then
                     myReport.ReportDefinition.ReportObjects("txthbl").ObjectFormat.EnableSuppress = True
@@ -471,21 +476,22 @@ L0:
 
                 sokien = 0 : sokg = 0 : sokhoi = 0 : tongkien = 0 : tongkg = 0 : tongkhoi = 0
 
-                ' Totals sum every cargo row. If a value is blank, non-numeric or has no such
-                ' column, that running total resets to 0, but later rows still add to it.
+                ' Totals sum every cargo row. A blank or non-numeric value is skipped; if the
+                ' column is missing, that running total resets to 0.
                 For i As Integer = 0 To oTableCargoInfo.Rows.Count - 1
+                    Dim so As Double
                     Try
-                        tongkien = tongkien + oTableCargoInfo.Rows(i)("sokien").ToString
+                        If Double.TryParse(oTableCargoInfo.Rows(i)("sokien").ToString, so) Then tongkien = tongkien + so
                     Catch ex As Exception
                         tongkien = 0
                     End Try
                     Try
-                        tongkg = tongkg + oTableCargoInfo.Rows(i)("sokg").ToString
+                        If Double.TryParse(oTableCargoInfo.Rows(i)("sokg").ToString, so) Then tongkg = tongkg + so
                     Catch ex As Exception
                         tongkg = 0
                     End Try
                     Try
-                        tongkhoi = tongkhoi + oTableCargoInfo.Rows(i)("sokhoi").ToString
+                        If Double.TryParse(oTableCargoInfo.Rows(i)("sokhoi").ToString, so) Then tongkhoi = tongkhoi + so
                     Catch ex As Exception
                         tongkhoi = 0
                     End Try
@@ -516,13 +522,13 @@ L0:
             If oTableremarks.Rows.Count > 0 Then
 
                 Arrival = myReport.ReportDefinition.ReportObjects("Arrival")
-                ' POD gains the sailingdate labelled ETD, and POL gains the ETA. A blank date
+                ' POL gains the sailingdate labelled ETD, and POD gains the ETA. A blank date
                 ' makes CDate raise, and the outer Catch closes the form.
-                POD.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
+                POL.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
 
 
                 txtngaynhanlenh = myReport.ReportDefinition.ReportObjects("txtngaynhanlenh")
-                POL.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
+                POD.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
 
                 Payment = myReport.ReportDefinition.ReportObjects("Payment")
                 Payment.Text = oTableremarks.Rows(0)("CY_CFS_ITEM").ToString
@@ -610,6 +616,11 @@ L0:
             Year.Text = printdate.Year
 
             CrystalReportViewer1.ReportSource = myReport
+            If Not lastReport Is Nothing Then
+                lastReport.Close()
+                lastReport.Dispose()
+            End If
+            lastReport = myReport
             ' Global margins apply only when flag = 1; otherwise the margins saved in the report
             ' file are kept.
             If flag = 1 Then
@@ -1397,11 +1408,10 @@ L0:
         totalUSDVND1.Text = "Sub Total:   VND " & FormatNumber(tongdong, 2) & "  VND " & FormatNumber(tongusd * tigia("USD", dscost.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(tyle * tigia(currencytyle, dscost.Tables(0).Rows(0)("sailingdate").ToString), 2)
 
         Dim tongcong As Double
-        ' The grand total converts USD at the rate for the outbound eta, while the Sub Total line
-        ' above converts USD at sailingdate. When the two dates have different rates, the VND
-        ' parts shown there will not add up to this figure. Example: 100 USD at 23,000 plus
-        ' 500,000 VND gives 2,800,000.
-        tongcong = tongdong + tongusd * tigia("USD", dscost.Tables(0).Rows(0)("eta").ToString) + tyle * tigia(currencytyle, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+        ' The grand total converts USD at the sailingdate rate, the same as the Sub Total line
+        ' above, so the VND parts shown there add up to this figure. Example: 100 USD at 23,000
+        ' plus 500,000 VND gives 2,800,000.
+        tongcong = tongdong + tongusd * tigia("USD", dscost.Tables(0).Rows(0)("sailingdate").ToString) + tyle * tigia(currencytyle, dscost.Tables(0).Rows(0)("sailingdate").ToString)
         Dim ltongcong As Object
         ltongcong = myReport.ReportDefinition.ReportObjects("tongcong")
 
@@ -1499,15 +1509,22 @@ L0:
         PrintRpt()
     End Sub
 
+    Private Sub frmPrintLogisticsJobprofit_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If Not lastReport Is Nothing Then
+            lastReport.Close()
+            lastReport.Dispose()
+            lastReport = Nothing
+        End If
+    End Sub
+
     ''' <summary>
     ''' Upserts one soa row keyed on sochungtu and customerid. A new row gets a new soaid; an
-    ''' existing one is overwritten. Any error is swallowed, and the completion message appears only
-    ''' on success.
+    ''' existing one is overwritten. Any error is reported and the recordset closed, and the
+    ''' completion message appears only on success.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rsCreate As ADODB.Recordset = Nothing
         Try
-
-            Dim rsCreate As ADODB.Recordset
             Dim strquery As String
             rsCreate = New ADODB.Recordset
 
@@ -1535,7 +1552,8 @@ L0:
             rsCreate.Close()
             DisplayMessage(True, "Complete.!(SOA)", "", 48)
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, Err.Description, ""))
+            CloseRecordset(rsCreate)
         End Try
 
     End Sub
