@@ -180,6 +180,7 @@ Public Class frmPrintNhatky
 ErrHandler:
         Me.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsnhatky)
     End Sub
     ''' <summary>
     ''' gPrintCongvanID must be set before this form loads.
