@@ -90,9 +90,11 @@ ErrorHandler:
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         dadBranchs.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        cnDatabase.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnDatabase) Then cnDatabase.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     '----------QueryBillOfLading
@@ -139,9 +141,11 @@ ErrorHandler:
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
         dadBranchs.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
+        cnDatabase.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnDatabase) Then cnDatabase.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -187,9 +191,11 @@ ErrorHandler:
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         dadBranchs.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
+        cnDatabase.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnDatabase) Then cnDatabase.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -216,9 +222,11 @@ ErrorHandler:
         ' Clear only empties the table being discarded.
         dadBranchs.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
+        cnDatabase.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnDatabase) Then cnDatabase.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -497,24 +505,21 @@ ErrorHandler:
                 Dim thanhtienkhoi As Double = 0
                 Dim tmpDescription As CrystalDecisions.CrystalReports.Engine.TextObject
                 ' Each total converts the cell text to Double. A blank cell (DBNull prints as "")
-                ' or a non-numeric one throws, and the Catch sets that running total to 0,
-                ' dropping the rows already added. A missing ContainerNo or Containertype column
+                ' or a non-numeric one throws, and the Catch leaves that cell out of the running
+                ' total, keeping the rows already added. A missing ContainerNo or Containertype column
                 ' only leaves that row out of the container list.
                 For i = 0 To oTableCargoInfo.Rows.Count - 1
                     Try
                         thanhtien += oTableCargoInfo.Rows(i)("sokien").ToString
                     Catch
-                        thanhtien = 0
                     End Try
                     Try
                         thanhtienkg += oTableCargoInfo.Rows(i)("sokg").ToString
                     Catch
-                        thanhtienkg = 0
                     End Try
                     Try
                         thanhtienkhoi += oTableCargoInfo.Rows(i)("sokhoi").ToString
                     Catch
-                        thanhtienkhoi = 0
                     End Try
                     Try
                         strContainer = strContainer & oTableCargoInfo.Rows(i)("ContainerNo").ToString & " / " & oTableCargoInfo.Rows(i)("Containertype").ToString & "; "
@@ -538,10 +543,10 @@ ErrorHandler:
             If oTableremarks.Rows.Count > 0 Then
                 Dim txtETD As CrystalDecisions.CrystalReports.Engine.TextObject
                 txtETD = RptBOL.ReportDefinition.ReportObjects("Arrival")
-                tmpPOD.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
+                tmpPOL.Text &= " - ETD : " & CDate(oTableremarks.Rows(0)("sailingdate").ToString)
                 Dim txtETA As CrystalDecisions.CrystalReports.Engine.TextObject
                 txtETA = RptBOL.ReportDefinition.ReportObjects("txtngaynhanlenh")
-                tmpPOL.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
+                tmpPOD.Text &= " - ETA : " & CDate(oTableremarks.Rows(0)("ETA").ToString)
                 Dim txtPayment As CrystalDecisions.CrystalReports.Engine.TextObject
                 txtPayment = RptBOL.ReportDefinition.ReportObjects("Payment")
                 txtPayment.Text = oTableremarks.Rows(0)("CY_CFS_ITEM").ToString
@@ -632,6 +637,7 @@ ErrorHandler:
                 margins.bottomMargin = gBottomM
                 margins.leftMargin = gLeftM
                 margins.rightMargin = gRightM
+                RptBOL.PrintOptions.ApplyPageMargins(margins)
             End If
             ' Orientation follows the portrait item on the main form's menu at the moment of the
             ' build.
@@ -1302,6 +1308,7 @@ ErrorHandler:
             margins.bottomMargin = gBottomM
             margins.leftMargin = gLeftM
             margins.rightMargin = gRightM
+            RptBOL.PrintOptions.ApplyPageMargins(margins)
         End If
         If frmMain.mnuReportOrientationPortrait.Checked Then
             RptBOL.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -1374,8 +1381,8 @@ ErrorHandler:
     Dim total As String
     ''' <summary>
     ''' This saves one SOA entry keyed by sochungtu and customerid. A matching row is overwritten;
-    ''' otherwise a new row with a fresh soaid is added. The empty Catch means a failed save shows
-    ''' no message. Button1 is hidden in the designer.
+    ''' otherwise a new row with a fresh soaid is added. A failed save shows the error message.
+    ''' Button1 is hidden in the designer.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
@@ -1407,7 +1414,7 @@ ErrorHandler:
 
             DisplayMessage(True, "Complete.!(SOA)", "", MsgBoxStyle.Exclamation)
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, Err.Description, ""))
         End Try
 
     End Sub
