@@ -8,9 +8,9 @@ Public Class frmPrintPhieuchi
     ''' If no matching row exists, the viewer stays empty and no message is shown.
     ''' </summary>
     Private Sub frmPrintVAT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Try
             Dim txtAddress, txtdiachikhachhang1, txtdonvi As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim ds, ds1 As New DataSet
             ' Quotes are doubled so the id stays inside the SQL string literal. Only rows with
             ' continued=1 count, and if several match, the lowest sophieuchi is used.
@@ -41,7 +41,7 @@ Public Class frmPrintPhieuchi
                     txttenkhachhang.Text = ds1.Tables(0).Rows(0).Item("englishname").ToString()
 
                     txtAddress = rpt.ReportDefinition.ReportObjects("txtdiachikhachhang")
-                    txtAddress.Text = ds1.Tables(0).Rows(0).Item("sotaikhoan").ToString()
+                    txtAddress.Text = ds1.Tables(0).Rows(0).Item("address").ToString()
 
                     Dim txtmasothue As CrystalDecisions.CrystalReports.Engine.TextObject
                     txtmasothue = rpt.ReportDefinition.ReportObjects("txtmasothue")
@@ -52,7 +52,7 @@ Public Class frmPrintPhieuchi
                     txttenkhachhang1.Text = ds1.Tables(0).Rows(0).Item("englishname").ToString()
 
                     txtdiachikhachhang1 = rpt.ReportDefinition.ReportObjects("txtdiachikhachhang1")
-                    txtdiachikhachhang1.Text = ds1.Tables(0).Rows(0).Item("sotaikhoan").ToString()
+                    txtdiachikhachhang1.Text = ds1.Tables(0).Rows(0).Item("address").ToString()
 
                 End If
 
@@ -210,6 +210,8 @@ Public Class frmPrintPhieuchi
             ' Database, conversion and report object lookup errors all end here as one message.
             ' ReportSource is only set at the end, so a half-filled report is never shown.
             DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
+            rpt.Close()
+            rpt.Dispose()
         End Try
     End Sub
 
