@@ -198,6 +198,15 @@ Public Class frmPrintPhieuthu
     End Sub
 
 
+    Private Sub frmPrintPhieuthu_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim crReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        If crReport IsNot Nothing Then
+            CrystalReportViewer1.ReportSource = Nothing
+            crReport.Close()
+            crReport.Dispose()
+        End If
+    End Sub
+
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
