@@ -89,6 +89,7 @@ Err_Handler:
         ' oTableCustomerInfo is always the first table of dsCustomerInfo, filled under the name
         ' "BillOfLadingList".
         dataBillOfLadingList.Fill(dsCustomerInfo, "BillOfLadingList")
+        linkDG.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Cursor = Cursors.Default
@@ -96,6 +97,8 @@ Err_Handler:
         Exit Sub
 
 Err_Handler:
+        If Not IsNothing(linkDG) Then linkDG.Close()
+        Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
