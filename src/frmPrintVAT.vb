@@ -1454,7 +1454,7 @@ Partial Public Class frmPrintVAT
             ' Only the first matching option row is used. With no match, sSTK stays empty and the
             ' txtstk box prints blank.
             If Not Rs2.EOF Then
-                sSTK = rs_Searchs.Fields("optionvalue").Value
+                sSTK = rs_Searchs.Fields("optionvalue").Value.ToString
             End If
 
             rs_Searchs = Nothing
