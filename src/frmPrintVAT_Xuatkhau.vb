@@ -137,7 +137,7 @@ Partial Public Class frmPrintVAT_Xuatkhau
                 Month.Text = CDate(dl.Tables(0).Rows(0)("dateinvoice").ToString.Replace("12:00:00 AM", "")).Month
 
                 Year = rptDocument.ReportDefinition.ReportObjects.Item("txtnam")
-                Year.Text = (CDate(dl.Tables(0).Rows(0)("dateinvoice").ToString.Replace("12:00:00 AM", ""))).Year.ToString.Replace("20", "")
+                Year.Text = (CDate(dl.Tables(0).Rows(0)("dateinvoice").ToString.Replace("12:00:00 AM", ""))).Year.ToString.Substring(2)
 
                 VAT = rptDocument.ReportDefinition.ReportObjects.Item("txtsohoadon")
                 VAT.Text = dl.Tables(0).Rows(0)("invoiceno").ToString
@@ -216,9 +216,8 @@ Partial Public Class frmPrintVAT_Xuatkhau
                 tongvat = 0
 
                 ' Only counts of one to nine are laid out. Each count has its own branch that
-                ' fills slots 1 to n in STT order. With ten or more rows no slot is filled and tt
-                ' stays 0, so after the warning the totals, VAT and amount in words below are all
-                ' printed from 0.
+                ' fills slots 1 to n in STT order. With ten or more rows no slot is filled, and
+                ' after the warning the report is not shown.
                 If dl.Tables(0).Rows.Count > 0 Then
                     If dl.Tables(0).Rows.Count = 1 Then
                         txtstt1 = rptDocument.ReportDefinition.ReportObjects.Item("txtstt1")
@@ -1237,9 +1236,10 @@ Partial Public Class frmPrintVAT_Xuatkhau
                         txtten10 = rptDocument.ReportDefinition.ReportObjects.Item("txtten10")
                         txtten10.text = dl.Tables(0).Rows(0).Item("chungtu").ToString
                     Else
-                        ' Reached for ten or more detail rows; the code continues after the
-                        ' message and still shows the report.
+                        ' Reached for ten or more detail rows; after the message the report
+                        ' is not shown.
                         DisplayMessage(True, "Xin kiểm tra lại chi tiết hóa đơn.!", "", 48)
+                        Exit Sub
                     End If
                 End If
 
