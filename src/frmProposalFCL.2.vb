@@ -135,6 +135,7 @@ ErrHandler:
         ' Count skips rows whose Charge_CODE is null.
         rs.Open("select Count(Charge_CODE) as CountNo from Charge", strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, 1)
         CodeCharge = rs.Fields("CountNo").Value
+        rs.Close()
 
     End Function
 
@@ -167,7 +168,7 @@ ErrHandler:
         Dim index As Integer = dgdCharge.CurrentRow.Index
 
         ' Toggling is refused when the row is not editable or the right is missing.
-        If (Not (dgdCharge.Item("Editable", index).Value) Or Not UserRight("frmProposalDTDAir", "Delete")) Then
+        If (Not (dgdCharge.Item("Editable", index).Value) Or Not UserRight("frmProposalFCL", "Delete")) Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", vbExclamation)
             QueryCharge("", 1, index)
         Else
@@ -184,6 +185,7 @@ ErrHandler:
         QueryCharge("", 1, 0)
         Exit Sub
 ErrHandler:
+        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -206,7 +208,7 @@ ErrHandler:
                 Exit Sub
             End If
         End If
-        If Not UserRight("frmProposalDTDAir", "Delete") Then
+        If Not UserRight("frmProposalFCL", "Delete") Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", vbExclamation)
             Exit Sub
         End If
@@ -224,6 +226,7 @@ ErrHandler:
         End If
         Exit Sub
 ErrHandler:
+        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
