@@ -90,6 +90,7 @@ ErrHandler:
         da = New SqlClient.SqlDataAdapter(cmd)
         Me.Cursor = Cursors.WaitCursor
         dataSetExplain = ReadDataSet(strSql)
+        conn.Close()
 
         dgdCharge.DataSource = dataSetExplain.Tables(0)
         ' The grid is disabled during editing and is re-enabled once the reload has bound.
@@ -111,6 +112,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        conn.Close()
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
         On Error GoTo ErrHandler
@@ -258,6 +260,8 @@ ErrHandler:
         Me.txtdo40.Text = dgdCharge.Item("do40", index).Value.ToString
         Me.txtCustomsfee20.Text = dgdCharge.Item("customsfee20", index).Value.ToString
         Me.txtcustomsfee40.Text = dgdCharge.Item("customsfee40", index).Value.ToString
+        Me.txt3thc20.Text = dgdCharge.Item("_3thc20", index).Value.ToString
+        Me.txt3thc40.Text = dgdCharge.Item("_3thc40", index).Value.ToString
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
@@ -389,11 +393,13 @@ ErrHandler:
             Call ReFormat()
             Call SetMenu(True)
             mStatus = "Normal"
+            reText(mStatus)
             blnUpdated = True
         End If
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(oRec)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
