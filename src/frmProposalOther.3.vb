@@ -150,6 +150,7 @@ ER:
         ' COUNT(Charge_CODE) skips NULL codes, so rows without a code are not counted.
         rs_Renamed.Open("select Count(Charge_CODE) as CountNo from Charge", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         CodeCharge = rs_Renamed.Fields("CountNo").Value
+        rs_Renamed.Close()
     End Function
 
     Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
@@ -206,12 +207,12 @@ er_Renamed:
 
             rsChargeList.Update("Approve", blnTemp)
             rsChargeList.Close()
+            QueryCharge()
         End If
-
-        QueryCharge()
 
         Exit Sub
 er_Renamed:
+        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -264,6 +265,7 @@ er_Renamed:
         End If
         Exit Sub
 er_Renamed:
+        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -371,6 +373,7 @@ er_Renamed:
         Me.Cursor = Cursors.WaitCursor
 
         dsChargeList = ReadDataSet(strSQL)
+        cnCharge.Close()
 
         dgdCharge.DataSource = dsChargeList.Tables(0)
 
@@ -382,7 +385,7 @@ er_Renamed:
 
         ' A location of 0 (the default) leaves the selection as the binding left it. Making cell 2
         ' current scrolls the chosen row into view.
-        If location > 0 And location <= dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
+        If location > 0 And location < dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
             dgdCharge.Rows(location).Selected = True
             dgdCharge.CurrentCell = (dgdCharge.Rows(location).Cells(2))
         End If
@@ -393,6 +396,7 @@ er_Renamed:
         Exit Sub
 
 er_Renamed:
+        If Not cnCharge Is Nothing Then cnCharge.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
