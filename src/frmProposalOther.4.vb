@@ -144,15 +144,14 @@ ErrorHandler:
         rs = New ADODB.Recordset
         Dim rr As DataSet
         rr = New DataSet
-        ' Duplicate proposal numbers are refused only when adding. An edit can change the number
-        ' to one already in use.
-        If mStatus = "Add" Then
+        ' Duplicate proposal numbers are refused when adding or editing. The row being saved
+        ' is not counted against itself.
+        If (mStatus = "Add") Or (mStatus = "Edit") Then
             Dim strSql As String
             ' The number is trimmed and single quotes are doubled before it goes into the SQL
             ' text. Only rows with continued=1 count as duplicates.
             strSql = "select * from Express_Proposal_other where proposalno='" & txtproposalno.Text.Trim.Replace("'", "''") & "' and continued=1 "
-            rr = ReadDataSet(strSql)
-            If rr.Tables(0).Rows.Count > 0 Then
+            If ReadParams(strSql & "and id<>@p0", m_id).Rows.Count > 0 Then
                 General.DisplayMessage(True, "Proposal No. đã có trong hệ thống.!", "", 48)
                 Exit Sub
             End If
@@ -295,6 +294,7 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        Module_CSCL.CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
