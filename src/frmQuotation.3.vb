@@ -129,6 +129,7 @@ ErrHandler:
 		' COUNT(Port_Code) skips rows whose Port_Code is null.
 		rs.Open("select Count(Port_Code) as CountNo from Port", strConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
 		CodePort = rs.Fields("CountNo").Value
+		rs.Close()
 		
 	End Function
 	
@@ -174,6 +175,7 @@ ErrHandler:
             ' Only the quotation row is deleted here, not its outboundfreight charge lines.
             cmdTmp.CommandText = "delete from quotation where quotationid= '" & Replace(dgdPort.Item("quotationid", index).Value.ToString, "'", "''") & "' "
 			cmdTmp.Execute(, , ADODB.CommandTypeEnum.adCmdText)
+			cmdTmp.ActiveConnection.Close()
 		End If
 		Exit Sub
 ErrHandler: 
@@ -247,8 +249,8 @@ ErrHandler:
 			sSQL = sSQL & "unitprice, pricetruocthue,pricenotaxvnd, taxprice, pricethue, price, note, quantity, paycheck, os, ngay, ngayhoadon, tigia,vitri "
             sSQL = sSQL & " From outboundfreight left join customer on outboundfreight.customerid=customer.customer_id  left join charge on outboundfreight.itemid=charge.charge_id "
 
-            ' Only Debit charge lines of the current quotation are read. Any error is swallowed,
-            ' so the grid keeps whatever it showed before.
+            ' Only Debit charge lines of the current quotation are read. On error the grid is
+            ' cleared and the error is shown.
             sSQL = sSQL & "Where  quotationid='" & Replace(mQuotationId, "'", "''") & "' "
             sSQL = sSQL & " and debitcredit='Debit'"
             ' oTblEquip is shared with queryrateCredit. After an edit it holds the credit table,
@@ -258,6 +260,8 @@ ErrHandler:
             Me.Cursor = System.Windows.Forms.Cursors.Default
             InsertAutoNumberToGrid(dgddebitGrid)
         Catch ex As Exception
+            dgddebitGrid.DataSource = Nothing
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
     Public Sub queryrateCredit()
@@ -275,6 +279,8 @@ ErrHandler:
             Me.Cursor = System.Windows.Forms.Cursors.Default
             InsertAutoNumberToGrid(dgdCreditGrid)
         Catch ex As Exception
+            dgdCreditGrid.DataSource = Nothing
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
     ''' <summary>
