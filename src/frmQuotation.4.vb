@@ -23,6 +23,7 @@ Partial Public Class frmQuotation
         Me.Cursor = Cursors.WaitCursor
         SqlConnectPort.Open()
         daPort.Fill(dsPort, "PortList")
+        SqlConnectPort.Close()
         oTable = dsPort.Tables(0)
         dgdPort.DataSource = dsPort.Tables("PortList")
 
@@ -39,6 +40,7 @@ Partial Public Class frmQuotation
         Exit Sub
 
 ErrorHandler:
+        If SqlConnectPort IsNot Nothing Then SqlConnectPort.Close()
         MsgBox(MsgErr(Me, Err.Description, ""))
     End Sub
 
@@ -106,7 +108,7 @@ ErrorHandler:
                     DeleteRow(dgdPort.SelectedRows(i).Index)
                 Next i
             End If
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
         End If
     End Sub
 
@@ -270,12 +272,13 @@ ErrorHandler:
             txtpricetaxcredit.Text = dgdCreditGrid("pricethue_credit", index).Value.ToString()
             txtpricecredit.Text = dgdCreditGrid("price_credit", index).Value.ToString()
             txtremarkscredit.Text = dgdCreditGrid("note_credit", index).Value.ToString()
-            chkoscredit.Checked = dgdCreditGrid("Os_credit", index).Value.ToString()
-            chkpaycredit.Checked = dgdCreditGrid("paycheck_credit", index).Value.ToString()
+            chkoscredit.Checked = dgdCreditGrid("Os_credit", index).Value.ToString() <> "" AndAlso dgdCreditGrid("Os_credit", index).Value.ToString()
+            chkpaycredit.Checked = dgdCreditGrid("paycheck_credit", index).Value.ToString() <> "" AndAlso dgdCreditGrid("paycheck_credit", index).Value.ToString()
             txtinvoicecredit.Text = dgdCreditGrid("ngay_credit", index).Value.ToString()
             txtinvoicenocredit.Text = dgdCreditGrid("ngayhoadon_credit", index).Value.ToString()
 
         Catch ex As Exception
+            MsgBox(MsgErr(Me, ex.Message, ""))
         End Try
     End Sub
     Private Sub RefreshDatadebitgrid(ByVal index As Integer)
@@ -293,12 +296,13 @@ ErrorHandler:
             txtpricetaxdebit.Text = dgddebitGrid("pricethue_debit", index).Value.ToString()
             txtpricedebit.Text = dgddebitGrid("price_debit", index).Value.ToString()
             txtremarksdebit.Text = dgddebitGrid("note_debit", index).Value.ToString()
-            chkosdebit.Checked = dgddebitGrid("Os_debit", index).Value.ToString()
-            chkpaydebit.Checked = dgddebitGrid("paycheck_debit", index).Value.ToString()
+            chkosdebit.Checked = dgddebitGrid("Os_debit", index).Value.ToString() <> "" AndAlso dgddebitGrid("Os_debit", index).Value.ToString()
+            chkpaydebit.Checked = dgddebitGrid("paycheck_debit", index).Value.ToString() <> "" AndAlso dgddebitGrid("paycheck_debit", index).Value.ToString()
             txtinvoicedebit.Text = dgddebitGrid("ngay_debit", index).Value.ToString()
             txtinvoicenodebit.Text = dgddebitGrid("ngayhoadon_debit", index).Value.ToString()
 
         Catch ex As Exception
+            MsgBox(MsgErr(Me, ex.Message, ""))
         End Try
     End Sub
     Private Sub frmListPort_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
@@ -418,6 +422,7 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
+        Module_CSCL.CloseRecordset(rsCurrency)
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
     End Sub
 
@@ -431,7 +436,7 @@ ErrorHandler:
         If dgdPort.Columns(nCol).Name = "Approve" And _
             dgdPort.CurrentCellAddress.Y = n Then
             Approveservice()
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
         End If
         Exit Sub
 ErrorHandler:
@@ -484,7 +489,7 @@ ErrorHandler:
             index = Me.dgddebitGrid.CurrentRow.Index
 
             If index >= 0 Then
-                If mStatusRate = "Normal" Then
+                If mStatusRate = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") = True Then
                     QueryCombo()
                     Me.TabControl1.Visible = True
                     mRateId = dgddebitGrid("outboundfreightid_debit", index).Value.ToString()
