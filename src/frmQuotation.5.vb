@@ -171,6 +171,7 @@ ErrorHandle:
             Dim strSQL As String
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 General.DisplayMessage(True, "Sorry, Close and open again.!", "", MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
             ' Inserts a new Credit line from the debit boxes. The fields match the debit save,
             ' except debitcredit.
@@ -219,16 +220,17 @@ ErrorHandle:
 
     End Sub
     Private Sub cmdok_debit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_debit.Click
+        Dim rsTmp As New ADODB.Recordset
 
         Try
 
 
 
-            Dim rsTmp As New ADODB.Recordset
             Dim strSQL As String
 
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 General.DisplayMessage(True, "Sorry, Close and open again.!", "", MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
             If mStatusRate = "Add" Or mStatusRate = "Edit" Then
                 Try
@@ -292,6 +294,8 @@ ErrorHandle:
             ' Locks the debit boxes and leaves the state as "Normal".
             cmdcancel_debit_Click(sender, e)
         Catch ex As Exception
+            Module_CSCL.CloseRecordset(rsTmp)
+            MsgBox(msgErr(Me, ex.Message, ""))
 
         End Try
 
