@@ -5,9 +5,9 @@ Partial Public Class frmQuotation
 
     Private Sub cmdOK_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim mRow As Integer
+        Dim RsTemp As New ADODB.Recordset
         Try
             Dim MySQL As String
-            Dim RsTemp As New ADODB.Recordset
             Dim sSQL, SQL As String
             mRow = 0
 
@@ -74,6 +74,7 @@ Partial Public Class frmQuotation
         Catch ex As Exception
             ' Save errors are shown to the user. The status is not reset, so the user can retry.
             MsgBox(msgErr(Me, Err.Description, ""))
+            Module_CSCL.CloseRecordset(RsTemp)
         End Try
     End Sub
 
@@ -103,11 +104,9 @@ Partial Public Class frmQuotation
                  " left join charge on outboundfreight.itemid=charge.charge_id" &
                 " where shippingline='" & Replace(temp, "'", "''") & "' AND debitcredit='Debit' and convert(datetime,sailingdate) in ( select max(convert(datetime,sailingdate)) from outbound where shippingline='" & Replace(temp, "'", "''") & "') "
                 ds = ReadDataSet(sSql)
-                ' The grid is only rebound when rows come back. An empty result leaves the
-                ' previous shipping line's charges on screen.
-                If ds.tables(0).rows.count > 0 Then
-                    dgddebitGrid_localcharge.datasource = ds.tables(0)
-                End If
+                ' The grid is rebound whatever comes back. An empty result clears the
+                ' previous shipping line's charges from the screen.
+                dgddebitGrid_localcharge.datasource = ds.tables(0)
             End If
         Catch eX As Exception
         End Try
@@ -144,8 +143,8 @@ Partial Public Class frmQuotation
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             ' Lines can only be attached once a quotation id is set, since every inserted line
             ' stores it.
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
@@ -192,10 +191,12 @@ Partial Public Class frmQuotation
                 Next mrow
             End If
             ' The grids and totals are refreshed after the inserts. If an earlier row fails, the
-            ' rows already inserted stay and no message is shown.
+            ' rows already inserted stay and the error is shown.
             queryrate()
             tong()
         Catch ex As Exception
+            MsgBox(msgErr(Me, Err.Description, ""))
+            Module_CSCL.CloseRecordset(rs)
         End Try
     End Sub
 
