@@ -58,7 +58,7 @@ L0:
                 Next
 
             End If
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
         End If
     End Sub
     Private Sub RefreshData(ByVal index As Integer)
@@ -140,7 +140,7 @@ L0:
                     cmdok_debit.Enabled = True
                     mRateId = CStr(dgddebitGrid("inboundfreightID_debit", index).Value.ToString())
 
-                    ' The state changes before the fields are filled, so a silent failure in the
+                    ' The state changes before the fields are filled, so a failure in the
                     ' fill still leaves the form in Edit.
                     mStatusRate = "Edit"
                     RefreshDatadebitgrid(index)
@@ -213,7 +213,7 @@ L0:
     End Sub
     Private Sub RefreshDataCreditgrid(ByVal index As Integer)
         Try
-            ' Any failing column ends the fill silently through the empty Catch, leaving the
+            ' Any failing column ends the fill through the Catch, which reports it, leaving the
             ' remaining credit fields with stale values.
             cbocuscredit.Text = dgdCreditGrid("company_credit", index).Value.ToString
             cboitemcredit.Text = dgdCreditGrid("item_credit", index).Value.ToString
@@ -228,13 +228,14 @@ L0:
             txtpricetaxcredit.Text = dgdCreditGrid("pricethue_credit", index).Value.ToString
             txtpricecredit.Text = dgdCreditGrid("price_credit", index).Value.ToString
             txtremarkscredit.Text = dgdCreditGrid("note_credit", index).Value.ToString
-            ' CBool on an empty string throws, so a null flag silently stops the fill here and
-            ' every field after it keeps what the previous row left.
-            chkoscredit.Checked = CBool(dgdCreditGrid("Os_credit", index).Value.ToString)
-            chkpaycredit.Checked = CBool(dgdCreditGrid("paycheck_credit", index).Value.ToString)
+            ' CBool on an empty string throws, so a null flag is read as unchecked before
+            ' the conversion.
+            chkoscredit.Checked = System.Convert.ToString(dgdCreditGrid("Os_credit", index).Value) <> "" AndAlso CBool(System.Convert.ToString(dgdCreditGrid("Os_credit", index).Value))
+            chkpaycredit.Checked = System.Convert.ToString(dgdCreditGrid("paycheck_credit", index).Value) <> "" AndAlso CBool(System.Convert.ToString(dgdCreditGrid("paycheck_credit", index).Value))
             txtinvoicecredit.Text = dgdCreditGrid("ngay_credit", index).Value.ToString
             txtinvoicenocredit.Text = dgdCreditGrid("ngayhoadon_credit", index).Value.ToString
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
 
     End Sub
@@ -254,15 +255,15 @@ L0:
             txtpricetaxdebit.Text = dgddebitGrid("pricethue_debit", index).Value.ToString
             txtpricedebit.Text = dgddebitGrid("price_debit", index).Value.ToString
             txtremarksdebit.Text = dgddebitGrid("note_debit", index).Value.ToString
-            ' CBool on an empty string throws, so a null Os or paycheck value ends the fill here
-            ' without a message, and the checkbox and invoice fields after it keep the previous
-            ' row's values.
-            chkosdebit.Checked = CBool(dgddebitGrid("Os_debit", index).Value.ToString)
-            chkpaydebit.Checked = CBool(dgddebitGrid("paycheck_debit", index).Value.ToString)
+            ' CBool on an empty string throws, so a null Os or paycheck value is read as
+            ' unchecked before the conversion.
+            chkosdebit.Checked = System.Convert.ToString(dgddebitGrid("Os_debit", index).Value) <> "" AndAlso CBool(System.Convert.ToString(dgddebitGrid("Os_debit", index).Value))
+            chkpaydebit.Checked = System.Convert.ToString(dgddebitGrid("paycheck_debit", index).Value) <> "" AndAlso CBool(System.Convert.ToString(dgddebitGrid("paycheck_debit", index).Value))
             txtinvoicedebit.Text = dgddebitGrid("ngay_debit", index).Value.ToString
             txtinvoicenodebit.Text = dgddebitGrid("ngayhoadon_debit", index).Value.ToString
 
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
     Private Sub frmListPort_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
@@ -382,6 +383,7 @@ L0:
         Rs.Close()
         Exit Sub
 L0:
+        Module_CSCL.CloseRecordset(Rs)
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Private Sub dgdPort_CellContentClick_1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -404,7 +406,7 @@ L0:
         If dgdPort.Columns(indexcol).Name = "Approve" And dgdPort.CurrentCellAddress.Y = index Then
             Approveservice()
             ' This reloads so the grid shows the flag as it now stands in the database.
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
         End If
         Exit Sub
 L0:
@@ -458,7 +460,7 @@ L0:
         Try
             Dim index As Integer = Me.dgddebitGrid.CurrentRow.Index
             If index >= 0 Then
-                If mStatusRate = "Normal" Then
+                If mStatusRate = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") Then
                     ' The combo lists are reloaded before the row's values are put into them.
                     QueryCombo()
                     TabControl1.Visible = True
