@@ -254,6 +254,8 @@ Err_Renamed:
                 tmpsave = tmpsave & tmp
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", 48)
+                If mStatus = "Add" Then cmdCancel_Click(Me, EventArgs.Empty)
+                Exit Function
             End Try
             strSQL = "select* from Notify Where Notify_ID='{00000000-0000-0000-0000-000000000000}'"
             RsNotify.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -351,6 +353,7 @@ Err_Renamed:
         End If
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 #End Region
