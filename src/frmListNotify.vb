@@ -123,6 +123,7 @@ Err_Renamed:
         ReFormat()
         SetMenu(True)
         mStatus = "Normal"
+        reText(mStatus)
         blnUpdated = True
         Exit Sub
 Err_Renamed:

@@ -142,6 +142,7 @@ ErrHandler:
 
         ' Dat lai bien trang thai
         mStatus = "Normal"
+        reText(mStatus)
 
         blnUpdated = True
         Exit Sub
