@@ -404,6 +404,7 @@ L0:
         End If
         Exit Sub
 ErrorHandler:
+        Me.Cursor = Cursors.Default
         If Not IsNothing(sqlconAse) Then sqlconAse.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub

@@ -478,6 +478,7 @@ Err_Renamed:
         InsertAutoNumberToGrid(dgdNotify)
         Exit Sub
 Err_Renamed:
+        Cursor = Cursors.Default
         If thisConnection IsNot Nothing Then thisConnection.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub

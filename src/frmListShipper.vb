@@ -512,6 +512,7 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
         InsertAutoNumberToGrid(dgdShipper)
         Exit Sub
 ErrHandler:
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
         If Not cn Is Nothing Then cn.Close()
     End Sub
