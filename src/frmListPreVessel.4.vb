@@ -280,6 +280,7 @@ ErrorHandler:
         Exit Function
 
 ErrorHandler:
+        CheckData = False
         MsgBox(msgErr(Me, Err.Description, ""))
         
     End Function
