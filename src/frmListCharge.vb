@@ -591,6 +591,7 @@ ErrorHandler:
         End If
         Exit Sub
 L0:
+        CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
