@@ -1282,7 +1282,7 @@ Partial Public Class frmPrintVAT_Xuatkhau
 
                 With datakhotaikhoan
                     ' With no active STK option row the account stays "", and txtstk prints empty.
-                    If Not .EOF Then sotaikhoan = .Fields("optionvalue").Value
+                    If Not .EOF Then sotaikhoan = .Fields("optionvalue").Value.ToString
                 End With
                 ' The recordset is closed before the report is shown; only the copied string is
                 ' used afterwards.
