@@ -1404,9 +1404,10 @@ Partial Public Class frmPrintVAT
                     rptDocument.ReportDefinition.ReportObjects("picture8").ObjectFormat.EnableSuppress = True
                 Else
                     ' Only a count above nine reaches here, since an empty result never enters
-                    ' this block. No lines are added, so the subtotal, VAT, grand total and words
-                    ' all come out as zero, and the report is still shown after the warning.
+                    ' this block. No lines are added, so after the warning the report is not
+                    ' shown.
                     DisplayMessage(True, "Xin kiểm tra lại chi tiết hóa đơn.!", "", MsgBoxStyle.Exclamation)
+                    Exit Sub
                 End If
             End If
             txtTongcongtien = rptDocument.ReportDefinition.ReportObjects("txtcongtien")
