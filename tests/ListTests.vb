@@ -161,4 +161,22 @@ Public Class ListTests
             Answer(Sub() f.Close())
         End Try
     End Sub
+
+    ''' <summary>OK with no name, on Shipper and Notify, warns and keeps the entry frame open to complete.</summary>
+    <Fact>
+    Public Sub ShipperAndNotifyKeepTheEntryWhenTheNameIsMissing()
+        Dim s = Open(Of frmListShipper)(Main.mnuListShipper)
+        Dim n = Open(Of frmListNotify)(Main.mnuListNotify)
+        Try
+            Answer(Sub() s.NewToolStripMenuItem.PerformClick())
+            Answer(Sub() n.NewToolStripMenuItem.PerformClick())
+            s.TxtName.Text = "" : n.TxtName.Text = ""
+            Assert.Contains("The Name is invalid", Click(s.cmdOK))
+            Assert.Contains("The Name is invalid", Click(n.cmdOK))
+            Assert.True(s.fraUpdate.Visible AndAlso n.fraUpdate.Visible)
+        Finally
+            Answer(Sub() s.Close())
+            Answer(Sub() n.Close())
+        End Try
+    End Sub
 End Class

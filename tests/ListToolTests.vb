@@ -142,6 +142,18 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
+    ''' <summary>The boxes of the vessel list are kept when it closes and come back when it opens again.</summary>
+    <Fact>
+    Public Sub PreVesselListKeepsItsBoxesForTheNextOpening()
+        Dim f = OpenByMenu(Of frmListPreVessel)("mnuListPreVessel")
+        f.txtNATIONALITY.Text = "PANAMA" : f.txtPreVoyage.Text = "12E"
+        Answer(Sub() f.Close())
+        f = OpenByMenu(Of frmListPreVessel)("mnuListPreVessel")
+        Assert.Equal("PANAMA", f.txtNATIONALITY.Text)
+        Assert.Equal("12E", f.txtPreVoyage.Text)
+        f.Close()
+    End Sub
+
     ''' <summary>A row typed into the grid's new line, still the current row, is saved by the first Save; Load then lists the whole table, that row too.</summary>
     <Fact>
     Public Sub ModifyTableSavesARowTypedIntoTheNewLineAndLoadsTheWholeTable()

@@ -288,6 +288,38 @@ Public Class SchemaTests
     End Sub
 
     <Fact>
+    Public Sub ExportInvoiceOf2020PrintsTheYear20()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        ExecParams("UPDATE taxinvoice SET dateinvoice = '12/10/2020' WHERE invoiceno = @p0", "I" & u)
+        Assert.Equal("", Click(f.HóaĐơnXuấtKhẩuToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintVAT_Xuatkhau)().Single()
+        Assert.Equal("20", CType(p.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).ReportDefinition.ReportObjects("txtnam").Text)
+        p.Close()
+        f.Close()
+    End Sub
+
+    ''' <summary>The layouts hold nine lines: an invoice of ten is not shown with zero totals after the warning.</summary>
+    <Fact>
+    Public Sub InvoiceOfTenLinesIsNotShownAfterTheWarning()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        Dim inv = Scalar("SELECT taxinvoiceid FROM taxinvoice WHERE invoiceno = 'I" & u & "'")
+        For j = 3 To 10
+            ExecParams("INSERT INTO taxdetail (taxinvoiceid, stt, items, clucidat, quantity, unitprice, currency, exchangeRate, pricebantruocthue, taxpriceban, priceban, continued) VALUES (@p0, @p1, 'FREIGHT', 'FREIGHT', 1, 1000, 'VND', 1, 1000, 0, 1000, 1)", inv, CStr(j))
+        Next
+        Assert.Contains("Xin kiểm tra lại chi tiết hóa đơn", Click(f.HóaĐơnThườngToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintVAT)().Single()
+        Assert.Null(p.CrystalReportViewer1.ReportSource)
+        p.Close()
+        Assert.Contains("Xin kiểm tra lại chi tiết hóa đơn", Click(f.HóaĐơnXuấtKhẩuToolStripMenuItem))
+        Dim x = Application.OpenForms.OfType(Of frmPrintVAT_Xuatkhau)().Single()
+        Assert.Null(x.CrystalReportViewer1.ReportSource)
+        x.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReceiptOfATaxInvoiceIsForTheSumOfItsLines()
         Dim u = Unique(), bl = Guid.NewGuid
         Dim f = TaxInvoice(u, "10")
