@@ -106,6 +106,8 @@ ErrFind_Renamed:
                     QueryConsignee(" and Consignee_Code='" & txtCode.Text.Trim().Replace("'", "''") & "' ", 1, index)
                 End If
             End If
+        Else
+            Exit Sub
         End If
 
         fraUpdate.Visible = False
@@ -451,6 +453,7 @@ ErrDel_Renamed:
         Call InsertAutoNumberToGrid(dgdConsignee)
         Exit Sub
 ErrQuery_Renamed:
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
         If objConn IsNot Nothing Then objConn.Dispose()
     End Sub
