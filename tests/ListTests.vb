@@ -162,21 +162,25 @@ Public Class ListTests
         End Try
     End Sub
 
-    ''' <summary>OK with no name, on Shipper and Notify, warns and keeps the entry frame open to complete.</summary>
+    ''' <summary>OK with no name, on Shipper, Notify and Consignee, warns and keeps the entry frame open to complete.</summary>
     <Fact>
-    Public Sub ShipperAndNotifyKeepTheEntryWhenTheNameIsMissing()
+    Public Sub ShipperNotifyAndConsigneeKeepTheEntryWhenTheNameIsMissing()
         Dim s = Open(Of frmListShipper)(Main.mnuListShipper)
         Dim n = Open(Of frmListNotify)(Main.mnuListNotify)
+        Dim c = Open(Of frmListConsignee)(Main.mnuListConsignee)
         Try
             Answer(Sub() s.NewToolStripMenuItem.PerformClick())
             Answer(Sub() n.NewToolStripMenuItem.PerformClick())
-            s.TxtName.Text = "" : n.TxtName.Text = ""
+            Answer(Sub() c.NewToolStripMenuItem.PerformClick())
+            s.TxtName.Text = "" : n.TxtName.Text = "" : c.TxtName.Text = ""
             Assert.Contains("The Name is invalid", Click(s.cmdOK))
             Assert.Contains("The Name is invalid", Click(n.cmdOK))
-            Assert.True(s.fraUpdate.Visible AndAlso n.fraUpdate.Visible)
+            Assert.Contains("The Name is invalid", Click(c.cmdOK))
+            Assert.True(s.fraUpdate.Visible AndAlso n.fraUpdate.Visible AndAlso c.fraUpdate.Visible)
         Finally
             Answer(Sub() s.Close())
             Answer(Sub() n.Close())
+            Answer(Sub() c.Close())
         End Try
     End Sub
 End Class
