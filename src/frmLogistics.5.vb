@@ -135,7 +135,7 @@ ErrorHandler:
             txtMBLCarrier.Text = ds.Tables(0).Rows(0).Item("MBLCarrier").ToString
             txtManifest.Text = ds.Tables(0).Rows(0).Item("ManifestDate").ToString
             txtSentHPG.Text = ds.Tables(0).Rows(0).Item("sentHPGDate").ToString
-            chkClose.Checked = ds.Tables(0).Rows(0).Item("closeFile").ToString
+            chkClose.Checked = Not IsDBNull(ds.Tables(0).Rows(0).Item("closeFile")) AndAlso CBool(ds.Tables(0).Rows(0).Item("closeFile"))
             txtMBLMAWB.Text = ds.Tables(0).Rows(0).Item("MBLMAWB").ToString
             txtHBLHAWB.Text = ds.Tables(0).Rows(0).Item("HBLhAWB").ToString
             txtBKNo.Text = ds.Tables(0).Rows(0).Item("bkno").ToString
