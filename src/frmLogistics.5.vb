@@ -291,7 +291,6 @@ ErrorHandler:
                         DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " & ds.Tables(0).Rows(0).Item("userupdate").ToString, "", 48)
                         Exit Sub
                     End If
-                    TabControl1.Enabled = True
                     oRec = New Recordset
                     sSQL = strCarrierSelect
                     sSQL = sSQL & "FROM billonline  "
@@ -309,6 +308,7 @@ ErrorHandler:
                     Finally
                         CloseRecordset(oRec)
                     End Try
+                    TabControl1.Enabled = True
                     ' Edit mode is entered only after the lock row is written, so a failed insert
                     ' leaves the form in Normal mode with the grid still enabled.
                     mStatus = "Edit"

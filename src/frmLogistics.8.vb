@@ -436,7 +436,6 @@ Err_Renamed:
                     DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " + dsItem.Tables(0).Rows(0).Item("userupdate").ToString, "", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
-                TabControl1.Enabled = True
 
                 Dim rsAdd As New ADODB.Recordset
                 Dim strSQLAdd As String
@@ -446,13 +445,17 @@ Err_Renamed:
                 ' Inserting a billonline row for this bill claims it, so other users are refused
                 ' until that row is removed.
                 rsAdd.Open(strSQLAdd, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                Try
                 With rsAdd
                     .AddNew()
                     .Fields("editid").Value = uniqueidentifier.NewId
                     .Fields("id").Value = "{" + mLogisticsID + "}"
                     .Update()
                 End With
-                rsAdd.Close()
+                Finally
+                    CloseRecordset(rsAdd)
+                End Try
+                TabControl1.Enabled = True
 
 
                 ' The form switches to Edit and reloads every child grid for the chosen bill.
