@@ -319,8 +319,8 @@ Err_Renamed:
 
     Private Sub cmdoktheodoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdoktheodoi.Click
         Try
+            Dim rsData As New ADODB.Recordset
             Try
-                Dim rsData As New ADODB.Recordset
                 Dim strSql As String
                 If mStatusTheodoi = "Add" Or mStatusTheodoi = "Edit" Then
                     Try
@@ -361,6 +361,7 @@ Err_Renamed:
                 cmdcanceltheodoi_Click(sender, e)
                 Querytheodoi(0)
             Catch ex As Exception
+                CloseRecordset(rsData)
                 MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
             End Try
 
