@@ -109,6 +109,40 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub LogisticsFreightOnlyCopyLeavesTheTargetBillAlone()
+        Dim u = Unique()
+        ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, vessel, continued, approve, editable) VALUES (@p0, @p1, @p2, @p3, 'YM WISH', 1, 0, 1)", Guid.NewGuid, "R2" & u, "T" & u, "N" & u)
+        Dim f = OpenLogistics(u)
+        Click(f.CopyFromToolStripMenuItem)
+        f.cboCopyHBL.Text = "M" & u : f.cboMBLTo.Text = "N" & u
+        f.chkbill.Checked = False : f.chkfreight.Checked = True
+        Click(f.cmdOKCopy)
+        Assert.Equal("YM WISH", Scalar("SELECT vessel FROM logistics WHERE hblhawb = 'T" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsWithNullFlagsOpensForEditWithItsFields()
+        Dim u = Unique()
+        ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, continued, approve, editable) VALUES (@p0, @p1, @p2, @p3, 1, 0, 1)", Guid.NewGuid, "R" & u, "H" & u, "M" & u)
+        Dim f = Open(Of frmLogistics)(Main.DocumentToolStripMenuItem2)
+        SelectRow(f.dgdHBL, "HBLHAWB", "H" & u)
+        Assert.Equal("", Click(f.EditToolStripMenuItem5))
+        Assert.Equal("M" & u, f.txtMBLMAWB.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsCreditWorkedBackFromTotalAndTaxGivesTheUnitPrice()
+        Dim f = OpenLogistics(Unique())
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage5
+        Click(f.AddToolStripMenuItem2)
+        f.txtquantitycredit.Text = "2" : f.txtexcredit.Text = "25000" : f.txtunitpricecredit.Text = "10"
+        f.txtpricecredit.Text = "1100000" : f.txtpricetaxcredit.Text = "100000"
+        Click(f.cmdnguoccredit)
+        Assert.Equal(20.0, CDbl(f.txtunitpricecredit.Text))
+    End Sub
+
+    <Fact>
     Public Sub CoverSheetPrintsTheChosenLogisticsShipment()
         Dim u = Unique()
         Dim text = PrintModal(Of frmReportBaocaoChiPhiLamHang)(OpenLogistics(u).CoverSheetToolStripMenuItem, "ReportChiPhiLamHang")
