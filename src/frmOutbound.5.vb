@@ -423,7 +423,6 @@ ErrHandle:
                         DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " & dsCarrier.Tables(0).Rows(0).Item("userupdate").ToString)
                         Exit Sub
                     End If
-                    TabControl1.Enabled = True
 
                     rsHAWB = New ADODB.Recordset
 
@@ -448,6 +447,7 @@ ErrHandle:
 
                     rsHAWB.Close()
 
+                    TabControl1.Enabled = True
                     cmdOK.Enabled = False
                     dgdHBL.Enabled = False
 
@@ -460,7 +460,7 @@ ErrHandle:
                 End If
             End If
         Catch ex As Exception
-
+            DisplayMessage(True, ex.Message)
         End Try
     End Sub
 
