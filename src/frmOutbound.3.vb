@@ -299,9 +299,6 @@ Err_Handler:
                         Exit Sub
                     End If
 
-                    TabControl1.Enabled = True
-                    TabControl1.Visible = True
-
                     ' This writes the edit marker for this order before the form switches to Edit.
                     rsTemp = New Recordset
                     SQLStr = strCarrierSelect
@@ -316,6 +313,8 @@ Err_Handler:
                         .Update()
                     End With
                     rsTemp.Close()
+                    TabControl1.Enabled = True
+                    TabControl1.Visible = True
                     ' The status must change before reText so the title reads "Edit". The grid is
                     ' disabled so the selected order cannot change mid-edit.
                     mStatus = "Edit"
