@@ -95,6 +95,8 @@ Partial Public Class frmOutbound
                 ' lands on row 20.
                 Dim row As Integer = 18
                 If DataGridView1.Rows.Count = 0 Then
+                    exceCellBook1.Close(False)
+                    exceCelApp.Quit()
                     Exit Sub
                 End If
                 Dim numberSelected As Integer = DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
@@ -141,12 +143,15 @@ Partial Public Class frmOutbound
                 ' 51 is the Excel workbook (.xlsx) format. The result is saved under a new name,
                 ' so the opened form_cv.xls is not written over by this call.
                 exceCellBook1.SaveAs(appPath, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+                exceCellBook1.Close(False)
+                exceCelApp.Quit()
                 strName = "File name : " & appPath & " saved. Export file .pdf ?"
                 ' A result of 1 is the confirming answer and leads to the PDF export.
                 If ConfirmMessage(True, strName) = 1 Then
                     FILE_NAME = appPath
                     ' A separate Excel instance opens the file just saved for the PDF export.
                     Dim xlApp As Object = New Microsoft.Office.Interop.Excel.Application
+                    Try
                     xlApp.ScreenUpdating = False
                     Dim paperType As Microsoft.Office.Interop.Excel.XlFixedFormatType = Microsoft.Office.Interop.Excel.XlFixedFormatType.xlTypePDF
                     Dim paperQuality As Microsoft.Office.Interop.Excel.XlFixedFormatQuality = Microsoft.Office.Interop.Excel.XlFixedFormatQuality.xlQualityStandard
@@ -162,7 +167,9 @@ Partial Public Class frmOutbound
                     ' opened afterwards.
                     _xlWb.ExportAsFixedFormat(paperType, FILE_NAME.Replace("xlsx", "") & "pdf", paperQuality, after, ignorePrintAreas, xlvalue1, xlvalue2, ScreenReadOnly)
                     _xlWb.Close(False)
+                    Finally
                     xlApp.Quit()
+                    End Try
                 End If
             Catch eX As Exception
                 DisplayMessage(True, Err.Description, "", vbExclamation)
