@@ -181,11 +181,14 @@ Public Class frmThongkeCongvan
                     ' Format 51 is the Open XML workbook format that matches the .xlsx name.
                     ' Saving under a new name leaves the template unchanged.
                     exBook.SaveAs(fileName, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+                    exBook.Close(False)
+                    exApp.Quit()
                     Dim openAfterFinish As String = String.Concat("File name : ", fileName, " saved. Export file .pdf ?")
                     If General.ConfirmMessage(True, openAfterFinish) = 1 Then
                         Dim xlsFileName As String = fileName
                         ' A second Excel instance reopens the saved file for the PDF export.
                         Dim objPXL As Object = New Excel.Application
+                        Try
                         objPXL.ScreenUpdating = False
                         Dim objWB As Microsoft.Office.Interop.Excel.Workbook
                         Dim TypeDoc As Excel.XlFixedFormatType = Excel.XlFixedFormatType.xlTypePDF
@@ -201,7 +204,9 @@ Public Class frmThongkeCongvan
                         ' are published, and isView opens the PDF afterwards.
                         objWB.ExportAsFixedFormat(TypeDoc, xlsFileName.Replace("xlsx", "") & "pdf", Quality, Overwrite, isView, FromPage, ToPage, isIgnorePrintAreas)
                         objWB.Close(False)
+                        Finally
                         objPXL.Quit()
+                        End Try
 
                     End If
                 Catch ex As Exception
