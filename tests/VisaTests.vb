@@ -82,6 +82,20 @@ Public Class VisaTests
     End Sub
 
     <Fact>
+    Public Sub InsertProposesTheRefAfterTheHighestNumericRef()
+        Dim u = Unique(), job = NewJob(u), top = Guid.NewGuid   ' NewJob gives a ref that is not a number
+        ExecParams("INSERT INTO visa_serviceclient (ServiceClientID, ref, dateupdate) VALUES (@p0, '1999999999', GETDATE())", top)
+        Try
+            Dim o = Open(Of frmOutbound)(Main.InputToolStripMenuItem)
+            Answer(Sub() o.InsertToolStripMenuItem.PerformClick())
+            Assert.Equal("2000000000", o.txtref.Text)
+            o.Close()
+        Finally
+            ExecParams("DELETE FROM visa_serviceclient WHERE ServiceClientID = @p0", top)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EditShowsTheApplicantsAndCashLoansOfTheService()
         Dim u = Unique(), job = NewJob(u)
         ExecParams("INSERT INTO visa_visa (visaID, ServiceClientID, hovaten, socv, dateupdate) VALUES (@p0, @p1, @p2, 'CV-1', GETDATE())", Guid.NewGuid, job, "APPLICANT " & u)
