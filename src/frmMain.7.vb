@@ -5,13 +5,14 @@ Partial Friend Class frmMain
 
     ''' <summary>
     ''' Screens open through VB6.ShowForm with 0 for modeless and Me as owner. The menu stays usable
-    ''' while the screen stays above this window and closes with it. Any exception while opening is
-    ''' swallowed here, so a screen that fails to load gives no message.
+    ''' while the screen stays above this window and closes with it. An exception while opening is
+    ''' shown to the user.
     ''' </summary>
     Private Sub ShipmentFollowUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShipmentFollowUpToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmShipmentFollowUp, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -52,6 +53,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmTheoDoiThuChiLoHang, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -71,6 +73,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmtheodoithuchilohangOutbound, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -199,6 +202,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHO, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -207,6 +211,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHOlogistics, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -346,6 +351,7 @@ err_:
             VB6.ShowForm(frmBaocaoloinhuan, 0, Me)
 
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
