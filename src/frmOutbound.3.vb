@@ -340,6 +340,7 @@ Err_Handler:
             profit()
         Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description))
+            CloseRecordset(rsTemp)
         End Try
     End Sub
 
@@ -464,6 +465,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsTemp)
     End Sub
     ''' <summary>
     ''' This toggles Approve on the outbound record for the current order; calling it twice restores
@@ -494,6 +496,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsTemp)
     End Sub
     Private Sub dgdHBL_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdHBL.CellContentClick
         If dgdHBL.RowCount = 0 Then Exit Sub
