@@ -397,9 +397,9 @@ Err:
 
             End If
 
-            ' With no rows in phieuchi, ID stays 0 and thang stays Nothing, so the number comes
-            ' out as "PC-0-" followed by the day and the two-digit year only.
-            txtSophieuchi.Text = "PC-" & ID.ToString & "-" & IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" & CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) & thang & CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2)
+            ' With no rows in phieuchi, the sequence starts at 1 and the month is still padded to
+            ' two digits.
+            txtSophieuchi.Text = "PC-" & Math.Max(ID, 1).ToString & "-" & IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" & CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) & CDate(uniqueidentifier.Getdate()).Month.ToString("00") & CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2)
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
 
