@@ -138,7 +138,7 @@ Partial Public Class frmPhieuchi
                             thang = "12"
                     End Select
                     Try
-                        If thang <> namtruoc Then
+                        If thang <> namtruoc OrElse a(2).Substring(4, 2) <> CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2) Then
                             check = 1
                         Else
                             check = CInt(SOTT) + 1
