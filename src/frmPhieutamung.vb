@@ -19,6 +19,7 @@ Public Class FrmPhieutamung
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
+        Dim xlApp1 As Object = Nothing
         Try
             ' An empty ID does nothing, and no Excel instance is started.
             If (gPrintPhieuchiID = "") Then
@@ -86,9 +87,10 @@ Public Class FrmPhieutamung
             Dim strFile As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\Phieutamung-" & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             ' xlOpenXMLWorkbook is the format that matches the .xlsx extension.
             pXlApp.SaveAs(strFile, Excel.XlFileFormat.xlOpenXMLWorkbook, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+            ' Closed here, so that the second instance can open the saved file.
+            pXlApp.Close(False)
             Dim strFilename = strFile
 
-            Dim xlApp1 As Object
             Dim wbkSource As Excel.Workbook
             xlApp1 = New Microsoft.Office.Interop.Excel.Application
             xlApp1.ScreenUpdating = False
@@ -119,11 +121,8 @@ Public Class FrmPhieutamung
 
             'Close this workbook without saving
             wbkSource.Close(False)
-
-            ''quit xlApp1
-            xlApp1.Quit()
         Catch ex As Exception
-            ' The Finally block then quits the first Excel instance whether or not the export
+            ' The Finally block then quits both Excel instances whether or not the export
             ' worked.
             MsgBox("Không xuất được file excel" & vbCrLf & " Tắt chương trình Excel nếu đang mở và chạy lại chừơng trình ")
             MsgBox(Err.Description)
@@ -131,6 +130,7 @@ Public Class FrmPhieutamung
             If xlApp IsNot Nothing Then
                 xlApp.Quit()
             End If
+            If xlApp1 IsNot Nothing Then xlApp1.Quit()
         End Try
 
     End Sub
