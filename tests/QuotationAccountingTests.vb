@@ -353,6 +353,50 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu chi: a new payment whose number and that number with "-1" are both taken is not saved; the entries stay.</summary>
+    <Fact>
+    Public Sub PaymentNumberTakenWithItsSuffixIsNotSavedAgain()
+        For Each n In {"PC" & U, "PC" & U & "-1"}
+            ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, ngay, continued) VALUES (@p0, @p1, '12/14/2026', 1)", Guid.NewGuid.ToString, n)
+        Next
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.NewToolStripMenuItem)
+        f.cboCustomer.Text = "CUS " & U
+        f.txtSophieuchi.Text = "PC" & U
+        f.cboBank.Text = "VCB"
+        f.cbomethodpayment.Text = "TM"
+        f.txtsotien.Text = "1000"
+        Click(f.cmdOK)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM phieuchi WHERE sophieuchi = 'PC" & U & "-1'")))
+        Assert.True(f.fraUpdate.Visible)
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi's VCGBN and MRGBN ticks number from 1 again when the newest payment is of this month last year.</summary>
+    <Fact>
+    Public Sub PaymentNumberRestartsInANewYear()
+        Dim d = uniqueidentifier.Getdate()
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, stt, continued) VALUES (@p0, @p1, '99999999', 1)", Guid.NewGuid.ToString, "VCGBN-7-01" & d.ToString("MM") & d.AddYears(-1).ToString("yy"))
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        f.CHKVCGBN.Checked = True
+        Assert.StartsWith("VCGBN-1-", f.txtSophieuchi.Text)
+        f.CHKMTGBN.Checked = True
+        Assert.StartsWith("MRGBN-1-", f.txtSophieuchi.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi: Ctrl+X in a text box of the payment leaves the screen open.</summary>
+    <Fact>
+    Public Sub CutInAPaymentTextBoxLeavesTheScreenOpen()
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.NewToolStripMenuItem)
+        f.txtnoidungthu.Focus()
+        Dim m = Message.Create(f.txtnoidungthu.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero)
+        Answer(Sub() GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtnoidungthu, {m, Keys.Control Or Keys.X}))
+        Assert.False(f.IsDisposed)
+        f.Close()
+    End Sub
+
     ''' <summary>Customer Tax: the chosen customer's tax code is shown; OK saves its row, which the list shows and Delete withdraws.</summary>
     <Fact>
     Public Sub CustomerTaxIsSavedListedAndWithdrawn()
