@@ -385,6 +385,22 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu chi: after an approve that fails (a payment with no Approve value), the next payment is still approved.</summary>
+    <Fact>
+    Public Sub PaymentIsApprovedAfterAFailedApprove()
+        Dim bad = Guid.NewGuid.ToString, good = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, continued, Editable, Approve) VALUES (@p0, @p1, 1, 1, NULL)", bad, "PA" & U)
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, continued, Editable, Approve) VALUES (@p0, @p1, 1, 1, 0)", good, "PB" & U)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", bad)
+        Answer(Sub() f.ApproveShipper())
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", good)
+        Answer(Sub() f.ApproveShipper())
+        Assert.Equal(True, Scalar("SELECT Approve FROM phieuchi WHERE Phieuchiid = '" & good & "'"))
+        f.Close()
+    End Sub
+
     ''' <summary>Phiếu chi: Ctrl+X in a text box of the payment leaves the screen open.</summary>
     <Fact>
     Public Sub CutInAPaymentTextBoxLeavesTheScreenOpen()
