@@ -536,6 +536,7 @@ MakeQueryError:
         Exit Sub
 LoiKhoaDanhSachDV:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsShipperList)
     End Sub
 
 #End Region
