@@ -138,6 +138,9 @@ Partial Public Class frmPhieuthu
                     End Try
                 Catch ex As Exception
                 End Try
+            Else
+                Stt = 1
+                thangNay = CDate(uniqueidentifier.Getdate()).Month.ToString("00")
             End If
             txtSophieuthu.Text = "MRGBC-" + Stt.ToString + "-" + IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" + CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) + thangNay + (CDate(uniqueidentifier.Getdate()).Year).ToString.Remove(0, 2)
         Catch ex As Exception
