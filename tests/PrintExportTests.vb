@@ -45,6 +45,32 @@ Public Class PrintExportTests
         row.Selected = True
     End Sub
 
+    ''' <summary>OK on a number already saved says so and keeps the new receipt open for correction.</summary>
+    <Fact>
+    Public Sub OkOnADuplicateNumberKeepsTheNewReceiptOpen()
+        Answer(Sub() Receipts.NewToolStripMenuItem.PerformClick())
+        Receipts.txtSophieuthu.Text = Number
+        Receipts.cboCustomer.Text = Company
+        Receipts.cboBank.Text = "VCB"
+        Receipts.cbomethodpayment.Text = "TM"
+        Assert.Equal("DALNOREL Message: Số phiếu thu đã có !", Click(Receipts.cmdOK))
+        Assert.True(Receipts.fraUpdate.Visible)
+        Assert.Equal("Phiếu thu -> Add.", Receipts.Text)
+    End Sub
+
+    ''' <summary>A new receipt starts at rate 1, not at the rate of the receipt edited before it.</summary>
+    <Fact>
+    Public Sub NewAfterAnEditStartsAtRate1()
+        ExecParams("UPDATE phieuthu SET tigia = 23000 WHERE sophieuthu = @p0", Number)
+        Answer(Sub() Receipts.RefreshToolStripMenuItem.PerformClick())
+        SelectReceipt()
+        Answer(Sub() Receipts.ChangeDetailToolStripMenuItem.PerformClick())
+        Assert.Equal("23000", Receipts.txtTigia.Text)
+        Answer(Sub() Receipts.cmdCancel.PerformClick())
+        Answer(Sub() Receipts.NewToolStripMenuItem.PerformClick())
+        Assert.Equal("1", Receipts.txtTigia.Text)
+    End Sub
+
     <Fact>
     Public Sub PrintShowsTheReceiptsNumberAmountInWordsAndLinesInTheViewer()
         SelectReceipt()

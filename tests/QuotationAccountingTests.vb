@@ -413,6 +413,22 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu chi's Print > DALNOREL prints the payee's address as the customer address.</summary>
+    <Fact>
+    Public Sub PaymentVoucherPrintShowsTheCustomersAddress()
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, customer_id, ngay, currency, sotien, sotaikhoan, continued, Editable, Approve) VALUES (@p0, @p1, @p2, '12/14/2026', 'VND', 3000000, '0071000', 1, 1, 0)", id, "PC" & U, Cus)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", id)
+        Assert.Equal("", Click(f.DALNORELToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintPhieuchi)().Last()
+        Dim report = CType(p.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Assert.Equal("12 Le Loi", report.ReportDefinition.ReportObjects("txtdiachikhachhang").Text)
+        p.Close()
+        f.Close()
+    End Sub
+
     ''' <summary>Customer Tax: the chosen customer's tax code is shown; OK saves its row, which the list shows and Delete withdraws.</summary>
     <Fact>
     Public Sub CustomerTaxIsSavedListedAndWithdrawn()
