@@ -89,7 +89,8 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                     Dim str2 As String
                     If tmpDS3.Tables(0).Rows.Count > 0 Then
                         For i As Integer = 0 To tmpDS3.Tables(0).Rows.Count - 1
-                            tmpstr1 = tmpDS3.Tables(0).Rows(i).Item("containerno").ToString & "/" & tmpDS3.Tables(0).Rows(i).Item("containertype").ToString
+                            If tmpstr1 <> "" Then tmpstr1 &= vbLf
+                            tmpstr1 &= tmpDS3.Tables(0).Rows(i).Item("containerno").ToString & "/" & tmpDS3.Tables(0).Rows(i).Item("containertype").ToString
                             Try
                                 tmpnum1 += CDbl(tmpDS3.Tables(0).Rows(i).Item("sokg").ToString)
                             Catch ex5 As Exception
@@ -103,7 +104,12 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                             Catch exx As Exception
                             End Try
 
-                            str2 = tmpDS3.Tables(0).Rows(i).Item("type").ToString
+                            Dim tmpType As String = tmpDS3.Tables(0).Rows(i).Item("type").ToString
+                            If str2 = "" Then
+                                str2 = tmpType
+                            ElseIf tmpType <> "" AndAlso Array.IndexOf(str2.Split(New String() {", "}, StringSplitOptions.None), tmpType) < 0 Then
+                                str2 &= ", " & tmpType
+                            End If
 
                         Next
                     End If
@@ -177,7 +183,8 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                     If tmpDS3.Tables(0).Rows.Count > 0 Then
 
                         For i As Integer = 0 To tmpDS3.Tables(0).Rows.Count - 1
-                            tmpstr1 = tmpDS3.Tables(0).Rows(i).Item("containerno").ToString & "/" & tmpDS3.Tables(0).Rows(i).Item("containertype").ToString
+                            If tmpstr1 <> "" Then tmpstr1 &= vbLf
+                            tmpstr1 &= tmpDS3.Tables(0).Rows(i).Item("containerno").ToString & "/" & tmpDS3.Tables(0).Rows(i).Item("containertype").ToString
                             Try
                                 tmpnum1 += CDbl(tmpDS3.Tables(0).Rows(i).Item("sokg").ToString)
                             Catch ex5 As Exception
@@ -191,7 +198,12 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                             Catch exx As Exception
                             End Try
 
-                            str2 = tmpDS3.Tables(0).Rows(i).Item("type").ToString
+                            Dim tmpType As String = tmpDS3.Tables(0).Rows(i).Item("type").ToString
+                            If str2 = "" Then
+                                str2 = tmpType
+                            ElseIf tmpType <> "" AndAlso Array.IndexOf(str2.Split(New String() {", "}, StringSplitOptions.None), tmpType) < 0 Then
+                                str2 &= ", " & tmpType
+                            End If
 
                         Next
                     End If
@@ -206,7 +218,10 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                     End If
                     xlsWS.Range("j17").Value2 = tmpDS.Tables(0).Rows(0).Item("description").ToString
 
-                    xlsWS.Range("j18").Value2 = "DEADLINE:17H00 NGÀY: " & (CDate(tmpDS.Tables(0).Rows(0).Item("eta").ToString).Date().AddDays(-1).ToString.Replace("12:00:00 AM", ""))
+                    Try
+                        xlsWS.Range("j18").Value2 = "DEADLINE:17H00 NGÀY: " & (CDate(tmpDS.Tables(0).Rows(0).Item("eta").ToString).Date().AddDays(-1).ToString.Replace("12:00:00 AM", ""))
+                    Catch ex As Exception
+                    End Try
 
                     Dim tmpDS1_1 As DataSet
                     tmpDS1_1 = New DataSet
@@ -268,10 +283,13 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                 Dim oEndPage As Object = 2
                 Dim xlsWbs1 As Microsoft.Office.Interop.Excel.Workbook
 
-                xlsWbs1 = xlsApp1.workbooks.open(outputFileName, UpdateLinks:=False, ReadOnly:=False)
-                xlsWbs1.ExportAsFixedFormat(xlFixedType, outputFileName.Replace("xlsx", "") + ("pdf"), xlFixedQuality, ignorePrintAreas, oTrue, oStartPage, oEndPage, includeDocProps)
-                xlsWbs1.Close(False)
-                xlsApp1.Quit()
+                Try
+                    xlsWbs1 = xlsApp1.workbooks.open(outputFileName, UpdateLinks:=False, ReadOnly:=False)
+                    xlsWbs1.ExportAsFixedFormat(xlFixedType, outputFileName.Replace("xlsx", "") + ("pdf"), xlFixedQuality, ignorePrintAreas, oTrue, oStartPage, oEndPage, includeDocProps)
+                    xlsWbs1.Close(False)
+                Finally
+                    xlsApp1.Quit()
+                End Try
                 Me.Height = 600
                 Me.Width = 900
                 GroupBox8.Visible = True
@@ -290,9 +308,9 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        Dim rsTmp As New Recordset
         Try
             Dim tmpStr As String
-            Dim rsTmp As New Recordset
             tmpStr = "SELECT * "
             tmpStr = tmpStr & "FROM class "
             tmpStr = tmpStr & "WHERE username = '" & Replace(strUserId, "'", "''") & "' "
@@ -315,7 +333,8 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
             End With
             rsTmp.Close()
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(rsTmp)
         End Try
     End Sub
 
@@ -348,7 +367,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Try
-            If True Then
+            If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 txtSFileName.Text = OpenFileDialog1.FileName
 
             End If
@@ -388,6 +407,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
             tmpDS = ReadDataSet(strSQL)
             If tmpDS.Tables(0).Rows.Count > 0 Then
                 emailthu = tmpDS.Tables(0).Rows(0).Item("email").ToString
+                tenthu = tmpDS.Tables(0).Rows(0).Item("consignee").ToString
                 noidung = txtKinhgui.Text & " " & tenthu & " " & vbCrLf & txtNoidungEmail.Text.ToString
 
 
