@@ -357,7 +357,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
 
                 End If
             Catch ex As Exception
-
+                DisplayMessage(True, ex.Message, "", 48)
             End Try
 
         Catch ex As Exception
@@ -415,7 +415,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
 
                     Call SendMailMessageArrivalALVARA(tenfirst, tenfirst, emailthu, "", txtSubject.Text, noidung, txtSFileName.Text)
 
-                    System.Threading.Thread.Sleep(CInt(txtGiay.Text))
+                    If IsNumeric(txtGiay.Text) Then System.Threading.Thread.Sleep(CInt(txtGiay.Text))
                 End If
 
 
