@@ -443,6 +443,8 @@ L0:
             ArrsDes = Split(strtmp, vbNewLine)
             QueryCountContainer()
             strtmp = ""
+            Vessel = oTableBillOfLading.Rows(0)("OCeanVessel").ToString
+            VoyAge = oTableBillOfLading.Rows(0)("VoyAge").ToString
             If CheckLCLCargo() Then
                 '=============Check LCL Cargo=========================
                 '=============Add "Part of Containers"================
