@@ -467,6 +467,8 @@ ErrorHandler:
                     TotalMeas = TotalMeas + IIf(oTableCargoInfo.Rows(n).Item("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(n).Item("Meas"), 0)
 
                     sCont = sCont & oTableCargoInfo.Rows(n).Item("CONTAINER_NO").ToString & " /" & oTableCargoInfo.Rows(n).Item("CTN_SIZE_TYPE").ToString & " /" & oTableCargoInfo.Rows(n).Item("Seal").ToString
+                    sCurGross = oTableCargoInfo.Rows(n).Item("GrossUnit").ToString
+                    sCurMeas = oTableCargoInfo.Rows(n).Item("measUnit").ToString
                     sCont = sCont & "                                                                                                   "
                 Next
                 CType(oRpt.ReportDefinition.ReportObjects("Gross"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = FormatNumber(TotalGross, 2) & sCurGross
