@@ -155,6 +155,34 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ArrivalNoticeALVARAHaiphongListsEveryContainerAndSavesWithoutAnETA()
+        Dim u = Unique(), id = Guid.NewGuid
+        Assert.True(Login())
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, mbl, consignee, eta, closefile, continued) VALUES (@p0, @p1, @p2, 'M1', 'Consignee Co', 'TBA', 'True', 1)", id, "R" & u, "H" & u)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, containertype, type, sokien) VALUES (@p0, @p1, @p2, @p3, @p4)", id, "CONU0000001", "40HC", "CTNS", 10)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, containertype, type, sokien) VALUES (@p0, @p1, @p2, @p3, @p4)", id, "CONU0000002", "20DC", "PLTS", 5)
+        Dim f = OpenByMenu(Of frmInbound)("DocumentToolStripMenuItem")
+        SelectRow(f.dgdHBL, "REF", "R" & u)
+        Dim files As List(Of String) = Nothing
+        Answer(Sub() f.ArrivalDOToolStripMenuItem.PerformClick(), Function(p As Form)
+                                                                     Dim print = TryCast(p, frmPrintArrivalDOAuthorizedALVARA)
+                                                                     If print Is Nothing Then Return False
+                                                                     If files Is Nothing Then
+                                                                         print.chkHCM.Checked = False ' the Haiphong notice
+                                                                         files = Saved(Sub() print.Button1.PerformClick(), print)
+                                                                         print.Close()
+                                                                     End If
+                                                                     Return True
+                                                                 End Function)
+        Dim sheet = FirstSheet(files.Single())
+        Assert.Equal("CONU0000001/40HC" & vbLf & "CONU0000002/20DC", sheet.Range("i17").Value)
+        Assert.StartsWith("15 CTNS, PLTS" & vbLf, sheet.Range("m17").Value)
+        f.Close()
+        ' An ETA that is not a date stops the screens that convert every ETA: the shipment goes again.
+        ExecParams("DELETE FROM inbound WHERE blib_id = @p0", id)
+    End Sub
+
+    <Fact>
     Public Sub PaymentApprovalALVARASavesIntoTheALVARAFolder()
         Dim u = Unique()
         Assert.True(Login())
