@@ -87,11 +87,13 @@ ErrorHandler:
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         'Set the cursor to default status       
         Me.Cursor = Cursors.Default
+        sqlconnection.Close()
         ' Exit Sub keeps the success path from running into the handler below.
         Exit Sub ' Exit the sub program if no error occurs
 ' The error is shown and not rethrown. The caller goes on with the previous table, or with Nothing
 ' after a first failure, and then stops at the first Rows access inside its own handler.
 ErrorHandler:
+        sqlconnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -150,8 +152,10 @@ ErrorHandler:
         oTableBillOfLading = dsBillOfLading.Tables(0)
         'Set the cursor to default status       
         Me.Cursor = Cursors.Default
+        sqlconnection.Close()
         Exit Sub ' Exit the sub program if no error occurs
 ErrorHandler:
+        sqlconnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -205,8 +209,10 @@ ErrorHandler:
         oTableCargoInfo = dsCargoInfo.Tables(0)
         'Set the cursor to default status       
         Me.Cursor = Cursors.Default
+        sqlconnection.Close()
         Exit Sub ' Exit the sub program if no error occurs
 ErrorHandler:
+        sqlconnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -241,8 +247,10 @@ ErrorHandler:
         oTableremarks = dsListereturn.Tables(0)
         'Set the cursor to default status       
         Me.Cursor = Cursors.Default
+        sqlconnection.Close()
         Exit Sub
 ErrorHandler:
+        sqlconnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
@@ -1109,6 +1117,10 @@ ErrorHandler:
             Next
         End If
 
+        If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
+            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
+            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
+        End If
         CrystalReportViewer1.ReportSource = rprt
         If flag = 1 Then
             Dim mysetting As Object
@@ -1117,6 +1129,7 @@ ErrorHandler:
             mysetting.bottomMargin = gBottomM
             mysetting.leftMargin = gLeftM
             mysetting.rightMargin = gRightM
+            rprt.PrintOptions.ApplyPageMargins(mysetting)
         End If
        
         If frmMain.mnuReportOrientationPortrait.Checked Then
