@@ -76,10 +76,12 @@ ErrHandler:
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
+        oDBEngine.Close()
 
         Exit Sub
 
 ErrHandler:
+        oDBEngine.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -147,8 +149,10 @@ ErrHandler:
         End If
 
         Me.Cursor = Cursors.Default
+        oDBEngine.Close()
         Exit Sub
 ErrHandler:
+        oDBEngine.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -212,9 +216,11 @@ ErrHandler:
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
+        oDBEngine.Close()
 
         Exit Sub
 ErrHandler:
+        oDBEngine.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Sub QueryRemark(Optional ByVal argCriteria As String = "", _
@@ -244,16 +250,18 @@ ErrHandler:
         oSQLDataAdapter.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
+        oDBEngine.Close()
         Exit Sub
 ErrHandler:
+        oDBEngine.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub QueryCountContainer()
+        Dim oQueryEngine As SqlClient.SqlConnection
         Try
             Dim sqlDataCommand As SqlClient.SqlCommand
             Dim oSQLDataAdapter As SqlClient.SqlDataAdapter
             Dim sqlQuerySource As String
-            Dim oQueryEngine As SqlClient.SqlConnection
             ' One row per container type. Rows with a NULL type form one group whose Num is 0,
             ' because Count of a column skips NULLs.
             sqlQuerySource = " Select Container_Type,Count(Container_type) as Num From CargoIB"
@@ -269,7 +277,9 @@ ErrHandler:
                 oTableCountContainerType.Rows.Clear()
             End If
             oSQLDataAdapter.Fill(oTableCountContainerType)
+            oQueryEngine.Close()
         Catch ex As Exception
+            If Not IsNothing(oQueryEngine) Then oQueryEngine.Close()
             MsgBox(Err.Description)
         End Try
     End Sub
@@ -410,6 +420,10 @@ ErrHandler:
         End If
         cryReportDocument.Refresh()
 
+        If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
+            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
+            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
+        End If
         CrystalReportViewer1.ReportSource = cryReportDocument
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
