@@ -234,9 +234,8 @@ PROC_ERR:
             sqlstr = "select * from courierdocument where checkprint='1' and KHACHHANGID='" & Replace(gCourierCusID, "'", "''") & "' "
             ' Only documents with checkprint '1' for the selected customer are listed, with ngayps
             ' between the two dates inclusive. They are sorted by ngayps as a date rather than as
-            ' text. The dates go into the SQL as text in the current culture, so the server must
-            ' read that format.
-            sqlstr &= "AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date & "' order by convert(datetime,ngayps) "
+            ' text. The dates go into the SQL as yyyyMMdd, which the server reads in any culture.
+            sqlstr &= "AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngayps) "
             ds = ReadDataSet(sqlstr)
             ' The template is picked by row count because each row is written into its own
             ' numbered objects. Up to 20 rows use ReportDebitCourier, 21 to 34 use
