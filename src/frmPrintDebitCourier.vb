@@ -1091,9 +1091,9 @@ PROC_ERR:
         Dim txtUSD1 As Object = oReport.ReportDefinition.ReportObjects("totalUSDVND1")
         ' The subtotal line converts USD and the other currency with the rates for sailingdate.
         txtUSD1.Text = "Sub Total:   VND " & FormatNumber(tongcongvnd, 2) & "  VND " & FormatNumber(tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(tonggoc * tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString), 2)
-        ' The VND total takes the USD rate for eta and the other currency's rate for sailingdate.
+        ' The VND total takes the USD and the other currency's rates for sailingdate, as above.
         ' Example: 500,000 VND plus 100 USD at 25,000 gives 3,000,000.
-        Dim tongcong As Double = tongcongvnd + tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("eta").ToString) + tonggoc * (tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString))
+        Dim tongcong As Double = tongcongvnd + tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString) + tonggoc * (tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString))
         Dim vND1 As Object = oReport.ReportDefinition.ReportObjects("tongcong")
         ' The total is shown with no decimals.
         vND1.Text = FormatNumber(tongcong, 0).ToString
