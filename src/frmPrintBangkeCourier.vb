@@ -539,6 +539,7 @@ L0:
                     .leftMargin = gLeftM
                     .rightMargin = gRightM
                 End With
+                rptInvoice.PrintOptions.ApplyPageMargins(margins)
             End If
 
 
@@ -1377,6 +1378,7 @@ L0:
                 .leftMargin = gLeftM
                 .rightMargin = gRightM
             End With
+            d.PrintOptions.ApplyPageMargins(margins)
         End If
 
         If frmMain.mnuReportOrientationPortrait.Checked = True Then

@@ -556,6 +556,7 @@ ErrorHandler:
                 page.bottomMargin = gBottomM
                 page.leftMargin = gLeftM
                 page.rightMargin = gRightM
+                RPT.PrintOptions.ApplyPageMargins(page)
             End If
 
             ' Orientation follows the main menu choice on every build.
@@ -1312,6 +1313,7 @@ ErrorHandler:
             page.bottomMargin = gBottomM
             page.leftMargin = gLeftM
             page.rightMargin = gRightM
+            RPT.PrintOptions.ApplyPageMargins(page)
         End If
 
         If frmMain.mnuReportOrientationPortrait.Checked Then

@@ -492,12 +492,14 @@ PROC_ERR:
             End If
             ' Stored margins apply only when flag is 1. Otherwise the template's own margins stay.
             If flag = 1 Then
-                With r.PrintOptions.PageMargins
+                Dim margins As PageMargins = r.PrintOptions.PageMargins
+                With margins
                     .topMargin = gTopM
                     .bottomMargin = gBottomM
                     .leftMargin = gLeftM
                     .rightMargin = gRightM
                 End With
+                r.PrintOptions.ApplyPageMargins(margins)
             End If
             ' Orientation follows the main menu choice each time the report is built.
             If frmMain.mnuReportOrientationPortrait.Checked Then
@@ -1127,12 +1129,14 @@ PROC_ERR:
 
         CrystalReportViewer1.ReportSource = oReport
         If flag = 1 Then
-            With oReport.PrintOptions.PageMargins
+            Dim margins As PageMargins = oReport.PrintOptions.PageMargins
+            With margins
                 .topMargin = gTopM
                 .bottomMargin = gBottomM
                 .leftMargin = gLeftM
                 .rightMargin = gRightM
             End With
+            oReport.PrintOptions.ApplyPageMargins(margins)
         End If
         If frmMain.mnuReportOrientationPortrait.Checked Then
             oReport.PrintOptions.PaperOrientation = PaperOrientation.Portrait

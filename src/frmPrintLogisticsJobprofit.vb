@@ -630,6 +630,7 @@ L0:
                 pageMargin.bottomMargin = gBottomM
                 pageMargin.leftMargin = gLeftM
                 pageMargin.rightMargin = gRightM
+                myReport.PrintOptions.ApplyPageMargins(pageMargin)
             End If
 
             ' Orientation follows the main menu's Portrait item each time the report is built.
@@ -1456,6 +1457,7 @@ L0:
             pageMargin.bottomMargin = gBottomM
             pageMargin.leftMargin = gLeftM
             pageMargin.rightMargin = gRightM
+            myReport.PrintOptions.ApplyPageMargins(pageMargin)
         End If
 
         If frmMain.mnuReportOrientationPortrait.Checked Then
