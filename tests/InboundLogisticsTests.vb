@@ -177,6 +177,31 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
+        Dim text = PrintModal(Of frmPrintInboundJobprofit)(f.JobProfitToolStripMenuItem, "ReportJobProfit")
+        Assert.Contains("POL: SHANGHAI - ETD", text)
+        Assert.Matches("(?m)^txtamount: 10\r?$", text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsJobProfitPrintsTheHouseBillAndCountsEveryContainer()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLOB_ID").Value.ToString
+        ExecParams("INSERT INTO containerlogistics (outboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 20, 3000)", id)
+        ExecParams("INSERT INTO containerlogistics (outboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 500)", id)
+        Dim text = PrintModal(Of frmPrintLogisticsJobprofit)(f.JobProfitToolStripMenuItem, "ReportJobProfit")
+        Assert.Contains("txthbl: H" & u, text)
+        Assert.Matches("(?m)^POL: .*- ETD", text)
+        Assert.Matches("(?m)^txtamount: 20\r?$", text)
+    End Sub
+
+    <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
         Dim text = PrintModal(Of frmRptDischargeList)(OpenInbound(u).DischargedListToolStripMenuItem, "ReportDischargeList")
