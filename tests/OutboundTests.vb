@@ -352,6 +352,25 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, POL, POD, sailingdate, eta, continued) VALUES (@p0, @p1, @p2, 'HOCHIMINH', 'ROTTERDAM', '12/20/2026', '01/10/2027', 1)", ob, "R" & u, "HB" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price, pricetruocthue, pricenotaxvnd) VALUES (@p0, @p1, 'Debit', 'USD', 100, 100, '2500000')", ob, cus)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien) VALUES (@p0, 'C1', 10)", ob)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien) VALUES (@p0, 'C2', NULL)", ob)
+        For Each old In Application.OpenForms.OfType(Of frmPrintOutboundJobprofit)().ToList()
+            old.Close()
+        Next
+        Ask("frmPrintOutboundJobprofit", "HB" & u, "C" & u)
+        Assert.Empty(Messages)
+        Dim print = Application.OpenForms.OfType(Of frmPrintOutboundJobprofit)().Single()
+        Dim text = ViewerText(print)
+        Assert.Contains("POL: HOCHIMINH - ETD", text)
+        Assert.Matches("(?m)^txtamount: 10\r?$", text)
+        print.Close()
+    End Sub
+
+    <Fact>
     Public Sub GraphOutboundSumsACustomerWithDebitsOnly()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u), day = New Date(2100 + New Random().Next(5000), 8, 17)
         ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued) VALUES (@p0, @p1, @p2, 1)", ob, "R" & u, day.ToString("MM/dd/yyyy"))
