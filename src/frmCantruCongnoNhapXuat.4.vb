@@ -65,9 +65,9 @@ Partial Public Class frmCantruCongnoNhapXuat
                 ' slot in the loops below. The range is inclusive at both ends, and .Date drops
                 ' the time of day. An ETA on the last day that carries a time later than midnight
                 ' therefore falls outside the range.
-                SQLc = " select * from inbound where  convert(datetime,ETA) between '" & Me.dtpFrom.Value.Date & "' and '" & Me.dtpto.Value.Date & "' and continued=1 "
+                SQLc = " select * from inbound where  convert(datetime,ETA) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 "
             Else
-                SQLc = " select * from inbound where  convert(datetime,ETA) between '" & Me.dtpFrom.Value.Date & "' and '" & Me.dtpto.Value.Date & "' and continued=1 "
+                SQLc = " select * from inbound where  convert(datetime,ETA) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 "
             End If
 
             Dim dscustomer As New DataSet
