@@ -69,14 +69,14 @@ Partial Public Class frmCantruCongnoNhapXuat
             ' customer is chosen. The customer filter is applied per charge slot in the loops
             ' below. Only shipments with continued = 1 are read.
             If chkFromTo.Checked = True Then
-                ' The dates go into the SQL as text in the client's date format, so the server
-                ' must read that format the same way. BETWEEN is inclusive, and dtpto.Value.Date
+                ' The dates go into the SQL as yyyyMMdd, which the server reads in any culture.
+                ' BETWEEN is inclusive, and dtpto.Value.Date
                 ' is midnight, so a SAILINGDATE on the end day with a later time of day falls
                 ' outside the range. Every SAILINGDATE read must convert to datetime, or the query
                 ' fails into the catch.
-                s = " select * from outbound where  convert(datetime,SAILINGDATE) between '" + dtpFrom.Value.Date + "' and  '" + dtpto.Value.Date + "' and continued=1 "
+                s = " select * from outbound where  convert(datetime,SAILINGDATE) between '" + dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) + "' and  '" + dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) + "' and continued=1 "
             Else
-                s = " select * from outbound where  convert(datetime,SAILINGDATE) between '" + dtpFrom.Value.Date + "' and  '" + dtpto.Value.Date + "' and continued=1 "
+                s = " select * from outbound where  convert(datetime,SAILINGDATE) between '" + dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) + "' and  '" + dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) + "' and continued=1 "
             End If
             Dim afds As New DataSet
             ds = ReadDataSet(s)
