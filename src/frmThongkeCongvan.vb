@@ -17,10 +17,10 @@ Public Class frmThongkeCongvan
             ' depends on it starting empty.
             DataGridView1.Rows.Clear()
             Dim i As Integer
-            ' Dates are joined in as text in the current culture's short format, so the server
-            ' must read that format. BETWEEN includes both ends, but the upper bound is midnight
+            ' Dates are joined in as yyyyMMdd, which the server reads in any culture.
+            ' BETWEEN includes both ends, but the upper bound is midnight
             ' of the chosen day, so a stored time later that day falls outside.
-            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,ngaycongvan) between '" & DateTimePicker1.Value.Date & "'" & " and '" & DateTimePicker2.Value.Date & "' "
+            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,ngaycongvan) between '" & DateTimePicker1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'" & " and '" & DateTimePicker2.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
             ds = ReadDataSet(strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
@@ -73,7 +73,7 @@ Public Class frmThongkeCongvan
             Dim i As Integer
             ' The lower bound is DateTimePicker4, the left picker, and the upper bound is
             ' DateTimePicker3.
-            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,xinncden) between '" & DateTimePicker4.Value.Date & "'" & " and '" & DateTimePicker3.Value.Date & "' "
+            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,xinncden) between '" & DateTimePicker4.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'" & " and '" & DateTimePicker3.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
             ds = ReadDataSet(strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
