@@ -593,7 +593,7 @@ L0:
             Dim str As String
             ' Only an exact date match counts. If there is no row for this bank and day, the
             ' opening balance is set to 0; if the query fails, the balance is left unchanged.
-            str = "select * from accountbank where bank='" & SqlText(cboBank.Text.Trim) & "' and convert(datetime,ngay) ='" & DateTimePicker1.Value.Date & "'"
+            str = "select * from accountbank where bank='" & SqlText(cboBank.Text.Trim) & "' and convert(datetime,ngay) ='" & DateTimePicker1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             ds = ReadDataSet(str)
             If ds.Tables(0).Rows.Count > 0 Then
                 Try
@@ -616,7 +616,7 @@ L0:
             cnt = 0
             Dim str As String
             
-            str = "SELECT * FROM accountbank where bank='" & SqlText(cboBank.Text) & "' and convert(datetime,ngay)='" & DateTimePicker2.Value.Date & "'"
+            str = "SELECT * FROM accountbank where bank='" & SqlText(cboBank.Text) & "' and convert(datetime,ngay)='" & DateTimePicker2.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             With recADO
                 ' The dynamic cursor with optimistic locking lets this recordset accept AddNew and
                 ' Update.
