@@ -130,7 +130,7 @@ Public Class frmbalance
                         Try
                             dgdStatement.Item("ngay", m).Value = d.Date.ToString
                             Dim dsth As New DataSet
-                            Dim sqlTH As String = "select * from phieuthu where convert(datetime,ngay)='" & d.Date & "' and continued=1 and bank='" & cboBank.Text.Replace("'", "''") & "' "
+                            Dim sqlTH As String = "select * from phieuthu where convert(datetime,ngay)='" & d.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 and bank='" & cboBank.Text.Replace("'", "''") & "' "
                             dsth = ReadDataSet(sqlTH)
                             Dim tongth As Double = 0
                             If dsth.Tables(0).Rows.Count > 0 Then
@@ -149,7 +149,7 @@ Public Class frmbalance
                             End Try
 
                             Dim dsch As New DataSet
-                            Dim sqlCH As String = "select * from phieuchi where convert(datetime,ngay)='" & d.Date & "' and continued=1 and bank='" & cboBank.Text.Replace("'", "''") & "' "
+                            Dim sqlCH As String = "select * from phieuchi where convert(datetime,ngay)='" & d.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and continued=1 and bank='" & cboBank.Text.Replace("'", "''") & "' "
                             dsch = ReadDataSet(sqlCH)
                             Dim tongch As Double = 0
                             If dsch.Tables(0).Rows.Count > 0 Then
