@@ -269,15 +269,15 @@ Public Class frmtheodoithuchilohang
                 ' SaleManager sees the salecodes of users whose manager1 is the current user, and
                 ' every other department sees all continued shipments.
                 If gDepartment = "Sale" Then
-                    ' Both bounds are the picked dates at midnight, interpolated as text through
-                    ' the current culture. BETWEEN includes both ends. ref is used as both display
+                    ' Both bounds are the picked dates at midnight, joined in as yyyyMMdd.
+                    ' BETWEEN includes both ends. ref is used as both display
                     ' field and value.
-                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date & "' and '" & Me.dtpto.Value.Date & "' and Continued=1 and salecode='" & SqlValue(strUserId) & "'"
+                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 and salecode='" & SqlValue(strUserId) & "'"
                     loadDataToObject(cboMBL, sql, field, value)
                     cboMBL.Enabled = True
                 ElseIf gDepartment = "SaleManager" Then
                     Dim ds As New DataSet
-                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date & "' and '" & Me.dtpto.Value.Date & "' and Continued=1 "
+                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 "
                     str = "select * from userlist where manager1='" & SqlValue(strUserId) & "' "
                     ds = ReadDataSet(str)
                     If ds.Tables(0).Rows.Count > 0 Then
@@ -303,7 +303,7 @@ Public Class frmtheodoithuchilohang
                     loadDataToObject(cboMBL, sql, field, value)
                     cboMBL.Enabled = True
                 Else
-                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date & "' and '" & Me.dtpto.Value.Date & "' and Continued=1 "
+                    sql = "Select distinct ref,ref From inbound where convert(datetime,eta) between '" & Me.dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & Me.dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 "
                     loadDataToObject(cboMBL, sql, field, value)
                     cboMBL.Enabled = True
                 End If
