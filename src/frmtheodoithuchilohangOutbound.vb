@@ -259,9 +259,9 @@ Public Class frmtheodoithuchilohangOutbound
                 Dim strSQL As String
                 If gDepartment = "Sale" Then
 
-                    ' CStr formats the dates with the current culture, so the database must parse
-                    ' that format. Sale users see only refs where salecode is their own user id.
-                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & CStr(dtpFrom.Value.Date) & "' and '" & CStr(dtpto.Value.Date) & "' and Continued=1 and salecode='" & Variable.strUserId.Replace("'", "''") & "'"
+                    ' The dates go in as yyyyMMdd, which the database reads in any culture.
+                    ' Sale users see only refs where salecode is their own user id.
+                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 and salecode='" & Variable.strUserId.Replace("'", "''") & "'"
                     loadDataToObject(cboMBL, strSQL, itemName, itemCode)
                     cboMBL.Enabled = True
 
@@ -270,7 +270,7 @@ Public Class frmtheodoithuchilohangOutbound
                     ' SaleManager sees refs whose salecode belongs to any user with manager1 equal
                     ' to the current user. With users A and B the filter becomes " and (salecode =
                     ' 'A' or salecode = 'B')", and the bracket is closed after the loop.
-                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & CStr(dtpFrom.Value.Date) & "' and '" & CStr(dtpto.Value.Date) & "' and Continued=1 "
+                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 "
                     Dim strSQL2 As String
                     strSQL2 = "select * from userlist where manager1='" & Variable.strUserId.Replace("'", "''") & "' "
                     ds = ReadDataSet(strSQL2)
@@ -294,7 +294,7 @@ Public Class frmtheodoithuchilohangOutbound
                     loadDataToObject(cboMBL, strSQL, itemName, itemCode)
                     cboMBL.Enabled = True
                 Else
-                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & CStr(dtpFrom.Value.Date) & "' and '" & CStr(dtpto.Value.Date) & "' and Continued=1 "
+                    strSQL = "Select distinct ref,ref From outbound where convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and Continued=1 "
                     loadDataToObject(cboMBL, strSQL, itemName, itemCode)
                     cboMBL.Enabled = True
 
