@@ -108,7 +108,7 @@ Public Class frmReportdebitOutUSD
             ' From/To dates of frmOutbound, both ends inclusive. The sort order here drives the
             ' row grouping in the loops below.
             SQLreadvisa = "select * from visa_debitcredit left join visa_serviceclient on visa_debitcredit.serviceclientID = visa_debitcredit.serviceclientID  " & _
-                         " left join  customer on customer.customer_id=visa_serviceclient.clientid where visa_debitcredit.serviceclientID='" & SqlQuote(gServiceClientID) & "' and serviceid='" & SqlQuote(gServiceID) & "' and convert(datetime,ngayphatsinhphi) between '" & frmOutbound.dtpfromdebit.Value.Date & "' and '" & frmOutbound.dtptoDebit.Value.Date & "' and debitcredit='Debit' ORDER BY PAX,NGAYPHATSINHPHI,NOTE"
+                         " left join  customer on customer.customer_id=visa_serviceclient.clientid where visa_debitcredit.serviceclientID='" & SqlQuote(gServiceClientID) & "' and serviceid='" & SqlQuote(gServiceID) & "' and convert(datetime,ngayphatsinhphi) between '" & frmOutbound.dtpfromdebit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & frmOutbound.dtptoDebit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and debitcredit='Debit' ORDER BY PAX,NGAYPHATSINHPHI,NOTE"
 
             dscommon = ReadDataSet(SQLreadvisa)
             ' Every branch writes the client header from the first record only. An empty result
