@@ -26,7 +26,7 @@ Partial Public Class frmProposalFCL
             ' And evaluates every operand, so UserRight is queried even when an earlier test
             ' already fails. Editing needs Normal mode, an unapproved row, Editable set, and the
             ' Edit right.
-            If mStatus = "Normal" And Not blnApprove And blnEditable And UserRightForm.UserRight("frmProposalDTDAir", "Edit") Then
+            If mStatus = "Normal" And Not blnApprove And blnEditable And UserRightForm.UserRight("frmProposalFCL", "Edit") Then
 
                 ' ReFormat below recomputes the height unless the form is minimized, so 306 only
                 ' lasts while minimized.
