@@ -338,7 +338,7 @@ ErrorHandler:
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
 
         End If
-        If (location > 0) And (location <= dgdCharge.Rows.Count) And dgdCharge.Rows.Count > 0 Then
+        If (location > 0) And (location < dgdCharge.Rows.Count) And dgdCharge.Rows.Count > 0 Then
             ' A location of 0, which most callers pass, leaves the grid's default selection alone.
             dgdCharge.Rows(location).Selected = True
             Me.dgdCharge.CurrentCell = Me.dgdCharge.Rows(location).Cells(2)

@@ -101,7 +101,7 @@ ErrHandler:
             DisplayMessage(True, IIf(Variable.gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
         End If
         ' A location of 0, the default, leaves the selection as it was after binding.
-        If location > 0 And location <= dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
+        If location > 0 And location < dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
             dgdCharge.Rows.Item(location).Selected = True
             ' Setting CurrentCell also moves CurrentRow, which smnuEdit_Click and the Delete key
             ' rely on.
