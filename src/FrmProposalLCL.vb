@@ -508,12 +508,11 @@ ErrorHandler:
         Dim recordId As String
         Dim index As Integer
         Dim ds As New DataSet
-        If mStatus = "Add" Then
-            ' Only Add checks for a duplicate, and only against continued rows. Single quotes are
-            ' doubled so the number can sit inside the SQL literal.
+        If mStatus = "Add" Or mStatus = "Edit" Then
+            ' Add and Edit check for a duplicate among continued rows other than the one saved.
+            ' Single quotes are doubled so the number can sit inside the SQL literal.
             strtmpSQL = "select * from Express_proposal_dtdLCL where proposalno='" & Replace(txtproposalno.Text.Trim, "'", "''") & "' and continued=1 "
-            ds = ReadDataSet(strtmpSQL)
-            If ds.Tables(0).Rows.Count > 0 Then
+            If ReadParams(strtmpSQL & "and id<>@p0", m_id).Rows.Count > 0 Then
                 DisplayMessage(True, "Proposal No. đã có trong hệ thống.!", "", 48)
                 Exit Sub
             End If

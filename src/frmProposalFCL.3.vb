@@ -279,14 +279,12 @@ ErrHandler:
         Dim oRec As New Recordset
         Dim oRS As New DataSet
         Dim strsql, Value As String
-        ' The uniqueness check runs only when adding. An edit can change proposalno without being
-        ' checked.
-        If mStatus = "Add" Then
+        ' The uniqueness check runs when adding or editing; the row being saved is not counted.
+        If mStatus = "Add" Or mStatus = "Edit" Then
             ' Only active rows (continued=1) count as duplicates, so a number used by an inactive
             ' row can be reused. Single quotes are doubled so they stay inside the SQL literal.
             Value = " select * from Express_Proposal_DTDFCL where proposalno='" & Replace(txtproposalno.Text.Trim, "'", "''") & "' and continued=1 "
-            oRS = ReadDataSet(Value)
-            If oRS.Tables(0).Rows.Count > 0 Then
+            If ReadParams(Value & "and id<>@p0", m_id).Rows.Count > 0 Then
                 ' Exit Sub leaves the form in Add mode, so the user can correct the number and
                 ' press OK again.
                 DisplayMessage(True, "Proposal No. đã có trong hệ thống.!", "", 48) : Exit Sub
