@@ -166,8 +166,8 @@ ErrorHandle:
     End Sub
 
     Sub copy()
+        Dim rsTmp As New ADODB.Recordset
         Try
-            Dim rsTmp As New ADODB.Recordset
             Dim strSQL As String
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 General.DisplayMessage(True, "Sorry, Close and open again.!", "", MsgBoxStyle.Exclamation)
@@ -216,6 +216,8 @@ ErrorHandle:
             Call queryrateCredit()
             Call tong()
         Catch ex As Exception
+            Module_CSCL.CloseRecordset(rsTmp)
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
 
     End Sub
