@@ -47,6 +47,7 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             rptInvoice = New ADODB.Recordset
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 DisplayMessage(True, "Sorry, Close and open again.!", "", 48)
+                Exit Sub
             End If
             If mStatusRate = "Add" Then
                 ' Opens an updatable recordset only so AddNew has a target; the row it reads is
