@@ -34,7 +34,7 @@ Partial Public Class frmQuotation
             ' nothing happens.
             Dim index As Integer = dgdCreditGrid.CurrentRow.Index
             If index >= 0 Then
-                If mStatusRateCredit = "Normal" Then
+                If mStatusRateCredit = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") = True Then
                     QueryCombo()
                     TabControl1.Visible = True
                     ' The id is taken before RefreshDatarateCredit loads the row into the fields.

@@ -293,7 +293,7 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             ' nothing happens.
             Dim index As Integer = dgdCreditGrid.CurrentRow.Index
             If index >= 0 Then
-                If mStatusRateCredit = "Normal" Then
+                If mStatusRateCredit = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") Then
                     QueryCombo()
                     TabControl1.Visible = True
                     ' The id is taken before RefreshDatarateCredit loads the row into the fields.

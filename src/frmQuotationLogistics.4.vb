@@ -310,7 +310,7 @@ Error1:
         Try
             iIndex = dgddebitGrid.CurrentRow.Index
             If iIndex >= 0 Then
-                If mStatusRate = "Normal" Then
+                If mStatusRate = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") = True Then
 
                     QueryCombo()
                     TabControl1.Visible = True
