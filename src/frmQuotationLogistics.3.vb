@@ -410,7 +410,7 @@ ErrorHandler:
                     DeleteRow(dgdPort.SelectedRows(i).Index)
                 Next
             End If
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
         End If
     End Sub
 

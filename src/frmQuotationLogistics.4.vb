@@ -247,7 +247,7 @@ Error1:
         ' row. The list is then reloaded.
         If dgdPort.Columns(iColumn).Name = "Approve" And dgdPort.CurrentCellAddress.Y = index Then
             Approveservice()
-            QueryPort(mFilter)
+            Query("  " & mFilter, 1, 0)
 
         End If
         Exit Sub
