@@ -73,10 +73,9 @@ Partial Public Class frmQuotationLogistics
             txtpricetaxcredit.Text = dgdCreditGrid("pricethue_credit", index).Value.ToString
             txtpricecredit.Text = dgdCreditGrid("price_credit", index).Value.ToString
             txtremarkscredit.Text = dgdCreditGrid("note_credit", index).Value.ToString
-            ' CBool accepts "True"/"False" or numeric text. An empty cell throws, and the copy
-            ' stops here.
-            chkoscredit.Checked = CBool(dgdCreditGrid("Os_credit", index).Value.ToString)
-            chkpaycredit.Checked = CBool(dgdCreditGrid("paycheck_credit", index).Value.ToString)
+            ' CBool accepts "True"/"False" or numeric text. An empty cell is read as unchecked.
+            chkoscredit.Checked = dgdCreditGrid("Os_credit", index).Value.ToString <> "" AndAlso CBool(dgdCreditGrid("Os_credit", index).Value.ToString)
+            chkpaycredit.Checked = dgdCreditGrid("paycheck_credit", index).Value.ToString <> "" AndAlso CBool(dgdCreditGrid("paycheck_credit", index).Value.ToString)
             txtinvoicecredit.Text = dgdCreditGrid("ngay_credit", index).Value.ToString
             txtinvoicenocredit.Text = dgdCreditGrid("ngayhoadon_credit", index).Value.ToString
         Catch ex As Exception
@@ -97,9 +96,9 @@ Partial Public Class frmQuotationLogistics
             txtpricetaxdebit.Text = dgddebitGrid("pricethue_debit", index).Value.ToString
             txtpricedebit.Text = dgddebitGrid("price_debit", index).Value.ToString
             txtremarksdebit.Text = dgddebitGrid("note_debit", index).Value.ToString
-            ' Same CBool rule as the credit copy: an empty cell stops the copy at this field.
-            chkosdebit.Checked = CBool(dgddebitGrid("Os_debit", index).Value.ToString)
-            chkpaydebit.Checked = CBool(dgddebitGrid("paycheck_debit", index).Value.ToString)
+            ' Same CBool rule as the credit copy: an empty cell is read as unchecked.
+            chkosdebit.Checked = dgddebitGrid("Os_debit", index).Value.ToString <> "" AndAlso CBool(dgddebitGrid("Os_debit", index).Value.ToString)
+            chkpaydebit.Checked = dgddebitGrid("paycheck_debit", index).Value.ToString <> "" AndAlso CBool(dgddebitGrid("paycheck_debit", index).Value.ToString)
             txtinvoicedebit.Text = dgddebitGrid("ngay_debit", index).Value.ToString
             txtinvoicenodebit.Text = dgddebitGrid("ngayhoadon_debit", index).Value.ToString
         Catch ex As Exception
