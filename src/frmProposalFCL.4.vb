@@ -191,6 +191,7 @@ Partial Public Class frmProposalFCL
         sqlConnect.Open()
         cmd = New SqlCommand(sql, sqlConnect)
         da = New SqlDataAdapter(cmd)
+        sqlConnect.Close()
         Me.Cursor = Cursors.WaitCursor
         dtSet = ReadDataSet(sSQLCmd)
         dgdCharge.DataSource = dtSet.Tables(0)
