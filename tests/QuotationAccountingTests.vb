@@ -114,6 +114,21 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit of a Debit line with no Os / paycheck flag still fills the invoice boxes after them.</summary>
+    <Fact>
+    Public Sub QuotationDebitLineWithoutFlagsFillsItsInvoiceBoxes()
+        Dim q = Quotation()
+        ExecParams("UPDATE outboundfreight SET ngay = '05/01/2027', ngayhoadon = @p1 WHERE quotationid = @p0", q, "INV" & U)
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        SelectRow(f.dgddebitGrid, "item_debit", "C" & U)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal({"05/01/2027", "INV" & U}, {f.txtinvoicedebit.Text, f.txtinvoicenodebit.Text})
+        Answer(Sub() f.Close())
+    End Sub
+
     Private Function Tariff() As String
         Dim t = Guid.NewGuid.ToString
         If CInt(Scalar("SELECT COUNT(*) FROM Market WHERE MarketCode = 'AFR'")) = 0 Then ExecParams("INSERT INTO Market (Market_ID, MarketCode, Market, continued) VALUES (@p0, 'AFR', 'Africa', 1)", Guid.NewGuid.ToString)

@@ -165,6 +165,37 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit fills the THC boxes of the 3rd block from the row, so OK saves them back, and the title leaves Edit.</summary>
+    <Fact>
+    Public Sub ProposalFclEditShowsTheRowsThcAndSavesItBack()
+        Dim u = Unique()
+        ExecParams("INSERT INTO Express_Proposal_DTDFCL (proposalno, customerid, [3-thc20], [3-thc40], Date, effdate, continued) VALUES (@p0, @p1, '55', '65', '2026-12-01', '2026-12-01', 1)", "PT" & u, Customer("Shipper " & u))
+        Dim f = Open(Of frmProposalFCL)(MenuItem(Main.MainMenu1.Items, "frmProposalFCL"))
+        SelectRow(f.dgdCharge, "ProposalNo", "PT" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.Equal({"55", "65"}, {f.txt3thc20.Text, f.txt3thc40.Text})
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal("55", Scalar("SELECT [3-thc20] FROM Express_Proposal_DTDFCL WHERE proposalno = 'PT" & u & "'"))
+        Assert.Equal("Proposal FCL", f.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>Edit refuses a proposal number that another active proposal has; the row keeps its own.</summary>
+    <Fact>
+    Public Sub ProposalOtherEditRefusesTheNumberOfAnotherProposal()
+        Dim u = Unique(), c = Customer("Shipper " & u)
+        For Each no In {"PA" & u, "PB" & u}
+            ExecParams("INSERT INTO Express_Proposal_other (proposalno, customerid, Date, effdate, continued) VALUES (@p0, @p1, '2026-12-01', '2026-12-01', 1)", no, c)
+        Next
+        Dim f = Open(Of frmProposalOther)(MenuItem(Main.MainMenu1.Items, "frmProposalOther"))
+        SelectRow(f.dgdCharge, "ProposalNo", "PB" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        f.txtproposalno.Text = "PA" & u
+        Assert.Contains("Proposal No.", Click(f.cmdOK))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Express_Proposal_other WHERE proposalno = 'PB" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
     <Fact>
     Public Sub DebtStatementsTotalTheChargesThatSetOnlyOneOfTheirAmounts()
         For Each screen In {New Object() {Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem, "outbound", GetType(frmCantruCongnoNhapXuat)},
