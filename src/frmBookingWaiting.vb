@@ -46,7 +46,7 @@ Public Class frmBookingWaiting
         If dgdContianerOutboundNotify.RowCount = 0 Then
             General.DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"))
         End If
-        If location >= 0 And location <= dgdContianerOutboundNotify.Rows.Count And dgdContianerOutboundNotify.Rows.Count > 0 Then
+        If location >= 0 And location < dgdContianerOutboundNotify.Rows.Count And dgdContianerOutboundNotify.Rows.Count > 0 Then
             dgdContianerOutboundNotify.Rows(location).Selected = True
             dgdContianerOutboundNotify.CurrentCell = dgdContianerOutboundNotify.Rows(location).Cells("BookingNo")
         End If

@@ -158,7 +158,7 @@ L0:
         If DataGridView1.RowCount = 0 Then
             DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
         End If
-        If location > 0 And location <= DataGridView1.Rows.Count And DataGridView1.Rows.Count > 0 Then
+        If location > 0 And location < DataGridView1.Rows.Count And DataGridView1.Rows.Count > 0 Then
             DataGridView1.Rows(location).Selected = True
             DataGridView1.CurrentCell = DataGridView1.Rows(location).Cells(2)
         End If

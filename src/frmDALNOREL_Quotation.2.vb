@@ -394,7 +394,7 @@ ErrorHandler:
         If dgdNhanvien.Enabled = False Then dgdNhanvien.Enabled = True
         ' A location of 0, the default, leaves the selection and current cell as the grid sets
         ' them after binding.
-        If location > 0 And location <= dgdNhanvien.Rows.Count And dgdNhanvien.Rows.Count > 0 Then
+        If location > 0 And location < dgdNhanvien.Rows.Count And dgdNhanvien.Rows.Count > 0 Then
             dgdNhanvien.Rows(location).Selected = True
             dgdNhanvien.CurrentCell = dgdNhanvien.Rows(location).Cells(1)
         End If

@@ -398,7 +398,7 @@ L0:
         If dgdForm.RowCount = 0 Then DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), , 48)
 
         'select location pos on init enviroment
-        If location > 0 And location <= dgdForm.Rows.Count And dgdForm.Rows.Count > 0 Then
+        If location > 0 And location < dgdForm.Rows.Count And dgdForm.Rows.Count > 0 Then
             dgdForm.Rows(location).Selected = True
             dgdForm.CurrentCell = dgdForm.Rows(location).Cells(2)
         End If

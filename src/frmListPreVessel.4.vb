@@ -81,7 +81,7 @@ ErrorHandler:
         End If
         ' A row is selected only when location is positive, so the default of 0 leaves the grid's
         ' own selection as it is.
-        If location > 0 And location <= dgdPreVessel.Rows.Count And dgdPreVessel.Rows.Count > 0 Then
+        If location > 0 And location < dgdPreVessel.Rows.Count And dgdPreVessel.Rows.Count > 0 Then
             dgdPreVessel.Rows.Item(location).Selected = True
         End If
 

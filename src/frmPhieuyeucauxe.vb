@@ -297,7 +297,7 @@ ErrorHandler:
             DisplayMessage((True), IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", MsgBoxStyle.Exclamation)
         End If
 
-        If location > 0 And location <= dgdterminal.Rows.Count And dgdterminal.Rows.Count > 0 Then
+        If location > 0 And location < dgdterminal.Rows.Count And dgdterminal.Rows.Count > 0 Then
             dgdterminal.Rows(location).Selected = True
             dgdterminal.CurrentCell = dgdterminal.Rows(location).Cells(1)
 

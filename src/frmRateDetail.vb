@@ -444,7 +444,7 @@ Private Sub QueryPort(Optional ByVal argCriteria As String = "", _
     If dgdPort.RowCount = 0 Then Call DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
     ' Column index 3 is used for CurrentCell because the first two grid columns are hidden, and a
     ' hidden cell cannot be made current.
-    If location > 0 And location <= dgdPort.Rows.Count And dgdPort.Rows.Count > 0 Then 'case ="0" nghia ca cai dau tien
+    If location > 0 And location < dgdPort.Rows.Count And dgdPort.Rows.Count > 0 Then 'case ="0" nghia ca cai dau tien
         dgdPort.Rows(location).Selected = True
         dgdPort.CurrentCell = dgdPort.Rows(location).Cells(3)
     End If

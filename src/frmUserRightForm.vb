@@ -697,7 +697,7 @@ ErrLabel:
 
         dgdUserRight.DataSource = objDs.Tables.Item("UserRightList")
         ' Position 0 is never reselected. Cells(5) is URView in the designer's column order.
-        If location > 0 And location <= dgdUserRight.Rows.Count And dgdUserRight.Rows.Count > 0 Then
+        If location > 0 And location < dgdUserRight.Rows.Count And dgdUserRight.Rows.Count > 0 Then
             dgdUserRight.Rows.Item(location).Selected = True
             dgdUserRight.CurrentCell = dgdUserRight.Rows.Item(location).Cells(5)
         End If

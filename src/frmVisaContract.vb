@@ -368,7 +368,7 @@ Err_:
 
         End If
         ' Row 0 is left to the grid's default selection; only later rows are selected explicitly.
-        If ((location > 0) And (location <= dgdterminal.Rows.Count) And (dgdterminal.Rows.Count > 0)) Then
+        If ((location > 0) And (location < dgdterminal.Rows.Count) And (dgdterminal.Rows.Count > 0)) Then
             dgdterminal.Rows(location).Selected = True
             dgdterminal.CurrentCell = dgdterminal.Rows(location).Cells(1)
         End If
