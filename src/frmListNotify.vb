@@ -116,14 +116,18 @@ Err_Renamed:
                     QueryNotify(" and Notify_Code='" & txtCode.Text.Trim.Replace("'", "''") & "' ", 1, i)
                 End If
             End If
+        Else
+            Exit Sub
         End If
         fraUpdate.Visible = False
         ReFormat()
         SetMenu(True)
         mStatus = "Normal"
+        reText(mStatus)
         blnUpdated = True
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsADD)
         DisplayMessage(True, "The Code :" & txtCode.Text & " have been added.", "", 48)
     End Sub
 #End Region
@@ -238,8 +242,8 @@ Err_Renamed:
         Dim strSQL, tmpsave As String
         Dim tmpNotifyCode As New System.Data.DataTable
         Dim sSQl As String
+        Dim RsNotify As New ADODB.Recordset
         Try
-            Dim RsNotify As New ADODB.Recordset
             tmpsave = "N"
             Try
                 sSQl = "Select Notify_CODE From Notify Where Notify_ID='{00000000-0000-0000-0000-000000000000}'"
@@ -251,6 +255,8 @@ Err_Renamed:
                 tmpsave = tmpsave & tmp
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", 48)
+                If mStatus = "Add" Then cmdCancel_Click(Me, EventArgs.Empty)
+                Exit Function
             End Try
             strSQL = "select* from Notify Where Notify_ID='{00000000-0000-0000-0000-000000000000}'"
             RsNotify.Open(strSQL, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -259,7 +265,9 @@ Err_Renamed:
             RsNotify.Close()
             txtCode.Text = tmpsave
         Catch ex As Exception
-
+            CloseRecordset(RsNotify)
+            DisplayMessage(True, ex.Message, "", 48)
+            If mStatus = "Add" Then cmdCancel_Click(Me, EventArgs.Empty)
         End Try
     End Function
 #End Region
@@ -285,6 +293,7 @@ Err_Renamed:
         rsNotifyList.Close()
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 #End Region
@@ -345,6 +354,7 @@ Err_Renamed:
         End If
         Exit Sub
 Err_Renamed:
+        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 #End Region
@@ -444,6 +454,7 @@ Err_Renamed:
         Cursor = Cursors.WaitCursor
         thisConnection.Open()
         odaDataAdapter.Fill(ds, "NotifyList")
+        thisConnection.Close()
 
 
         oTable = ds.Tables(0)
@@ -467,6 +478,8 @@ Err_Renamed:
         InsertAutoNumberToGrid(dgdNotify)
         Exit Sub
 Err_Renamed:
+        Cursor = Cursors.Default
+        If thisConnection IsNot Nothing Then thisConnection.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 

@@ -130,6 +130,8 @@ ErrHandler:
 
 
             End If
+        Else
+            Exit Sub
         End If
 
         ' Tat cac khung nhap lieu.
@@ -140,11 +142,13 @@ ErrHandler:
 
         ' Dat lai bien trang thai
         mStatus = "Normal"
+        reText(mStatus)
 
         blnUpdated = True
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsListShipper)
 
 
     End Sub
@@ -296,6 +300,7 @@ ErrHandler:
                 strCodeShipp &= intCode
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", 48)
+                Exit Function
             End Try
             strShipp = "select* from Shipper Where Shipper_ID='{00000000-0000-0000-0000-000000000000}'"
 
@@ -305,6 +310,8 @@ ErrHandler:
             rs.Close()
             txtCode.Text = strCodeShipp
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", 48)
+            CloseRecordset(rs)
         End Try
     End Function
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -330,6 +337,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsShipperList)
 
     End Sub
     Sub DeleteRow(ByVal index As Integer)
@@ -392,6 +400,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsShipperList)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 
@@ -481,6 +490,7 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
 
         cn.Open()
         da.Fill(ds, "ShipperList")
+        cn.Close()
         oTable = ds.Tables(0)
         dgdShipper.DataSource = ds.Tables("ShipperList")
         If dgdShipper.Enabled = False Then
@@ -502,7 +512,9 @@ Public Sub smnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As
         InsertAutoNumberToGrid(dgdShipper)
         Exit Sub
 ErrHandler:
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
+        If Not cn Is Nothing Then cn.Close()
     End Sub
 
     Private Sub SetMenu(ByRef argVisible As Boolean)

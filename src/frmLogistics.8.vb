@@ -12,8 +12,8 @@ Partial Public Class frmLogistics
 
 
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rsData As New ADODB.Recordset
         Try
-            Dim rsData As New ADODB.Recordset
             Dim strSql As String
             If mStatusCredit = "Add" Or mStatusCredit = "Edit" Then
                 Try
@@ -74,6 +74,8 @@ Partial Public Class frmLogistics
             QueryCredit(0)
             profit()
         Catch ex As Exception
+            CloseRecordset(rsData)
+            MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
         End Try
     End Sub
 
@@ -124,7 +126,7 @@ Partial Public Class frmLogistics
 
             ' A zero exchange rate or quantity here gives a non-numeric unit price instead of
             ' throwing.
-            dblprice_notax = CDbl(txtpricenotaxvndcredit.Text) / CDbl(txtexcredit.Text)
+            dblprice_notax = dbl_pricevnd_notax / CDbl(txtexcredit.Text)
             dbl_pricevnd = dblprice_notax / CDbl(txtquantitycredit.Text)
 
             ' This fires the unit-price chain and rewrites every total, so the original tax, net
@@ -317,8 +319,8 @@ Err_Renamed:
 
     Private Sub cmdoktheodoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdoktheodoi.Click
         Try
+            Dim rsData As New ADODB.Recordset
             Try
-                Dim rsData As New ADODB.Recordset
                 Dim strSql As String
                 If mStatusTheodoi = "Add" Or mStatusTheodoi = "Edit" Then
                     Try
@@ -359,6 +361,8 @@ Err_Renamed:
                 cmdcanceltheodoi_Click(sender, e)
                 Querytheodoi(0)
             Catch ex As Exception
+                CloseRecordset(rsData)
+                MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
             End Try
 
         Catch ex As Exception
@@ -433,7 +437,6 @@ Err_Renamed:
                     DisplayMessage(True, " Sorry,the proccess requires an access rigth to carry out, User:  " + dsItem.Tables(0).Rows(0).Item("userupdate").ToString, "", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
-                TabControl1.Enabled = True
 
                 Dim rsAdd As New ADODB.Recordset
                 Dim strSQLAdd As String
@@ -443,13 +446,17 @@ Err_Renamed:
                 ' Inserting a billonline row for this bill claims it, so other users are refused
                 ' until that row is removed.
                 rsAdd.Open(strSQLAdd, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                Try
                 With rsAdd
                     .AddNew()
                     .Fields("editid").Value = uniqueidentifier.NewId
                     .Fields("id").Value = "{" + mLogisticsID + "}"
                     .Update()
                 End With
-                rsAdd.Close()
+                Finally
+                    CloseRecordset(rsAdd)
+                End Try
+                TabControl1.Enabled = True
 
 
                 ' The form switches to Edit and reloads every child grid for the chosen bill.

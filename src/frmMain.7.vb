@@ -5,13 +5,14 @@ Partial Friend Class frmMain
 
     ''' <summary>
     ''' Screens open through VB6.ShowForm with 0 for modeless and Me as owner. The menu stays usable
-    ''' while the screen stays above this window and closes with it. Any exception while opening is
-    ''' swallowed here, so a screen that fails to load gives no message.
+    ''' while the screen stays above this window and closes with it. An exception while opening is
+    ''' shown to the user.
     ''' </summary>
     Private Sub ShipmentFollowUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShipmentFollowUpToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmShipmentFollowUp, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -37,6 +38,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmApplyItemstoContract, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -51,6 +53,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmTheoDoiThuChiLoHang, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -70,6 +73,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmtheodoithuchilohangOutbound, 0, Me)
         Catch x As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -148,6 +152,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmModify, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -156,6 +161,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmInputDataEmptyContainerIB, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -196,6 +202,7 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHO, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -204,19 +211,20 @@ Partial Friend Class frmMain
         Try
             VB6.ShowForm(frmweeklyreportOutboundToHOlogistics, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
 #End Region
 #Region "Import Rates to SER1 - SERVER1"
     ''' <summary>
-    ''' Unlike the other rate screens in this region, a failure here is swallowed rather than
-    ''' reported.
+    ''' Like the other rate screens in this region, a failure here is reported to the user.
     ''' </summary>
     Private Sub ImportRatesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportRatesToolStripMenuItem.Click
         Try
             VB6.ShowForm(frmExpress_Rate_Express, 0, Me)
         Catch ex As Exception
+            MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
 
         End Try
     End Sub
@@ -293,6 +301,7 @@ err_:
         Try
             VB6.ShowForm(frmlistQuoctich, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -301,6 +310,7 @@ err_:
         Try
             VB6.ShowForm(frmlistCoquanphathanhthithuc, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -309,6 +319,7 @@ err_:
         Try
             VB6.ShowForm(frmlistMucdichnhapcanh, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -317,6 +328,7 @@ err_:
         Try
             VB6.ShowForm(frmSearchVisa, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -329,6 +341,7 @@ err_:
         Try
             VB6.ShowForm(frmReportSoluongkhach, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -338,6 +351,7 @@ err_:
             VB6.ShowForm(frmBaocaoloinhuan, 0, Me)
 
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -350,6 +364,7 @@ err_:
         Try
             VB6.ShowForm(frmInsertCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -358,6 +373,7 @@ err_:
         Try
             VB6.ShowForm(frmCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub
@@ -366,6 +382,7 @@ err_:
         Try
             VB6.ShowForm(frmThongkeCongvan, 0, Me)
         Catch ex As Exception
+            DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
 
         End Try
     End Sub

@@ -299,9 +299,6 @@ Err_Handler:
                         Exit Sub
                     End If
 
-                    TabControl1.Enabled = True
-                    TabControl1.Visible = True
-
                     ' This writes the edit marker for this order before the form switches to Edit.
                     rsTemp = New Recordset
                     SQLStr = strCarrierSelect
@@ -316,6 +313,8 @@ Err_Handler:
                         .Update()
                     End With
                     rsTemp.Close()
+                    TabControl1.Enabled = True
+                    TabControl1.Visible = True
                     ' The status must change before reText so the title reads "Edit". The grid is
                     ' disabled so the selected order cannot change mid-edit.
                     mStatus = "Edit"
@@ -341,6 +340,7 @@ Err_Handler:
             profit()
         Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description))
+            CloseRecordset(rsTemp)
         End Try
     End Sub
 
@@ -465,6 +465,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsTemp)
     End Sub
     ''' <summary>
     ''' This toggles Approve on the outbound record for the current order; calling it twice restores
@@ -495,6 +496,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsTemp)
     End Sub
     Private Sub dgdHBL_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdHBL.CellContentClick
         If dgdHBL.RowCount = 0 Then Exit Sub

@@ -65,6 +65,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -103,6 +104,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -150,6 +152,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -181,6 +184,7 @@ PROC_ERR:
         Me.Cursor = Cursors.Default
 
 PROC_EXIT:
+        If oConn IsNot Nothing Then oConn.Close()
         Exit Sub
 PROC_ERR:
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
@@ -230,9 +234,8 @@ PROC_ERR:
             sqlstr = "select * from courierdocument where checkprint='1' and KHACHHANGID='" & Replace(gCourierCusID, "'", "''") & "' "
             ' Only documents with checkprint '1' for the selected customer are listed, with ngayps
             ' between the two dates inclusive. They are sorted by ngayps as a date rather than as
-            ' text. The dates go into the SQL as text in the current culture, so the server must
-            ' read that format.
-            sqlstr &= "AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date & "' order by convert(datetime,ngayps) "
+            ' text. The dates go into the SQL as yyyyMMdd, which the server reads in any culture.
+            sqlstr &= "AND convert(datetime,ngayps) between '" & CDate(frmCourierDocumnet.TextBox2.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & CDate(frmCourierDocumnet.TextBox3.Text).Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngayps) "
             ds = ReadDataSet(sqlstr)
             ' The template is picked by row count because each row is written into its own
             ' numbered objects. Up to 20 rows use ReportDebitCourier, 21 to 34 use
@@ -481,15 +484,22 @@ PROC_ERR:
 
             End With
 
+            Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
             CrystalReportViewer1.ReportSource = r
+            If oldRpt IsNot Nothing AndAlso oldRpt IsNot r Then
+                oldRpt.Close()
+                oldRpt.Dispose()
+            End If
             ' Stored margins apply only when flag is 1. Otherwise the template's own margins stay.
             If flag = 1 Then
-                With r.PrintOptions.PageMargins
+                Dim margins As PageMargins = r.PrintOptions.PageMargins
+                With margins
                     .topMargin = gTopM
                     .bottomMargin = gBottomM
                     .leftMargin = gLeftM
                     .rightMargin = gRightM
                 End With
+                r.PrintOptions.ApplyPageMargins(margins)
             End If
             ' Orientation follows the main menu choice each time the report is built.
             If frmMain.mnuReportOrientationPortrait.Checked Then
@@ -1083,9 +1093,9 @@ PROC_ERR:
         Dim txtUSD1 As Object = oReport.ReportDefinition.ReportObjects("totalUSDVND1")
         ' The subtotal line converts USD and the other currency with the rates for sailingdate.
         txtUSD1.Text = "Sub Total:   VND " & FormatNumber(tongcongvnd, 2) & "  VND " & FormatNumber(tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(tonggoc * tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString), 2)
-        ' The VND total takes the USD rate for eta and the other currency's rate for sailingdate.
+        ' The VND total takes the USD and the other currency's rates for sailingdate, as above.
         ' Example: 500,000 VND plus 100 USD at 25,000 gives 3,000,000.
-        Dim tongcong As Double = tongcongvnd + tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("eta").ToString) + tonggoc * (tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString))
+        Dim tongcong As Double = tongcongvnd + tongcongusd * tigia("USD", ds.Tables(0).Rows(0)("sailingdate").ToString) + tonggoc * (tigia(currencynotidetify, ds.Tables(0).Rows(0)("sailingdate").ToString))
         Dim vND1 As Object = oReport.ReportDefinition.ReportObjects("tongcong")
         ' The total is shown with no decimals.
         vND1.Text = FormatNumber(tongcong, 0).ToString
@@ -1119,12 +1129,14 @@ PROC_ERR:
 
         CrystalReportViewer1.ReportSource = oReport
         If flag = 1 Then
-            With oReport.PrintOptions.PageMargins
+            Dim margins As PageMargins = oReport.PrintOptions.PageMargins
+            With margins
                 .topMargin = gTopM
                 .bottomMargin = gBottomM
                 .leftMargin = gLeftM
                 .rightMargin = gRightM
             End With
+            oReport.PrintOptions.ApplyPageMargins(margins)
         End If
         If frmMain.mnuReportOrientationPortrait.Checked Then
             oReport.PrintOptions.PaperOrientation = PaperOrientation.Portrait

@@ -26,7 +26,7 @@ Partial Public Class frmProposalFCL
             ' And evaluates every operand, so UserRight is queried even when an earlier test
             ' already fails. Editing needs Normal mode, an unapproved row, Editable set, and the
             ' Edit right.
-            If mStatus = "Normal" And Not blnApprove And blnEditable And UserRightForm.UserRight("frmProposalDTDAir", "Edit") Then
+            If mStatus = "Normal" And Not blnApprove And blnEditable And UserRightForm.UserRight("frmProposalFCL", "Edit") Then
 
                 ' ReFormat below recomputes the height unless the form is minimized, so 306 only
                 ' lasts while minimized.
@@ -90,6 +90,7 @@ ErrHandler:
         da = New SqlClient.SqlDataAdapter(cmd)
         Me.Cursor = Cursors.WaitCursor
         dataSetExplain = ReadDataSet(strSql)
+        conn.Close()
 
         dgdCharge.DataSource = dataSetExplain.Tables(0)
         ' The grid is disabled during editing and is re-enabled once the reload has bound.
@@ -100,7 +101,7 @@ ErrHandler:
             DisplayMessage(True, IIf(Variable.gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
         End If
         ' A location of 0, the default, leaves the selection as it was after binding.
-        If location > 0 And location <= dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
+        If location > 0 And location < dgdCharge.Rows.Count And dgdCharge.Rows.Count > 0 Then
             dgdCharge.Rows.Item(location).Selected = True
             ' Setting CurrentCell also moves CurrentRow, which smnuEdit_Click and the Delete key
             ' rely on.
@@ -111,6 +112,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        conn.Close()
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
         On Error GoTo ErrHandler
@@ -258,6 +260,8 @@ ErrHandler:
         Me.txtdo40.Text = dgdCharge.Item("do40", index).Value.ToString
         Me.txtCustomsfee20.Text = dgdCharge.Item("customsfee20", index).Value.ToString
         Me.txtcustomsfee40.Text = dgdCharge.Item("customsfee40", index).Value.ToString
+        Me.txt3thc20.Text = dgdCharge.Item("_3thc20", index).Value.ToString
+        Me.txt3thc40.Text = dgdCharge.Item("_3thc40", index).Value.ToString
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
@@ -275,14 +279,12 @@ ErrHandler:
         Dim oRec As New Recordset
         Dim oRS As New DataSet
         Dim strsql, Value As String
-        ' The uniqueness check runs only when adding. An edit can change proposalno without being
-        ' checked.
-        If mStatus = "Add" Then
+        ' The uniqueness check runs when adding or editing; the row being saved is not counted.
+        If mStatus = "Add" Or mStatus = "Edit" Then
             ' Only active rows (continued=1) count as duplicates, so a number used by an inactive
             ' row can be reused. Single quotes are doubled so they stay inside the SQL literal.
             Value = " select * from Express_Proposal_DTDFCL where proposalno='" & Replace(txtproposalno.Text.Trim, "'", "''") & "' and continued=1 "
-            oRS = ReadDataSet(Value)
-            If oRS.Tables(0).Rows.Count > 0 Then
+            If ReadParams(Value & "and id<>@p0", m_id).Rows.Count > 0 Then
                 ' Exit Sub leaves the form in Add mode, so the user can correct the number and
                 ' press OK again.
                 DisplayMessage(True, "Proposal No. đã có trong hệ thống.!", "", 48) : Exit Sub
@@ -389,11 +391,13 @@ ErrHandler:
             Call ReFormat()
             Call SetMenu(True)
             mStatus = "Normal"
+            reText(mStatus)
             blnUpdated = True
         End If
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(oRec)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -47,6 +47,7 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             rptInvoice = New ADODB.Recordset
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 DisplayMessage(True, "Sorry, Close and open again.!", "", 48)
+                Exit Sub
             End If
             If mStatusRate = "Add" Then
                 ' Opens an updatable recordset only so AddNew has a target; the row it reads is
@@ -292,7 +293,7 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             ' nothing happens.
             Dim index As Integer = dgdCreditGrid.CurrentRow.Index
             If index >= 0 Then
-                If mStatusRateCredit = "Normal" Then
+                If mStatusRateCredit = "Normal" And UserRightForm.UserRight("mnuquotation", "Edit") Then
                     QueryCombo()
                     TabControl1.Visible = True
                     ' The id is taken before RefreshDatarateCredit loads the row into the fields.

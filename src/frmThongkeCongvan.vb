@@ -17,10 +17,10 @@ Public Class frmThongkeCongvan
             ' depends on it starting empty.
             DataGridView1.Rows.Clear()
             Dim i As Integer
-            ' Dates are joined in as text in the current culture's short format, so the server
-            ' must read that format. BETWEEN includes both ends, but the upper bound is midnight
+            ' Dates are joined in as yyyyMMdd, which the server reads in any culture.
+            ' BETWEEN includes both ends, but the upper bound is midnight
             ' of the chosen day, so a stored time later that day falls outside.
-            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,ngaycongvan) between '" & DateTimePicker1.Value.Date & "'" & " and '" & DateTimePicker2.Value.Date & "' "
+            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,ngaycongvan) between '" & DateTimePicker1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'" & " and '" & DateTimePicker2.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
             ds = ReadDataSet(strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
@@ -73,7 +73,7 @@ Public Class frmThongkeCongvan
             Dim i As Integer
             ' The lower bound is DateTimePicker4, the left picker, and the upper bound is
             ' DateTimePicker3.
-            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,xinncden) between '" & DateTimePicker4.Value.Date & "'" & " and '" & DateTimePicker3.Value.Date & "' "
+            strSQL = "select *,visa_chitietcongvan.GHICHU AS GHICHUCV from visa_congvan left join visa_chitietcongvan on visa_congvan.congvanid= visa_chitietcongvan.congvanid where convert(datetime,xinncden) between '" & DateTimePicker4.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'" & " and '" & DateTimePicker3.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
             ds = ReadDataSet(strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
@@ -181,11 +181,14 @@ Public Class frmThongkeCongvan
                     ' Format 51 is the Open XML workbook format that matches the .xlsx name.
                     ' Saving under a new name leaves the template unchanged.
                     exBook.SaveAs(fileName, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
+                    exBook.Close(False)
+                    exApp.Quit()
                     Dim openAfterFinish As String = String.Concat("File name : ", fileName, " saved. Export file .pdf ?")
                     If General.ConfirmMessage(True, openAfterFinish) = 1 Then
                         Dim xlsFileName As String = fileName
                         ' A second Excel instance reopens the saved file for the PDF export.
                         Dim objPXL As Object = New Excel.Application
+                        Try
                         objPXL.ScreenUpdating = False
                         Dim objWB As Microsoft.Office.Interop.Excel.Workbook
                         Dim TypeDoc As Excel.XlFixedFormatType = Excel.XlFixedFormatType.xlTypePDF
@@ -201,7 +204,9 @@ Public Class frmThongkeCongvan
                         ' are published, and isView opens the PDF afterwards.
                         objWB.ExportAsFixedFormat(TypeDoc, xlsFileName.Replace("xlsx", "") & "pdf", Quality, Overwrite, isView, FromPage, ToPage, isIgnorePrintAreas)
                         objWB.Close(False)
+                        Finally
                         objPXL.Quit()
+                        End Try
 
                     End If
                 Catch ex As Exception

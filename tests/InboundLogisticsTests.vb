@@ -109,6 +109,40 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub LogisticsFreightOnlyCopyLeavesTheTargetBillAlone()
+        Dim u = Unique()
+        ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, vessel, continued, approve, editable) VALUES (@p0, @p1, @p2, @p3, 'YM WISH', 1, 0, 1)", Guid.NewGuid, "R2" & u, "T" & u, "N" & u)
+        Dim f = OpenLogistics(u)
+        Click(f.CopyFromToolStripMenuItem)
+        f.cboCopyHBL.Text = "M" & u : f.cboMBLTo.Text = "N" & u
+        f.chkbill.Checked = False : f.chkfreight.Checked = True
+        Click(f.cmdOKCopy)
+        Assert.Equal("YM WISH", Scalar("SELECT vessel FROM logistics WHERE hblhawb = 'T" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsWithNullFlagsOpensForEditWithItsFields()
+        Dim u = Unique()
+        ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, continued, approve, editable) VALUES (@p0, @p1, @p2, @p3, 1, 0, 1)", Guid.NewGuid, "R" & u, "H" & u, "M" & u)
+        Dim f = Open(Of frmLogistics)(Main.DocumentToolStripMenuItem2)
+        SelectRow(f.dgdHBL, "HBLHAWB", "H" & u)
+        Assert.Equal("", Click(f.EditToolStripMenuItem5))
+        Assert.Equal("M" & u, f.txtMBLMAWB.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsCreditWorkedBackFromTotalAndTaxGivesTheUnitPrice()
+        Dim f = OpenLogistics(Unique())
+        Click(f.EditToolStripMenuItem5)
+        f.TabControl1.SelectedTab = f.TabPage5
+        Click(f.AddToolStripMenuItem2)
+        f.txtquantitycredit.Text = "2" : f.txtexcredit.Text = "25000" : f.txtunitpricecredit.Text = "10"
+        f.txtpricecredit.Text = "1100000" : f.txtpricetaxcredit.Text = "100000"
+        Click(f.cmdnguoccredit)
+        Assert.Equal(20.0, CDbl(f.txtunitpricecredit.Text))
+    End Sub
+
+    <Fact>
     Public Sub CoverSheetPrintsTheChosenLogisticsShipment()
         Dim u = Unique()
         Dim text = PrintModal(Of frmReportBaocaoChiPhiLamHang)(OpenLogistics(u).CoverSheetToolStripMenuItem, "ReportChiPhiLamHang")
@@ -140,6 +174,31 @@ Public Class InboundLogisticsTests
         Dim u = Unique()
         Dim text = PrintModal(Of frmFormLableIB)(OpenInbound(u).FormLableInBoundToolStripMenuItem, "RptFormLabel")
         Assert.Contains("Consignee_1: Consignee " & u, text)
+    End Sub
+
+    <Fact>
+    Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
+        Dim text = PrintModal(Of frmPrintInboundJobprofit)(f.JobProfitToolStripMenuItem, "ReportJobProfit")
+        Assert.Contains("POL: SHANGHAI - ETD", text)
+        Assert.Matches("(?m)^txtamount: 10\r?$", text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsJobProfitPrintsTheHouseBillAndCountsEveryContainer()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLOB_ID").Value.ToString
+        ExecParams("INSERT INTO containerlogistics (outboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 20, 3000)", id)
+        ExecParams("INSERT INTO containerlogistics (outboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 500)", id)
+        Dim text = PrintModal(Of frmPrintLogisticsJobprofit)(f.JobProfitToolStripMenuItem, "ReportJobProfit")
+        Assert.Contains("txthbl: H" & u, text)
+        Assert.Matches("(?m)^POL: .*- ETD", text)
+        Assert.Matches("(?m)^txtamount: 20\r?$", text)
     End Sub
 
     <Fact>

@@ -161,4 +161,26 @@ Public Class ListTests
             Answer(Sub() f.Close())
         End Try
     End Sub
+
+    ''' <summary>OK with no name, on Shipper, Notify and Consignee, warns and keeps the entry frame open to complete.</summary>
+    <Fact>
+    Public Sub ShipperNotifyAndConsigneeKeepTheEntryWhenTheNameIsMissing()
+        Dim s = Open(Of frmListShipper)(Main.mnuListShipper)
+        Dim n = Open(Of frmListNotify)(Main.mnuListNotify)
+        Dim c = Open(Of frmListConsignee)(Main.mnuListConsignee)
+        Try
+            Answer(Sub() s.NewToolStripMenuItem.PerformClick())
+            Answer(Sub() n.NewToolStripMenuItem.PerformClick())
+            Answer(Sub() c.NewToolStripMenuItem.PerformClick())
+            s.TxtName.Text = "" : n.TxtName.Text = "" : c.TxtName.Text = ""
+            Assert.Contains("The Name is invalid", Click(s.cmdOK))
+            Assert.Contains("The Name is invalid", Click(n.cmdOK))
+            Assert.Contains("The Name is invalid", Click(c.cmdOK))
+            Assert.True(s.fraUpdate.Visible AndAlso n.fraUpdate.Visible AndAlso c.fraUpdate.Visible)
+        Finally
+            Answer(Sub() s.Close())
+            Answer(Sub() n.Close())
+            Answer(Sub() c.Close())
+        End Try
+    End Sub
 End Class

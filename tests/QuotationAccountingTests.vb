@@ -114,6 +114,21 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit of a Debit line with no Os / paycheck flag still fills the invoice boxes after them.</summary>
+    <Fact>
+    Public Sub QuotationDebitLineWithoutFlagsFillsItsInvoiceBoxes()
+        Dim q = Quotation()
+        ExecParams("UPDATE outboundfreight SET ngay = '05/01/2027', ngayhoadon = @p1 WHERE quotationid = @p0", q, "INV" & U)
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        SelectRow(f.dgddebitGrid, "item_debit", "C" & U)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal({"05/01/2027", "INV" & U}, {f.txtinvoicedebit.Text, f.txtinvoicenodebit.Text})
+        Answer(Sub() f.Close())
+    End Sub
+
     Private Function Tariff() As String
         Dim t = Guid.NewGuid.ToString
         If CInt(Scalar("SELECT COUNT(*) FROM Market WHERE MarketCode = 'AFR'")) = 0 Then ExecParams("INSERT INTO Market (Market_ID, MarketCode, Market, continued) VALUES (@p0, 'AFR', 'Africa', 1)", Guid.NewGuid.ToString)
@@ -349,6 +364,82 @@ Public Class QuotationAccountingTests
         p.CHKHCM.Checked = True
         Assert.Equal("", Click(p.Button1))
         Assert.Equal("Chi " & U, Cell(Newest(folder, "CashLoan-*.xlsx", started), "Sheet1", "A8"))
+        p.Close()
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi: a new payment whose number and that number with "-1" are both taken is not saved; the entries stay.</summary>
+    <Fact>
+    Public Sub PaymentNumberTakenWithItsSuffixIsNotSavedAgain()
+        For Each n In {"PC" & U, "PC" & U & "-1"}
+            ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, ngay, continued) VALUES (@p0, @p1, '12/14/2026', 1)", Guid.NewGuid.ToString, n)
+        Next
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.NewToolStripMenuItem)
+        f.cboCustomer.Text = "CUS " & U
+        f.txtSophieuchi.Text = "PC" & U
+        f.cboBank.Text = "VCB"
+        f.cbomethodpayment.Text = "TM"
+        f.txtsotien.Text = "1000"
+        Click(f.cmdOK)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM phieuchi WHERE sophieuchi = 'PC" & U & "-1'")))
+        Assert.True(f.fraUpdate.Visible)
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi's VCGBN and MRGBN ticks number from 1 again when the newest payment is of this month last year.</summary>
+    <Fact>
+    Public Sub PaymentNumberRestartsInANewYear()
+        Dim d = uniqueidentifier.Getdate()
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, stt, continued) VALUES (@p0, @p1, '99999999', 1)", Guid.NewGuid.ToString, "VCGBN-7-01" & d.ToString("MM") & d.AddYears(-1).ToString("yy"))
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        f.CHKVCGBN.Checked = True
+        Assert.StartsWith("VCGBN-1-", f.txtSophieuchi.Text)
+        f.CHKMTGBN.Checked = True
+        Assert.StartsWith("MRGBN-1-", f.txtSophieuchi.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi: after an approve that fails (a payment with no Approve value), the next payment is still approved.</summary>
+    <Fact>
+    Public Sub PaymentIsApprovedAfterAFailedApprove()
+        Dim bad = Guid.NewGuid.ToString, good = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, continued, Editable, Approve) VALUES (@p0, @p1, 1, 1, NULL)", bad, "PA" & U)
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, continued, Editable, Approve) VALUES (@p0, @p1, 1, 1, 0)", good, "PB" & U)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", bad)
+        Answer(Sub() f.ApproveShipper())
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", good)
+        Answer(Sub() f.ApproveShipper())
+        Assert.Equal(True, Scalar("SELECT Approve FROM phieuchi WHERE Phieuchiid = '" & good & "'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi: Ctrl+X in a text box of the payment leaves the screen open.</summary>
+    <Fact>
+    Public Sub CutInAPaymentTextBoxLeavesTheScreenOpen()
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.NewToolStripMenuItem)
+        f.txtnoidungthu.Focus()
+        Dim m = Message.Create(f.txtnoidungthu.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero)
+        Answer(Sub() GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtnoidungthu, {m, Keys.Control Or Keys.X}))
+        Assert.False(f.IsDisposed)
+        f.Close()
+    End Sub
+
+    ''' <summary>Phiếu chi's Print > DALNOREL prints the payee's address as the customer address.</summary>
+    <Fact>
+    Public Sub PaymentVoucherPrintShowsTheCustomersAddress()
+        Dim id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, customer_id, ngay, currency, sotien, sotaikhoan, continued, Editable, Approve) VALUES (@p0, @p1, @p2, '12/14/2026', 'VND', 3000000, '0071000', 1, 1, 0)", id, "PC" & U, Cus)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "PhieuchiID", id)
+        Assert.Equal("", Click(f.DALNORELToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintPhieuchi)().Last()
+        Dim report = CType(p.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Assert.Equal("12 Le Loi", report.ReportDefinition.ReportObjects("txtdiachikhachhang").Text)
         p.Close()
         f.Close()
     End Sub

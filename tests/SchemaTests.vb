@@ -165,6 +165,37 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit fills the THC boxes of the 3rd block from the row, so OK saves them back, and the title leaves Edit.</summary>
+    <Fact>
+    Public Sub ProposalFclEditShowsTheRowsThcAndSavesItBack()
+        Dim u = Unique()
+        ExecParams("INSERT INTO Express_Proposal_DTDFCL (proposalno, customerid, [3-thc20], [3-thc40], Date, effdate, continued) VALUES (@p0, @p1, '55', '65', '2026-12-01', '2026-12-01', 1)", "PT" & u, Customer("Shipper " & u))
+        Dim f = Open(Of frmProposalFCL)(MenuItem(Main.MainMenu1.Items, "frmProposalFCL"))
+        SelectRow(f.dgdCharge, "ProposalNo", "PT" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.Equal({"55", "65"}, {f.txt3thc20.Text, f.txt3thc40.Text})
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.Equal("55", Scalar("SELECT [3-thc20] FROM Express_Proposal_DTDFCL WHERE proposalno = 'PT" & u & "'"))
+        Assert.Equal("Proposal FCL", f.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>Edit refuses a proposal number that another active proposal has; the row keeps its own.</summary>
+    <Fact>
+    Public Sub ProposalOtherEditRefusesTheNumberOfAnotherProposal()
+        Dim u = Unique(), c = Customer("Shipper " & u)
+        For Each no In {"PA" & u, "PB" & u}
+            ExecParams("INSERT INTO Express_Proposal_other (proposalno, customerid, Date, effdate, continued) VALUES (@p0, @p1, '2026-12-01', '2026-12-01', 1)", no, c)
+        Next
+        Dim f = Open(Of frmProposalOther)(MenuItem(Main.MainMenu1.Items, "frmProposalOther"))
+        SelectRow(f.dgdCharge, "ProposalNo", "PB" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        f.txtproposalno.Text = "PA" & u
+        Assert.Contains("Proposal No.", Click(f.cmdOK))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Express_Proposal_other WHERE proposalno = 'PB" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
     <Fact>
     Public Sub DebtStatementsTotalTheChargesThatSetOnlyOneOfTheirAmounts()
         For Each screen In {New Object() {Main.CấnTrừCôngNợNhậpXuấtToolStripMenuItem, "outbound", GetType(frmCantruCongnoNhapXuat)},
@@ -284,6 +315,38 @@ Public Class SchemaTests
         Dim p = Application.OpenForms.OfType(Of frmPrintVAT)().Single()
         Assert.Equal("300.000", CType(p.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).ReportDefinition.ReportObjects("txtthuevat").Text)
         p.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExportInvoiceOf2020PrintsTheYear20()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        ExecParams("UPDATE taxinvoice SET dateinvoice = '12/10/2020' WHERE invoiceno = @p0", "I" & u)
+        Assert.Equal("", Click(f.HóaĐơnXuấtKhẩuToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintVAT_Xuatkhau)().Single()
+        Assert.Equal("20", CType(p.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).ReportDefinition.ReportObjects("txtnam").Text)
+        p.Close()
+        f.Close()
+    End Sub
+
+    ''' <summary>The layouts hold nine lines: an invoice of ten is not shown with zero totals after the warning.</summary>
+    <Fact>
+    Public Sub InvoiceOfTenLinesIsNotShownAfterTheWarning()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        Dim inv = Scalar("SELECT taxinvoiceid FROM taxinvoice WHERE invoiceno = 'I" & u & "'")
+        For j = 3 To 10
+            ExecParams("INSERT INTO taxdetail (taxinvoiceid, stt, items, clucidat, quantity, unitprice, currency, exchangeRate, pricebantruocthue, taxpriceban, priceban, continued) VALUES (@p0, @p1, 'FREIGHT', 'FREIGHT', 1, 1000, 'VND', 1, 1000, 0, 1000, 1)", inv, CStr(j))
+        Next
+        Assert.Contains("Xin kiểm tra lại chi tiết hóa đơn", Click(f.HóaĐơnThườngToolStripMenuItem))
+        Dim p = Application.OpenForms.OfType(Of frmPrintVAT)().Single()
+        Assert.Null(p.CrystalReportViewer1.ReportSource)
+        p.Close()
+        Assert.Contains("Xin kiểm tra lại chi tiết hóa đơn", Click(f.HóaĐơnXuấtKhẩuToolStripMenuItem))
+        Dim x = Application.OpenForms.OfType(Of frmPrintVAT_Xuatkhau)().Single()
+        Assert.Null(x.CrystalReportViewer1.ReportSource)
+        x.Close()
         f.Close()
     End Sub
 
