@@ -236,4 +236,15 @@ Module Module_CSCL
             rs.Close()
         End If
     End Sub
+
+    ''' <summary>Shows a report in the viewer, then closes and disposes the one it showed before (if another).
+    ''' Nothing releases the shown report, as a print form does when it closes.</summary>
+    Friend Sub ShowReport(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer, ByVal report As Object)
+        Dim old As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(viewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        viewer.ReportSource = report
+        If old IsNot Nothing AndAlso old IsNot report Then
+            old.Close()
+            old.Dispose()
+        End If
+    End Sub
 End Module

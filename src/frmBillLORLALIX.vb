@@ -1055,12 +1055,7 @@ Err_Renamed:
             Next
         End If
         '--------set report
-        Dim oldReportDocument As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        CrystalReportViewer1.ReportSource = myReportDocument
-        If Not IsNothing(oldReportDocument) Then
-            oldReportDocument.Close()
-            oldReportDocument.Dispose()
-        End If
+        ShowReport(CrystalReportViewer1, myReportDocument)
         If flag = 1 Then
             'padding
             Dim myPageMargins As Object

@@ -1240,12 +1240,7 @@ ErrorHandler:
         End If
 
 
-        Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        If Not IsNothing(oldRpt) Then
-            oldRpt.Close()
-            oldRpt.Dispose()
-        End If
-        CrystalReportViewer1.ReportSource = rpt
+        ShowReport(CrystalReportViewer1, rpt)
 
         If flag = 1 Then
 

@@ -1117,11 +1117,7 @@ ErrorHandler:
             Next
         End If
 
-        If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
-            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
-            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
-        End If
-        CrystalReportViewer1.ReportSource = rprt
+        ShowReport(CrystalReportViewer1, rprt)
         If flag = 1 Then
             Dim mysetting As Object
             mysetting = rprt.PrintOptions.PageMargins

@@ -420,11 +420,7 @@ ErrHandler:
         End If
         cryReportDocument.Refresh()
 
-        If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
-            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
-            CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
-        End If
-        CrystalReportViewer1.ReportSource = cryReportDocument
+        ShowReport(CrystalReportViewer1, cryReportDocument)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub

@@ -522,12 +522,7 @@ L0:
             Catch ex As Exception
 
             End Try
-            Dim oldReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-            CrystalReportViewer1.ReportSource = rptInvoice
-            If oldReport IsNot Nothing AndAlso oldReport IsNot rptInvoice Then
-                oldReport.Close()
-                oldReport.Dispose()
-            End If
+            ShowReport(CrystalReportViewer1, rptInvoice)
 
             ' Global margins are applied only when the caller has set flag to 1. Other values keep
             ' the template margins.

@@ -907,12 +907,7 @@ L0:
 
         End If
 
-        Dim oOldReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        CrystalReportViewer1.ReportSource = oReport
-        If Not IsNothing(oOldReport) Then
-            oOldReport.Close()
-            oOldReport.Dispose()
-        End If
+        ShowReport(CrystalReportViewer1, oReport)
         If flag = 1 Then
             Dim pm = oReport.PrintOptions.PageMargins
             'Set new page margins for the report.

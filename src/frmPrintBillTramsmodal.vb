@@ -1132,11 +1132,7 @@ L0:
             End If
 
 
-            If TypeOf CrystalReportViewer1.ReportSource Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
-                CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
-                CType(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
-            End If
-            CrystalReportViewer1.ReportSource = RpDoc1
+            ShowReport(CrystalReportViewer1, RpDoc1)
             'Apply PageMargins          
             If flag = 1 Then
                 Dim Margins As Object = RpDoc1.PrintOptions.PageMargins

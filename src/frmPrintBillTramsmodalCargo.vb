@@ -1061,8 +1061,7 @@ ErrorHandler:
             End If
 
             'Load file report vào crystal viewer 
-            ReleaseViewerReport()
-            CrystalReportViewer1.ReportSource = oRpt
+            ShowReport(CrystalReportViewer1, oRpt)
 
             Dim nocopy As Object
             If flag = 1 Then
@@ -1100,15 +1099,8 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub ReleaseViewerReport()
-        If TypeOf CrystalReportViewer1.ReportSource Is ReportDocument Then
-            CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
-            CType(CrystalReportViewer1.ReportSource, ReportDocument).Dispose()
-        End If
-    End Sub
-
     Private Sub frmPrintBillTramsmodalCargo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        ReleaseViewerReport()
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
     Private Sub cmdprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -1146,11 +1146,7 @@ L0:
             End If
 
 
-            If TypeOf CrystalReportViewer1.ReportSource Is ReportDocument Then
-                CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
-                CType(CrystalReportViewer1.ReportSource, ReportDocument).Dispose()
-            End If
-            CrystalReportViewer1.ReportSource = crpt
+            ShowReport(CrystalReportViewer1, crpt)
             If flag = 1 Then
                 Dim margins = crpt.PrintOptions.PageMargins
                 margins.topMargin = gTopM

@@ -484,12 +484,7 @@ PROC_ERR:
 
             End With
 
-            Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-            CrystalReportViewer1.ReportSource = r
-            If oldRpt IsNot Nothing AndAlso oldRpt IsNot r Then
-                oldRpt.Close()
-                oldRpt.Dispose()
-            End If
+            ShowReport(CrystalReportViewer1, r)
             ' Stored margins apply only when flag is 1. Otherwise the template's own margins stay.
             If flag = 1 Then
                 Dim margins As PageMargins = r.PrintOptions.PageMargins

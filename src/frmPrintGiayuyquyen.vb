@@ -152,12 +152,7 @@ ErrProc:
     End Sub
 
     Private Sub frmPrintGiayuyquyen_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        CrystalReportViewer1.ReportSource = Nothing
-        If rpt IsNot Nothing Then
-            rpt.Close()
-            rpt.Dispose()
-        End If
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
 End Class

@@ -601,12 +601,7 @@ L0:
             Dim txtyear As TextObject
             txtyear = rpt.ReportDefinition.ReportObjects.Item("Year")
             txtyear.Text = oDate.Year
-            Dim oldRpt As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
-            Me.CrystalReportViewer1.ReportSource = rpt
-            If oldRpt IsNot Nothing AndAlso oldRpt IsNot rpt Then
-                oldRpt.Close()
-                oldRpt.Dispose()
-            End If
+            ShowReport(Me.CrystalReportViewer1, rpt)
             ' When flag = 1, the global margins replace the ones stored in the .rpt file. Any
             ' other value keeps the file's margins.
             If flag = 1 Then

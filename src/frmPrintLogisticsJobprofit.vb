@@ -38,7 +38,6 @@ Public Class frmPrintLogisticsJobprofit
     ''' These hold the values Button1_Click writes to soa; PrintRpt sets them.
     ''' </summary>
     Private sochungtu, ngay, customerid, amountdebit, amountcredit, chiho, total As String
-    Private lastReport As ReportDocument
     Private Function MakeQueryCustomerInfo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
 
         On Error GoTo L0
@@ -615,12 +614,7 @@ L0:
             Year = myReport.ReportDefinition.ReportObjects("Year")
             Year.Text = printdate.Year
 
-            CrystalReportViewer1.ReportSource = myReport
-            If Not lastReport Is Nothing Then
-                lastReport.Close()
-                lastReport.Dispose()
-            End If
-            lastReport = myReport
+            ShowReport(CrystalReportViewer1, myReport)
             ' Global margins apply only when flag = 1; otherwise the margins saved in the report
             ' file are kept.
             If flag = 1 Then
@@ -1512,11 +1506,7 @@ L0:
     End Sub
 
     Private Sub frmPrintLogisticsJobprofit_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        If Not lastReport Is Nothing Then
-            lastReport.Close()
-            lastReport.Dispose()
-            lastReport = Nothing
-        End If
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
     ''' <summary>

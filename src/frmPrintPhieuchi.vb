@@ -216,12 +216,7 @@ Public Class frmPrintPhieuchi
     End Sub
 
     Private Sub frmPrintPhieuchi_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        If rpt IsNot Nothing Then
-            CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
-        End If
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

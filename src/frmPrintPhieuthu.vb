@@ -199,12 +199,7 @@ Public Class frmPrintPhieuthu
 
 
     Private Sub frmPrintPhieuthu_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        Dim crReport As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        If crReport IsNot Nothing Then
-            CrystalReportViewer1.ReportSource = Nothing
-            crReport.Close()
-            crReport.Dispose()
-        End If
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
