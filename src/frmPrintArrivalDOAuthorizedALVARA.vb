@@ -104,12 +104,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                             Catch exx As Exception
                             End Try
 
-                            Dim tmpType As String = tmpDS3.Tables(0).Rows(i).Item("type").ToString
-                            If str2 = "" Then
-                                str2 = tmpType
-                            ElseIf tmpType <> "" AndAlso Array.IndexOf(str2.Split(New String() {", "}, StringSplitOptions.None), tmpType) < 0 Then
-                                str2 &= ", " & tmpType
-                            End If
+                            str2 = AddPackageType(str2, tmpDS3.Tables(0).Rows(i).Item("type").ToString)
 
                         Next
                     End If
@@ -198,12 +193,7 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
                             Catch exx As Exception
                             End Try
 
-                            Dim tmpType As String = tmpDS3.Tables(0).Rows(i).Item("type").ToString
-                            If str2 = "" Then
-                                str2 = tmpType
-                            ElseIf tmpType <> "" AndAlso Array.IndexOf(str2.Split(New String() {", "}, StringSplitOptions.None), tmpType) < 0 Then
-                                str2 &= ", " & tmpType
-                            End If
+                            str2 = AddPackageType(str2, tmpDS3.Tables(0).Rows(i).Item("type").ToString)
 
                         Next
                     End If
@@ -306,6 +296,13 @@ Public Class frmPrintArrivalDOAuthorizedALVARA
             End If
         End Try
     End Sub
+
+    ''' <summary>Adds a package type to the list once: "CTNS" then "PLTS" then "CTNS" gives "CTNS, PLTS".</summary>
+    Private Function AddPackageType(ByVal types As String, ByVal type As String) As String
+        If types = "" Then Return type
+        If type = "" OrElse Array.IndexOf(types.Split(New String() {", "}, StringSplitOptions.None), type) >= 0 Then Return types
+        Return types & ", " & type
+    End Function
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         Dim rsTmp As New Recordset
