@@ -7,7 +7,7 @@ Partial Public Class frmQuotationInbound
 
 
     ''' <summary>
-    ''' Any error ends the handler with no message.
+    ''' Any error ends the handler with an error message.
     ''' </summary>
     Private Sub cbocusdebit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocusdebit.SelectedIndexChanged
         Try
@@ -57,9 +57,12 @@ Partial Public Class frmQuotationInbound
                     If dscn.Tables(0).Rows(i)("paycheck").Tostring = "False" Then
                         ' The >= flags on the due day itself. For example, ETA day 1 with songay
                         ' 30 is flagged from day 31.
-                        If CDate(Getdate()) >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
-                            ctucongno += dscn.Tables(0).Rows(i)("ref").Tostring + "; "
-                        End If
+                        Try
+                            If CDate(Getdate()) >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
+                                ctucongno += dscn.Tables(0).Rows(i)("ref").Tostring + "; "
+                            End If
+                        Catch ex As Exception
+                        End Try
 
                     End If
                 Next
@@ -71,7 +74,7 @@ Partial Public Class frmQuotationInbound
             End If
 
         Catch ex As Exception
-
+            DisplayMessage(True, ex.Message, "", vbExclamation)
         End Try
     End Sub
 
