@@ -50,7 +50,7 @@ Public Class frmRPTAir
         Dim sumMeas As Double = 0
         ' The viewer is cleared first, so an early Exit Sub for a missing layout file or an
         ' unknown BLType leaves it empty instead of showing the previous report.
-        Me.ReportViewer.ReportSource = Nothing
+        ShowReport(Me.ReportViewer, Nothing)
 
         ' This is an exact, case-sensitive match, while the later tests compare UCase(RptName)
         ' with "DATA".
@@ -77,6 +77,7 @@ Public Class frmRPTAir
 
                 If Not (System.IO.File.Exists(strPath)) Then
                     DisplayMessage(True, "Không có file Report:" & vbCrLf & strPath, "", 48)
+                    rpt.Dispose()
                     Exit Sub
                 End If
 
@@ -88,6 +89,7 @@ Public Class frmRPTAir
 
                 If Not (System.IO.File.Exists(strPath)) Then
                     DisplayMessage(True, "Không có file Report:" & vbCrLf & strPath, "", 48)
+                    rpt.Dispose()
                     Exit Sub
                 End If
 
@@ -118,12 +120,14 @@ Public Class frmRPTAir
 
                 If Not (System.IO.File.Exists(strPath)) Then
                     DisplayMessage(True, "Không có file Report:" & vbCrLf & strPath, "", 48)
+                    rpt.Dispose()
                     Exit Sub
                 End If
 
                 rpt.Load(strPath)
             Else
                 ' Any other BLType stops here and leaves the viewer empty.
+                rpt.Dispose()
                 Exit Sub
             End If
 
@@ -150,6 +154,7 @@ Public Class frmRPTAir
 
             If Not (System.IO.File.Exists(strPath)) Then
                 DisplayMessage(True, "Không có file Report:" & vbCrLf & strPath, "", 48)
+                rpt.Dispose()
                 Exit Sub
             End If
 
@@ -241,8 +246,9 @@ Public Class frmRPTAir
         '--------------------------------------------------------------------------------
         With Me
             ' All five queries filter on gBillOfLadingHouseRpt and run on every call, so Refresh
-            ' re-reads the database. A failed query shows its own message and returns. The code
-            ' below then works with an emptied table, or Nothing on the first call.
+            ' re-reads the database. A failed house bill query raises its error to err_print. Any
+            ' other failed query shows its own message and returns, and the code below then works
+            ' with an emptied table, or Nothing on the first call.
             QueryCustomerInfo("", 1, 0)
             QueryBillOfLading_House("", 1, 0)
             QueryDetailBillOfLading_House("", 1, 0)
@@ -504,13 +510,16 @@ Public Class frmRPTAir
                 Next
 
                 ' Totals run over every row, including rows beyond slot 13. CInt fails on a blank
-                ' or non-integer Amount, and CDbl fails on a blank Gross or measurement; either
-                ' jumps to err_print. Gross is rounded to one decimal per row before summing, so
+                ' or non-integer Amount, and CDbl fails on a blank measurement; either
+                ' jumps to err_print. A blank Gross adds nothing. Gross is rounded to one
+                ' decimal per row before summing, so
                 ' 2.04 + 2.04 gives 2.0 + 2.0 = 4.0, not 4.1. FormatNumber adds digit grouping,
                 ' and CDbl reads it back under the same culture.
                 For count = 0 To oTableDetailBillOfLading_House.Rows.Count - 1
                     strTotalAmount = strTotalAmount + CInt(oTableDetailBillOfLading_House.Rows(count).Item("Amount").ToString)
-                    sumGross = sumGross + CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(count).Item("Gross").ToString), 1))
+                    If oTableDetailBillOfLading_House.Rows(count).Item("Gross").ToString.Trim <> "" Then
+                        sumGross = sumGross + CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(count).Item("Gross").ToString), 1))
+                    End If
                     sumMeas = sumMeas + CDbl(FormatString(CDbl(oTableDetailBillOfLading_House.Rows(count).Item("CTN_CARGO_MEASUREMENT").ToString)))
                 Next
 
@@ -701,9 +710,9 @@ Public Class frmRPTAir
                             wtObj = rpt.ReportDefinition.ReportObjects("SealNo" & count + 1)
                             wtObj.Text = ""
                         Next
-                        ' txtContainer1 now refers to the last slot cleared by the loop above.
-                        ' "Attach list" therefore lands in ContainerNo n, where n is the number of
-                        ' slots used, not always in ContainerNo1.
+                        ' The loop above cleared every used slot, so "Attach list" is written
+                        ' back into ContainerNo1.
+                        txtContainer1 = rpt.ReportDefinition.ReportObjects("ContainerNo1")
                         txtContainer1.Text = "Attach list"
 
                         txtByNotUsed.Text = ""
@@ -1086,8 +1095,8 @@ Public Class frmRPTAir
             Exit Sub
         End With
 ' Every runtime error after the On Error at the top of PrintRpt lands here. That includes a layout
-' without one of the object names used above, a house bill query that returned no row, and a blank
-' or non-numeric Amount or Gross. The report is still shown with whatever fields were filled
+' without one of the object names used above, a house bill query that failed or returned no row, a
+' blank or non-numeric Amount, and a non-numeric Gross. The report is still shown with whatever fields were filled
 ' before the error, then the message appears. An error raised inside this handler is not caught
 ' here and passes to the caller.
 err_print:
@@ -1242,6 +1251,7 @@ Err_Query:
         objConnection.Open()
         If Not IsNothing(oTableBillOfLading_House) Then oTableBillOfLading_House.Clear()
         objAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        objConnection.Close()
 
         ' dsBillOfLading belongs to the form and is reused on every refresh. Clearing the existing
         ' table above keeps Fill from appending a second copy of the row. Tables(0) is the
@@ -1250,7 +1260,12 @@ Err_Query:
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
-        MsgBox(msgErr(Me, Err.Description, ""))
+        ' The error goes on to err_print in PrintRpt, which shows its message once.
+        Dim intErrNo As Integer = Err.Number
+        Dim strErrDesc As String = Err.Description
+        Me.Cursor = Cursors.Default
+        If Not IsNothing(objConnection) Then objConnection.Close()
+        Err.Raise(intErrNo, , strErrDesc)
     End Sub
 
     Private Sub QueryDetailBillOfLading_House(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1276,11 +1291,13 @@ Err_Query:
         objConnection.Open()
         If Not IsNothing(oTableDetailBillOfLading_House) Then oTableDetailBillOfLading_House.Clear()
         objAdapter.Fill(dsDetailBillOfLading, "DetailBillOfLadingList")
+        objConnection.Close()
         ' The same reuse applies here: the cleared table is refilled in place on each refresh.
         oTableDetailBillOfLading_House = dsDetailBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
+        If Not IsNothing(objConnection) Then objConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -1310,10 +1327,12 @@ Err_Query:
         ' This table has the same name as the house bill table, but it lives in a separate
         ' DataSet, so they do not clash.
         objAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        objConnection.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
+        If Not IsNothing(objConnection) Then objConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -1336,10 +1355,12 @@ Err_Query:
         objConnection.Open()
         If Not IsNothing(oTableCargoDesc) Then oTableCargoDesc.Clear()
         objAdapter.Fill(dsCargoDesc, "CargoDesc")
+        objConnection.Close()
         oTableCargoDesc = dsCargoDesc.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
+        If Not IsNothing(objConnection) Then objConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -1362,10 +1383,12 @@ Err_Query:
         objConnection.Open()
         If Not IsNothing(oTableCargoMarks) Then oTableCargoMarks.Clear()
         objAdapter.Fill(dsCargoMarks, "CargoMarks")
+        objConnection.Close()
         oTableCargoMarks = dsCargoMarks.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
+        If Not IsNothing(objConnection) Then objConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
