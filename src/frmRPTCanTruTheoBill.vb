@@ -56,9 +56,11 @@ Public Class frmRPTCanTruTheoBill
     FreightnoteotherFN = False
 
 
+    dbconn.Close()
     Cursor = Cursors.Default
     Exit Sub
 ErrorHandler:
+    dbconn.Close()
     Cursor = Cursors.Default
     DisplayMessage(True, Err.Description, "", 48)
   End Sub
@@ -86,9 +88,11 @@ ErrorHandler:
     If Not IsNothing(otable) Then otable.Clear()
     dt.Fill(ds, "CargoDesc")
     otable = ds.Tables(0)
+    dbconn.Close()
     Cursor = Cursors.Default
     Exit Sub
 ErrorHandler:
+    dbconn.Close()
     DisplayMessage(True, Err.Description, "", 48)
   End Sub
   ' get TEL,FAX,TAXCODE,ATTN on Customer table
@@ -112,6 +116,7 @@ ErrorHandler:
     End If
 ErrorHandler:
     DisplayMessage(True, Err.Description, "", 48)
+    Return "$$$"
   End Function
   Public Function QueryBankAC() As String
   End Function
@@ -126,7 +131,7 @@ ErrorHandler:
     Dim strQuery As String
 
 
-    strQuery = "select handlingOutboundID, Bl_ID, Mf_Filing_Type, AgencyName, Charge_Code + '('+remarks +')' as charge_code , CheckPrint, priceDebit, priceCredit, Currency, Tax, show, Remarks, "
+    strQuery = "select handlingOutboundID, Bl_ID, Mf_Filing_Type, AgencyName, Charge_Code + '('+isnull(remarks,'') +')' as charge_code , CheckPrint, priceDebit, priceCredit, Currency, Tax, show, Remarks, "
     strQuery &= " foragency, thanhtoan, chungtu, NgayThanhtoan, SoPTPC, continued, editable, approve, userid, updatetime "
     strQuery &= " from handlingOutbound   "
     ' Only printable, active lines for this bill and matching agency are taken. Ordering by
@@ -142,9 +147,11 @@ ErrorHandler:
     If Not IsNothing(OtableFreight.Tables(0)) Then OtableFreight.Tables(0).Clear()
     dt.Fill(OtableFreight.Tables(0))
 
+    dbconn.Close()
 
     Exit Sub
 ErrorHandler:
+    dbconn.Close()
     DisplayMessage(True, Err.Description, "", 48)
   End Sub
   Public Function QuantityOfHouse() As Integer
@@ -230,6 +237,8 @@ ErrorHandler:
       Return CDbl(dscurr.Tables(0).Rows(0)("exchange"))
     Catch ex As Exception
       MsgBox(Err.Description)
+    Finally
+      If Not IsNothing(dbconn2) Then dbconn2.Close()
     End Try
   End Function
 
@@ -451,7 +460,7 @@ ErrorHandler:
       txtPOD.Text = otable.Rows(0)("POD").ToString
 
       Dim txtDest As TextObject = Rpt1.ReportDefinition.ReportObjects("Dest")
-      txtDest.Text = CStr(otable.Rows(0)("DEST"))
+      txtDest.Text = otable.Rows(0)("DEST").ToString
       Dim txtfile As TextObject = Rpt1.ReportDefinition.ReportObjects("txtfile")
       txtfile.Text = otable.Rows(0)("fileno").ToString
     End If
@@ -481,12 +490,13 @@ ErrorHandler:
 
     Rpt1.Refresh()
 
-    Me.CrystalReportViewer1.ReportSource = Rpt1
+    ShowReport(Me.CrystalReportViewer1, Rpt1)
     Me.CrystalReportViewer1.Refresh()
     Me.CrystalReportViewer1.Show()
 
     Exit Sub
 ErrorHandler:
+    If Not Rpt1 Is Me.CrystalReportViewer1.ReportSource Then Rpt1.Close() : Rpt1.Dispose()
     DisplayMessage(True, Err.Description, "", 48)
   End Sub
 
