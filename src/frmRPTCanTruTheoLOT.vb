@@ -47,10 +47,12 @@ Public Class frmRPTCanTruTheoLOT
             oDA.Fill(OtablePrice)
         End If
         FreightnoteotherFN = False
+        oconn.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
         Cursor = Cursors.Default
+        If oconn IsNot Nothing Then oconn.Close()
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
     End Sub
 
@@ -83,9 +85,13 @@ ErrorHandler:
         End If
         oDA.Fill(oDS, "CargoDesc")
         otable = oDS.Tables(0)
+        oconn.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Cursor = Cursors.Default
+        If oconn IsNot Nothing Then oconn.Close()
+        otable = Nothing
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
     End Sub
 
@@ -132,8 +138,10 @@ ErrorHandler:
             OtableFreight.Tables(0).Clear()
         End If
         oDA.Fill(OtableFreight.Tables(0))
+        oconn.Close()
         Exit Sub
 ErrorHandler:
+        If oconn IsNot Nothing Then oconn.Close()
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
     End Sub
 
@@ -190,11 +198,12 @@ ErrorHandler:
     End Sub
 
     Public Function QueryCurr(ByVal curr As String) As Double
+        Dim oConn As SqlConnection = Nothing
         Try
             Dim oDa As SqlDataAdapter
             Dim oDS As DataSet
             Dim oDr As SqlDataReader
-            Dim oConn As New SqlConnection(strconnDG)
+            oConn = New SqlConnection(strconnDG)
             oConn.Open()
             Dim oSQLCmd As SqlCommand
             Dim strSQL As String
@@ -204,10 +213,13 @@ ErrorHandler:
             oSQLCmd = New SqlCommand(strSQL, oConn)
             oSQLCmd.Parameters.AddWithValue("@currency", "" & curr)
             oDa = New SqlDataAdapter(oSQLCmd)
+            dscurr.Clear()
             oDa.Fill(dscurr)
             Return dscurr.Tables(0).Rows(0).Item("exchange")
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
     End Function
 
@@ -276,7 +288,11 @@ ErrorHandler:
         MESSRS = rpt.ReportDefinition.ReportObjects.Item("MESSRS")
         Dim query As String
         query = QueryaGENTtELfAX()
-        MESSRS.Text = dsCus.Tables(0).Rows(0).Item("company").ToString
+        If dsCus.Tables(0).Rows.Count > 0 Then
+            MESSRS.Text = dsCus.Tables(0).Rows(0).Item("company").ToString
+        Else
+            MESSRS.Text = ""
+        End If
 
         Dim strSplit() As String = query.Split("$")
         txttel = rpt.ReportDefinition.ReportObjects("txttel")
@@ -307,7 +323,7 @@ ErrorHandler:
 
         Dim totalUSD, totalVND As TextObject
 
-        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' group by currency,show "
+        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' group by currency,show "
         dsSumUSD = ReadDataSet(strsql)
 
         dsDebitUSD = New DataSet
@@ -320,7 +336,7 @@ ErrorHandler:
         sumExchangecreditvnd = 0
 
         'Debit USD
-        strsql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' and currency='USD' group by currency,show "
+        strsql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' and currency='USD' group by currency,show "
         dsDebitUSD = ReadDataSet(strsql)
         If dsDebitUSD.Tables(0).Rows.Count > 0 Then
             For i = 0 To dsDebitUSD.Tables(0).Rows.Count - 1
@@ -328,7 +344,7 @@ ErrorHandler:
             Next
         End If
         'Debit VND
-        strsql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' and currency='VND' group by currency,show "
+        strsql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' and currency='VND' group by currency,show "
         dsDebitVND = ReadDataSet(strsql)
         If dsDebitVND.Tables(0).Rows.Count > 0 Then
             For i = 0 To dsDebitVND.Tables(0).Rows.Count - 1
@@ -336,7 +352,7 @@ ErrorHandler:
             Next
         End If
         'Credit USD
-        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' and currency='USD' group by currency,show "
+        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' and currency='USD' group by currency,show "
         dsCreditUSD = ReadDataSet(strsql)
         If dsCreditUSD.Tables(0).Rows.Count > 0 Then
             For i = 0 To dsCreditUSD.Tables(0).Rows.Count - 1
@@ -344,7 +360,7 @@ ErrorHandler:
             Next
         End If
         'Credit VND
-        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' and currency='VND' group by currency,show "
+        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' and currency='VND' group by currency,show "
         dsCreditVND = ReadDataSet(strsql)
         If dsCreditVND.Tables(0).Rows.Count > 0 Then
             For i = 0 To dsCreditVND.Tables(0).Rows.Count - 1
@@ -411,10 +427,10 @@ ErrorHandler:
 
         Dim dscredit As New DataSet
 
-        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & gCusIdInCantruTheoLot & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & gCusIdInCantruTheoBill & "%' group by currency,show "
+        strsql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid='" & Replace(gCusIdInCantruTheoLot, "'", "''") & "' and continued=1 ) and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 and agencyname like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%' group by currency,show "
 
         dscredit = ReadDataSet(strsql)
-        If otable.Rows.Count > 0 Then
+        If otable IsNot Nothing AndAlso otable.Rows.Count > 0 Then
             BL_NO = rpt.ReportDefinition.ReportObjects.Item("BL_NO")
             BL_NO.Text = frmHandlingOutbound.AllBill
             vessel = rpt.ReportDefinition.ReportObjects.Item("vessel")
@@ -445,7 +461,7 @@ ErrorHandler:
         End If
 
         rpt.Refresh()
-        CrystalReportViewer1.ReportSource = rpt
+        ShowReport(CrystalReportViewer1, rpt)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
