@@ -43,8 +43,10 @@ Public Class frmRPTDebitCreditAgentFromBill
         ' setting.
         FreightnoteotherFN = False
         Me.Cursor = Cursors.Default
+        conn.Dispose()
         Exit Sub
 ErrorHandler: Me.Cursor = Cursors.Default
+        If conn IsNot Nothing Then conn.Dispose()
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
     Public Sub QueryBill()
@@ -71,8 +73,10 @@ ErrorHandler: Me.Cursor = Cursors.Default
         mDA.Fill(Otbl, "CargoDesc")
         otable = Otbl.Tables(0)
         Me.Cursor = Cursors.Default
+        conn.Dispose()
         Exit Sub
 ErrorHandler:
+        If conn IsNot Nothing Then conn.Dispose()
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
     Function QueryaGENTtELfAX() As String
@@ -81,6 +85,9 @@ ErrorHandler:
         ' Quotes in the company name are doubled for the SQL literal.
         Dim strsql As String = " select TEL,FAX,TAXCODE,ATTN FROM customer where company='" & Replace(cboAgent.Text.Trim, "'", "''") & "'"
         otbl = ReadDataSet(strsql)
+        If otbl.Tables(0).Rows.Count = 0 Then
+            Return "$$$"
+        End If
 
         ' Only the first matching customer row is used. The field order here must match the
         ' indexes read by the load handler.
@@ -120,8 +127,10 @@ ErrorHandler:
         ' is not COLLECT. The freight text must convert to float.
         Dim strsum As String = "  select buy = case payterm  when  'COLLECT' then   convert(float,freight)   else 0  end , sale = case paytermsale  when  'COLLECT' then   convert(float,freightsale)   else 0  end   from freightsale where Freightsale.Continued=1 And ContainerOutboundNotifyId='" & Replace(mContainerOutboundNotifyId, "'", "''") & "' and (payterm='COLLECT' or paytermsale ='COLLECT' or paytermspecial ='COLLECT')"
         dsSum = ReadDataSet(strsum)
+        conn.Dispose()
         Exit Sub
 ErrorHandler:
+        If conn IsNot Nothing Then conn.Dispose()
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
 
@@ -182,19 +191,20 @@ ErrorHandler:
 
             Dim mCMD As SqlClient.SqlCommand
             Dim mDA As SqlDataAdapter
-            Dim conn As New SqlConnection(strconnDG)
-            conn.Open()
-            Dim strsql As String = " select exchange "
-            strsql &= " From currency "
-            strsql &= " Where currency=@currency"
-            mCMD = New SqlClient.SqlCommand(strsql, conn)
-            mCMD.Parameters.AddWithValue("@currency", If(curr, ""))
-            mDA = New SqlClient.SqlDataAdapter(mCMD)
-            dscurr.Clear()
-            mDA.Fill(dscurr)
-            ' The first exchange row for the currency is returned. dscurr is shared and cleared on
-            ' every call.
-            Return CDbl(dscurr.Tables(0).Rows(0)("exchange"))
+            Using conn As New SqlConnection(strconnDG)
+                conn.Open()
+                Dim strsql As String = " select exchange "
+                strsql &= " From currency "
+                strsql &= " Where currency=@currency"
+                mCMD = New SqlClient.SqlCommand(strsql, conn)
+                mCMD.Parameters.AddWithValue("@currency", If(curr, ""))
+                mDA = New SqlClient.SqlDataAdapter(mCMD)
+                dscurr.Clear()
+                mDA.Fill(dscurr)
+                ' The first exchange row for the currency is returned. dscurr is shared and cleared on
+                ' every call.
+                Return CDbl(dscurr.Tables(0).Rows(0)("exchange"))
+            End Using
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -344,7 +354,7 @@ ErrorHandler:
 
             Dim Dest As TextObject
             Dest = crReportDocument.ReportDefinition.ReportObjects("Dest")
-            Dest.Text = otable.Rows(0)("DEST")
+            Dest.Text = otable.Rows(0)("DEST").ToString
 
             Dim txtfile As TextObject
             txtfile = crReportDocument.ReportDefinition.ReportObjects("txtfile")
@@ -373,7 +383,7 @@ ErrorHandler:
         End If
 
         crReportDocument.Refresh()
-        CrystalReportViewer1.ReportSource = crReportDocument
+        ShowReport(CrystalReportViewer1, crReportDocument)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
@@ -385,5 +395,9 @@ ErrorHandler:
         ' Refresh reruns the whole load, rebuilding the report for the agent now shown in the
         ' combo.
         frmRptfreightNote_Load(sender, e)
+    End Sub
+
+    Private Sub frmRPTDebitCreditAgentFromBill_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 End Class
