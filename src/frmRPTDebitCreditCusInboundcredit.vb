@@ -47,9 +47,11 @@ Public Class frmRPTDebitCreditcusInboundcredit
             adp.Fill(OtablePrice)
         End If
         FreightnoteotherFN = False
+        Ocon.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Ocon.Close()
         Me.Cursor = Cursors.Default
         General.DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
     End Sub
@@ -71,9 +73,11 @@ ErrorHandler:
         If Not IsNothing(otable) = True Then otable.Clear()
         adp.Fill(ds, "CargoDesc")
         otable = ds.Tables(0)
+        Ocon.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Ocon.Close()
         General.DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
     End Sub
     Public Function QueryaGENTtELfAX() As String
@@ -111,8 +115,10 @@ ErrorHandler:
         Ocon.Open()
         If Not IsNothing(OtableFreight.Tables(0)) = True Then OtableFreight.Tables(0).Clear()
         adp.Fill(OtableFreight.Tables(0))
+        Ocon.Close()
         Exit Sub
 ErrorHandler:
+        Ocon.Close()
         General.DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
     End Sub
     Public Function QuantityOfHouse() As Integer
@@ -164,8 +170,9 @@ ErrorHandler:
         General.DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
     End Sub
     Public Function QueryCurr(ByVal curr As String) As Double
+        Dim Ocon As SqlConnection = Nothing
         Try
-            Dim Ocon As New SqlConnection(strconnDG)
+            Ocon = New SqlConnection(strconnDG)
             Dim Ocom As SqlCommand
             Dim strsql As String
             Dim adp As SqlDataAdapter
@@ -176,10 +183,13 @@ ErrorHandler:
             Ocom = New SqlCommand(strsql, Ocon)
             Ocom.Parameters.AddWithValue("@currency", curr & "")
             adp = New SqlDataAdapter(Ocom)
+            dscurr.Clear()
             adp.Fill(dscurr)
             Return dscurr.Tables(0).Rows(0).Item("exchange")
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If Ocon IsNot Nothing Then Ocon.Close()
         End Try
     End Function
     Public Sub QueryCustomer()
@@ -268,7 +278,7 @@ ErrorHandler:
         rptDoc.SetDataSource(OtableFreight.Tables(0))
         Dim terms As Object
         terms = rptDoc.ReportDefinition.ReportObjects("txtterms")
-        terms.Text = otable.Rows(0).Item("CY_CFS_ITEM").ToString
+        If Not IsNothing(otable) AndAlso otable.Rows.Count > 0 Then terms.Text = otable.Rows(0).Item("CY_CFS_ITEM").ToString
         Dim ngay As CrystalDecisions.CrystalReports.Engine.TextObject
         ngay = rptDoc.ReportDefinition.ReportObjects("date")
         ngay.Text = getdate()
@@ -304,7 +314,7 @@ ErrorHandler:
         lbltype.Text = "TYPE CREDIT"
         If lbltype.Text = "TYPE CREDIT" Then
             txtpay = rptDoc.ReportDefinition.ReportObjects("txtpay")
-            txtpay.Text = "Pay to Customer : " & mcompany.Text
+            If Not IsNothing(mcompany) Then txtpay.Text = "Pay to Customer : " & mcompany.Text
             rptDoc.ReportDefinition.ReportObjects("pricecredit1").ObjectFormat.EnableSuppress = False
             rptDoc.ReportDefinition.ReportObjects("taxpricecredit1").ObjectFormat.EnableSuppress = False
             rptDoc.ReportDefinition.ReportObjects("pricedebit1").ObjectFormat.EnableSuppress = True
@@ -370,12 +380,16 @@ ErrorHandler:
             rptDoc.PrintOptions.PaperOrientation = PaperOrientation.Landscape
         End If
         rptDoc.Refresh()
-        CrystalReportViewer1.ReportSource = rptDoc
+        ShowReport(CrystalReportViewer1, rptDoc)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
 
         Exit Sub
 ErrorHandler:
+        If CrystalReportViewer1.ReportSource IsNot rptDoc Then
+            rptDoc.Close()
+            rptDoc.Dispose()
+        End If
         DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
     End Sub
 
