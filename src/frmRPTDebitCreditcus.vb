@@ -63,11 +63,13 @@ Public Class frmRPTDebitCreditcus
 
         ' The flag is cleared so the extra rows are added only once per request.
         FreightnoteotherFN = False
+        oCnn.Close()
 
 
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        oCnn.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, , vbExclamation)
     End Sub
@@ -98,12 +100,15 @@ ErrorHandler:
             otable.Clear()
         End If
         oDa.Fill(oDs, "CargoDesc")
+        oCnn.Close()
         otable = oDs.Tables(0)
         Me.Cursor = Cursors.Default
 
 
         Exit Sub
 ErrorHandler:
+        oCnn.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, , vbExclamation)
 
     End Sub
@@ -162,9 +167,11 @@ ErrorHandler:
         End If
 
         oDa.Fill(OtableFreight.Tables(0))
+        oCnn.Close()
 
         Exit Sub
 ErrorHandler:
+        oCnn.Close()
         DisplayMessage(True, Err.Description, , vbExclamation)
 
     End Sub
@@ -191,10 +198,12 @@ ErrorHandler:
         End If
 
         oDa.Fill(OtableFreight.Tables(0))
+        oCnn.Close()
 
 
         Exit Sub
 ErrorHandler:
+        oCnn.Close()
         DisplayMessage(True, Err.Description, , vbExclamation)
 
 
@@ -275,9 +284,9 @@ ErrorHandler:
 
 
     Public Function QueryCurr(ByVal curr As String) As Double
-
+        Dim oCnn As SqlClient.SqlConnection = Nothing
         Try
-            Dim oCnn As New SqlClient.SqlConnection(strconnDG)
+            oCnn = New SqlClient.SqlConnection(strconnDG)
             Dim oCmd As SqlClient.SqlCommand
             Dim oDa As SqlClient.SqlDataAdapter
             Dim sSql As String
@@ -287,10 +296,13 @@ ErrorHandler:
             sSql = sSql & " Where currency='" & Replace(curr, "'", "''") & "'"
             oCmd = New SqlClient.SqlCommand(sSql, oCnn)
             oDa = New SqlClient.SqlDataAdapter(oCmd)
+            dscurr.Clear()
             oDa.Fill(dscurr)
             Return (dscurr.Tables(0).Rows(0)("exchange"))
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If oCnn IsNot Nothing Then oCnn.Close()
         End Try
 
     End Function
@@ -520,7 +532,7 @@ ErrorHandler:
                 txtPOD = oReport.ReportDefinition.ReportObjects("POD")
                 txtPOD.Text = otable.Rows(0)("POD").ToString
                 txtDEST = oReport.ReportDefinition.ReportObjects("Dest")
-                txtDEST.Text = otable.Rows(0)("DEST")
+                txtDEST.Text = otable.Rows(0)("DEST").ToString
                 txtFile = oReport.ReportDefinition.ReportObjects("txtfile")
                 txtFile.Text = otable.Rows(0)("fileno").ToString
             End If
@@ -549,7 +561,7 @@ ErrorHandler:
             End If
 
             oReport.Refresh()
-            CrystalReportViewer1.ReportSource = oReport
+            ShowReport(CrystalReportViewer1, oReport)
             CrystalReportViewer1.Refresh()
             CrystalReportViewer1.Show()
         End If
