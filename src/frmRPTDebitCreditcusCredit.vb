@@ -47,9 +47,11 @@ Public Class frmRPTDebitCreditcusCredit
         ' The flag is reset on every successful run, so the extra rows are added only when the
         ' flag is set again before the next call.
         FreightnoteotherFN = False
+        cnnPriceBill.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If cnnPriceBill IsNot Nothing Then cnnPriceBill.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
@@ -73,9 +75,12 @@ Err:
         If Not IsNothing(otable) Then otable.Clear()
         dadBill.Fill(dsBill, "CargoDesc")
         otable = dsBill.Tables(0)
+        cnnBill.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If cnnBill IsNot Nothing Then cnnBill.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     ''' <summary>
@@ -86,7 +91,7 @@ Err:
         On Error GoTo Err
         Dim DStel As DataSet = New DataSet
         ' LIKE with wildcards matches partial company names, and only the first match is used.
-        Dim SQLtel$ = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like '%" & Replace(gCusIdInCredit, "'", "''") & "%'"
+        Dim SQLtel$ = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like N'%" & Replace(gCusIdInCredit, "'", "''") & "%'"
         DStel = ReadDataSet(SQLtel)
         If DStel.Tables(0).Rows.Count > 0 Then
             QueryaGENTtELfAX$ = DStel.Tables(0).Rows(0)("tel").ToString() + "$" + DStel.Tables(0).Rows(0)("fax").ToString() + "$" + DStel.Tables(0).Rows(0)("taxcode").ToString() + "$" + DStel.Tables(0).Rows(0)("attn").ToString()
@@ -136,8 +141,10 @@ Err:
         ' Needs Tables(0) to exist already, which the Load handler ensures before calling.
         If Not IsNothing(OtableFreight.Tables(0)) Then OtableFreight.Tables(0).Clear()
         dadFreight.Fill(OtableFreight.Tables(0))
+        cnnFreight.Close()
         Exit Sub
 Err:
+        If cnnFreight IsNot Nothing Then cnnFreight.Close()
         DisplayMessage(True, Err.Description, "", 48)
 
     End Sub
@@ -198,8 +205,9 @@ Err:
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Public Function QueryCurr(ByVal curr As String) As Double
+        Dim cnncurr As SqlConnection = Nothing
         Try
-            Dim cnncurr As SqlConnection = New SqlConnection(strconnDG)
+            cnncurr = New SqlConnection(strconnDG)
             Dim dadcurr As SqlDataAdapter
             Dim cmdcurr As SqlCommand
             cnncurr.Open()
@@ -208,10 +216,13 @@ Err:
             SqlStringcurr$ = SqlStringcurr$ & " Where currency='" & Replace(curr, "'", "''") & "'"
             cmdcurr = New SqlCommand(SqlStringcurr, cnncurr)
             dadcurr = New SqlDataAdapter(cmdcurr)
+            dscurr.Clear()
             dadcurr.Fill(dscurr)
             QueryCurr = dscurr.Tables(0).Rows(0)("exchange")
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cnncurr IsNot Nothing Then cnncurr.Close()
         End Try
     End Function
     Public Sub QueryCustomer()
@@ -363,7 +374,7 @@ Err:
         DSchondongtien = ReadDataSet(SqlTongso)
         ' Bill, vessel, port and file fields are set only when QueryBill found the house bill.
         ' Otherwise they keep the report's design text.
-        If otable.Rows.Count > 0 Then
+        If otable IsNot Nothing AndAlso otable.Rows.Count > 0 Then
             Dim txtbl_no As TextObject
             txtbl_no = Rpt.ReportDefinition.ReportObjects.Item("BL_NO")
             ' Every row writes the same field, so only the last group's show value appears.
@@ -398,7 +409,7 @@ Err:
 
             Dim txtDest As TextObject
             txtDest = Rpt.ReportDefinition.ReportObjects.Item("Dest")
-            txtDest.Text = otable.Rows(0)("DEST")
+            txtDest.Text = otable.Rows(0)("DEST").ToString()
 
             Dim txtfile As TextObject
             txtfile = Rpt.ReportDefinition.ReportObjects.Item("txtfile")
@@ -424,7 +435,7 @@ Err:
         End If
         ' Data and text objects are all set before the viewer gets the report.
         Rpt.Refresh()
-        CrystalReportViewer1.ReportSource = Rpt
+        ShowReport(CrystalReportViewer1, Rpt)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
