@@ -37,9 +37,11 @@ Public Class frmRPTDebitCreditcusInbound
             da.Fill(OtablePrice)
         End If
         FreightnoteotherFN = False
+        cnn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 Error_:
+        If Not IsNothing(cnn) Then cnn.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
@@ -59,9 +61,11 @@ Error_:
         If Not IsNothing(otable) Then otable.Clear()
         da.Fill(ds, "CargoDesc")
         otable = ds.Tables(0)
+        cnn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 Error_:
+        If Not IsNothing(cnn) Then cnn.Close()
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
 
@@ -78,6 +82,7 @@ Error_:
         End If
 Error_:
         DisplayMessage(True, Err.Description, "", vbExclamation)
+        Return "$$$"
     End Function
 
     Function QueryBankAC() As String
@@ -97,8 +102,10 @@ Error_:
         cnn.Open()
         If Not IsNothing(OtableFreight.Tables(0)) Then OtableFreight.Tables(0).Clear()
         da.Fill(OtableFreight.Tables(0))
+        cnn.Close()
         Exit Sub
 error_:
+        If Not IsNothing(cnn) Then cnn.Close()
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
     Function QuantityOfHouse() As Integer
@@ -152,8 +159,9 @@ Error_:
     End Sub
 
     Function QueryCurr(ByVal curr As String) As Double
+        Dim cnn As SqlClient.SqlConnection = Nothing
         Try
-            Dim cnn As New SqlClient.SqlConnection(strconnDG)
+            cnn = New SqlClient.SqlConnection(strconnDG)
             cnn.Open()
             Dim sTsql As String
             sTsql = " select exchange "
@@ -162,10 +170,13 @@ Error_:
             Dim scmd As New SqlClient.SqlCommand(sTsql, cnn)
             scmd.Parameters.AddWithValue("@currency", curr & "")
             Dim S_da As New SqlClient.SqlDataAdapter(scmd)
+            dscurr.Clear()
             S_da.Fill(dscurr)
             Return CDbl(dscurr.Tables(0).Rows(0).Item("exchange"))
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cnn IsNot Nothing Then cnn.Dispose()
         End Try
     End Function
 
@@ -241,7 +252,7 @@ Error_:
         Report.SetDataSource(OtableFreight.Tables(0))
         Dim cont As Object
         cont = Report.ReportDefinition.ReportObjects("txtterms")
-        cont.Text = otable.Rows(0).Item("CY_CFS_ITEM").ToString
+        If otable IsNot Nothing AndAlso otable.Rows.Count > 0 Then cont.Text = otable.Rows(0).Item("CY_CFS_ITEM").ToString
         Dim date_ As TextObject = DirectCast(Report.ReportDefinition.ReportObjects.Item("date"), TextObject)
         date_.Text = Getdate()
         Dim pstnl As DataSet = New DataSet
@@ -294,7 +305,7 @@ Error_:
             Dim inv1 As Object = Report.ReportDefinition.ReportObjects("TXTINVOICEDATE")
             inv1.Text = OtableFreight.Tables(0).Rows(0).Item("ngay").ToString
         End If
-        If otable.Rows.Count > 0 Then
+        If otable IsNot Nothing AndAlso otable.Rows.Count > 0 Then
             Dim mawb As Object = Report.ReportDefinition.ReportObjects("mawb")
             mawb.Text = otable.Rows(0).Item("mbl").ToString
             Dim hawb As Object = Report.ReportDefinition.ReportObjects("hawb")
@@ -324,7 +335,7 @@ Error_:
             Report.PrintOptions.PaperOrientation = PaperOrientation.Landscape
         End If
         Report.Refresh()
-        CrystalReportViewer1.ReportSource = Report
+        ShowReport(CrystalReportViewer1, Report)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
