@@ -50,9 +50,11 @@ Public Class frmRPTDebitCreditcusInboundcredit_new
         ' the flag.
         FreightnoteotherFN = False
         Me.Cursor = Cursors.Default
+        cnDG.Close()
 
         Exit Sub
 ErrHandler:
+        If Not IsNothing(cnDG) Then cnDG.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
 
@@ -80,9 +82,11 @@ ErrHandler:
         adoDap.Fill(dsDG, "CargoDesc")
         otable = dsDG.Tables(0)
         Me.Cursor = Cursors.Default
+        cnDG.Close()
 
         Exit Sub
 ErrHandler:
+        If Not IsNothing(cnDG) Then cnDG.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Public Function QueryaGENTtELfAX() As String
@@ -121,8 +125,10 @@ ErrHandler:
         ' already given to the report stays the same object.
         If Not IsNothing(OtableFreight.Tables(0)) Then OtableFreight.Tables(0).Clear()
         adoDap.Fill(OtableFreight.Tables(0))
+        cnDG.Close()
         Exit Sub
 ErrHandler:
+        If Not IsNothing(cnDG) Then cnDG.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Public Sub QueryFreight1()
@@ -142,8 +148,10 @@ ErrHandler:
         cnDG.Open()
         If Not IsNothing(OtableFreight.Tables(0)) Then OtableFreight.Tables(0).Clear()
         adoDap.Fill(OtableFreight.Tables(0))
+        cnDG.Close()
         Exit Sub
 ErrHandler:
+        If Not IsNothing(cnDG) Then cnDG.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 
@@ -210,9 +218,10 @@ ErrHandler:
 
     End Sub
     Public Function QueryCurr(ByVal curr As String) As Double
+        Dim cncurr As SqlClient.SqlConnection = Nothing
         Try
             Dim dacurr As SqlClient.SqlDataAdapter
-            Dim cncurr As New SqlClient.SqlConnection(strconnDG)
+            cncurr = New SqlClient.SqlConnection(strconnDG)
             Dim cmCurr As SqlClient.SqlCommand
             Dim strCurr As String
             Dim u As Double
@@ -220,18 +229,21 @@ ErrHandler:
             strCurr = " select exchange "
             strCurr = strCurr & " From currency "
             strCurr = strCurr & " Where currency='" & Replace(curr, "'", "''") & "'"
+            strCurr = strCurr & " Order By updatetime DESC"
             cmCurr = New SqlClient.SqlCommand(strCurr, cncurr)
             dacurr = New SqlClient.SqlDataAdapter(cmCurr)
             ' dscurr is shared at class level, so it is cleared before each fill to keep rows from
             ' an earlier currency out.
             dscurr.Clear()
             dacurr.Fill(dscurr)
-            ' Uses the first matching rate. If the currency has no row, Rows(0) throws and the
+            ' Uses the most recent rate. If the currency has no row, Rows(0) throws and the
             ' message box shows the error.
             u = dscurr.Tables(0).Rows(0).Item("exchange")
             Return u
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If Not IsNothing(cncurr) Then cncurr.Close()
         End Try
     End Function
     Public Sub QueryCustomer()
@@ -324,8 +336,8 @@ ErrHandler:
         RpT.SetDataSource(OtableFreight.Tables(0))
 
         txtterms = RpT.ReportDefinition.ReportObjects("txtterms")
-        ' Reads row 0 without a count check, so QueryBill must have returned the house bill row.
-        txtterms.Text = otable.Rows(0).Item("BL_CY_CFS_ITEM").ToString
+        ' Reads row 0 only when QueryBill returned the house bill row.
+        If Not IsNothing(otable) AndAlso otable.Rows.Count > 0 Then txtterms.Text = otable.Rows(0).Item("BL_CY_CFS_ITEM").ToString
 
         Dim dateprint As TextObject
         dateprint = RpT.ReportDefinition.ReportObjects("date")
@@ -378,9 +390,9 @@ ErrHandler:
         If type.Text = "TYPE CREDIT" Then
 
             Dim pays As Object = RpT.ReportDefinition.ReportObjects("txtpay")
-            ' muller is assigned only when the customer row was found above; without it this line
-            ' raises and control jumps to ErrHandler.
-            pays.Text = "Pay to Customer : " & muller.Text
+            ' muller is assigned only when the customer row was found above; without it the
+            ' customer name is left blank.
+            pays.Text = "Pay to Customer : " & If(muller Is Nothing, "", muller.Text)
             RpT.ReportDefinition.ReportObjects("pricecredit1").ObjectFormat.EnableSuppress = False
             RpT.ReportDefinition.ReportObjects("taxpricecredit1").ObjectFormat.EnableSuppress = False
             RpT.ReportDefinition.ReportObjects("pricedebit1").ObjectFormat.EnableSuppress = False
@@ -414,7 +426,7 @@ ErrHandler:
             TXTINVOICEDATE.Text = OtableFreight.Tables(0).Rows(0).Item("ngay").ToString
 
         End If
-        If otable.Rows.Count > 0 Then
+        If Not IsNothing(otable) AndAlso otable.Rows.Count > 0 Then
             mawb = RpT.ReportDefinition.ReportObjects("mawb")
             mawb.Text = otable.Rows(0).Item("blh_no").ToString
             hawb = RpT.ReportDefinition.ReportObjects("hawb")
@@ -455,7 +467,7 @@ ErrHandler:
         End If
 
         RpT.Refresh()
-        CrystalReportViewer1.ReportSource = RpT
+        ShowReport(CrystalReportViewer1, RpT)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
