@@ -62,8 +62,10 @@ Public Class frmRPTDebitCreditcusOutbound
         ' call right after it is set.
         FreightnoteotherFN = False
         Me.Cursor = Cursors.Default
+        cn.Close()
         Exit Sub
 Err_Renamed:
+        cn.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
     End Sub
@@ -93,8 +95,11 @@ Err_Renamed:
         adp.Fill(ds2, "CargoDesc")
         otable = ds2.Tables(0)
         Me.Cursor = Cursors.Default
+        cn.Close()
         Exit Sub
 Err_Renamed:
+        cn.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
     End Sub
     ''' <summary>
@@ -142,8 +147,10 @@ Err_Renamed:
             OtableFreight.Tables(0).Clear()
         End If
         adp.Fill(OtableFreight.Tables(0))
+        cn.Close()
         Exit Sub
 Err_Renamed:
+        cn.Close()
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
     End Sub
 
@@ -165,8 +172,10 @@ Err_Renamed:
             OtableFreight.Tables(0).Clear()
         End If
         adp.Fill(OtableFreight.Tables(0))
+        cn.Close()
         Exit Sub
 Err_Renamed:
+        cn.Close()
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
     End Sub
 
@@ -229,8 +238,9 @@ Err_Renamed:
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
     End Sub
     Public Function QueryCurr(ByVal curr As String) As Double
+        Dim cn As SqlConnection = Nothing
         Try
-            Dim cn As New SqlConnection(strconnDG)
+            cn = New SqlConnection(strconnDG)
             cn.Open()
             Dim sSQL As String
             sSQL = " select exchange "
@@ -239,10 +249,13 @@ Err_Renamed:
             Dim ora_com As SqlCommand
             ora_com = New SqlCommand(sSQL, cn)
             Dim adp As New SqlDataAdapter(ora_com)
+            dscurr.Clear()
             adp.Fill(dscurr)
             Return dscurr.Tables(0).Rows(0).Item("exchange")
         Catch ex As Exception
             MsgBox(Err.Description)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Function
     Public Sub QueryCustomer()
@@ -334,8 +347,10 @@ Err_Renamed:
         QueryCargo()
         rpt.SetDataSource(OtableFreight.Tables(0))
         Dim tmc22 As Object
-        tmc22 = rpt.ReportDefinition.ReportObjects.Item("txtterms")
-        tmc22.Text = otable.Rows(0).Item("BL_CY_CFS_ITEM").ToString
+        If Not IsNothing(otable) AndAlso otable.Rows.Count > 0 Then
+            tmc22 = rpt.ReportDefinition.ReportObjects.Item("txtterms")
+            tmc22.Text = otable.Rows(0).Item("BL_CY_CFS_ITEM").ToString
+        End If
         Dim date1 As CrystalDecisions.CrystalReports.Engine.TextObject
         date1 = CType(rpt.ReportDefinition.ReportObjects.Item("date"), TextObject)
         date1.Text = uniqueidentifier.Getdate()
@@ -421,7 +436,7 @@ Err_Renamed:
             tmc16 = rpt.ReportDefinition.ReportObjects.Item("TXTINVOICEDATE")
             tmc16.Text = OtableFreight.Tables(0).Rows(0).Item("ngay").ToString
         End If
-        If otable.Rows.Count > 0 Then
+        If Not IsNothing(otable) AndAlso otable.Rows.Count > 0 Then
             Dim tmc4 As Object
             tmc4 = rpt.ReportDefinition.ReportObjects.Item("mawb")
             tmc4.Text = otable.Rows(0).Item("blh_no").ToString
@@ -464,7 +479,7 @@ Err_Renamed:
             rpt.PrintOptions.PaperOrientation = PaperOrientation.Landscape
         End If
         rpt.Refresh()
-        CrystalReportViewer1.ReportSource = rpt
+        ShowReport(CrystalReportViewer1, rpt)
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
         Exit Sub
@@ -479,6 +494,10 @@ Err_Renamed:
     Private Sub cmdRefresh_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         ' Refresh re-runs the whole load: it reloads the template and repeats every query.
         frmRptfreightNote_Load(sender, e)
+    End Sub
+
+    Private Sub frmRPTDebitCreditcusOutbound_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
 End Class
