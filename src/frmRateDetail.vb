@@ -180,6 +180,7 @@ On Error GoTo ErrHandler
 
 ErrHandler:
     MsgBox(msgErr(Me, Err.Description, ""))
+    CloseRecordset(rs)
 End Sub
 
 Private Sub frmListPort_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -340,6 +341,7 @@ Public Sub DeleteRow(ByVal index As Integer)
     Exit Sub
 ErrHandler:
     MsgBox(msgErr(Me, Err.Description, ""))
+    CloseRecordset(rsPortList)
 End Sub
 Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
     'Xóa nhiều dòng array
@@ -434,6 +436,7 @@ Private Sub QueryPort(Optional ByVal argCriteria As String = "", _
 
     objConnection.Open()
     objDataAdapter.Fill(objDataSet, "PortList")
+    objConnection.Close()
     ' The loaded table is exposed through oTable as well as bound to the grid.
     oTable = objDataSet.Tables(0)
 
@@ -453,6 +456,7 @@ Private Sub QueryPort(Optional ByVal argCriteria As String = "", _
     Exit Sub
 ErrHandler:
     MsgBox(msgErr(Me, Err.Description, ""))
+    If Not objConnection Is Nothing Then objConnection.Dispose()
 End Sub
 Private Sub SetMenu(ByRef argVisible As Boolean)
     On Error GoTo ErrHandler
