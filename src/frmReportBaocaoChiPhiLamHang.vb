@@ -89,10 +89,12 @@ ErrorHandler:
         ' doubling the rows. On the first call the table is Nothing and nothing is cleared.
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         adp.Fill(dsCustomerInfo, "BillOfLadingList")
+        cnCustomerInfo.Dispose()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If cnCustomerInfo IsNot Nothing Then cnCustomerInfo.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -152,10 +154,12 @@ ErrorHandler:
         ' Each of the three queries names its table "BillOfLadingList", but each uses its own
         ' DataSet, so Tables(0) is always that query's own table.
         adp.Fill(dsBillOfLading, "BillOfLadingList")
+        cnBillOfLading.Dispose()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If cnBillOfLading IsNot Nothing Then cnBillOfLading.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -215,11 +219,13 @@ ErrorHandler:
         ' long as the form.
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         adp.Fill(dsCargoInfo, "BillOfLadingList")
+        cnCargo.Dispose()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If cnCargo IsNot Nothing Then cnCargo.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -249,10 +255,12 @@ ErrorHandler:
         ' This query fills a new local DataSet on each call, so oTableremarks is swapped for a
         ' fresh table. The Clear above only empties the previous one.
         adp.Fill(ds, "remarks")
+        cnRemark.Dispose()
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If cnRemark IsNot Nothing Then cnRemark.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -385,9 +393,9 @@ ErrorHandler:
             Dim txtsotientamung As TextObject
             txtsotientamung = ocrptDocument.ReportDefinition.ReportObjects("txtSotientamung")
             ' FormatNumber with 2 decimals groups thousands by the current culture; for example,
-            ' 1500000 gives "1,500,000.00" under en-US. An empty or null amount becomes "",
-            ' FormatNumber throws on it, and PrintRpt goes to its error handler.
-            txtsotientamung.Text = FormatNumber(oTableBillOfLading.Rows(0).Item("L_SotienTamUng").ToString, 2)
+            ' 1500000 gives "1,500,000.00" under en-US. An empty or null amount becomes "" and
+            ' is shown as empty.
+            txtsotientamung.Text = If(oTableBillOfLading.Rows(0).Item("L_SotienTamUng").ToString = "", "", FormatNumber(oTableBillOfLading.Rows(0).Item("L_SotienTamUng").ToString, 2))
 
             Dim txtNgaytamung As TextObject
             txtNgaytamung = ocrptDocument.ReportDefinition.ReportObjects("txtNgaytamung")
@@ -689,7 +697,7 @@ ErrorHandler:
         ' after UCase, and anything other than USD is totalled as VND. For example, slots of USD
         ' 100, VND 2,000,000 and "usd" 50 give DebitUSD 150 and DebitVND 2,000,000.
         Do While intDebit <= 16
-            If (dsPL.Tables(0).Rows(0).Item("quantitydebit" & intDebit).ToString <> "") Then
+            If dsPL.Tables(0).Rows.Count > 0 AndAlso (dsPL.Tables(0).Rows(0).Item("quantitydebit" & intDebit).ToString <> "") Then
                 'List CURRENCY DEBIT (ZZZPLDebit) 
                 If UCase(dsPL.Tables(0).Rows(0).Item("currencydebit" & intDebit).ToString) = "USD" Then
                     ' The text amount is turned into a Double implicitly, using the current
@@ -735,11 +743,10 @@ ErrorHandler:
                 pricecredit1 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit1.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit1").ToString, 2)
 
-                ' This test is exact and case-sensitive. Only "USD" goes to Totalprice16; any
-                ' other text, including "usd" or an empty currency, goes to Totalprice2. The debit
-                ' loop uses UCase, so the same currency text can be totalled differently on the
-                ' debit and credit sides.
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit1").ToString = "USD" Then
+                ' The currency is compared after UCase, as in the debit loop. Only "USD" in any
+                ' case goes to Totalprice16; any other text, including an empty currency, goes to
+                ' Totalprice2.
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit1").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit1").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit1").ToString
@@ -767,7 +774,7 @@ ErrorHandler:
                 pricecredit2 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit2.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit2").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit2").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit2").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit2").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit2").ToString
@@ -795,7 +802,7 @@ ErrorHandler:
                 pricecredit3 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit3.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit3").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit3").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit3").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit3").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit3").ToString
@@ -823,7 +830,7 @@ ErrorHandler:
                 pricecredit4 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit4.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit4").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit4").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit4").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit4").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit4").ToString
@@ -851,7 +858,7 @@ ErrorHandler:
                 pricecredit5 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit5.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit5").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit5").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit5").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit5").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit5").ToString
@@ -879,7 +886,7 @@ ErrorHandler:
                 pricecredit6 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit6.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit6").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit6").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit6").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit6").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit6").ToString
@@ -907,7 +914,7 @@ ErrorHandler:
                 pricecredit7 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit7.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit7").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit7").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit7").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit7").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit7").ToString
@@ -935,7 +942,7 @@ ErrorHandler:
                 pricecredit8 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit8.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit8").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit8").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit8").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit8").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit8").ToString
@@ -963,7 +970,7 @@ ErrorHandler:
                 pricecredit9 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit9.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit9").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit9").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit9").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit9").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit9").ToString
@@ -991,7 +998,7 @@ ErrorHandler:
                 pricecredit10 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit10.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit10").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit10").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit10").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit10").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit10").ToString
@@ -1019,7 +1026,7 @@ ErrorHandler:
                 pricecredit11 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit11.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit11").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit11").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit11").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit11").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit11").ToString
@@ -1047,7 +1054,7 @@ ErrorHandler:
                 pricecredit12 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit12.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit12").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit12").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit12").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit12").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit12").ToString
@@ -1075,7 +1082,7 @@ ErrorHandler:
                 pricecredit13 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit13.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit13").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit13").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit13").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit13").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit13").ToString
@@ -1103,7 +1110,7 @@ ErrorHandler:
                 pricecredit14 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit14.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit14").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit14").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit14").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit14").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit14").ToString
@@ -1131,7 +1138,7 @@ ErrorHandler:
                 pricecredit15 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit15.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit15").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit15").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit15").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit15").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit15").ToString
@@ -1159,7 +1166,7 @@ ErrorHandler:
                 pricecredit16 = ocrptDocument.ReportDefinition.ReportObjects("txtprice" & i)
                 pricecredit16.Text = FormatNumber(dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit16").ToString, 2)
 
-                If dsPL.Tables(0).Rows(0).Item("currencyCredit16").ToString = "USD" Then
+                If UCase(dsPL.Tables(0).Rows(0).Item("currencyCredit16").ToString) = "USD" Then
                     Totalprice16 = Totalprice16 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit16").ToString
                 Else
                     Totalprice2 = Totalprice2 + dsPL.Tables(0).Rows(0).Item("pricetruocthueCredit16").ToString
@@ -1189,7 +1196,7 @@ ErrorHandler:
         totalloinhuan.Text = "Total" & "   VND " & FormatNumber(TotalpriceVND, 2) & "; USD " & FormatNumber(TotalpriceUSD, 2)
         ' The viewer gets this same ReportDocument object, so the margin and orientation settings
         ' made after this line still reach what it shows and prints.
-        CrystalReportViewer1.ReportSource = ocrptDocument
+        ShowReport(CrystalReportViewer1, ocrptDocument)
 
         'set margin for print
         Dim oPageMargins As Object
@@ -1222,6 +1229,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        If ocrptDocument IsNot Nothing AndAlso ocrptDocument IsNot CrystalReportViewer1.ReportSource Then ocrptDocument.Close() : ocrptDocument.Dispose()
         ' Any runtime error in PrintRpt closes this form before the message appears, so a
         ' half-filled report is not left on screen.
         Me.Close()
