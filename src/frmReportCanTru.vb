@@ -67,9 +67,12 @@ ham_loi:
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         dataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        conn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ham_loi:
+        Me.Cursor = Cursors.Default
+        If Not conn Is Nothing Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -122,9 +125,12 @@ ham_loi:
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
         dataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
+        conn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ham_loi:
+        Me.Cursor = Cursors.Default
+        If Not conn Is Nothing Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -173,10 +179,13 @@ ham_loi:
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         dataAdapter.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
+        conn.Close()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 ham_loi:
+        Me.Cursor = Cursors.Default
+        If Not conn Is Nothing Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''''''''''''''''''''remark
@@ -203,9 +212,12 @@ ham_loi:
         dataAdapter.Fill(oDataSet, "remarks")
         ' A new local DataSet is used on each call, so the old table is cleared and then replaced.
         oTableremarks = oDataSet.Tables(0)
+        conn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ham_loi:
+        Me.Cursor = Cursors.Default
+        If Not conn Is Nothing Then conn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     'Query count container 
@@ -318,20 +330,23 @@ ham_loi:
                     Try
                         ' An empty or non-numeric value counts as 0 instead of aborting the
                         ' report.
-                        sokien = CDbl(oTableCargoInfo.Rows(0)("sokien").ToString())
+                        kien = CDbl(oTableCargoInfo.Rows(j)("sokien").ToString())
                     Catch ex As Exception
-                        sokien = 0
+                        kien = 0
                     End Try
                     Try
-                        sokg = CDbl(oTableCargoInfo.Rows(0)("sokg").ToString())
+                        kg = CDbl(oTableCargoInfo.Rows(j)("sokg").ToString())
                     Catch ex As Exception
-                        sokg = 0
+                        kg = 0
                     End Try
                     Try
-                        sokhoi = CDbl(oTableCargoInfo.Rows(0)("sokhoi").ToString())
+                        kh = CDbl(oTableCargoInfo.Rows(j)("sokhoi").ToString())
                     Catch ex As Exception
-                        sokhoi = 0
+                        kh = 0
                     End Try
+                    sokien = sokien + kien
+                    sokg = sokg + kg
+                    sokhoi = sokhoi + kh
                 Next
                 txtamounts = oRpt.ReportDefinition.ReportObjects.Item("txtamount")
                 txtamounts.Text = "No. Of Pkgs : " & sokien.ToString
@@ -440,7 +455,10 @@ ham_loi:
                     ' The minus sign is stripped so the amount reads as positive: -45.5 becomes
                     ' 45.500. txtcnee is assigned only when customer rows exist, and it carries
                     ' the Consignee_1 text from the template.
-                    txtUSD.text = "Pay to " & txtcnee.Text & " :  USD " & FormatNumber(tongcong_can_tru.ToString.Replace("-", ""), 3)
+                    ' Without customer rows the payee name is left blank.
+                    Dim cneeName As String = ""
+                    If Not txtcnee Is Nothing Then cneeName = txtcnee.Text
+                    txtUSD.text = "Pay to " & cneeName & " :  USD " & FormatNumber(tongcong_can_tru.ToString.Replace("-", ""), 3)
                 End If
             End If
 
