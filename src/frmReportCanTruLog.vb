@@ -61,11 +61,13 @@ L0:
             oTableCustomerInfo.Clear()
         End If
         oAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        oConn.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 L0:
+        oConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -109,11 +111,13 @@ L0:
             Me.oTableBillOfLading.Clear()
         End If
         oAdapter.Fill(Me.dsBillOfLading, "BillOfLadingList")
+        oConn.Close()
         Me.oTableBillOfLading = Me.dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 L0:
+        oConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -152,11 +156,13 @@ L0:
             Me.oTableCargoInfo.Clear()
         End If
         oAdapter.Fill(Me.dsCargoInfo, "BillOfLadingList")
+        oConn.Close()
         Me.oTableCargoInfo = Me.dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 L0:
+        oConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Sub QueryRemark(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -178,11 +184,13 @@ L0:
         End If
         ' A new DataSet is filled on each call, so oTableremarks always refers to a fresh table.
         oAdapter.Fill(oDataset, "remarks")
+        oConn.Close()
         oTableremarks = oDataset.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 L0:
+        oConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Sub QueryCountContainer()
@@ -466,7 +474,7 @@ L0:
             Year.Text = dateprint.Year
 
 
-            CrystalReportViewer1.ReportSource = rptBL
+            ShowReport(CrystalReportViewer1, rptBL)
             If flag = 1 Then
                 Dim objPageMargin As Object = rptBL.PrintOptions.PageMargins
                 objPageMargin.topMargin = gTopM
