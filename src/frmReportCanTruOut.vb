@@ -94,11 +94,14 @@ ErrorHandler:
         End If
 
         SqlDataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        SqlConn.Close()
 
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Cursor = Cursors.Default
+        If Not IsNothing(SqlConn) Then SqlConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -155,11 +158,14 @@ ErrorHandler:
         End If
 
         SqlDataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        SqlConn.Close()
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Cursor = Cursors.Default
+        If Not IsNothing(SqlConn) Then SqlConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -214,11 +220,14 @@ ErrorHandler:
         End If
 
         SqlDataAdapter.Fill(dsCargoInfo, "BillOfLadingList")
+        SqlConn.Close()
 
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Cursor = Cursors.Default
+        If Not IsNothing(SqlConn) Then SqlConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -255,6 +264,7 @@ ErrorHandler:
         ' This fills a local DataSet, so each call swaps in a new table and does not reuse the old
         ' one.
         SqlDataAdapter.Fill(ds, "remarks")
+        SqlConn.Close()
 
         oTableremarks = ds.Tables(0)
 
@@ -262,6 +272,8 @@ ErrorHandler:
         Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        Cursor = Cursors.Default
+        If Not IsNothing(SqlConn) Then SqlConn.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub QueryCountContainer()
@@ -361,7 +373,7 @@ ErrorHandler:
             Dim Consignee As TextObject = Nothing
 
             ' Consignee is set only when the customer-info query returns a row. The credit-balance
-            ' payee line further down reads Consignee.Text.
+            ' payee line further down reads the same combo text.
             If oTableCustomerInfo.Rows.Count > 0 Then
 
                 Consignee = a.ReportDefinition.ReportObjects("Consignee_1")
@@ -423,22 +435,19 @@ ErrorHandler:
 
                 For cargoRow As Integer = 0 To oTableCargoInfo.Rows.Count - 1
 
-                    ' A null or non-numeric value becomes 0 and does not stop the report.
+                    ' A null or non-numeric value counts as 0 and does not stop the report.
                     Try
-                        gross = oTableCargoInfo.Rows(0).Item("sokien").ToString()
+                        gross += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokien").ToString())
                     Catch
-                        gross = 0
                     End Try
 
                     Try
-                        meas = oTableCargoInfo.Rows(0).Item("sokg").ToString()
+                        meas += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokg").ToString())
                     Catch
-                        meas = 0
                     End Try
                     Try
-                        grosstotal = oTableCargoInfo.Rows(0).Item("sokhoi").ToString()
+                        grosstotal += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokhoi").ToString())
                     Catch
-                        grosstotal = 0
                     End Try
                 Next
 
@@ -557,7 +566,7 @@ ErrorHandler:
             Dim sumTotal As Double = 0
             ' Net equals debit minus credit. Example: debit 500 and credit 200 give 300, which is
             ' owed to the fixed payee in the first freight row's currency. Debit 100 and credit
-            ' 250 give -150, shown as "USD 150.000" payable to the consignee. A net of 0 leaves
+            ' 250 give -150, shown as 150.000 in that currency payable to the consignee. A net of 0 leaves
             ' txtUSD as it is in the template.
             sumTotaltemp = sumdolladebit - sumdollacredit
             If sumTotaltemp <> 0 Then
@@ -569,7 +578,7 @@ ErrorHandler:
 
                 Else
                     ' The minus sign is removed from the text, which gives the absolute value.
-                    obj.Text = "Pay to " + Consignee.Text + " : " + " USD " + FormatNumber(sumTotaltemp.ToString().Replace("-", ""), 3)
+                    obj.Text = "Pay to " + frmInbound.cboCantruDeCre.Text + " : " + " " + dtbfreight.Tables(0).Rows(0).Item("currency").ToString() + " " + FormatNumber(sumTotaltemp.ToString().Replace("-", ""), 3)
 
                 End If
 
@@ -593,7 +602,7 @@ ErrorHandler:
             Year = a.ReportDefinition.ReportObjects("Year")
             Year.Text = dateh.Year
 
-            CrystalReportViewer1.ReportSource = a
+            ShowReport(CrystalReportViewer1, a)
 
 
             ' Custom margins are applied only when flag is 1. Otherwise the template's own margins
@@ -669,6 +678,10 @@ ErrorHandler:
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         ' Refresh reruns every query and rebuilds the report from scratch.
         PrintRpt()
+    End Sub
+
+    Private Sub frmReportCanTruOut_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
 
