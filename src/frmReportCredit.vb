@@ -37,6 +37,8 @@ Public Class frmReportCredit
     ''' numeric assignments become strings.
     ''' </summary>
     Dim sochungtu, ngay, customerid, amountdebit, amountcredit, chiho, total, mblhbl As String
+    ' Set when the last PrintRpt build ended in its Catch; the FormClosed save is then skipped.
+    Dim reportFailed As Boolean
 
     Private Function MakeQueryCustomerInfo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
         On Error GoTo L0
@@ -91,12 +93,14 @@ L0:
         ' DataSet. The Clear above empties that same table first, so a Refresh or checkbox rebuild
         ' doesn't pile up rows from earlier runs.
         sqlDataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
+        mConnect.Close()
 
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(mConnect) Then mConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -153,12 +157,14 @@ L0:
         ' Same reuse as in QueryCustomerInfo: the form-level DataSet keeps its table, and only the
         ' Clear above stops repeated runs from adding rows.
         sqlDataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
+        mConnect.Close()
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(mConnect) Then mConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -214,12 +220,14 @@ L0:
         ' Same reuse: without the Clear above, each rebuild would add the cargo rows again and the
         ' package, weight and volume sums would grow.
         sqlDataAdapter.Fill(dsCargoInfo, "BillOfLadingList")
+        mConnect.Close()
 
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(mConnect) Then mConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -245,10 +253,12 @@ L0:
         ' This DataSet is local, so each call starts with a fresh table; the Clear above only
         ' empties the previous one.
         sqlDataAdapter.Fill(ds, "remarks")
+        mConnect.Close()
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(mConnect) Then mConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Sub QueryCountContainer()
@@ -301,6 +311,7 @@ L0:
     ''' </summary>
     Public Sub PrintRpt()
         Try
+            reportFailed = False
             sochungtu = ""
             ngay = ""
             customerid = "{00000000-0000-0000-0000-000000000000}"
@@ -338,9 +349,8 @@ L0:
 
             Dim txtdate As CrystalDecisions.CrystalReports.Engine.TextObject
             txtdate = rptDocument.ReportDefinition.ReportObjects("txtngay")
-            ' Removing "12:00:00 AM" only strips the time in cultures that print midnight that
-            ' way. Elsewhere the time text stays on the date.
-            txtdate.Text = "Date :  " & CDate(Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            ' The short date pattern prints the date without any time text, in every culture.
+            txtdate.Text = "Date :  " & CDate(Getdate()).Date.ToShortDateString
 
 
             With oTableCustomerInfo
@@ -485,20 +495,21 @@ L0:
                     sumPkg = 0
                     For i As Integer = 0 To oTableCargoInfo.Rows.Count - 1
                         Try
-                            ' A value that fails to convert sets the running sum back to 0 and the
-                            ' loop continues, so the figure then counts only the rows after it.
-                            ' The weight and volume sums below behave the same way.
-                            sumPkg += oTableCargoInfo.Rows(i).Item("sokien").ToString
+                            ' An empty value is skipped. A value that fails to convert sets the
+                            ' running sum back to 0 and the loop continues, so the figure then
+                            ' counts only the rows after it. The weight and volume sums below
+                            ' behave the same way.
+                            If oTableCargoInfo.Rows(i).Item("sokien").ToString <> "" Then sumPkg += oTableCargoInfo.Rows(i).Item("sokien").ToString
                         Catch
                             sumPkg = 0
                         End Try
                         Try
-                            gross += oTableCargoInfo.Rows(i).Item("sokg").ToString
+                            If oTableCargoInfo.Rows(i).Item("sokg").ToString <> "" Then gross += oTableCargoInfo.Rows(i).Item("sokg").ToString
                         Catch
                             gross = 0
                         End Try
                         Try
-                            volume += oTableCargoInfo.Rows(i).Item("sokhoi").ToString
+                            If oTableCargoInfo.Rows(i).Item("sokhoi").ToString <> "" Then volume += oTableCargoInfo.Rows(i).Item("sokhoi").ToString
                         Catch
                             volume = 0
                         End Try
@@ -640,7 +651,7 @@ L0:
             End If
             ' ngay is stored in SOA as this display string, so its format follows the machine's
             ' culture.
-            ngay = CDate(Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            ngay = CDate(Getdate()).Date.ToShortDateString
             Try
                 ' The voucher number falls back to the ref column when NOcredit is blank. With no
                 ' bill-of-lading row the exception is swallowed and sochungtu stays "".
@@ -702,7 +713,7 @@ L0:
 
             ' The viewer holds this same document object, so the margin and orientation set below
             ' still apply to what it shows after the refresh.
-            CrystalReportViewer1.ReportSource = rptDocument
+            ShowReport(CrystalReportViewer1, rptDocument)
 
 
             Dim rptMarginOption As Object
@@ -727,19 +738,19 @@ L0:
             CrystalReportViewer1.Show()
 
         Catch ex As Exception
-            ' Me.Close runs before the message box, so the FormClosed handler (and its SOA save)
-            ' runs before the user sees the error. PrintRpt resets the SOA fields at its start, so
-            ' that save uses the reset values plus anything set before the failure.
+            ' Me.Close runs before the message box. reportFailed makes the FormClosed handler skip
+            ' its SOA save, so the reset or partly set values are not written.
+            reportFailed = True
             Me.Close()
             MsgBox(msgErr(Me, Err.Description, ""))
         End Try
     End Sub
     Private Sub frmReportCredit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            ' Closing the form always runs the Save to SOA handler, so every close writes the
-            ' values left by the last report build. Any error there is swallowed, because the
-            ' close has to go ahead either way.
-            Button1_Click(sender, e)
+            ' Closing the form runs the Save to SOA handler unless the last PrintRpt build failed,
+            ' so a close writes the values left by the last report build. Any error there is
+            ' swallowed, because the close has to go ahead either way.
+            If Not reportFailed Then Button1_Click(sender, e)
         Catch ex As Exception
 
         End Try
@@ -1454,8 +1465,8 @@ L0:
         '*********************************************
         Dim txtsay As Object
         Dim txtsayv As Object
-        txtsay = rptDocument.ReportDefinition.ReportObjects("txtsayusd")
-        txtsayv = rptDocument.ReportDefinition.ReportObjects("txtsayVND")
+        txtsay = rptDocument.ReportDefinition.ReportObjects("txtsayVND")
+        txtsayv = rptDocument.ReportDefinition.ReportObjects("txtsayusd")
         txtsayv = rptDocument.ReportDefinition.ReportObjects("totalUSDVND")
         ' Only the object fetched last is written; the line lists each currency bucket in its own
         ' unit.
@@ -1530,8 +1541,8 @@ L0:
 
         Exit Sub
 L0:
-        ' As in PrintRpt, the form closes first, which fires the FormClosed SOA save, and only
-        ' then is the error shown.
+        ' The form closes first, which fires the FormClosed SOA save, and only then is the error
+        ' shown.
         Me.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
@@ -1542,8 +1553,9 @@ L0:
     ''' close.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rs As ADODB.Recordset = Nothing
         Try
-            Dim rs As New ADODB.Recordset
+            rs = New ADODB.Recordset
             Dim ConString As String
             ' The SOA row is keyed by voucher number and customer id. Running the save twice for
             ' the same note updates the first matching row instead of adding another.
@@ -1585,7 +1597,7 @@ L0:
             ' nothing at all.
             DisplayMessage(True, "Complete.!(SOA)", "", 48)
         Catch ex As Exception
-
+            CloseRecordset(rs)
         End Try
     End Sub
 
