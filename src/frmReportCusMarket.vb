@@ -39,8 +39,8 @@ Public Class frmReportCusMarket
 
 
             ' With no row in oTable, Rows(0) throws and the rest of the load is skipped, so the
-            ' form opens with no report and no message. A null column leaves that object's text as
-            ' designed in the report.
+            ' form opens with no report and shows the error message. A null column leaves that
+            ' object's text as designed in the report.
             If IsDBNull(oTable.Rows(0).Item("SaleName")) = False Then
                 ' The name must belong to a text object in the report design, or this step throws.
                 objText6 = rptCusMarket.ReportDefinition.ReportObjects.Item("txtsalename")
@@ -82,7 +82,7 @@ Public Class frmReportCusMarket
             Me.rptCusMarket.ReportSource = rptCusMarket
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 End Class
