@@ -35,8 +35,8 @@ Public Class frmReportCusPIC
             Dim objText16 As CrystalDecisions.CrystalReports.Engine.TextObject
 
 
-            ' An empty oTable makes Rows(0) throw, and the Catch below ends the load with nothing
-            ' shown and no message. A null column keeps that object's text from the report design.
+            ' An empty oTable makes Rows(0) throw, and the Catch below ends the load and shows
+            ' the error message. A null column keeps that object's text from the report design.
             If IsDBNull(oTable.Rows(0).Item("SaleName")) = False Then
                 ' The name must match a text object in the report design, or the assignment
                 ' throws.
@@ -79,7 +79,7 @@ Public Class frmReportCusPIC
             Me.rptcuspic.ReportSource = rptPic
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
         End Try
     End Sub
 
