@@ -247,6 +247,7 @@ Err_Handler:
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
 
         dtaBillOfLadingList.Fill(dsBillOfLading, "BillOfLadingList")
+        cnnBillOfLadingList.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -302,6 +303,7 @@ Err_Handler:
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
 
         dtaCargoInfoList.Fill(dsCargoInfo, "BillOfLadingList")
+        cnnCargoInfoList.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -334,6 +336,7 @@ Err_Handler:
         If Not IsNothing(oTableremarks) Then oTableremarks.Clear()
 
         dtaremarksList.Fill(dstremarksList, "remarks")
+        cnnremarksList.Close()
         oTableremarks = dstremarksList.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -353,6 +356,7 @@ Err_Handler:
             ' The table is kept across calls, so it is emptied before each fill.
             If oTableCountContainerType.Rows.Count > 0 Then oTableCountContainerType.Rows.Clear()
             DataAdapter.Fill(oTableCountContainerType)
+            cnnCCQ.Close()
 
         Catch ex As Exception
             MsgBox(Err.Description)
@@ -398,6 +402,7 @@ Err_Handler:
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
 
         dtaCustomerInfoList.Fill(dsCustomerInfo, "BillOfLadingList")
+        cnnCustomerInfoList.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
@@ -611,11 +616,11 @@ Err_Handler:
                     If CDate(frmDEMInBound.dgdDet.Item("ToDatedet", dr1).Value) = ThongTin(iTotalGrid).ToDate Then
                         'kiem tra loai cont
                         If frmDEMInBound.dgdDet.Item("Container_typedet", dr1).Value.ToString.Trim = ThongTin(iTotalGrid).Type Then
-                            ' A row that matches an existing group adds one container and its own
-                            ' price, while a new group takes NumberOfContainerdet from the grid.
-                            ' Seeding with 2 containers at 100 and then one matching row at 100
-                            ' gives CountContainer 3 and Price 200.
-                            ThongTin(iTotalGrid).CountContainer += 1
+                            ' A row that matches an existing group adds its NumberOfContainerdet and
+                            ' its own price, as a new group takes NumberOfContainerdet from the grid.
+                            ' Seeding with 2 containers at 100 and then a matching row of 1 container
+                            ' at 100 gives CountContainer 3 and Price 200.
+                            ThongTin(iTotalGrid).CountContainer += CDbl(frmDEMInBound.dgdDet.Item("NumberOfContainerdet", dr1).Value)
                             ThongTin(iTotalGrid).Price = ThongTin(iTotalGrid).Price + CDbl(frmDEMInBound.dgdDet.Item("PriceDet", dr1).Value)
                             Found = True
                         End If
