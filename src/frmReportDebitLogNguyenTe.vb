@@ -72,10 +72,12 @@ ErrorHandler:
             oTableCustomerInfo.Clear()
         End If
         adCustomerInfo.Fill(dsCustomerInfo, "BillOfLadingList")
+        cnCustomerInfo.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnCustomerInfo) Then cnCustomerInfo.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -117,12 +119,14 @@ ErrorHandler:
             oTableBillOfLading.Clear()
         End If
         adBillOfLadingInfo.Fill(dsBillOfLading, "BillOfLadingList")
+        cnBillOfLadingInfo.Close()
 
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(cnBillOfLadingInfo) Then cnBillOfLadingInfo.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
@@ -167,12 +171,14 @@ ErrorHandler:
         End If
 
         adCargoes.Fill(dsCargoInfo, "BillOfLadingList")
+        cnCargoes.Close()
 
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnCargoes) Then cnCargoes.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
 
 
@@ -201,10 +207,12 @@ ErrorHandler:
             oTableremarks.Clear()
         End If
         adremarks.Fill(dsremarks, "remarks")
+        cnremarks.Close()
         oTableremarks = dsremarks.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(cnremarks) Then cnremarks.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub QueryCountContainer()
@@ -574,7 +582,7 @@ ErrorHandler:
                         ' rounded lines. Example: a base of 10.6 at taxprice 10 shows 11, the tax
                         ' is 11 × 10 / 100 = 1.1, and the line total rounds 10.6 + 1.1 to 12. CDbl
                         ' reads the grouped text back in the current culture.
-                        txttienthue.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString), 0) * CDbl(ds2.Tables(0).Rows(0).Item("taxprice").ToString) / 100
+                        txttienthue.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString), 0) * CDbl(ds2.Tables(0).Rows(i).Item("taxprice").ToString) / 100
                         Dim txttong As Object = rpt.ReportDefinition.ReportObjects("txttong_" & j)
                         txttong.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString) + CDbl(txttienthue.Text), 0)
                         total_phi_USD = total_phi_USD + CDbl(txttong.text)
@@ -585,7 +593,7 @@ ErrorHandler:
                         Dim txtthanhtien As Object = rpt.ReportDefinition.ReportObjects("txtthanhtien" & j)
                         txtthanhtien.Text = FormatNumber(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString, 0)
                         Dim txttienthue As Object = rpt.ReportDefinition.ReportObjects("txttienthue" & j)
-                        txttienthue.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString), 0) * CDbl(ds2.Tables(0).Rows(0).Item("taxprice").ToString) / 100
+                        txttienthue.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString), 0) * CDbl(ds2.Tables(0).Rows(i).Item("taxprice").ToString) / 100
                         Dim txttong As Object = rpt.ReportDefinition.ReportObjects("txttong" & j)
                         txttong.Text = FormatNumber(CDbl(ds2.Tables(0).Rows(i).Item("pricetruocthue").ToString) + CDbl(txttienthue.Text), 0)
                         tong = tong + CDbl(txttong.text)
@@ -687,6 +695,7 @@ ErrorHandler:
                 footerMargins.bottomMargin = Option_Renamed.gBottomM
                 footerMargins.leftMargin = Option_Renamed.gLeftM
                 footerMargins.rightMargin = Option_Renamed.gRightM
+                rpt.PrintOptions.ApplyPageMargins(footerMargins)
             End If
 
 
@@ -701,7 +710,7 @@ ErrorHandler:
             textObj = rpt.ReportDefinition.ReportObjects("Year")
             textObj.Text = value.Year
 
-            CrystalReportViewer1.ReportSource = rpt
+            ShowReport(CrystalReportViewer1, rpt)
             If frmMain.mnuReportOrientationPortrait.Checked = True Then
                 rpt.PrintOptions.PaperOrientation = PaperOrientation.Portrait
             Else
@@ -1390,9 +1399,9 @@ ErrorHandler:
         ' unchanged. Example: VND 500,000 and USD 100 at 23,000 show 500,000.00 and 2,300,000.00.
         totalVND1.Text = "Sub Total:   VND " & FormatNumber(total_phi_VND, 2) & "  VND " & FormatNumber(total_phi_USD * tigia("USD", ds.Tables(0).Rows(0).Item("sailingdate").ToString), 2) & "  VND " & FormatNumber(total_phi_EURO * tigia(curr, ds.Tables(0).Rows(0).Item("sailingdate").ToString), 2)
 
-        ' The USD part of the grand total is converted at the ETA rate. The other-currency part
-        ' uses the sailingdate rate.
-        tongcong = total_phi_VND + total_phi_USD * tigia("USD", ds.Tables(0).Rows(0).Item("eta").ToString) + (total_phi_EURO * tigia(curr, ds.Tables(0).Rows(0).Item("sailingdate").ToString))
+        ' The USD part and the other-currency part of the grand total both use the sailingdate
+        ' rate.
+        tongcong = total_phi_VND + total_phi_USD * tigia("USD", ds.Tables(0).Rows(0).Item("sailingdate").ToString) + (total_phi_EURO * tigia(curr, ds.Tables(0).Rows(0).Item("sailingdate").ToString))
         Dim tongtien As Object = rpt.ReportDefinition.ReportObjects("tongcong")
 
         tongtien.Text = FormatNumber(tongcong, 0).ToString
@@ -1427,6 +1436,7 @@ ErrorHandler:
             footerMargins.bottomMargin = Option_Renamed.gBottomM
             footerMargins.leftMargin = Option_Renamed.gLeftM
             footerMargins.rightMargin = Option_Renamed.gRightM
+            rpt.PrintOptions.ApplyPageMargins(footerMargins)
         End If
         If frmMain.mnuReportOrientationPortrait.Checked = True Then
             rpt.PrintOptions.PaperOrientation = PaperOrientation.Portrait
@@ -1478,13 +1488,13 @@ ErrorHandler:
     ''' the previous note's figures are written.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim mrs As Recordset
         Try
-            Dim mrs As Recordset
             Dim str As String
             mrs = New Recordset
             ' A row that matches this note number and customer is updated in place. Otherwise a
-            ' new row is added with a fresh soaid. Errors are swallowed without any message, so
-            ' the confirmation is the only sign that the save worked.
+            ' new row is added with a fresh soaid. Errors are shown in a message, and the
+            ' confirmation appears only when the save worked.
             str = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
             ' A dynamic cursor with optimistic locking lets AddNew and Update write back through
             ' this same Recordset.
@@ -1517,6 +1527,8 @@ ErrorHandler:
 
             DisplayMessage(True, "Complete.!(SOA)", "", 48)
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message, ""))
+            CloseRecordset(mrs)
         End Try
     End Sub
 End Class
