@@ -76,9 +76,11 @@ ErrHandler:
         oAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
+        oConnect.Close()
 
         Exit Sub
 ErrHandler:
+        oConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -130,9 +132,11 @@ ErrHandler:
         oAdapter.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
+        oConnect.Close()
 
         Exit Sub
 ErrHandler:
+        oConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -179,9 +183,11 @@ ErrHandler:
         oAdapter.Fill(dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
+        oConnect.Close()
 
         Exit Sub
 ErrHandler:
+        oConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
@@ -213,9 +219,11 @@ ErrHandler:
         oAdapter.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
         Me.Cursor = Cursors.Default
+        oConnect.Close()
 
         Exit Sub
 ErrHandler:
+        oConnect.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Public Sub QueryCountContainer()
@@ -485,21 +493,18 @@ ErrHandler:
 
                     Try
                         ' When CDbl can't read a value, including an empty or null column, the
-                        ' running total goes back to 0 instead of skipping the row. For sokien
-                        ' values 5, empty, 3, amountctn ends at 3.
+                        ' row is skipped and the running total is kept. For sokien
+                        ' values 5, empty, 3, amountctn ends at 8.
                         amountctn = amountctn + CDbl(oTableCargoInfo.Rows(i).Item("sokien").ToString)
                     Catch
-                        amountctn = 0
                     End Try
                     Try
                         fee = fee + CDbl(oTableCargoInfo.Rows(i).Item("sokg").ToString)
                     Catch
-                        fee = 0
                     End Try
                     Try
                         ctn = ctn + CDbl(oTableCargoInfo.Rows(i).Item("sokhoi").ToString)
                     Catch
-                        ctn = 0
                     End Try
 
 
@@ -1381,15 +1386,19 @@ ErrHandler:
         txttotal.Text = "Total Amount:  " & " VND " & FormatNumber(requestVND, 2) & "  USD " & FormatNumber(requestUSD, 2) & "  " & dvgt & " " & FormatNumber(requestKHAC, 2)
 
         Dim Subtotal = crReportDocument.ReportDefinition.ReportObjects.Item("totalUSDVND1")
-        ' Row 0 of dsOutbound is read here outside the row-count check. With no outbound row this
-        ' raises an error, and ErrHandler closes the form.
-        Subtotal.Text = "Sub Total:  " & " VND " & FormatNumber(requestVND, 2) & "  VND " & FormatNumber(requestUSD * tigia("USD", dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString), 2) & "  VND " & FormatNumber(requestKHAC * tigia(dvgt, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString), 2)
+        ' Row 0 of dsOutbound is read here only when it exists. With no outbound row the Sub Total
+        ' keeps its template text.
+        If dsOutbound.Tables(0).Rows.Count > 0 Then
+            Subtotal.Text = "Sub Total:  " & " VND " & FormatNumber(requestVND, 2) & "  VND " & FormatNumber(requestUSD * tigia("USD", dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString), 2) & "  VND " & FormatNumber(requestKHAC * tigia(dvgt, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString), 2)
+        End If
 
 
         Dim phaithu As Double
-        ' The USD part is converted at the eta rate, while Sub Total above uses sailingdate. The
-        ' two lines agree only when tigia returns the same USD rate for both dates.
-        phaithu = requestVND + requestUSD * tigia("USD", dsOutbound.Tables(0).Rows(0).Item("eta").ToString) + requestKHAC * tigia(dvgt, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+        ' The USD part is converted at the sailingdate rate, as in Sub Total above, so the two
+        ' lines agree. With no outbound row phaithu stays 0.
+        If dsOutbound.Tables(0).Rows.Count > 0 Then
+            phaithu = requestVND + requestUSD * tigia("USD", dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString) + requestKHAC * tigia(dvgt, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+        End If
         Dim duetotal
         duetotal = crReportDocument.ReportDefinition.ReportObjects("tongcong")
         duetotal.Text = FormatNumber(phaithu, 0).ToString
@@ -1492,8 +1501,8 @@ ErrHandler:
     ''' shipment.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rs As ADODB.Recordset = Nothing
         Try
-            Dim rs As ADODB.Recordset
             Dim strsql As String
             rs = New ADODB.Recordset
             strsql = " select * from soa WHERE sochungtu='" & SqlText(sochungtu) & "' and customerid='" & SqlText(customerid) & "'"
@@ -1517,7 +1526,7 @@ ErrHandler:
                 Catch ex As Exception
                 End Try
                 .Fields("amountdebit").Value = amountdebit
-                .Fields("CUR").Value = "VND"
+                .Fields("CUR").Value = If(String.IsNullOrEmpty(CUR), "VND", CUR)
 
                 .Fields("chiho").Value = chiho
 
@@ -1527,10 +1536,11 @@ ErrHandler:
 
             End With
             rs.Close()
-            ' Any error skips this message, and the empty Catch shows nothing.
+            ' Any error skips this message, and the Catch shows the error instead.
             DisplayMessage(True, "Complete.!(SOA)", "", 48)
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
+            CloseRecordset(rs)
         End Try
     End Sub
 
