@@ -62,10 +62,12 @@ L0:
         End If
         adapter.Fill(Me.dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = Me.dsCustomerInfo.Tables(0)
+        connection.Close()
         Me.Cursor = Cursors.Default
         Return
 L0:
-
+        connection.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -109,10 +111,12 @@ L0:
         End If
         adapter.Fill(Me.dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading = Me.dsBillOfLading.Tables(0)
+        connection.Close()
         Me.Cursor = Cursors.Default
         Return
 L0:
-
+        connection.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -152,10 +156,12 @@ L0:
         End If
         adapter.Fill(Me.dsCargoInfo, "BillOfLadingList")
         oTableCargoInfo = Me.dsCargoInfo.Tables(0)
+        connection.Close()
         Me.Cursor = Cursors.Default
         Return
 L0:
-
+        connection.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub QueryRemark(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -179,10 +185,12 @@ L0:
         End If
         adapter.Fill(ds, "remarks")
         oTableremarks = ds.Tables(0)
+        connection.Close()
         Me.Cursor = Cursors.Default
         Return
 L0:
-
+        connection.Close()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Public Sub QueryCountContainer()
@@ -376,21 +384,18 @@ L0:
                 CBM = 0
                 For i As Integer = 0 To oTableCargoInfo.Rows.Count - 1
                     Try
-                        No = oTableCargoInfo.Rows(i)("sokien").ToString
+                        No += CDbl(oTableCargoInfo.Rows(i)("sokien").ToString)
                     Catch ex As Exception
-                        No = 0
                     End Try
                     Try
-                        KG = oTableCargoInfo.Rows(i)("sokg").ToString
+                        KG += CDbl(oTableCargoInfo.Rows(i)("sokg").ToString)
 
                     Catch ex As Exception
-                        KG = 0
                     End Try
                     Try
-                        CBM = oTableCargoInfo.Rows(i)("sokhoi").ToString
+                        CBM += CDbl(oTableCargoInfo.Rows(i)("sokhoi").ToString)
 
                     Catch ex As Exception
-                        CBM = 0
                     End Try
 
                 Next
@@ -472,7 +477,7 @@ L0:
 
             'lay so total
             ngay = CDate(Getdate()).Date.ToString.Replace("12:00:00 AM", "")
-            sochungtu = oTableBillOfLading.Rows(0)("NODEBIT").ToString
+            If oTableBillOfLading.Rows.Count > 0 Then sochungtu = oTableBillOfLading.Rows(0)("NODEBIT").ToString
             customerid = gOutboundCusID
             Try
                 amountdebit = amountvnd.ToString
@@ -507,7 +512,7 @@ L0:
             Dim txtYear As CrystalDecisions.CrystalReports.Engine.TextObject
             txtYear = cryRpt.ReportDefinition.ReportObjects("Year")
             txtYear.Text = d.Year
-            CrystalReportViewer1.ReportSource = cryRpt
+            ShowReport(CrystalReportViewer1, cryRpt)
             'set tai khoan
             Dim taikhoanobject As Object
             Dim strlong As String
@@ -603,7 +608,8 @@ L0:
                 rd.Close()
                 DisplayMessage(True, "Complete.!(SOA)")
             Catch ex As Exception
-
+                MsgBox(msgErr(Me, ex.Message))
+                CloseRecordset(rd)
             End Try
         Catch ex As Exception
 
