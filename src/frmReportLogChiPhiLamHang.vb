@@ -75,10 +75,12 @@ Err:
         ' Otherwise each Refresh would add the same rows again.
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         daConsignee.Fill(dsCustomerInfo, "BillOfLadingList")
+        cnnDB.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -121,10 +123,12 @@ Err:
         ' Cleared before Fill for the same reason: dsBillOfLading lives across runs.
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
         daConsignee.Fill(dsBillOfLading, "BillOfLadingList")
+        cnnDB.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -164,10 +168,12 @@ Err:
         ' Cleared before Fill for the same reason: dsCargoInfo lives across runs.
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         daConsignee.Fill(dsCargoInfo, "BillOfLadingList")
+        cnnDB.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub QueryRemark(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -188,10 +194,12 @@ Err:
         cnnDB.Open()
         If Not IsNothing(oTableremarks) Then oTableremarks.Clear()
         da.Fill(odsConsignee, "remarks")
+        cnnDB.Close()
         oTableremarks = odsConsignee.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Sub QueryCountContainer()
@@ -747,7 +755,7 @@ Err:
                 Next
             Next
             objfreight.Text = strArrival
-            CrystalReportViewer1.ReportSource = rptDoc
+            ShowReport(CrystalReportViewer1, rptDoc)
 
             ' When flag is 1 the global margins are applied; otherwise the template's own margins
             ' stay.
@@ -811,6 +819,10 @@ Err:
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         PrintRpt()
+    End Sub
+
+    Private Sub frmReportLogChiPhiLamHang_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 
     ''' <summary>
