@@ -29,4 +29,8 @@ Public Class frmReviewPhieuThu
         CrystalReportViewer1.Refresh()
         CrystalReportViewer1.Show()
     End Sub
+
+    Private Sub frmReviewPhieuThu_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
+    End Sub
 End Class
