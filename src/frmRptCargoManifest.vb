@@ -53,8 +53,8 @@ Public Class frmRptCargoManifest
         Dim TotalItem As Integer = 0
         Dim TotalMeas As Double = 0
         Dim TotalGr As Double = 0
-        ' Detaches the previous report before a new one is built.
-        ReportViewer.ReportSource = Nothing
+        ' Detaches and closes the previous report before a new one is built.
+        ShowReport(ReportViewer, Nothing)
         Dim strRptFileName As String
         Dim TextNo2 As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim AllConsignee As String
@@ -386,10 +386,10 @@ Public Class frmRptCargoManifest
 
             For i = 0 To oTableDetailBillOfLading_House.Rows.Count - 1
                 ' Totals cover every detail row, including those beyond the 13 grid slots. Amount
-                ' and CTN_CARGO_MEASUREMENT must be numeric in every row, and Gross too when
-                ' weight is shown. Otherwise CInt or CDbl raises an error.
+                ' and CTN_CARGO_MEASUREMENT must be numeric in every row, and Gross numeric or
+                ' empty when weight is shown. Otherwise CInt or CDbl raises an error.
                 TotalItem = TotalItem + CInt(oTableDetailBillOfLading_House.Rows(i)("Amount").ToString)
-                If chkViewWeight.Checked = True Then
+                If chkViewWeight.Checked = True AndAlso oTableDetailBillOfLading_House.Rows(i)("Gross").ToString.Trim <> "" Then
                     ' Each row is rounded to 2 decimals before it is summed. For example, three
                     ' rows of 1.004 total 3.00, while the raw sum would round to 3.01.
                     ' FormatNumber adds group separators, and CDbl reads them back under the
@@ -421,9 +421,9 @@ Public Class frmRptCargoManifest
                 oRpt.ReportDefinition.ReportObjects("totalC").ObjectFormat.EnableSuppress = True
             End If
 
-            ' This runs after the totals block and decides totalC on its own. When CBM is off, the
-            ' measurement total stays hidden even if totals are on.
-            If cmdViewCBM.Checked = True Then
+            ' This runs after the totals block. When CBM is off, the measurement total stays
+            ' hidden even if totals are on.
+            If cmdViewCBM.Checked = True And chkViewTotal.Checked = True Then
                 oRpt.ReportDefinition.ReportObjects("totalC").ObjectFormat.EnableSuppress = False
             Else
                 oRpt.ReportDefinition.ReportObjects("totalC").ObjectFormat.EnableSuppress = True
@@ -474,11 +474,11 @@ Public Class frmRptCargoManifest
             Dim AttachCont As CrystalDecisions.CrystalReports.Engine.TextObject
             AttachCont = oRpt.ReportDefinition.ReportObjects("AttachContainer")
             ' More than 13 detail rows (iTemp > 0) forces the attach path even when the attach box
-            ' is unchecked. A cboAttach branch still has to match for anything to move.
+            ' is unchecked. With the box unchecked, the ALL branch then moves every container.
             If iTemp > 0 Or chkPrintAttachList.Checked = True Or oTableSecondNotify.Rows.Count > 0 Or oTableSecondNotify.Rows.Count > 0 Then
                 ' These comparisons are case-sensitive. The designer's default text "All" matches
-                ' none of them, so no attach branch runs for it.
-                If cboAttach.Text = "ALL" And chkPrintAttachList.Checked = True Then
+                ' none of them, so no attach branch runs for it while the box is checked.
+                If (cboAttach.Text = "ALL" And chkPrintAttachList.Checked = True) Or (iTemp > 0 And chkPrintAttachList.Checked = False) Then
                     For i = 1 To 5
                         TextNotify2 = oRpt.ReportDefinition.ReportObjects("AttachNotify2_" & i)
                         TextNotify2.Text = ""
@@ -734,10 +734,11 @@ Public Class frmRptCargoManifest
             strTotalPrepaidIn.Text = TSName(oTableBillOfLading_House.Rows(0)("TOTALPREPAID_IN").ToString)
             Dim strNoOfOrigineBL As CrystalDecisions.CrystalReports.Engine.TextObject
             ' NO_OF_ORIGINAL_BL values 0 to 10 map to words, so 3 gives THREE(3). An empty value
-            ' becomes -1, and any value outside 0 to 10 indexes past NumText and raises an error.
+            ' becomes -1 and leaves the text blank. Any other value outside 0 to 10 indexes past
+            ' NumText and raises an error.
             Dim iStr As Integer = IIf(oTableBillOfLading_House.Rows(0)("NO_OF_ORIGINAL_BL").ToString <> "", oTableBillOfLading_House.Rows(0)("NO_OF_ORIGINAL_BL").ToString, -1)
             strNoOfOrigineBL = oRpt.ReportDefinition.ReportObjects("NoOfOrigineBL")
-            strNoOfOrigineBL.Text = NumText(iStr)
+            strNoOfOrigineBL.Text = If(iStr = -1, "", NumText(iStr))
         End If
         If chkViewPC.Checked = True Then
             oRpt.ReportDefinition.ReportObjects("prepaid").ObjectFormat.EnableSuppress = False
@@ -934,9 +935,11 @@ LoadError:
         tDA.Fill(dsBillOfLading, "BillOfLadingList")
         oTableBillOfLading_House = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
 
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -961,9 +964,11 @@ LoadError:
         tDA.Fill(dsDetailBillOfLading, "DetailBillOfLadingList")
         oTableDetailBillOfLading_House = dsDetailBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
 
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -988,9 +993,11 @@ LoadError:
         tDA.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
 
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -1012,8 +1019,10 @@ LoadError:
         tDA.Fill(dsCargoDesc, "CargoDesc")
         oTableCargoDesc = dsCargoDesc.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
@@ -1035,8 +1044,10 @@ LoadError:
         tDA.Fill(dsCargoMarks, "CargoMarks")
         oTableCargoMarks = dsCargoMarks.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
