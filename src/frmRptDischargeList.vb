@@ -20,15 +20,16 @@ Public Class frmRptDischargeList
             ' Sets the row order handed to the report: bill sequence, then cargo sequence.
             strSQL = strSQL + " WHERE BILLOFLADINGIB.BLIB_ID=@BLIB_ID Order By BillOfLadingIB.STT,CargoIB.STT"
             '-----------------------------------------------------------------------------------------
-            Dim conn As New SqlConnection(strconnDG)
-            conn.Open()
-            Dim cmd As New SqlCommand(strSQL, conn)
-            cmd.Parameters.AddWithValue("@BLIB_ID", CStr(gBillInboundID))
-            Dim da As New SqlDataAdapter(cmd)
-            ' dt belongs to the form, so it is cleared first; otherwise a second query would
-            ' append duplicate container rows.
-            If Not IsNothing(dt) Then dt.Clear()
-            da.Fill(dt)
+            Using conn As New SqlConnection(strconnDG)
+                conn.Open()
+                Dim cmd As New SqlCommand(strSQL, conn)
+                cmd.Parameters.AddWithValue("@BLIB_ID", CStr(gBillInboundID))
+                Dim da As New SqlDataAdapter(cmd)
+                ' dt belongs to the form, so it is cleared first; otherwise a second query would
+                ' append duplicate container rows.
+                If Not IsNothing(dt) Then dt.Clear()
+                da.Fill(dt)
+            End Using
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
