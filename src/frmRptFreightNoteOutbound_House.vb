@@ -35,10 +35,12 @@ Public Class frmRptFreightNoteOutbound_House
         da.Fill(objRpt, "PriceBill")
         OtablePrice = objRpt.Tables(0)
         Cursor = Cursors.Default
+        ocnn.Close()
 
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        If ocnn IsNot Nothing Then ocnn.Close()
     End Sub
     Sub QueryBill()
         On Error GoTo Err_Renamed
@@ -64,9 +66,11 @@ Err_Renamed:
         da.Fill(objRpt, "CargoDesc")
         otable = objRpt.Tables(0)
         Cursor = Cursors.Default
+        ocnn.Close()
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        If ocnn IsNot Nothing Then ocnn.Close()
     End Sub
     Sub QueryFreight()
         On Error GoTo Err_Renamed
@@ -103,9 +107,11 @@ Err_Renamed:
         Next
 
         Cursor = Cursors.Default
+        ocnn.Close()
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        If ocnn IsNot Nothing Then ocnn.Close()
     End Sub
     Function QueryPrice() As DataTable
         On Error GoTo Err_Renamed
@@ -152,24 +158,28 @@ Err_Renamed:
         da.Fill(objRpt, "CargoDesc")
         dt = objRpt.Tables(0)
         Cursor = Cursors.Default
+        ocnn.Close()
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        If ocnn IsNot Nothing Then ocnn.Close()
     End Sub
     Dim dscurr As New DataSet
     Function QueryCurr(ByVal curr As String) As Double
         Try
-            Dim ocnn As New SqlConnection(strconnDG)
-            ocnn.Open()
-            Dim ssql As String
-            ssql = " select exchange "
-            ssql &= " From currency "
-            ssql &= " Where currency=@currency"
-            Dim cmd As New SqlCommand(ssql, ocnn)
-            cmd.Parameters.AddWithValue("@currency", If(curr, ""))
-            Dim da As New SqlDataAdapter(cmd)
-            da.Fill(dscurr)
-            Return dscurr.Tables(0).Rows(0).Item("exchange")
+            Using ocnn As New SqlConnection(strconnDG)
+                ocnn.Open()
+                Dim ssql As String
+                ssql = " select exchange "
+                ssql &= " From currency "
+                ssql &= " Where currency=@currency"
+                Dim cmd As New SqlCommand(ssql, ocnn)
+                cmd.Parameters.AddWithValue("@currency", If(curr, ""))
+                Dim da As New SqlDataAdapter(cmd)
+                dscurr.Clear()
+                da.Fill(dscurr)
+                Return dscurr.Tables(0).Rows(0).Item("exchange")
+            End Using
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -191,6 +201,7 @@ Err_Renamed:
         OtableFreight.Tables.Clear()
         OtableFreight.Tables.Add()
         QueryBill()
+        QueryFreight()
         ' Binds the first table of OtableFreight as the report data; QueryBill only fills otable
         ' for the header fields below.
         obj.SetDataSource(OtableFreight.Tables(0))
@@ -226,9 +237,8 @@ Err_Renamed:
 
             Dim t2 As CrystalDecisions.CrystalReports.Engine.TextObject
             t2 = obj.ReportDefinition.ReportObjects("vessel")
-            ' A null ETD becomes an empty string, which CDate cannot convert. Control then jumps
-            ' to the handler and the viewer gets no report.
-            t2.Text = otable.Rows(0).Item("vessel").ToString() & " / " & otable.Rows(0).Item("VoyNo").ToString() & " / " & CDate(otable.Rows(0).Item("ETD").ToString()).Date
+            ' A null ETD leaves the date part of this field empty.
+            t2.Text = otable.Rows(0).Item("vessel").ToString() & " / " & otable.Rows(0).Item("VoyNo").ToString() & " / " & If(IsDBNull(otable.Rows(0).Item("ETD")), "", CStr(CDate(otable.Rows(0).Item("ETD").ToString()).Date))
             Dim t3 As CrystalDecisions.CrystalReports.Engine.TextObject
             t3 = obj.ReportDefinition.ReportObjects("POL")
             t3.Text = otable.Rows(0).Item("POL").ToString()
@@ -237,7 +247,7 @@ Err_Renamed:
             t6.Text = otable.Rows(0).Item("POD").ToString()
             Dim t8 As CrystalDecisions.CrystalReports.Engine.TextObject
             t8 = obj.ReportDefinition.ReportObjects("Dest")
-            t8.Text = otable.Rows(0).Item("DEST")
+            t8.Text = otable.Rows(0).Item("DEST").ToString()
         End If
         Dim j1 As Double = 0
         Dim tableprice As New DataTable
@@ -276,6 +286,9 @@ Err_Renamed:
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+    End Sub
+    Private Sub frmRptfreightNote_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
     End Sub
 #End Region
 End Class
