@@ -17,7 +17,7 @@ Public Class frmRptInstructionAMS
         ' The viewer is cleared before anything else. Any early Exit Sub below, such as a missing
         ' template or an unknown BLType, then leaves it blank instead of showing the previous
         ' report.
-        ReportViewer.ReportSource = Nothing
+        ShowReport(ReportViewer, Nothing)
         Dim strRptName As String
         Dim tsBillType As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim tsPreightCharges As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -928,6 +928,7 @@ Err_:
     End Sub
 
     Private Sub frmRptHouseBill_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(ReportViewer, Nothing)
     End Sub
     Private Sub frmRptMasterBill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' PrintRpt runs as soon as the form loads. RptName, gBillOfLadingHouseRpt and
@@ -1019,19 +1020,22 @@ Err_:
 
         objDataAdapter = New SqlDataAdapter(objCommand)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        objConnection.Open()
         ' Fill adds rows to the same named table on every call. Clearing first keeps Refresh from
         ' doubling the rows.
         If Not IsNothing(oTableBillOfLading_House) Then
             oTableBillOfLading_House.Clear()
         End If
+        objConnection.Open()
         objDataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
         ' The table is re-read from the dataset after Fill, because on the first call the table
         ' only exists once Fill has created it.
         oTableBillOfLading_House = dsBillOfLading.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub QueryDetailBillOfLading_House(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1060,8 +1064,10 @@ Err_:
         objDataAdapter.Fill(dsDetailBillOfLading, "DetailBillOfLadingList")
         oTableDetailBillOfLading_House = dsDetailBillOfLading.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub QueryCustomerInfo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1092,8 +1098,10 @@ Err_:
         objDataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Public Sub QueryCargoDescription(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1119,8 +1127,10 @@ Err_:
         objDataAdapter.Fill(dsCargoDesc, "CargoDesc")
         oTableCargoDesc = dsCargoDesc.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Public Sub QueryCargoMarks(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1145,8 +1155,10 @@ Err_:
         objDataAdapter.Fill(dsCargoMarks, "CargoMarks")
         oTableCargoMarks = dsCargoMarks.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Public Sub QueryCargoRemarks(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -1171,8 +1183,10 @@ Err_:
         objDataAdapter.Fill(dsCargoRemarks, "CargoRemarks")
         oTableCargoReMarks = dsCargoRemarks.Tables(0)
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        objConnection.Dispose()
         Exit Sub
 Err_:
+        If Not IsNothing(objConnection) Then objConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
