@@ -68,7 +68,7 @@ Public Class frmRptInstructionDetails
         Dim bMeas, bWeight As Double
         bMeas = 0
         bWeight = 0
-        ReportViewer.ReportSource = Nothing
+        ShowReport(ReportViewer, Nothing)
 
         If RptName = "Data" Then
             If BLType = "BILL OF LADING" Then
@@ -481,12 +481,11 @@ Public Class frmRptInstructionDetails
             ' Totals cover every container row, including rows past the 13 shown slots. Each gross
             ' and measurement is rounded to 2 decimals before it is added, so 10.004 + 10.004
             ' totals 20.00, not the 20.01 that rounding the raw sum would give. A blank Amount,
-            ' Gross or measurement here raises an error and jumps to L0, because this loop does
-            ' not skip blanks the way the display loop does.
+            ' Gross or measurement is skipped, as in the display loop.
             For j As Integer = 0 To oTableDetailBillOfLading_House.Rows.Count - 1
-                sttLang += CInt(oTableDetailBillOfLading_House.Rows(j).Item("Amount").ToString)
-                bWeight += CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(j).Item("Gross").ToString), 2))
-                bMeas += CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(j).Item("CTN_CARGO_MEASUREMENT").ToString), 2))
+                If Not oTableDetailBillOfLading_House.Rows(j).Item("Amount").ToString.Trim = "" Then sttLang += CInt(oTableDetailBillOfLading_House.Rows(j).Item("Amount").ToString)
+                If Not oTableDetailBillOfLading_House.Rows(j).Item("Gross").ToString.Trim = "" Then bWeight += CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(j).Item("Gross").ToString), 2))
+                If Not oTableDetailBillOfLading_House.Rows(j).Item("CTN_CARGO_MEASUREMENT").ToString.Trim = "" Then bMeas += CDbl(FormatNumber(CDbl(oTableDetailBillOfLading_House.Rows(j).Item("CTN_CARGO_MEASUREMENT").ToString), 2))
             Next
             If chkViewTotal.Checked = True Then
                 rptDocument.ReportDefinition.ReportObjects("totalP").ObjectFormat.EnableSuppress = False
@@ -703,10 +702,9 @@ Public Class frmRptInstructionDetails
                         xSealNo.Text = ""
 
                     Next
-                    ' xContain still points at the last slot cleared by the loop above, so "Attach
-                    ' list" lands in ContainerNo<n>, where n is the number of rows shown. For
-                    ' example, 20 rows give ContainerNo13. The "Attach List" written into
-                    ' ContainerNo1 earlier was blanked by that loop.
+                    ' The loop above blanked every shown slot, including the "Attach List" written
+                    ' into ContainerNo1 earlier, so the label is written into ContainerNo1 again.
+                    xContain = rptDocument.ReportDefinition.ReportObjects("ContainerNo1")
                     xContain.Text = "Attach list"
                     txtDesc.Text = ""
 
@@ -1016,7 +1014,7 @@ L0:
         End Try
     End Sub
     Private Sub frmRptHouseBill_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-
+        ShowReport(ReportViewer, Nothing)
     End Sub
 
     ''' <summary>
@@ -1104,10 +1102,12 @@ L0:
         daDataAdapter.Fill(dsBillOfLading, "BillOfLadingList")
         ' Each DataSet holds only this one table, so Tables(0) is the table just filled.
         oTableBillOfLading_House = dsBillOfLading.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
     Private Sub QueryDetailBillOfLading_House(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo L0
@@ -1128,10 +1128,12 @@ L0:
         If Not IsNothing(oTableDetailBillOfLading_House) Then oTableDetailBillOfLading_House.Clear()
         daDataAdapter.Fill(dsDetailBillOfLading, "DetailBillOfLadingList")
         oTableDetailBillOfLading_House = dsDetailBillOfLading.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
     Private Sub QueryCustomerInfo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo L0
@@ -1154,10 +1156,12 @@ L0:
         ' they do not collide.
         daDataAdapter.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
     Public Sub QueryCargoDescription(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo L0
@@ -1174,10 +1178,12 @@ L0:
         If Not IsNothing(oTableCargoDesc) Then oTableCargoDesc.Clear()
         daDataAdapter.Fill(dsCargoDesc, "CargoDesc")
         oTableCargoDesc = dsCargoDesc.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
     Public Sub QueryCargoMarks(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo L0
@@ -1194,10 +1200,12 @@ L0:
         If Not IsNothing(oTableCargoMarks) Then oTableCargoMarks.Clear()
         daDataAdapter.Fill(dsCargoMarks, "CargoMarks")
         oTableCargoMarks = dsCargoMarks.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
     Public Sub QueryCargoRemarks(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
         On Error GoTo L0
@@ -1214,10 +1222,12 @@ L0:
         If Not IsNothing(oTableCargoReMarks) Then oTableCargoReMarks.Clear()
         daDataAdapter.Fill(dsCargoRemarks, "CargoRemarks")
         oTableCargoReMarks = dsCargoRemarks.Tables(0)
+        oConnectionSQL.Dispose()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
         MsgBox(msgErr(Me, Err.Description))
+        If Not IsNothing(oConnectionSQL) Then oConnectionSQL.Dispose()
     End Sub
 
 
