@@ -66,7 +66,7 @@ Public Class frmRptLORLALIX
 
         ' Releases the previous report before a new one is loaded, so a failed load leaves an
         ' empty viewer rather than an old bill.
-        ReportViewer.ReportSource = Nothing
+        ShowReport(ReportViewer, Nothing)
 
         Dim strFileReport, RptPath As String
         Dim rptname1 As String
@@ -425,7 +425,7 @@ Public Class frmRptLORLALIX
             ' addition.
             For i = 0 To oTableDetailBillOfLading_House.Rows.Count - 1
                 itemp = itemp + FormatNumber(CInt(oTableDetailBillOfLading_House.Rows(i).Item("Amount").ToString), 1)
-                total_Gross += CDbl(FormatNumber(oTableDetailBillOfLading_House.Rows(i).Item("Gross").ToString, 2))
+                If oTableDetailBillOfLading_House.Rows(i).Item("Gross").ToString.Trim <> "" Then total_Gross += CDbl(FormatNumber(oTableDetailBillOfLading_House.Rows(i).Item("Gross").ToString, 2))
                 total_Meas += CDbl(FormatNumber(oTableDetailBillOfLading_House.Rows(i).Item("CTN_CARGO_MEASUREMENT").ToString, 2))
             Next
             If chkViewTotal.Checked Then
@@ -662,8 +662,9 @@ Public Class frmRptLORLALIX
                         oFieldSealNo = oRpt.ReportDefinition.ReportObjects("SealNo" & i + 1)
                         oFieldSealNo.Text = ""
                     Next
-                    ' The loop at 826 has just cleared ContainerNo1 again, so this marker lands in
-                    ' the last filled slot (ContainerNo13 when there are 16 rows).
+                    ' The loop at 826 has just cleared ContainerNo1 again, so the marker is written
+                    ' back to ContainerNo1.
+                    oFieldContNo = oRpt.ReportDefinition.ReportObjects("ContainerNo1")
                     oFieldContNo.Text = "Attach list"
                     oFieldDescriptiponAttach.Text = ""
                     Dim oFieldShippingMarks5 As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -1030,6 +1031,7 @@ L0:
 
     End Sub
     Private Sub frmRptHouseBill_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(ReportViewer, Nothing)
     End Sub
 
     ''' <summary>
@@ -1119,10 +1121,13 @@ L0:
         adp.Fill(dsBillOfLading, "BillOfLadingList")
         ' The dataset holds this one table, so Tables(0) is always the one just filled.
         oTableBillOfLading_House = dsBillOfLading.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
+        Me.Cursor = Cursors.Default
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -1150,10 +1155,12 @@ L0:
         End If
         adp.Fill(dsDetailBillOfLading, "DetailBillOfLadingList")
         oTableDetailBillOfLading_House = dsDetailBillOfLading.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -1187,10 +1194,12 @@ L0:
         ' it does not mix with the bill header rows.
         adp.Fill(dsCustomerInfo, "BillOfLadingList")
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -1218,10 +1227,12 @@ L0:
         End If
         adp.Fill(dsCargoDesc, "CargoDesc")
         oTableCargoDesc = dsCargoDesc.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
 
     End Sub
@@ -1247,10 +1258,12 @@ L0:
         End If
         adp.Fill(dsCargoMarks, "CargoMarks")
         oTableCargoMarks = dsCargoMarks.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -1276,10 +1289,12 @@ L0:
         End If
         adp.Fill(dsCargoRemarks, "CargoRemarks")
         oTableCargoReMarks = dsCargoRemarks.Tables(0)
+        conn.Dispose()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not IsNothing(conn) Then conn.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
