@@ -12,7 +12,7 @@ Public Class frmRptSupplyEmptyContainer
     ''' </summary>
     Public Sub QueryBooking(ByRef oTable As DataTable)
 
-        ' Any error jumps to L0 and returns with no message. The caller can tell only by the table
+        ' Any error jumps to L0, which shows the message and returns. The caller can tell only by the table
         ' it gets back, which is empty if the failure came after the Clear.
         On Error GoTo L0
         Dim oConn As New SqlClient.SqlConnection(strconnDG)
@@ -44,10 +44,14 @@ Public Class frmRptSupplyEmptyContainer
         ' name see the first one.
         oTable = oDataSet.Tables(0)
 
+        oConn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
-
+        Dim strErr As String = Err.Description
+        If oConn IsNot Nothing Then oConn.Close()
+        Me.Cursor = Cursors.Default
+        DisplayMessage(True, strErr, "", vbExclamation)
     End Sub
     ''' <summary>
     ''' Returns the vessel name and voyage number as one "Vessel" column, plus ETD, for the current
@@ -505,8 +509,7 @@ L0:
 
 
             ' Vessel, voyage, ETD and ETA come from the booking row itself, not from QueryVessel.
-            ' An empty ETD or ETA makes CDate throw, and the outer Catch then shows the error
-            ' instead of the report.
+            ' An empty ETD or ETA leaves its field blank.
             If oTable.Rows.Count > 0 Then
 
                 Dim txtres As TextObject
@@ -515,19 +518,19 @@ L0:
 
                 Dim txtdi As TextObject
                 txtdi = CType(oReport.ReportDefinition.ReportObjects("DiNgay"), TextObject)
-                txtdi.Text = CDate(oTable.Rows(0).Item("ETD").ToString)
+                txtdi.Text = If(oTable.Rows(0).Item("ETD").ToString = "", "", CStr(CDate(oTable.Rows(0).Item("ETD").ToString)))
 
 
                 Dim txtden As TextObject
                 txtden = CType(oReport.ReportDefinition.ReportObjects("denNgay"), TextObject)
-                txtden.Text = CDate(oTable.Rows(0).Item("ETA").ToString)
+                txtden.Text = If(oTable.Rows(0).Item("ETA").ToString = "", "", CStr(CDate(oTable.Rows(0).Item("ETA").ToString)))
 
             End If
 
 
             ' The viewer is bound before margins and orientation are set. Both act on the same
             ' ReportDocument, and the Refresh below redraws with them.
-            CrystalReportViewer1.ReportSource = oReport
+            ShowReport(CrystalReportViewer1, oReport)
 
 
             ' PageMargins is a structure, so pm holds a copy, and setting its fields changes
@@ -881,17 +884,17 @@ L0:
 
                 Dim txtdi As TextObject
                 txtdi = CType(oReport.ReportDefinition.ReportObjects("DiNgay"), TextObject)
-                txtdi.Text = CDate(oTable.Rows(0).Item("ETD").ToString)
+                txtdi.Text = If(oTable.Rows(0).Item("ETD").ToString = "", "", CStr(CDate(oTable.Rows(0).Item("ETD").ToString)))
 
 
                 Dim txtden As TextObject
                 txtden = CType(oReport.ReportDefinition.ReportObjects("denNgay"), TextObject)
-                txtden.Text = CDate(oTable.Rows(0).Item("ETA").ToString)
+                txtden.Text = If(oTable.Rows(0).Item("ETA").ToString = "", "", CStr(CDate(oTable.Rows(0).Item("ETA").ToString)))
 
             End If
 
 
-            CrystalReportViewer1.ReportSource = oReport
+            ShowReport(CrystalReportViewer1, oReport)
 
 
             ' PageMargins is a structure, so these field changes reach the report only through
