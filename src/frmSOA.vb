@@ -17,11 +17,12 @@ Public Class frmSOA
             SQLSerch = "select * from soa left join customer on soa.customerid=customer.customer_id where convert(datetime,ngay) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & _
             dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' order by convert(datetime,ngay),company"
             ' With no job type and no range option checked, the query is limited to one customer.
-            ' If no customer is picked, the message is shown and the date-only query built above
-            ' runs.
+            ' If no customer is picked, the message is shown and the search stops without
+            ' running a query.
             If chkI.Checked = False And chkO.Checked = False And chkL.Checked = False And chkfromTo.Checked = False Then
                 If cboagencyname.Text = "" Then
                     General.DisplayMessage(True, "Xin chọn khách hàng .!", "", MsgBoxStyle.Exclamation)
+                    Exit Sub
                 Else
                     ' Single quotes in the customer id are doubled so the id stays inside the SQL
                     ' literal.
@@ -90,22 +91,22 @@ Public Class frmSOA
 
                     dgdView.Item("sochungtu", row).Value = ds.Tables(0).Rows(i).Item("sochungtu").ToString
                     ' Amounts are shown with no decimals, while Total and Balance use two.
-                    dgdView.Item("amountdebit", row).Value = FormatNumber(ds.Tables(0).Rows(i).Item("amountdebit").ToString, 0)
+                    dgdView.Item("amountdebit", row).Value = FormatNumber(AmountText(ds.Tables(0).Rows(i).Item("amountdebit")), 0)
 
-                    dgdView.Item("amountcredit", row).Value = FormatNumber(ds.Tables(0).Rows(i).Item("amountcredit").ToString, 0)
-                    dgdView.Item("chiho", row).Value = FormatNumber(ds.Tables(0).Rows(i).Item("chiho").ToString, 0)
-                    dgdView.Item("thuho", row).Value = FormatNumber(ds.Tables(0).Rows(i).Item("thuho").ToString, 0)
+                    dgdView.Item("amountcredit", row).Value = FormatNumber(AmountText(ds.Tables(0).Rows(i).Item("amountcredit")), 0)
+                    dgdView.Item("chiho", row).Value = FormatNumber(AmountText(ds.Tables(0).Rows(i).Item("chiho")), 0)
+                    dgdView.Item("thuho", row).Value = FormatNumber(AmountText(ds.Tables(0).Rows(i).Item("thuho")), 0)
                     Try
                         ' The string operands are converted to numbers implicitly. If the
                         ' conversion throws, Amountdebit keeps the previous row's value.
-                        Amountdebit = ds.Tables(0).Rows(i).Item("amountdebit").ToString - ds.Tables(0).Rows(i).Item("amountcredit").ToString
+                        Amountdebit = AmountText(ds.Tables(0).Rows(i).Item("amountdebit")) - AmountText(ds.Tables(0).Rows(i).Item("amountcredit"))
                     Catch ex As Exception
 
                     End Try
                     Try
                         ' As above, a failed conversion leaves thuho holding the previous row's
                         ' value.
-                        thuho = ds.Tables(0).Rows(i).Item("thuho").ToString - ds.Tables(0).Rows(i).Item("chiho").ToString
+                        thuho = AmountText(ds.Tables(0).Rows(i).Item("thuho")) - AmountText(ds.Tables(0).Rows(i).Item("chiho"))
                     Catch ex As Exception
 
                     End Try
@@ -176,9 +177,16 @@ Public Class frmSOA
             Next
 
         Catch ex As Exception
-
+            General.DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
+
+    ''' <summary>An amount the saving screen left empty (debit notes write no thuho, credit notes no
+    ''' amountdebit) counts as 0.</summary>
+    Private Function AmountText(ByVal value As Object) As String
+        If value.ToString.Trim = "" Then Return "0"
+        Return value.ToString
+    End Function
 
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
