@@ -35,6 +35,7 @@ Partial Public Class frmService
                 General.DisplayMessage(True, "This Service had already in database")
                 Return CheckData
             End If
+            rsCheck.Close()
         End If
         ' In Add mode an empty name has already returned above, so this message only appears when
         ' editing.
@@ -144,6 +145,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsSave)
     End Sub
 
     Private Sub frmListPort_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -253,6 +255,7 @@ ErrHandler:
         ' Counts all rows in Port, not services.
         rstemp.Open("select Count(Port_Code) as CountNo from Port", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         int = rstemp("CountNo").Value
+        rstemp.Close()
         Return int
     End Function
 
