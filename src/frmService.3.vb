@@ -44,6 +44,7 @@ Partial Public Class frmService
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsPortList)
     End Sub
     ''' <summary>
     ''' This is a soft delete. The service row stays and only its continued flag goes to 0, which
@@ -231,6 +232,7 @@ ErrHandler:
         Cursor = Cursors.WaitCursor
         ocn.Open()
         oAD.Fill(osta, "PortList")
+        ocn.Close()
         ' oTable keeps a reference to the same table the grid is bound to.
         oTable = osta.Tables(0)
         dgdPort.DataSource = osta.Tables("PortList")
@@ -245,6 +247,7 @@ ErrHandler:
         Call InsertAutoNumberToGrid(dgdPort)
         Exit Sub
 ErrHandler:
+        If Not ocn Is Nothing AndAlso ocn.State = ConnectionState.Open Then ocn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
@@ -518,6 +521,7 @@ ErrHandler:
                 SetMenu(True)
             End If
         Catch ex As Exception
+            SetMenu(True)
             MsgBox(msgErr(Me, ex.Message))
         End Try
     End Sub
