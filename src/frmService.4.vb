@@ -160,7 +160,8 @@ Partial Public Class frmService
             DisplayMessage(True, ex.Message, "", 48)
 
         Finally
-
+            If Not xlBook Is Nothing Then xlBook.Close(False)
+            If Not MyExcel Is Nothing Then MyExcel.Quit()
         End Try
     End Sub
 
