@@ -37,13 +37,13 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
     End Sub
     ''' <summary>
     ''' Inserts a credit line that copies the debit entry fields as they now stand on the form. Any
-    ''' exception is caught and dropped without a message.
+    ''' exception is caught and shown as a message.
     ''' </summary>
     Public Sub copy()
+        Dim rptInvoice As Recordset = Nothing
         Try
             Dim rsSave As Recordset
             Dim sSQL As String
-            Dim rptInvoice As Recordset
             rptInvoice = New ADODB.Recordset
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 DisplayMessage(True, "Sorry, Close and open again.!", "", 48)
@@ -89,10 +89,13 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             queryrateCredit()
             tong()
         Catch ex As Exception
+            MsgBox(MsgErr(Me, ex.Message, ""))
+        Finally
+            Module_CSCL.CloseRecordset(rptInvoice)
         End Try
     End Sub
     Private Sub cmdok_debit_Click(sender As Object, e As EventArgs) Handles cmdok_debit.Click
-        Dim rptInvoice As Recordset
+        Dim rptInvoice As Recordset = Nothing
         Dim sqlsr As String
         Dim sSQL As String
         Try
@@ -158,6 +161,9 @@ ErrTrap: MsgBox(MsgErr(Me, Err.Description, ""))
             mStatusRate = "Normal"
             cmdcancel_debit_Click(sender, e)
         Catch ex As Exception
+            MsgBox(MsgErr(Me, ex.Message, ""))
+        Finally
+            Module_CSCL.CloseRecordset(rptInvoice)
         End Try
     End Sub
     Private Sub cmdcancel_debit_Click(sender As Object, e As EventArgs) Handles cmdcancel_debit.Click
