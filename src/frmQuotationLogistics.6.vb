@@ -244,9 +244,12 @@ Partial Public Class frmQuotationLogistics
                     If dscn.Tables(0).Rows(i)("paycheck").Tostring = "False" Then
                         ' The >= flags on the due day itself. For example, ETA day 1 with songay
                         ' 30 is flagged from day 31.
-                        If CDate(Getdate()) >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
-                            ctucongno += dscn.Tables(0).Rows(i)("ref").Tostring + "; "
-                        End If
+                        Try
+                            If CDate(Getdate()) >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
+                                ctucongno += dscn.Tables(0).Rows(i)("ref").Tostring + "; "
+                            End If
+                        Catch ex As Exception
+                        End Try
 
                     End If
                 Next
@@ -258,7 +261,7 @@ Partial Public Class frmQuotationLogistics
             End If
 
         Catch ex As Exception
-
+            DisplayMessage(True, ex.Message, "", vbExclamation)
         End Try
     End Sub
 
