@@ -41,13 +41,13 @@ Partial Public Class frmQuotationInbound
 
     ''' <summary>Saves the credit line being added or edited (inboundfreight, Credit) of this quotation.</summary>
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rs As New ADODB.Recordset
         Try
             If mStatusRateCredit = "Add" Or mStatusRateCredit = "Edit" Then
                 Try
                     copyHistory("inboundfreight", "inboundfreightid", mRateCreditId, "history")
                 Catch ex As Exception
                 End Try
-                Dim rs As New ADODB.Recordset
                 Dim cmdSelect As New ADODB.Command
                 cmdSelect.ActiveConnection = strconn
                 cmdSelect.CommandText = "Select * From inboundfreight Where inboundfreightid= ?"
@@ -88,6 +88,7 @@ Partial Public Class frmQuotationInbound
             tong()
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            Module_CSCL.CloseRecordset(rs)
         End Try
     End Sub
 
