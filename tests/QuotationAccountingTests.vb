@@ -129,6 +129,22 @@ Public Class QuotationAccountingTests
         Answer(Sub() f.Close())
     End Sub
 
+    ''' <summary>Quotation Inbound: choosing a Debit customer warns of its overdue unpaid shipments, also when the
+    ''' customer has an unpaid quotation line (no shipment, so no ETA).</summary>
+    <Fact>
+    Public Sub QuotationInboundDebitCustomerWarnsOfOverdueShipments()
+        Dim ib = Guid.NewGuid.ToString
+        ExecParams("UPDATE customer SET hancongno = '30' WHERE customer_id = @p0", Cus)
+        ExecParams("INSERT INTO inbound (blib_id, ref, eta, continued) VALUES (@p0, @p1, '01/05/2020', 1)", ib, "R" & U)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, quotationid, customerid, debitcredit, paycheck, price) VALUES (@p0, '{00000000-0000-0000-0000-000000000000}', @p1, @p2, 'Debit', 0, 100)", Guid.NewGuid.ToString, Guid.NewGuid.ToString, Cus)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, debitcredit, paycheck, price) VALUES (@p0, @p1, @p2, 'Debit', 0, 200)", Guid.NewGuid.ToString, ib, Cus)
+        Dim f = OpenByMenu(Of frmQuotationInbound)("InboundToolStripMenuItem2")
+        Messages.Clear()
+        Answer(Sub() f.cbocusdebit.Text = "CUS " & U)
+        Assert.Contains(Messages, Function(m) m.Contains("R" & U & ";"))
+        f.Close()
+    End Sub
+
     Private Function Tariff() As String
         Dim t = Guid.NewGuid.ToString
         If CInt(Scalar("SELECT COUNT(*) FROM Market WHERE MarketCode = 'AFR'")) = 0 Then ExecParams("INSERT INTO Market (Market_ID, MarketCode, Market, continued) VALUES (@p0, 'AFR', 'Africa', 1)", Guid.NewGuid.ToString)
