@@ -243,6 +243,24 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Rate Details: after a withdrawal that fails (its rate was removed meanwhile), the next withdrawal still works.</summary>
+    <Fact>
+    Public Sub RateIsWithdrawnAfterAFailedWithdrawal()
+        Dim s = Service(0), gone = Guid.NewGuid.ToString, kept = Guid.NewGuid.ToString
+        For Each r In {gone, kept}
+            ExecParams("INSERT INTO ratedetail (ratedetailid, serviceid, indate, outdate, currency, [20gp], continued, Editable, approve) VALUES (@p0, @p1, '05/01/2031', '05/02/2031', 'USD', '1000', 1, 1, 0)", r, s)
+        Next
+        Dim f = OpenByMenu(Of frmRateDetail)("RateDetailsToolStripMenuItem")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "RateDetailId", gone)
+        ExecParams("DELETE FROM ratedetail WHERE ratedetailid = @p0", gone)
+        Confirm(f.smnuDelete)
+        SelectRow(f.dgdPort, "RateDetailId", kept)
+        Confirm(f.smnuDelete)
+        Assert.Equal(False, Scalar("SELECT continued FROM ratedetail WHERE ratedetailid = '" & kept & "'"))
+        f.Close()
+    End Sub
+
     Private Function Proposal(table As String) As String
         Dim id = Guid.NewGuid.ToString
         ExecParams("INSERT INTO " & table & " (id, proposalno, customerid, continued) VALUES (@p0, @p1, @p2, 1)", id, "P" & U, Cus)
