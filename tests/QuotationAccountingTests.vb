@@ -145,6 +145,25 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Quotation Inbound: a Debit line that cannot be saved (no customer chosen) says so, and nothing is stored.</summary>
+    <Fact>
+    Public Sub QuotationInboundDebitLineThatCannotBeSavedSaysSo()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO quotation (quotationid, quotationno, customer_id, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "QI" & U, Cus)
+        Dim f = OpenByMenu(Of frmQuotationInbound)("InboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.AddToolStripMenuItem)
+        f.txtcurrdebit.Text = "USD"
+        f.txtquantitydebit.Text = "2"
+        f.txtunitpricedebit.Text = "150"
+        Assert.NotEqual("", Click(f.cmdok_debit))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM inboundfreight WHERE quotationid = '" & q & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
     Private Function Tariff() As String
         Dim t = Guid.NewGuid.ToString
         If CInt(Scalar("SELECT COUNT(*) FROM Market WHERE MarketCode = 'AFR'")) = 0 Then ExecParams("INSERT INTO Market (Market_ID, MarketCode, Market, continued) VALUES (@p0, 'AFR', 'Africa', 1)", Guid.NewGuid.ToString)
