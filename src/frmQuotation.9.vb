@@ -43,13 +43,13 @@ Partial Public Class frmQuotation
 
     ''' <summary>Saves the credit line being added or edited (outboundfreight, Credit) of this quotation.</summary>
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rs As New ADODB.Recordset
         Try
             If mStatusRateCredit = "Add" Or mStatusRateCredit = "Edit" Then
                 Try
                     copyHistory("outboundfreight", "outboundfreightid", mRateCreditId, "history")
                 Catch ex As Exception
                 End Try
-                Dim rs As New ADODB.Recordset
                 Dim cmdSelect As New ADODB.Command
                 cmdSelect.ActiveConnection = strconn
                 cmdSelect.CommandText = "Select * From outboundfreight Where outboundfreightid= ?"
@@ -89,6 +89,7 @@ Partial Public Class frmQuotation
             tong()
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            Module_CSCL.CloseRecordset(rs)
         End Try
     End Sub
 

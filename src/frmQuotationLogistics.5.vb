@@ -47,12 +47,12 @@ Partial Public Class frmQuotationLogistics
     ''' they stand, then reloads both grids and the totals.
     ''' </summary>
     Public Sub copy()
+        Dim rsSave As New ADODB.Recordset
         Try
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
                 DisplayMessage(True, "Sorry, Close and open again.!", "", 48)
                 Exit Sub
             End If
-            Dim rsSave As New ADODB.Recordset
             rsSave.Open("Select top 1 * From logisticsfreight ", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
             rsSave.AddNew()
             rsSave.Fields("logisticsfreightID").Value = uniqueidentifier.NewId()
@@ -84,6 +84,7 @@ Partial Public Class frmQuotationLogistics
             tong()
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            Module_CSCL.CloseRecordset(rsSave)
         End Try
     End Sub
 

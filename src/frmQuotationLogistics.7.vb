@@ -41,13 +41,13 @@ Partial Public Class frmQuotationLogistics
 
     ''' <summary>Saves the credit line being added or edited (logisticsfreight, Credit) of this quotation.</summary>
     Private Sub cmdok_credit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdok_credit.Click
+        Dim rs As New ADODB.Recordset
         Try
             If mStatusRateCredit = "Add" Or mStatusRateCredit = "Edit" Then
                 Try
                     copyHistory("logisticsfreight", "logisticsfreightid", mRateCreditId, "history")
                 Catch ex As Exception
                 End Try
-                Dim rs As New ADODB.Recordset
                 Dim cmdSelect As New ADODB.Command
                 cmdSelect.ActiveConnection = strconn
                 cmdSelect.CommandText = "Select * From logisticsfreight Where logisticsfreightid= ?"
@@ -88,6 +88,7 @@ Partial Public Class frmQuotationLogistics
             tong()
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            Module_CSCL.CloseRecordset(rs)
         End Try
     End Sub
 
