@@ -118,6 +118,7 @@ ErrorHandler:
         Dim rsRecord As New ADODB.Recordset
         rsRecord.Open("select Count(Port_Code) as CountNo from Port", strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
         CodePort = rsRecord.Fields("CountNo").Value
+        rsRecord.Close()
     End Function
 
     Public Sub smnuAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuAdd.Click
@@ -318,6 +319,7 @@ ErrorHandler:
         myConn.Open()
         ' oTable and the grid both refer to the same PortList table.
         myDataAdapter.Fill(mySet, "PortList")
+        myConn.Close()
         oTable = mySet.Tables(0)
         dgdPort.DataSource = mySet.Tables("PortList")
         If dgdPort.Enabled = False Then
@@ -331,6 +333,7 @@ ErrorHandler:
         InsertAutoNumberToGrid(dgdPort)
         Exit Sub
 ErrorHandler:
+        If myConn IsNot Nothing Then myConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 
