@@ -232,6 +232,7 @@ Errors:
         Exit Sub
 Error1:
         General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        CloseRecordset(rs)
     End Sub
     Private Sub dgdPort_CellContentClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         On Error GoTo Error1
@@ -424,8 +425,8 @@ Loi:        MsgBox(msgErr(Me, Err.Description))
     ''' place.
     ''' </summary>
     Private Sub cmdok_debit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdok_debit.Click
+        Dim rs As New ADODB.Recordset
         Try
-            Dim rs As New ADODB.Recordset
             Dim strQuery, strString As String
             If mStatusRate = "Add" Or mStatusRate = "Edit" Then
                 Try
@@ -486,7 +487,8 @@ Loi:        MsgBox(msgErr(Me, Err.Description))
                 copy()
             End If
         Catch ex As Exception
-
+            CloseRecordset(rs)
+            MsgBox(msgErr(Me, ex.Message))
         End Try
     End Sub
 
