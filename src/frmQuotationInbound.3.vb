@@ -422,6 +422,7 @@ ShowError:
         ' its own.
         cnsua.Open()
         dscmd.Fill(dsPort, "PortList")
+        cnsua.Close()
         ' oTable and the grid share the same DataTable.
         oTable = dsPort.Tables(0)
         dgdPort.DataSource = dsPort.Tables("PortList")
@@ -435,6 +436,7 @@ ShowError:
         InsertAutoNumberToGrid(dgdPort)
         Exit Sub
 ShowError:
+        If cnsua IsNot Nothing Then cnsua.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub SetMenu(ByRef argVisible As Boolean)
