@@ -114,6 +114,25 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Quotation Logistics: a Debit line that can't be saved (no unit price, so no amount) tells the user so.</summary>
+    <Fact>
+    Public Sub QuotationLogisticsDebitLineThatFailsToSaveShowsTheError()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotationLogistics)("LogisticsToolStripMenuItem4")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.AddToolStripMenuItem)
+        f.cbocusdebit.Text = "CUS " & U
+        f.cboitemdebit.Text = "C" & U
+        f.txtcurrdebit.Text = "USD"
+        f.txtquantitydebit.Text = "2"
+        Assert.NotEqual("", Click(f.cmdok_debit))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM logisticsfreight WHERE quotationid = '" & q & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
     ''' <summary>Edit of a Debit line with no Os / paycheck flag still fills the invoice boxes after them.</summary>
     <Fact>
     Public Sub QuotationDebitLineWithoutFlagsFillsItsInvoiceBoxes()
