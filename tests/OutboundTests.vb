@@ -331,6 +331,24 @@ Public Class OutboundTests
         Assert.Empty(Application.OpenForms.OfType(Of frmRPTAir)())
     End Sub
 
+    ''' <summary>Bill Air prints a bill whose cargo lines leave Gross blank on one row: no error, and the fields after the totals are filled.</summary>
+    <Fact>
+    Public Sub BillAirPrintsACargoRowWithNoGross()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, NVOCC_MASTER_BL_NO, shipper, continued) VALUES (@p0, @p1, @p2, @p3, 1)", bill, "HB" & u, "MB" & u, "Ship " & u)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '120.5', 2, 1)", bill)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 5, 'CTNS', 1, 1)", bill)
+        For Each old In Application.OpenForms.OfType(Of frmRPTAir)().ToList()
+            old.Close()
+        Next
+        Messages.Clear()
+        Ask("frmRPTAir", "HB" & u)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmRPTAir)().Single())
+        Assert.Empty(Messages)
+        Assert.Contains("TXTNVOCC: MB" & u, text)
+        Application.OpenForms.OfType(Of frmRPTAir)().Single().Close()
+    End Sub
+
     <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
