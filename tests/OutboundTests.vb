@@ -349,6 +349,22 @@ Public Class OutboundTests
         Application.OpenForms.OfType(Of frmRPTAir)().Single().Close()
     End Sub
 
+    ''' <summary>Debit/Credit Agent opens on a master bill before any agent is chosen without an error message.</summary>
+    <Fact>
+    Public Sub DebitCreditAgentOpensWithNoAgentChosen()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "MB" & u, bk)
+        For Each old In Application.OpenForms.OfType(Of frmRPTDebitCreditAgentFromBill)().ToList()
+            old.Close()
+        Next
+        Messages.Clear()
+        Ask("frmRPTDebitCreditAgentFromBill", "MB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRPTDebitCreditAgentFromBill)().Single()
+        Assert.Empty(Messages)
+        Assert.Contains("BL_NO: MB" & u, ViewerText(f))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
