@@ -93,6 +93,35 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Cấn trừ theo Bill prints a charge line that has no remarks with its charge code.</summary>
+    <Fact>
+    Public Sub OffsetByBillShowsTheChargeCodeOfALineWithNoRemarks()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CấnTrừDebitCreditTheoBillToolStripMenuItem.PerformClick())
+        Messages.Clear()
+        Dim text As String = "", code As String = ""
+        Answer(Sub() f.Button2.PerformClick(), Function(d)
+                                                   If TypeOf d Is frmRPTCanTruTheoBill Then
+                                                       text = ViewerText(d)
+                                                       Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+                                                       code = all(d).OfType(Of DataGridView)().First().Rows(0).Cells("charge_code").Value.ToString
+                                                       d.Close()
+                                                   End If
+                                                   Return text <> ""
+                                               End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("Due to Company name : 300.00 USD", text)
+        Assert.Equal("OF()", code)
+        f.Close()
+    End Sub
+
     ''' <summary>Auto writes a credit and a debit line per sale price of the bill's booking, the first time and again when confirmed; every line takes the price's tax and the bill's filing type.</summary>
     <Fact>
     Public Sub AutoDebitCreditLinesTakeTheTaxAndTheFilingType()
