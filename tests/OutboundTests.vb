@@ -378,6 +378,27 @@ Public Class OutboundTests
         Application.OpenForms.OfType(Of frmRPTAir)().Single().Close()
     End Sub
 
+    ''' <summary>Bill Air with the ALL attach list writes "Attach list" in the first container slot, not in the last one used.</summary>
+    <Fact>
+    Public Sub BillAirAttachListGoesInTheFirstContainerSlot()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, "Ship " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, @p1, 'CTNS', '100', 2, 1)", bill, 10 * n)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRPTAir)().ToList()
+            old.Close()
+        Next
+        Ask("frmRPTAir", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRPTAir)().Single()
+        f.chkPrintAttachList.Checked = True : f.cboAttach.Text = "ALL"
+        Answer(Sub() f.cmdrefresh.PerformClick())
+        Dim text = ViewerText(f)
+        Assert.Contains("ContainerNo1: Attach list", text)
+        Assert.DoesNotContain("ContainerNo2: Attach list", text)
+        f.Close()
+    End Sub
+
     ''' <summary>Debit/Credit Agent opens on a master bill before any agent is chosen without an error message.</summary>
     <Fact>
     Public Sub DebitCreditAgentOpensWithNoAgentChosen()
