@@ -445,7 +445,7 @@ Err_Handler:
             Pod = myReportDocument.ReportDefinition.ReportObjects.Item("POD")
             Pod.Text = otable.Rows(0).Item("POD").ToString
             obj_DestPlace = myReportDocument.ReportDefinition.ReportObjects.Item("Dest")
-            obj_DestPlace.Text = otable.Rows(0).Item("DEST")
+            obj_DestPlace.Text = otable.Rows(0).Item("DEST").ToString
             txInvoiceNo = myReportDocument.ReportDefinition.ReportObjects.Item("txtfile")
             txInvoiceNo.Text = otable.Rows(0).Item("fileno").ToString
             Dim txthandlingfee_ As TextObject
