@@ -122,6 +122,30 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>The credit note of a house bill that is on no booking (so no voyage or destination) is shown, not stopped by the empty destination.</summary>
+    <Fact>
+    Public Sub CreditNotePrintsForABillOnNoBooking()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", Guid.NewGuid.ToString, "F" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
+        f.txtPriceDebitTruocthue.Text = "0" : f.txtPrice.Text = "0" : f.txtpricecredit.Text = "80" : f.chkprint.Checked = True
+        Answer(Sub() f.cmdOK.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CreditToolStripMenuItem.PerformClick())
+        Dim text As String = ""
+        Answer(Sub() f.cmdInCredit.PerformClick(), Function(d)
+                                                       If TypeOf d Is frmRPTDebitCreditcusCredit Then text = ViewerText(d) : d.Close()
+                                                       Return text <> ""
+                                                   End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("MESSRS: Cus " & u, text)
+        f.Close()
+    End Sub
+
     ''' <summary>Auto writes a credit and a debit line per sale price of the bill's booking, the first time and again when confirmed; every line takes the price's tax and the bill's filing type.</summary>
     <Fact>
     Public Sub AutoDebitCreditLinesTakeTheTaxAndTheFilingType()
