@@ -122,6 +122,30 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>The debit note of a house bill that is on no booking (so no voyage or destination) is shown, not stopped by the empty destination.</summary>
+    <Fact>
+    Public Sub DebitNotePrintsForABillOnNoBooking()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", Guid.NewGuid.ToString, "F" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
+        f.txtPriceDebitTruocthue.Text = "120" : f.txtPrice.Text = "120" : f.txtpricecredit.Text = "0" : f.chkprint.Checked = True
+        Answer(Sub() f.cmdOK.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.DebitToolStripMenuItem.PerformClick())
+        Dim text As String = ""
+        Answer(Sub() f.cmdInDebit.PerformClick(), Function(d)
+                                                      If TypeOf d Is frmRPTDebitCreditcus Then text = ViewerText(d) : d.Close()
+                                                      Return text <> ""
+                                                  End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("MESSRS: Cus " & u, text)
+        f.Close()
+    End Sub
+
     ''' <summary>The credit note of a house bill that is on no booking (so no voyage or destination) is shown, not stopped by the empty destination.</summary>
     <Fact>
     Public Sub CreditNotePrintsForABillOnNoBooking()
