@@ -151,6 +151,15 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CoverSheetTotalsALowerCaseUsdCreditAsUsd()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        ExecParams("UPDATE logistics SET quantityCredit1 = 1, currencyCredit1 = 'usd', pricetruocthueCredit1 = 150, Unitpricecredit1 = 150 WHERE hblhawb = @p0", "H" & u)
+        Dim text = PrintModal(Of frmReportBaocaoChiPhiLamHang)(f.CoverSheetToolStripMenuItem, "ReportChiPhiLamHang")
+        Assert.Contains("totalUSDVND: Total   VND 0.00  USD 150.00", text)
+    End Sub
+
+    <Fact>
     Public Sub BillAirOriginalPrintsTheChosenLogisticsShipment()
         Dim u = Unique()
         Dim text = PrintModal(Of frmPrintBillAIROriginal)(OpenLogistics(u).DOToolStripMenuItem, "rptAirOriginal")
