@@ -230,6 +230,32 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CreditNoteCountsThePackagesOfEveryContainerWhenOneHasNone()
+        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, quantity, unitprice, pricetruocthue, tigia, price, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 1, 100000, 100000, 1, 100000, 'Credit')", id, cus, charge)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
+        Assert.Equal("", Click(f.CreditToolStripMenuItem))
+        f.cboCusCreditIn.SelectedIndex = f.cboCusCreditIn.FindStringExact("Cus " & u)
+        Dim text As String = Nothing
+        Answer(Sub() f.Button12.PerformClick(), Function(w As Form)
+                                                    If Not TypeOf w Is frmReportCredit Then Return False
+                                                    If text IsNot Nothing Then Return True
+                                                    text = PrintToFile(w.Controls.Find("CrystalReportViewer1", True).Single(), "ReportCredit")
+                                                    ' Its close saves the SOA row and shows a message: closed outside this tick, so the next tick answers it.
+                                                    w.BeginInvoke(New MethodInvoker(AddressOf w.Close))
+                                                    Return True
+                                                End Function)
+        Assert.Matches("(?m)^txtamount: No. Of Pkgs : 10\r?$", text)
+        Assert.Contains("Gross Weight : 1,200.000", text)
+    End Sub
+
+    <Fact>
     Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
         Dim u = Unique()
         Dim f = OpenInbound(u)
