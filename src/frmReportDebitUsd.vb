@@ -845,9 +845,9 @@ ErrorHandler:
             Next
             stxtphi.Text = diachi1
 
-            ' ngay is today's date as text, stripped the same way as the printed date. It is not
+            ' ngay is today's date as text, in the short date pattern (no time part). It is not
             ' the print date picked on frmInBoundRemarks.
-            Me.ngay = CDate(Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            Me.ngay = CDate(Getdate()).Date.ToShortDateString
             Try
 
                 Dim duedate As Object = oReport.ReportDefinition.ReportObjects("txtduedate")
