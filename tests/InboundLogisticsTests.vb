@@ -318,6 +318,35 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub DemDetCountsEveryContainerOfLinesOfOneGroup()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.ReportDEMDETToolStripMenuItem.PerformClick(),
+               Function(w As Form)
+                   Dim d = TryCast(w, frmDEMInBound)
+                   If d Is Nothing Then Return False
+                   d.dgdDet.Rows.Add("01/04/2026", "05/04/2026", "40HC", 2, 5, 250, "DEM", "")
+                   d.dgdDet.Rows.Add("01/04/2026", "05/04/2026", "40HC", 3, 5, 300, "DEM", "")
+                   d.dgdDet.ClearSelection()
+                   d.dgdDet.Rows(0).Selected = True
+                   d.dgdDet.Rows(1).Selected = True
+                   Answer(Sub() d.cmdPrint.PerformClick(), Function(r As Form)
+                                                               If r Is d Then Return True
+                                                               If Not TypeOf r Is frmReportDEMDET Then Return False
+                                                               text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDEMDET_new")
+                                                               r.Close()
+                                                               Return True
+                                                           End Function)
+                   d.Close()
+                   Return True
+               End Function)
+        Assert.Matches("(?m)^txtqtt1: 5\r?$", text)
+        Assert.Matches("(?m)^txtamount1: 550\r?$", text)
+    End Sub
+
+    <Fact>
     Public Sub PodCodeFillsThePortNameWhenChosen()
         Dim u = Unique()
         ExecParams("INSERT INTO port (port_code, port, show, continued) VALUES (@p0, @p1, '1', 1)", "P" & u.Substring(0, 4), "PORT " & u)
