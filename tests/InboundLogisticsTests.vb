@@ -281,6 +281,30 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub LogisticsDebitNoteTaxesEachLineAtItsOwnRate()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLOB_ID").Value.ToString
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO logisticsfreight (logisticsfreightid, logisticsid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '100', '100', '25000', '10', 2750000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        ExecParams("INSERT INTO logisticsfreight (logisticsfreightid, logisticsid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        Click(f.CreditToolStripMenuItem)
+        f.cboCusDebitIn.SelectedIndex = 0
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.Button10.PerformClick(), Function(r As Form)
+                                                     If Not TypeOf r Is frmReportDebitLogNguyenTe Then Return False
+                                                     text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDebit_logNguyente")
+                                                     r.Close()
+                                                     Return True
+                                                 End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Matches("(?m)^txttienthue[12]: 10\r?$", text)
+        Assert.Matches("(?m)^txttienthue[12]: 0\r?$", text)
+    End Sub
+
+    <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
         Dim text = PrintModal(Of frmRptDischargeList)(OpenInbound(u).DischargedListToolStripMenuItem, "ReportDischargeList")
