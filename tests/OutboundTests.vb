@@ -503,6 +503,26 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub ReportDebitOutAddsThePackagesWeightAndVolumeOfEveryContainer()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, POL, POD, sailingdate, eta, continued) VALUES (@p0, @p1, @p2, 'HOCHIMINH', 'ROTTERDAM', '12/20/2026', '01/10/2027', 1)", ob, "R" & u, "HB" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price, pricetruocthue, pricenotaxvnd, taxprice, pricethue) VALUES (@p0, @p1, 'Debit', 'USD', 2500000, 100, '2500000', '0', '0')", ob, cus)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C1', 10, 1000, 5)", ob)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C2', 20, 500, 3)", ob)
+        For Each old In Application.OpenForms.OfType(Of frmReportDebitOut)().ToList()
+            old.Close()
+        Next
+        Ask("frmReportDebitOut", "HB" & u, "C" & u)
+        Assert.Empty(Messages)
+        Dim print = Application.OpenForms.OfType(Of frmReportDebitOut)().Single()
+        Dim text = ViewerText(print)
+        Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 30\r?$", text)
+        Assert.Matches("(?m)^Gross: Gross Weight : 1500\r?$", text)
+        Assert.Matches("(?m)^CBM: Meas : 8\r?$", text)
+        print.Close()
+    End Sub
+
+    <Fact>
     Public Sub GraphOutboundSumsACustomerWithDebitsOnly()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u), day = New Date(2100 + New Random().Next(5000), 8, 17)
         ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued) VALUES (@p0, @p1, @p2, 1)", ob, "R" & u, day.ToString("MM/dd/yyyy"))
