@@ -533,22 +533,18 @@ ErrorHandler:
                 For j As Integer = 0 To oTableCargoInfo.Rows.Count - 1
                     Try
                         ' The String value is converted to Double on +=. A blank or null value
-                        ' does not convert, and the Catch then sets the running total back to 0,
-                        ' so the sum restarts from the next row. The same applies to kg and khoi
-                        ' below.
+                        ' does not convert, and the Catch then skips the row and keeps the running
+                        ' total. The same applies to kg and khoi below.
                         kien += oTableCargoInfo.Rows(j).Item("sokien").ToString()
                     Catch
-                        kien = 0
                     End Try
                     Try
                         kg += oTableCargoInfo.Rows(j).Item("sokg").ToString()
                     Catch
-                        kg = 0
                     End Try
                     Try
                         khoi += oTableCargoInfo.Rows(j).Item("sokhoi").ToString()
                     Catch
-                        khoi = 0
                     End Try
 
                     Try
