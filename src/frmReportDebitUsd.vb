@@ -1707,11 +1707,9 @@ ErrorHandler:
         totalUSDVND.Text = "Total Amount:   VND " & FormatNumber(sTongVND, 2) & "  USD " & FormatNumber(sTongUSD, 2) & "  " & Curother & " " & FormatNumber(sTongOther, 2)
 
         totalUSDVND1.Text = "Sub Total:   VND " & FormatNumber(sTongVND, 2) & "  VND " & FormatNumber(sTongUSD * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString), 2) & "  VND " & FormatNumber(sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString), 2)
-        ' The USD part is converted here at the rate for eta, while the Sub Total line above
-        ' converts it at the sailingdate rate. When the two rates differ, tongcong is not the sum
-        ' of the three Sub Total amounts. For example, 100 USD at 25,000 on sailingdate and 25,100
-        ' on eta shows 2,500,000 in Sub Total but adds 2,510,000 here.
-        Dim tong As Double = (sTongVND) + (sTongUSD) * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("eta").ToString) + sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString)
+        ' The USD part is converted at the sailingdate rate, as in the Sub Total line above, so
+        ' tongcong is the sum of the three Sub Total amounts.
+        Dim tong As Double = (sTongVND) + (sTongUSD) * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString) + sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString)
         tongcong.Text = FormatNumber(tong, 0).ToString
         ' The VND total in words goes into the txtsayusd object, and txtsayVND is left as in the
         ' template.
