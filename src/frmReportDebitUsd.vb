@@ -1820,13 +1820,13 @@ ErrorHandler:
 
     ''' <summary>
     ''' Writes the values that the last PrintRpt run left in the SOA fields. Data that changed after
-    ''' that run reaches the SOA only after Refresh. Any error is swallowed without a message, so
-    ''' the "Complete" message is the only sign the row was written.
+    ''' that run reaches the SOA only after Refresh. An error is shown in a message, and the
+    ''' "Complete" message appears only when the row was written.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim ADO As New ADODB.Recordset
         Try
 
-            Dim ADO As New ADODB.Recordset
             Dim sql As String
 
             sql = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
@@ -1875,7 +1875,8 @@ ErrorHandler:
 
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
+            CloseRecordset(ADO)
         End Try
 
 
