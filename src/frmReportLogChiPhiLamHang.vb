@@ -828,13 +828,13 @@ Err:
     ''' <summary>
     ''' This saves the figures left by the last PrintRpt run. An existing soa row with the same
     ''' sochungtu and customerid is overwritten; otherwise a new row is added with a fresh soaid.
-    ''' Saving twice therefore does not add a second row. Errors are swallowed, so the completion
-    ''' message is the only sign that Update went through.
+    ''' Saving twice therefore does not add a second row. An error is shown in a message, and the
+    ''' completion message appears only when Update went through.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
+            Dim rs As ADODB.Recordset
             Try
-                Dim rs As ADODB.Recordset
                 rs = New ADODB.Recordset
 
                 Dim sentence As String = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
@@ -862,7 +862,8 @@ Err:
                 rs.Close()
                 DisplayMessage(True, "Complete.!(SOA)")
             Catch ex As Exception
-
+                MsgBox(msgErr(Me, ex.Message))
+                CloseRecordset(rs)
             End Try
         Catch ex As Exception
 
