@@ -31,14 +31,15 @@ Public Class frmReportSoluongkhach
             End If
             InsertAutoNumberToGrid(DataGridView1)
         Catch ex As Exception
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
+            Dim app As Excel.Application = Nothing 'Application 
             Try
                 Dim n As String() = {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"} 'A->Z
-                Dim app As Excel.Application 'Application 
                 app = New Excel.Application() 'Object Application 
                 app.Visible = False
                 Dim filepath As String
@@ -99,6 +100,10 @@ Public Class frmReportSoluongkhach
                 DisplayMessage(True, "File đã được lưu tại : " & filepath, "", MsgBoxStyle.Exclamation)
             Catch ex As Exception
                 DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+                If app IsNot Nothing Then
+                    app.DisplayAlerts = False
+                    app.Quit()
+                End If
             End Try
         Catch ex As Exception
         End Try
