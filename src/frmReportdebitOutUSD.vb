@@ -107,7 +107,7 @@ Public Class frmReportdebitOutUSD
             ' Only Debit records of the current service client and service are read, within the
             ' From/To dates of frmOutbound, both ends inclusive. The sort order here drives the
             ' row grouping in the loops below.
-            SQLreadvisa = "select * from visa_debitcredit left join visa_serviceclient on visa_debitcredit.serviceclientID = visa_debitcredit.serviceclientID  " & _
+            SQLreadvisa = "select * from visa_debitcredit left join visa_serviceclient on visa_debitcredit.serviceclientID = visa_serviceclient.serviceclientID  " & _
                          " left join  customer on customer.customer_id=visa_serviceclient.clientid where visa_debitcredit.serviceclientID='" & SqlQuote(gServiceClientID) & "' and serviceid='" & SqlQuote(gServiceID) & "' and convert(datetime,ngayphatsinhphi) between '" & frmOutbound.dtpfromdebit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & frmOutbound.dtptoDebit.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and debitcredit='Debit' ORDER BY PAX,NGAYPHATSINHPHI,NOTE"
 
             dscommon = ReadDataSet(SQLreadvisa)
@@ -186,7 +186,7 @@ Public Class frmReportdebitOutUSD
             End If
             If UCase(filename) = "INVOICE_TRANSPORTATION" Then
                 If dscommon.Tables(0).Rows.Count > 0 Then
-                    wS.Range("b13").Value2 = "Transportation & Ferry tickets in JAN 2014  in Hochiminh & VungTau"
+                    wS.Range("b13").Value2 = "Transportation & Ferry tickets in " & frmOutbound.dtpfromdebit.Value.ToString("MMM yyyy", System.Globalization.CultureInfo.InvariantCulture).ToUpper() & "  in Hochiminh & VungTau"
 
                     wS.Range("a8").Value2 = "Client Name : " & dscommon.Tables(0).Rows(0).Item("company").ToString
                     wS.Range("a9").Value2 = "Client Address : " & dscommon.Tables(0).Rows(0).Item("Address").ToString
@@ -840,26 +840,30 @@ Public Class frmReportdebitOutUSD
                 ' and From.
                 PageTo = 1 'Entering 1 doesn't matter, just entering to avoid "requires a value"
                 PageFrom = 2
-                ' i1 stays 0 throughout this method, so PageFrom always ends up as 1.
+                ' i1 stays 0 throughout this method, so PageFrom always ends up omitted, exporting
+                ' through the last page.
                 If i1 > 1 Then
                     PageFrom = 2
                 Else
-                    PageFrom = 1
+                    PageFrom = System.Type.Missing
                 End If
 
                 ' A second Excel instance opens the workbook just saved to disk. The export
                 ' therefore reflects the saved file, not the hidden instance P. It is closed
                 ' without saving and quit here.
                 ExcelApp = New Microsoft.Office.Interop.Excel.ApplicationClass
-                ExcelApp.ScreenUpdating = False
+                Try
+                    ExcelApp.ScreenUpdating = False
 
-                wrBook = ExcelApp.Workbooks.Open(localPath, UpdateLinks:=False, ReadOnly:=False)
-                ' The PDF name is the saved path with every "xlsx" removed and "pdf" appended.
-                ' Example: "BOARDING_PASS_20261217101542.xlsx" becomes "BOARDING_PASS_20261217101542.pdf". A folder name
-                ' containing "xlsx" would also be altered.
-                wrBook.ExportAsFixedFormat(xlFixedFormat, localPath.Replace("xlsx", "") & "pdf", xlFixedFormatQua, IncludeDocProperties, IgnorePrintAreas, PageTo, PageFrom, NumberOfPages)
-                wrBook.Close(False)
-                ExcelApp.Quit()
+                    wrBook = ExcelApp.Workbooks.Open(localPath, UpdateLinks:=False, ReadOnly:=False)
+                    ' The PDF name is the saved path with every "xlsx" removed and "pdf" appended.
+                    ' Example: "BOARDING_PASS_20261217101542.xlsx" becomes "BOARDING_PASS_20261217101542.pdf". A folder name
+                    ' containing "xlsx" would also be altered.
+                    wrBook.ExportAsFixedFormat(xlFixedFormat, localPath.Replace("xlsx", "") & "pdf", xlFixedFormatQua, IncludeDocProperties, IgnorePrintAreas, PageTo, PageFrom, NumberOfPages)
+                    wrBook.Close(False)
+                Finally
+                    ExcelApp.Quit()
+                End Try
             End If
 
         Catch ex As Exception
@@ -870,8 +874,8 @@ Public Class frmReportdebitOutUSD
             Exit Sub
         Finally
             ' This runs on every exit from the Try, including the early Exit Sub paths, so the
-            ' hidden Excel instance P is quit each time.
-            P.Quit()
+            ' hidden Excel instance P is quit each time it was created.
+            If P IsNot Nothing Then P.Quit()
         End Try
     End Sub
 
