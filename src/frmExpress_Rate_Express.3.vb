@@ -2130,7 +2130,7 @@ Partial Public Class frmExpress_Rate_Express
          DisplayMessage(True, Err.Description, "", 48)
       Finally
          ' Runs on success, on error and after the early Exit Sub.
-         xlApp.Quit()
+         If xlApp IsNot Nothing Then xlApp.Quit()
          xlApp = Nothing
          Dim ps As Process()
 

@@ -169,7 +169,7 @@ Partial Public Class frmGraphOutbound
       Finally
          ' Excel is quit on every path, including after a successful save and after the early
          ' exits.
-         exApp.Quit()
+         If exApp IsNot Nothing Then exApp.Quit()
       End Try
 
    End Sub
