@@ -464,6 +464,23 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub FreightNotePrintsAHouseBillWithNoBooking()
+        Dim u = Unique()
+        ' No booking: no sailing date and no place of destination reach the print.
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptFreightNoteOutbound_House", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().Single()
+        Dim text = ViewerText(f)
+        Assert.Contains("BL_NO: HB" & u, text)
+        Assert.Matches("vessel: +/ +/ *(\r?\n|$)", text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued, pkgs, containerno1, seal1, sokien1, containerno3, seal3, sokien3) " &
