@@ -481,6 +481,26 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub FreightNoteListsTheBillsOceanFreight()
+        Dim u = Unique()
+        Dim blh = Guid.NewGuid.ToString, charge = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", blh, "HB" & u, "Ship " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, 'OCB', 'Ocean freight', 1)", charge)
+        ExecParams("INSERT INTO Freight_Charge_Master (blh_id, charge_id, Container_type, currency, PrePaid_Collect, quantity, unitpricesale, continued) VALUES (@p0, @p1, @p2, 'VND', 'COLLECT', 2, 1000000, 1)", blh, charge, "T" & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptFreightNoteOutbound_House", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().Single()
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+        Dim row = all(f).OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow).Single()
+        Assert.Equal("T" & u, row.Cells("Container_Type").Value)
+        Assert.Equal(2000000.0, CDbl(row.Cells("Total").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued, pkgs, containerno1, seal1, sokien1, containerno3, seal3, sokien3) " &
