@@ -279,6 +279,32 @@ Public Class MenuScreenTests
     End Sub
 
     <Fact>
+    Public Sub DebitNoteWorkbookListsEachDebitLineOfTheJobOnce()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim svc = Guid.NewGuid, other = Guid.NewGuid
+        ExecParams("INSERT INTO visa_service (serviceid, ServiceName, filename) VALUES (@p0, @p1, 'ALL-IN-VISA')", svc, "Visa " & u)
+        ' Another client's job of the same service.
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", other, "Other client " & u)
+        ExecParams("INSERT INTO visa_serviceclient (ServiceClientID, clientid, serviceid, ref, ngaybooking, ngaythuchien, dateupdate) VALUES (@p0, @p1, @p2, @p3, '2024-03-01', '2024-03-31', GETDATE())", Guid.NewGuid, other, svc, "K" & u)
+        Dim o = OpenJob(u)
+        ExecParams("UPDATE visa_serviceclient SET serviceid = @p0 WHERE ref = @p1", svc, "J" & u)
+        o.dgdHBL.CurrentRow.Cells("ServiceID").Value = svc
+        Click(o.CreditToolStripMenuItem)
+        o.cboCusDebitIn.Text = "Job client " & u
+        Option_Renamed.StartupPath = AppDomain.CurrentDomain.BaseDirectory ' the template's folder, as frmMain's Load sets it
+        Dim started = Now.AddSeconds(-1)
+        Answer(Sub() o.Button10.PerformClick())
+        Dim folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim file = IO.Directory.GetFiles(folder, "ALL-IN-VISA_*.xlsx").Where(Function(x) IO.File.GetLastWriteTime(x) >= started).OrderByDescending(Function(x) IO.File.GetLastWriteTime(x)).First()
+        Dim ws As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(file).Worksheets(1)
+        Assert.Equal("Client Name : Job client " & u, CStr(ws.Range("a8").Value2))
+        Assert.Equal("debit line", CStr(ws.Range("e15").Value2))
+        Assert.Null(ws.Range("e16").Value2)
+        o.Close()
+    End Sub
+
+    <Fact>
     Public Sub PictureOfTheJobOpensInTheViewer()
         Dim u = Unique()
         Dim o = OpenJob(u)
