@@ -464,6 +464,20 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub CargoManifestPrintsAHouseBillWithNoNumberOfOriginals()
+        Dim u = Unique()
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptCargoManifest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptCargoManifest", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptCargoManifest)().Single()
+        Assert.Equal(CrystalDecisions.Shared.PaperOrientation.Landscape, CType(f.ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).PrintOptions.PaperOrientation)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub FreightNotePrintsAHouseBillWithNoBooking()
         Dim u = Unique()
         ' No booking: no sailing date and no place of destination reach the print.
