@@ -40,6 +40,23 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub StatementOfAccountsListsADebitNoteSavedWithoutThuho()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ' A debit note saves its SOA line with no thuho.
+        ExecParams("INSERT INTO soa (soaid, customerid, ngay, sochungtu, amountdebit, amountcredit, chiho, total, cur, iol) VALUES (@p0, @p1, '10/20/2026', @p2, 500, 0, '0', 500, 'USD', 'O')", Guid.NewGuid.ToString, cus, "DN" & u)
+        Dim f = Open(Of frmSOA)(MenuItem(Main.MainMenu1.Items, "frmSOA"))
+        f.dtpFrom.Value = New Date(2026, 1, 1)
+        f.dtpto.Value = New Date(2027, 12, 31)
+        f.cboagencyname.Text = "Cus " & u
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal("DN" & u, f.dgdView.Item("sochungtu", 0).Value)
+        Assert.Equal("500.00", f.dgdView.Item("total", 0).Value)
+        Assert.Equal("500.00", f.dgdView.Item("balance", 0).Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CantruListsTheCustomersToChooseOne()
         Dim u = Unique()
         ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", Guid.NewGuid.ToString, "Cus " & u)
