@@ -6,7 +6,8 @@ Public Class frmSupplyContainerOrder
 
     ''' <summary>
     ''' Loads the booking row joined to its customer, only where Continued = 1. Any error jumps to
-    ''' the empty handler, so the caller only learns of failure through an empty or unchanged table.
+    ''' the handler, which only closes the connection, so the caller only learns of failure through
+    ''' an empty or unchanged table.
     ''' </summary>
     Public Sub QueryBooking(ByRef oTable As DataTable)
         On Error GoTo ErrorHandler
@@ -31,10 +32,12 @@ Public Class frmSupplyContainerOrder
         ' The reference is replaced with a table from a new DataSet, so the caller's variable no
         ' longer points at the table it passed in.
         oTable = oDataSet.Tables(0)
+        oConn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
-
+        oConn.Close()
+        Me.Cursor = Cursors.Default
     End Sub
     ''' <summary>
     ''' Loads the vessel and voyage text, ETD and close time for the same booking, again only where
@@ -61,10 +64,12 @@ ErrorHandler:
 
         oDataAdapter.Fill(oDataSet, "Booking")
         oTable = oDataSet.Tables(0)
+        oConn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 ErrorHandler:
-
+        oConn.Close()
+        Me.Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
