@@ -57,6 +57,20 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub StatementOfAccountsWithNoCustomerChosenListsNoLine()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO soa (soaid, customerid, ngay, sochungtu, amountdebit, amountcredit, thuho, chiho, total, cur, iol) VALUES (@p0, @p1, '10/20/2026', @p2, 500, 0, '0', '0', 500, 'USD', 'O')", Guid.NewGuid.ToString, cus, "DN" & u)
+        Dim f = Open(Of frmSOA)(MenuItem(Main.MainMenu1.Items, "frmSOA"))
+        f.dtpFrom.Value = New Date(2026, 1, 1)
+        f.dtpto.Value = New Date(2027, 12, 31)
+        f.cboagencyname.Text = ""
+        Assert.Contains("Xin chọn khách hàng", Click(f.Button2))
+        Assert.Equal(0, f.dgdView.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CantruListsTheCustomersToChooseOne()
         Dim u = Unique()
         ExecParams("INSERT INTO customer (customer_id, company) VALUES (@p0, @p1)", Guid.NewGuid.ToString, "Cus " & u)
