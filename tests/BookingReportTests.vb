@@ -228,6 +228,21 @@ Public Class BookingReportTests
         n.Close()
     End Sub
 
+    <Fact>
+    Public Sub SupplyPrintShowsABookingNotYetGivenItsDates()
+        Dim u = Unique()
+        Assert.True(Login())
+        AddBookings(u)
+        Dim n = OpenBooking(u)
+        n.dgdContianerOutboundNotify.Rows(0).Selected = True
+        Dim f = Open(Of frmRptSupplyEmptyContainer)(n.smnuSupply)
+        Assert.Equal("", String.Join("|", Messages))
+        Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
+        Assert.Equal({"", ""}, {CType(r.ReportDefinition.ReportObjects("DiNgay"), TextObject).Text, CType(r.ReportDefinition.ReportObjects("denNgay"), TextObject).Text})
+        f.Close()
+        n.Close()
+    End Sub
+
     ''' <summary>Booking Waiting lists a cancelled booking; after Restore, closing it requeries the booking list on that booking, not on none ("No data.").</summary>
     <Fact>
     Public Sub BookingWaitingRestoresABooking()
