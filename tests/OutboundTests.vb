@@ -515,6 +515,19 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub InstructionPrintsTakeAContainerWhoseGrossIsNotYetEntered()
+        Dim u = Unique(), id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, 'EURO IMPORTS', 1)", id, "HB" & u, "Ship " & u)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CARTONS', 5, 1)", id)
+        For Each name In {"frmRptInstructionDetails", "frmRptLORLALIX"}
+            Messages.Clear()
+            Ask(name, "HB" & u)
+            Assert.Equal(name & ": ", name & ": " & String.Join("|", Messages))
+            Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType.Name = name).Close()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, POL, POR, DEL, FreightAmount, prepaid, continued, pkgs, containerno1, seal1, sokien1, containerno3, seal3, sokien3) " &
