@@ -597,9 +597,9 @@ Public Class frmRptInstructionAMS
                         tssSealNoAttach = oRpt.ReportDefinition.ReportObjects("SealNo" & (j + 1))
                         tssSealNoAttach.Text = ""
                     Next
-                    ' After the loop, tsContainerNoAttach points at slot ContainerNo<CntRow>.
-                    ' "Attach list" therefore ends on the last used slot. ContainerNo1, set at the
-                    ' top of this branch, was cleared by the loop unless it is that same slot.
+                    ' The loop above cleared every used slot, including the "Attach List" written
+                    ' into ContainerNo1 at the top of this branch, so the label is written back there.
+                    tsContainerNoAttach = oRpt.ReportDefinition.ReportObjects("ContainerNo1")
                     tsContainerNoAttach.Text = "Attach list"
                     description_1.Text = ""
                     tsShippingMarks = oRpt.ReportDefinition.ReportObjects("ShippingMarks")
