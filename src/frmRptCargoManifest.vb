@@ -584,6 +584,7 @@ Public Class frmRptCargoManifest
                         TextSeal = oRpt.ReportDefinition.ReportObjects("SealNo" & i + 1)
                         TextSeal.Text = ""
                     Next
+                    TextContainerNo = oRpt.ReportDefinition.ReportObjects("ContainerNo1")
                     TextContainerNo.Text = "Attach list"
                     TextDescription.Text = ""
                     Marks = oRpt.ReportDefinition.ReportObjects("ShippingMarks")
