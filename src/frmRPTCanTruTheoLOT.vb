@@ -124,7 +124,7 @@ ErrorHandler:
         Dim StrSQL As String
         oconn = New SqlConnection(strconnDG)
         oDS = New DataSet
-        StrSQL = "select  handlingOutboundID, Bl_ID, Mf_Filing_Type, AgencyName, Charge_Code + '('+remarks +')' as charge_code , CheckPrint, priceDebit, priceCredit, Currency, Tax, show, Remarks, " _
+        StrSQL = "select  handlingOutboundID, Bl_ID, Mf_Filing_Type, AgencyName, Charge_Code + '('+isnull(remarks,'') +')' as charge_code , CheckPrint, priceDebit, priceCredit, Currency, Tax, show, Remarks, " _
                 & " foragency, thanhtoan, chungtu, NgayThanhtoan, SoPTPC, continued, editable, approve, userid, updatetime " _
                 & " from handlingOutbound   " _
                 & " where bl_id in (select blh_id from billoflading_house where containeroutboundnotifyid=@ContainerOutboundNotifyId and continued=1 ) and checkprint=1 and continued=1 and (pricecredit<>'0' or pricedebit <>'0') order by charge_code "
