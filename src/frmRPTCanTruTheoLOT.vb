@@ -110,6 +110,10 @@ ErrorHandler:
         Exit Function
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        ' The caller reads dsCus for the company name, so it is left with an empty table.
+        dsCus = New DataSet
+        dsCus.Tables.Add()
+        Return "$$$"
     End Function
 
     Function QueryBankAC() As String
