@@ -94,6 +94,7 @@ ErrorHandler:
         Exit Function
 ErrorHandler:
         General.DisplayMessage(True, Err.Description, , MessageBoxIcon.Exclamation)
+        Return ("$$$")
     End Function
     Public Function QueryBankAC() As String
 
