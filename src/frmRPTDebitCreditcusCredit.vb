@@ -103,6 +103,7 @@ Err:
         Exit Function
 Err:
         DisplayMessage(True, Err.Description, "", 48)
+        QueryaGENTtELfAX$ = "$" + "$" + "$"
     End Function
 
     Public Function QueryBankAC() As String
