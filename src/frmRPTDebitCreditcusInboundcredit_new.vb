@@ -103,6 +103,7 @@ ErrHandler:
         Return "$$$"
 ErrHandler:
         DisplayMessage(True, Err.Description, "", 48)
+        Return "$$$"
     End Function
     Public Function QueryBankAC() As String
     End Function
