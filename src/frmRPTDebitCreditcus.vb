@@ -121,7 +121,7 @@ ErrorHandler:
         Dim Result As String
         ' The LIKE with % on both sides matches any company whose name contains the customer text,
         ' and only the first matching row is used.
-        where = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like '%" & Replace(gCusIdInDebit, "'", "''") & "%'"
+        where = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like N'%" & Replace(gCusIdInDebit, "'", "''") & "%'"
         ds = ReadDataSet(where)
         If ds.Tables(0).Rows.Count > 0 Then
             Result = ds.Tables(0).Rows(0)("tel").ToString & "$" & ds.Tables(0).Rows(0)("fax").ToString & "$" & ds.Tables(0).Rows(0)("taxcode").ToString() & "$" & ds.Tables(0).Rows(0)("attn").ToString()
