@@ -135,7 +135,7 @@ ErrorHandler:
         Exit Function
 ErrorHandler:
         DisplayMessage(True, Err.Description, , vbExclamation)
-        Return Result
+        Return "$$$"
 
     End Function
     Public Function QueryBankAC() As String
