@@ -98,6 +98,7 @@ ErrorHandler:
         Return str1
 ErrorHandler:
         DisplayMessage(True, Err.Description, "", vbExclamation)
+        Return "$$$"
     End Function
 
     Public Sub QueryFreight()
