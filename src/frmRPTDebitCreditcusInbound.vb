@@ -66,6 +66,7 @@ Error_:
         Exit Sub
 Error_:
         If Not IsNothing(cnn) Then cnn.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", vbExclamation)
     End Sub
 
