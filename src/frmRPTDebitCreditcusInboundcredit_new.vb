@@ -87,6 +87,7 @@ ErrHandler:
         Exit Sub
 ErrHandler:
         If Not IsNothing(cnDG) Then cnDG.Close()
+        Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Public Function QueryaGENTtELfAX() As String
