@@ -120,6 +120,7 @@ Err_Renamed:
         End If
 Err_Renamed:
         DisplayMessage(True, Err.Description, , MsgBoxStyle.Exclamation)
+        Return "$$$"
     End Function
 
     Public Function QueryBankAC() As String
