@@ -102,7 +102,7 @@ ErrorHandler:
     Dim strSQL As String
     ' The company is matched by substring, so several customers can match. Only the first returned
     ' row is used.
-    strSQL = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like '%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%'"
+    strSQL = " select TEL,FAX,TAXCODE,ATTN FROM customer where company like N'%" & Replace(gCusIdInCantruTheoBill, "'", "''") & "%'"
     dsTelFax = ReadDataSet(strSQL)
     If dsTelFax.Tables(0).Rows.Count > 0 Then
       Return dsTelFax.Tables(0).Rows(0)("tel").ToString & "$" & _
