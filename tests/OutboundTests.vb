@@ -463,6 +463,27 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Cargo Manifest with the ALL attach list writes "Attach list" in the first container slot, not in the last one used.</summary>
+    <Fact>
+    Public Sub CargoManifestAttachListGoesInTheFirstContainerSlot()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, "Ship " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, @p1, 'CTNS', '100', 2, 1)", bill, 10 * n)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRptCargoManifest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptCargoManifest", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptCargoManifest)().Single()
+        f.chkPrintAttachList.Checked = True : f.cboAttach.Text = "ALL"
+        Answer(Sub() f.cmdrefresh.PerformClick())
+        Dim text = ViewerText(f)
+        Assert.Contains("ContainerNo1: Attach list", text)
+        Assert.DoesNotContain("ContainerNo2: Attach list", text)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub CargoManifestPrintsAHouseBillWithNoNumberOfOriginals()
         Dim u = Unique()
