@@ -458,7 +458,7 @@ ham_loi:
                     ' Without customer rows the payee name is left blank.
                     Dim cneeName As String = ""
                     If Not txtcnee Is Nothing Then cneeName = txtcnee.Text
-                    txtUSD.text = "Pay to " & cneeName & " :  USD " & FormatNumber(tongcong_can_tru.ToString.Replace("-", ""), 3)
+                    txtUSD.text = "Pay to " & cneeName & " :  " & oOutBoundFreight.Tables(0).Rows(0).Item("currency").ToString & " " & FormatNumber(tongcong_can_tru.ToString.Replace("-", ""), 3)
                 End If
             End If
 
