@@ -707,10 +707,8 @@ Err:
             Dim objtemp3 As Object = rptDoc.ReportDefinition.ReportObjects("txttotal")
             objtemp3.text = FormatNumber(tongcashvat + tonginvat + tongcashbank + tonginvnotvat + tongcashnotvat + tongcard, 0)
 
-            ' Removing "12:00:00 AM" strips the midnight time only where the current culture
-            ' formats it that way. Under other cultures the time text stays in ngay and in
-            ' txtngay.
-            ngay = CDate(uniqueidentifier.Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            ' ngay is saved to soa in the short date pattern, with no time text in any culture.
+            ngay = CDate(uniqueidentifier.Getdate()).Date.ToShortDateString
             Try
                 ' The statement number falls back to ref when NOcredit is empty. Together with
                 ' customerid it is the key Save to SOA looks up.
