@@ -199,6 +199,7 @@ err_Renamed:
         Exit Sub
 Err_Renamed:
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(recSuat)
     End Sub
 
 
