@@ -198,8 +198,8 @@ ErrorHandler:
         QueryCharge(, 1, 0)
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+        CloseRecordset(rsChargeList)
     End Sub
     Public Sub DeleteRow(ByVal index As Integer)
         On Error GoTo ErrorHandler
@@ -238,8 +238,8 @@ ErrorHandler:
         blnUpdated = True
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+        CloseRecordset(rsChargeList)
     End Sub
     Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
         Dim rowCount As Integer = dgdCharge.Rows.GetRowCount(DataGridViewElementStates.Selected)
@@ -590,8 +590,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsRS)
         MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+        CloseRecordset(rsRS)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -196,8 +196,8 @@ ErrorHandler:
         QueryTerminal(mFilter, 1, nRow)
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsTerminalList)
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsTerminalList)
     End Sub
 
     Public Sub DeleteRow(ByVal index As Integer)

@@ -144,8 +144,8 @@ ErrHandler:
         End If
         Exit Sub
 ErrHandler:
-        CloseRecordset(rstList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rstList)
 
     End Sub
 
@@ -352,8 +352,8 @@ ErrHandler:
         Exit Sub
 
 ErrHandler:
-        CloseRecordset(rsPortList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rsPortList)
     End Sub
 
 

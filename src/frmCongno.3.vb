@@ -160,8 +160,8 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rec)
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rec)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

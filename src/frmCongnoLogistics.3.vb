@@ -967,8 +967,8 @@ Partial Public Class frmCongnoLogistics
         Catch ex As Exception
             ' After an error, rows already inserted stay in dalnorel_tamcongno for this user until
             ' the delete at the start of the next run.
-            CloseRecordset(rsState)
             DisplayMessage(True, Err.Description, "", MessageBoxIcon.Exclamation)
+            CloseRecordset(rsState)
         End Try
     End Sub
 #End Region

@@ -78,9 +78,9 @@ Partial Public Class frmContainerOutBoundNotify
             End With
             Return True
         Catch ex As Exception
+            General.DisplayMessage(True, Err.Description, "", 48)
             CloseRecordset(RecordtSet)
             CloseRecordset(oldRecordtSet)
-            General.DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Function
 
@@ -180,8 +180,8 @@ Partial Public Class frmContainerOutBoundNotify
             ' The grid is re-queried on the new number so the restored row is shown.
             QueryContainerOutboundNotify(" and BookingNo='" & Replace(Me.txtBookingRestoreNewo.Text, "'", "''") & "'", 1, 0)
         Catch ex As Exception
-            CloseRecordset(rs)
             General.DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(rs)
         End Try
     End Sub
 

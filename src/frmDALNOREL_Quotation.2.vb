@@ -100,8 +100,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsLoc)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
+        CloseRecordset(rsLoc)
     End Sub
 
     Private Sub frmListOffice_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -220,8 +220,8 @@ ErrorHandler:
         QueryNhanvien("", 1, index)
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsOfficeList)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
+        CloseRecordset(rsOfficeList)
     End Sub
 	Public Sub DeleteRow(ByVal index As Integer)
         On Error GoTo ErrorHandler
@@ -276,8 +276,8 @@ ErrorHandler:
         blnUpdated = True
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsOfficeList)
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MessageBoxIcon.Exclamation)
+        CloseRecordset(rsOfficeList)
     End Sub
     Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
 

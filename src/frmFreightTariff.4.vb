@@ -192,8 +192,8 @@ Partial Public Class frmFreightTariff
         QueryData(TabControl1.SelectedTab.Text)
         Exit Sub
 EventError:
-        CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
     End Sub
 
     Public Sub VisibleFraUpdate(ByVal Value As Boolean)

@@ -215,8 +215,8 @@ L0:
         QueryCharge()
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsChargeList)
     End Sub
 
     Public Sub DeleteRow(ByVal index As Integer)
@@ -266,8 +266,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
-        CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rsChargeList)
         Exit Sub
     End Sub
 
@@ -591,8 +591,8 @@ ErrorHandler:
         End If
         Exit Sub
 L0:
-        CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description))
+        CloseRecordset(rs)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -293,8 +293,8 @@ Err_Renamed:
         rsNotifyList.Close()
         Exit Sub
 Err_Renamed:
-        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsNotifyList)
     End Sub
 #End Region
 #Region "    DeleteRow"
@@ -354,8 +354,8 @@ Err_Renamed:
         End If
         Exit Sub
 Err_Renamed:
-        CloseRecordset(rsNotifyList)
         DisplayMessage(True, Err.Description, "", 48)
+        CloseRecordset(rsNotifyList)
     End Sub
 #End Region
 

@@ -501,8 +501,8 @@ ErrorHandler:
         recTemp.Close()
         Exit Sub
 ErrorHandler:
-        CloseRecordset(recTemp)
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(recTemp)
     End Sub
 
     Private Sub dgdHBL_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgdHBL.CellContentClick

@@ -74,8 +74,8 @@ Partial Public Class frmLogistics
             QueryCredit(0)
             profit()
         Catch ex As Exception
-            CloseRecordset(rsData)
             MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+            CloseRecordset(rsData)
         End Try
     End Sub
 
@@ -361,8 +361,8 @@ Err_Renamed:
                 cmdcanceltheodoi_Click(sender, e)
                 Querytheodoi(0)
             Catch ex As Exception
-                CloseRecordset(rsData)
                 MsgBox(msgErr(Me, Err.Description, ""), MsgBoxStyle.OkOnly)
+                CloseRecordset(rsData)
             End Try
 
         Catch ex As Exception

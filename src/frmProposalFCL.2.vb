@@ -185,8 +185,8 @@ ErrHandler:
         QueryCharge("", 1, 0)
         Exit Sub
 ErrHandler:
-        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(rsChargeList)
     End Sub
 
     Sub DeleteRow(ByVal index As Integer)
@@ -226,8 +226,8 @@ ErrHandler:
         End If
         Exit Sub
 ErrHandler:
-        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(rsChargeList)
     End Sub
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
         Dim index As Integer, anotherCustomer As Integer

@@ -212,8 +212,8 @@ er_Renamed:
 
         Exit Sub
 er_Renamed:
-        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(rsChargeList)
 
     End Sub
 
@@ -265,8 +265,8 @@ er_Renamed:
         End If
         Exit Sub
 er_Renamed:
-        Module_CSCL.CloseRecordset(rsChargeList)
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(rsChargeList)
 
     End Sub
 

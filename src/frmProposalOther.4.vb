@@ -294,8 +294,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
-        Module_CSCL.CloseRecordset(rs)
         MsgBox(msgErr(Me, Err.Description, ""))
+        Module_CSCL.CloseRecordset(rs)
     End Sub
 
     ''' <summary>

@@ -422,8 +422,8 @@ ErrorHandler:
         End If
         Exit Sub
 ErrorHandler:
-        Module_CSCL.CloseRecordset(rsCurrency)
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        Module_CSCL.CloseRecordset(rsCurrency)
     End Sub
 
     Private Sub dgdPort_CellContentClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)

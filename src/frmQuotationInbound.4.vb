@@ -383,8 +383,8 @@ L0:
         Rs.Close()
         Exit Sub
 L0:
-        Module_CSCL.CloseRecordset(Rs)
         DisplayMessage(True, Err.Description, "", 48)
+        Module_CSCL.CloseRecordset(Rs)
     End Sub
     Private Sub dgdPort_CellContentClick_1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         On Error GoTo L0
