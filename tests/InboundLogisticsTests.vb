@@ -185,10 +185,20 @@ Public Class InboundLogisticsTests
         Assert.Contains("Consignee_1: Consignee " & u, text)
     End Sub
 
-    ''' <summary>Print > Cấn trừ De/Cre of bill f for the customer named company: the printed text of frmReportCanTruOut.</summary>
-    Private Shared Function PrintCanTruDeCre(f As frmInbound, company As String) As String
+    ''' <summary>Cấn trừ De/Cre totals every container of the bill, and pays a VND credit balance in VND.</summary>
+    <Fact>
+    Public Sub CanTruDeCreTotalsEveryContainerAndPaysAVndCreditBalanceInVnd()
+        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 100000, 'Debit')", id, cus, charge)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 250000, 'Credit')", id, cus, charge)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C1', 10, 1000, 5)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C2', 20, 500, 7)", id)
         Assert.Equal("", Click(f.CấnTrừDeCreToolStripMenuItem))
-        f.cboCantruDeCre.SelectedIndex = f.cboCantruDeCre.FindStringExact(company)
+        f.cboCantruDeCre.SelectedIndex = f.cboCantruDeCre.FindStringExact("Cus " & u)
         Dim text As String = Nothing
         Answer(Sub() f.Button16.PerformClick(), Function(w As Form)
                                                     If Not TypeOf w Is frmReportCanTruOut Then Return False
@@ -197,35 +207,9 @@ Public Class InboundLogisticsTests
                                                     Return True
                                                 End Function)
         Assert.Equal("", String.Join("|", Messages))
-        Return text
-    End Function
-
-    <Fact>
-    Public Sub CanTruDeCreTotalsEveryContainerOfTheBill()
-        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
-        Dim f = OpenInbound(u)
-        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
-        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
-        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'USD', 100, 'Debit')", id, cus, charge)
-        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C1', 10, 1000, 5)", id)
-        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C2', 20, 500, 7)", id)
-        Dim text = PrintCanTruDeCre(f, "Cus " & u)
         Assert.Contains("No. Of Pkgs : 30", text)
         Assert.Contains("Gross Weight : 1500", text)
         Assert.Contains("Meas : 12", text)
-    End Sub
-
-    <Fact>
-    Public Sub CanTruDeCreOfAVndCreditBalancePaysTheCustomerInVnd()
-        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
-        Dim f = OpenInbound(u)
-        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
-        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
-        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 100000, 'Debit')", id, cus, charge)
-        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 250000, 'Credit')", id, cus, charge)
-        Dim text = PrintCanTruDeCre(f, "Cus " & u)
         Assert.Contains("txtUSD: Pay to Cus " & u & " :  VND 150,000.000", text)
     End Sub
 

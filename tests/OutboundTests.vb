@@ -634,13 +634,15 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Report Cấn trừ totals every container of the shipment, and pays a VND credit balance in VND.</summary>
     <Fact>
-    Public Sub ShipmentReportTotalsEveryContainerOfTheShipment()
+    Public Sub ShipmentReportTotalsEveryContainerAndPaysAVndCreditBalanceInVnd()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, hblhawb, eta, continued) VALUES (@p0, @p1, '20-Dec-2026', 1)", ob, "HB" & u)
         Dim charge = Guid.NewGuid.ToString
         ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", charge, "F" & u)
-        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Debit', 'USD', 100, 100)", ob, charge, cus)
+        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Debit', 'VND', 100000, 100000)", ob, charge, cus)
+        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Credit', 'VND', 250000, 250000)", ob, charge, cus)
         ExecParams("INSERT INTO containertype (outboundid, sokien, sokg, sokhoi) VALUES (@p0, 10, 1000, '5')", ob)
         ExecParams("INSERT INTO containertype (outboundid, sokien, sokg, sokhoi) VALUES (@p0, 20, 500, '7')", ob)
         For Each old In Application.OpenForms.OfType(Of frmReportCanTru)().ToList()
@@ -654,24 +656,6 @@ Public Class OutboundTests
         Assert.Contains("No. Of Pkgs : 30", text)
         Assert.Contains("Gross Weight : 1500", text)
         Assert.Contains("Meas : 12", text)
-    End Sub
-
-    <Fact>
-    Public Sub ShipmentReportOfAVndCreditBalancePaysInVnd()
-        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
-        ExecParams("INSERT INTO outbound (blob_id, hblhawb, eta, continued) VALUES (@p0, @p1, '20-Dec-2026', 1)", ob, "HB" & u)
-        Dim charge = Guid.NewGuid.ToString
-        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", charge, "F" & u)
-        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Debit', 'VND', 100000, 100000)", ob, charge, cus)
-        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Credit', 'VND', 250000, 250000)", ob, charge, cus)
-        For Each old In Application.OpenForms.OfType(Of frmReportCanTru)().ToList()
-            old.Close()
-        Next
-        Ask("frmReportCanTru", "HB" & u, "C" & u)
-        Assert.Empty(Messages)
-        Dim print = Application.OpenForms.OfType(Of frmReportCanTru)().Single(Function(p) Not p.IsDisposed)
-        Dim text = ViewerText(print)
-        print.Close()
         Assert.Contains(" :  VND 150,000.000", text)
     End Sub
 
