@@ -533,22 +533,18 @@ ErrorHandler:
                 For j As Integer = 0 To oTableCargoInfo.Rows.Count - 1
                     Try
                         ' The String value is converted to Double on +=. A blank or null value
-                        ' does not convert, and the Catch then sets the running total back to 0,
-                        ' so the sum restarts from the next row. The same applies to kg and khoi
-                        ' below.
+                        ' does not convert, and the Catch then skips the row and keeps the running
+                        ' total. The same applies to kg and khoi below.
                         kien += oTableCargoInfo.Rows(j).Item("sokien").ToString()
                     Catch
-                        kien = 0
                     End Try
                     Try
                         kg += oTableCargoInfo.Rows(j).Item("sokg").ToString()
                     Catch
-                        kg = 0
                     End Try
                     Try
                         khoi += oTableCargoInfo.Rows(j).Item("sokhoi").ToString()
                     Catch
-                        khoi = 0
                     End Try
 
                     Try
@@ -845,9 +841,9 @@ ErrorHandler:
             Next
             stxtphi.Text = diachi1
 
-            ' ngay is today's date as text, stripped the same way as the printed date. It is not
+            ' ngay is today's date as text, in the short date pattern (no time part). It is not
             ' the print date picked on frmInBoundRemarks.
-            Me.ngay = CDate(Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            Me.ngay = CDate(Getdate()).Date.ToShortDateString
             Try
 
                 Dim duedate As Object = oReport.ReportDefinition.ReportObjects("txtduedate")
@@ -1711,11 +1707,9 @@ ErrorHandler:
         totalUSDVND.Text = "Total Amount:   VND " & FormatNumber(sTongVND, 2) & "  USD " & FormatNumber(sTongUSD, 2) & "  " & Curother & " " & FormatNumber(sTongOther, 2)
 
         totalUSDVND1.Text = "Sub Total:   VND " & FormatNumber(sTongVND, 2) & "  VND " & FormatNumber(sTongUSD * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString), 2) & "  VND " & FormatNumber(sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString), 2)
-        ' The USD part is converted here at the rate for eta, while the Sub Total line above
-        ' converts it at the sailingdate rate. When the two rates differ, tongcong is not the sum
-        ' of the three Sub Total amounts. For example, 100 USD at 25,000 on sailingdate and 25,100
-        ' on eta shows 2,500,000 in Sub Total but adds 2,510,000 here.
-        Dim tong As Double = (sTongVND) + (sTongUSD) * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("eta").ToString) + sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString)
+        ' The USD part is converted at the sailingdate rate, as in the Sub Total line above, so
+        ' tongcong is the sum of the three Sub Total amounts.
+        Dim tong As Double = (sTongVND) + (sTongUSD) * tigia("USD", dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString) + sTongOther * tigia(Curother, dschargeinfo.Tables(0).Rows(0).Item("sailingdate").ToString)
         tongcong.Text = FormatNumber(tong, 0).ToString
         ' The VND total in words goes into the txtsayusd object, and txtsayVND is left as in the
         ' template.
@@ -1826,13 +1820,13 @@ ErrorHandler:
 
     ''' <summary>
     ''' Writes the values that the last PrintRpt run left in the SOA fields. Data that changed after
-    ''' that run reaches the SOA only after Refresh. Any error is swallowed without a message, so
-    ''' the "Complete" message is the only sign the row was written.
+    ''' that run reaches the SOA only after Refresh. An error is shown in a message, and the
+    ''' "Complete" message appears only when the row was written.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim ADO As New ADODB.Recordset
         Try
 
-            Dim ADO As New ADODB.Recordset
             Dim sql As String
 
             sql = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
@@ -1881,7 +1875,8 @@ ErrorHandler:
 
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, ex.Message, ""))
+            CloseRecordset(ADO)
         End Try
 
 

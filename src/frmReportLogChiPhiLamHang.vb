@@ -75,10 +75,12 @@ Err:
         ' Otherwise each Refresh would add the same rows again.
         If Not IsNothing(oTableCustomerInfo) Then oTableCustomerInfo.Clear()
         daConsignee.Fill(dsCustomerInfo, "BillOfLadingList")
+        cnnDB.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Function MakeQueryBillOfLading(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -121,10 +123,12 @@ Err:
         ' Cleared before Fill for the same reason: dsBillOfLading lives across runs.
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
         daConsignee.Fill(dsBillOfLading, "BillOfLadingList")
+        cnnDB.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Function MakeQueryCargo(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1) As String
@@ -164,10 +168,12 @@ Err:
         ' Cleared before Fill for the same reason: dsCargoInfo lives across runs.
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
         daConsignee.Fill(dsCargoInfo, "BillOfLadingList")
+        cnnDB.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Private Sub QueryRemark(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -188,10 +194,12 @@ Err:
         cnnDB.Open()
         If Not IsNothing(oTableremarks) Then oTableremarks.Clear()
         da.Fill(odsConsignee, "remarks")
+        cnnDB.Close()
         oTableremarks = odsConsignee.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err:
+        If Not IsNothing(cnnDB) Then cnnDB.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Sub QueryCountContainer()
@@ -699,10 +707,8 @@ Err:
             Dim objtemp3 As Object = rptDoc.ReportDefinition.ReportObjects("txttotal")
             objtemp3.text = FormatNumber(tongcashvat + tonginvat + tongcashbank + tonginvnotvat + tongcashnotvat + tongcard, 0)
 
-            ' Removing "12:00:00 AM" strips the midnight time only where the current culture
-            ' formats it that way. Under other cultures the time text stays in ngay and in
-            ' txtngay.
-            ngay = CDate(uniqueidentifier.Getdate()).Date.ToString.Replace("12:00:00 AM", "")
+            ' ngay is saved to soa in the short date pattern, with no time text in any culture.
+            ngay = CDate(uniqueidentifier.Getdate()).Date.ToShortDateString
             Try
                 ' The statement number falls back to ref when NOcredit is empty. Together with
                 ' customerid it is the key Save to SOA looks up.
@@ -747,7 +753,7 @@ Err:
                 Next
             Next
             objfreight.Text = strArrival
-            CrystalReportViewer1.ReportSource = rptDoc
+            ShowReport(CrystalReportViewer1, rptDoc)
 
             ' When flag is 1 the global margins are applied; otherwise the template's own margins
             ' stay.
@@ -813,16 +819,20 @@ Err:
         PrintRpt()
     End Sub
 
+    Private Sub frmReportLogChiPhiLamHang_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ShowReport(CrystalReportViewer1, Nothing)
+    End Sub
+
     ''' <summary>
     ''' This saves the figures left by the last PrintRpt run. An existing soa row with the same
     ''' sochungtu and customerid is overwritten; otherwise a new row is added with a fresh soaid.
-    ''' Saving twice therefore does not add a second row. Errors are swallowed, so the completion
-    ''' message is the only sign that Update went through.
+    ''' Saving twice therefore does not add a second row. An error is shown in a message, and the
+    ''' completion message appears only when Update went through.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
+            Dim rs As ADODB.Recordset
             Try
-                Dim rs As ADODB.Recordset
                 rs = New ADODB.Recordset
 
                 Dim sentence As String = " select * from soa WHERE sochungtu='" & Replace(sochungtu, "'", "''") & "' and customerid='" & Replace(customerid, "'", "''") & "'"
@@ -850,7 +860,8 @@ Err:
                 rs.Close()
                 DisplayMessage(True, "Complete.!(SOA)")
             Catch ex As Exception
-
+                MsgBox(msgErr(Me, ex.Message))
+                CloseRecordset(rs)
             End Try
         Catch ex As Exception
 

@@ -151,6 +151,15 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CoverSheetTotalsALowerCaseUsdCreditAsUsd()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        ExecParams("UPDATE logistics SET quantityCredit1 = 1, currencyCredit1 = 'usd', pricetruocthueCredit1 = 150, Unitpricecredit1 = 150 WHERE hblhawb = @p0", "H" & u)
+        Dim text = PrintModal(Of frmReportBaocaoChiPhiLamHang)(f.CoverSheetToolStripMenuItem, "ReportChiPhiLamHang")
+        Assert.Contains("totalUSDVND: Total   VND 0.00  USD 150.00", text)
+    End Sub
+
+    <Fact>
     Public Sub BillAirOriginalPrintsTheChosenLogisticsShipment()
         Dim u = Unique()
         Dim text = PrintModal(Of frmPrintBillAIROriginal)(OpenLogistics(u).DOToolStripMenuItem, "rptAirOriginal")
@@ -176,6 +185,60 @@ Public Class InboundLogisticsTests
         Assert.Contains("Consignee_1: Consignee " & u, text)
     End Sub
 
+    ''' <summary>Cấn trừ De/Cre totals every container of the bill, and pays a VND credit balance in VND.</summary>
+    <Fact>
+    Public Sub CanTruDeCreTotalsEveryContainerAndPaysAVndCreditBalanceInVnd()
+        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 100000, 'Debit')", id, cus, charge)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 250000, 'Credit')", id, cus, charge)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C1', 10, 1000, 5)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C2', 20, 500, 7)", id)
+        Assert.Equal("", Click(f.CấnTrừDeCreToolStripMenuItem))
+        f.cboCantruDeCre.SelectedIndex = f.cboCantruDeCre.FindStringExact("Cus " & u)
+        Dim text As String = Nothing
+        Answer(Sub() f.Button16.PerformClick(), Function(w As Form)
+                                                    If Not TypeOf w Is frmReportCanTruOut Then Return False
+                                                    text = PrintToFile(w.Controls.Find("CrystalReportViewer1", True).Single(), "ReportCantru")
+                                                    w.Close()
+                                                    Return True
+                                                End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Contains("No. Of Pkgs : 30", text)
+        Assert.Contains("Gross Weight : 1500", text)
+        Assert.Contains("Meas : 12", text)
+        Assert.Contains("txtUSD: Pay to Cus " & u & " :  VND 150,000.000", text)
+    End Sub
+
+    <Fact>
+    Public Sub CreditNoteCountsThePackagesOfEveryContainerWhenOneHasNone()
+        Dim u = Unique(), cus = Guid.NewGuid, charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "F" & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, customerid, itemid, currency, quantity, unitprice, pricetruocthue, tigia, price, debitcredit) VALUES (@p0, @p1, @p2, 'VND', 1, 100000, 100000, 1, 100000, 'Credit')", id, cus, charge)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
+        Assert.Equal("", Click(f.CreditToolStripMenuItem))
+        f.cboCusCreditIn.SelectedIndex = f.cboCusCreditIn.FindStringExact("Cus " & u)
+        Dim text As String = Nothing
+        Answer(Sub() f.Button12.PerformClick(), Function(w As Form)
+                                                    If Not TypeOf w Is frmReportCredit Then Return False
+                                                    If text IsNot Nothing Then Return True
+                                                    text = PrintToFile(w.Controls.Find("CrystalReportViewer1", True).Single(), "ReportCredit")
+                                                    ' Its close saves the SOA row and shows a message: closed outside this tick, so the next tick answers it.
+                                                    w.BeginInvoke(New MethodInvoker(AddressOf w.Close))
+                                                    Return True
+                                                End Function)
+        Assert.Matches("(?m)^txtamount: No. Of Pkgs : 10\r?$", text)
+        Assert.Contains("Gross Weight : 1,200.000", text)
+    End Sub
+
     <Fact>
     Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
         Dim u = Unique()
@@ -199,6 +262,56 @@ Public Class InboundLogisticsTests
         Assert.Contains("txthbl: H" & u, text)
         Assert.Matches("(?m)^POL: .*- ETD", text)
         Assert.Matches("(?m)^txtamount: 20\r?$", text)
+    End Sub
+
+    <Fact>
+    Public Sub LogisticsDebitNoteTaxesEachLineAtItsOwnRate()
+        Dim u = Unique()
+        Dim f = OpenLogistics(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLOB_ID").Value.ToString
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO logisticsfreight (logisticsfreightid, logisticsid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '100', '100', '25000', '10', 2750000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        ExecParams("INSERT INTO logisticsfreight (logisticsfreightid, logisticsid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        Click(f.CreditToolStripMenuItem)
+        f.cboCusDebitIn.SelectedIndex = 0
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.Button10.PerformClick(), Function(r As Form)
+                                                     If Not TypeOf r Is frmReportDebitLogNguyenTe Then Return False
+                                                     text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDebit_logNguyente")
+                                                     r.Close()
+                                                     Return True
+                                                 End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Matches("(?m)^txttienthue[12]: 10\r?$", text)
+        Assert.Matches("(?m)^txttienthue[12]: 0\r?$", text)
+    End Sub
+
+    <Fact>
+    Public Sub InboundDebitNoteInOriginalCurrencyCountsThePackagesOfEveryContainer()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'VND', '1', '500000', '500000', '1', '0', 500000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
+        ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
+        Click(f.DebitToolStripMenuItem)
+        f.cboCusDebitIn.SelectedIndex = 0
+        f.CHKUSd.Checked = True
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.Button10.PerformClick(), Function(r As Form)
+                                                     If Not TypeOf r Is frmReportDebitNguyente Then Return False
+                                                     text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDebitnguyente")
+                                                     r.Close()
+                                                     Return True
+                                                 End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
     End Sub
 
     <Fact>
@@ -236,6 +349,35 @@ Public Class InboundLogisticsTests
         Assert.Contains("BL_NO: H" & u, text)
         Assert.Contains("txtamount1: 250", text)
         Assert.Contains("txtqtt1: 2", text)
+    End Sub
+
+    <Fact>
+    Public Sub DemDetCountsEveryContainerOfLinesOfOneGroup()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.ReportDEMDETToolStripMenuItem.PerformClick(),
+               Function(w As Form)
+                   Dim d = TryCast(w, frmDEMInBound)
+                   If d Is Nothing Then Return False
+                   d.dgdDet.Rows.Add("01/04/2026", "05/04/2026", "40HC", 2, 5, 250, "DEM", "")
+                   d.dgdDet.Rows.Add("01/04/2026", "05/04/2026", "40HC", 3, 5, 300, "DEM", "")
+                   d.dgdDet.ClearSelection()
+                   d.dgdDet.Rows(0).Selected = True
+                   d.dgdDet.Rows(1).Selected = True
+                   Answer(Sub() d.cmdPrint.PerformClick(), Function(r As Form)
+                                                               If r Is d Then Return True
+                                                               If Not TypeOf r Is frmReportDEMDET Then Return False
+                                                               text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDEMDET_new")
+                                                               r.Close()
+                                                               Return True
+                                                           End Function)
+                   d.Close()
+                   Return True
+               End Function)
+        Assert.Matches("(?m)^txtqtt1: 5\r?$", text)
+        Assert.Matches("(?m)^txtamount1: 550\r?$", text)
     End Sub
 
     <Fact>

@@ -93,6 +93,83 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Cấn trừ theo Bill prints a charge line that has no remarks with its charge code.</summary>
+    <Fact>
+    Public Sub OffsetByBillShowsTheChargeCodeOfALineWithNoRemarks()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CấnTrừDebitCreditTheoBillToolStripMenuItem.PerformClick())
+        Messages.Clear()
+        Dim text As String = "", code As String = ""
+        Answer(Sub() f.Button2.PerformClick(), Function(d)
+                                                   If TypeOf d Is frmRPTCanTruTheoBill Then
+                                                       text = ViewerText(d)
+                                                       Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+                                                       code = all(d).OfType(Of DataGridView)().First().Rows(0).Cells("charge_code").Value.ToString
+                                                       d.Close()
+                                                   End If
+                                                   Return text <> ""
+                                               End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("Due to Company name : 300.00 USD", text)
+        Assert.Equal("OF()", code)
+        f.Close()
+    End Sub
+
+    ''' <summary>The debit note of a house bill that is on no booking (so no voyage or destination) is shown, not stopped by the empty destination.</summary>
+    <Fact>
+    Public Sub DebitNotePrintsForABillOnNoBooking()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", Guid.NewGuid.ToString, "F" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
+        f.txtPriceDebitTruocthue.Text = "120" : f.txtPrice.Text = "120" : f.txtpricecredit.Text = "0" : f.chkprint.Checked = True
+        Answer(Sub() f.cmdOK.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.DebitToolStripMenuItem.PerformClick())
+        Dim text As String = ""
+        Answer(Sub() f.cmdInDebit.PerformClick(), Function(d)
+                                                      If TypeOf d Is frmRPTDebitCreditcus Then text = ViewerText(d) : d.Close()
+                                                      Return text <> ""
+                                                  End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("MESSRS: Cus " & u, text)
+        f.Close()
+    End Sub
+
+    ''' <summary>The credit note of a house bill that is on no booking (so no voyage or destination) is shown, not stopped by the empty destination.</summary>
+    <Fact>
+    Public Sub CreditNotePrintsForABillOnNoBooking()
+        Dim u = Unique()
+        Customer(u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", Guid.NewGuid.ToString, "F" & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid.ToString, "HB" & u)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
+        f.txtPriceDebitTruocthue.Text = "0" : f.txtPrice.Text = "0" : f.txtpricecredit.Text = "80" : f.chkprint.Checked = True
+        Answer(Sub() f.cmdOK.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Answer(Sub() f.CreditToolStripMenuItem.PerformClick())
+        Dim text As String = ""
+        Answer(Sub() f.cmdInCredit.PerformClick(), Function(d)
+                                                       If TypeOf d Is frmRPTDebitCreditcusCredit Then text = ViewerText(d) : d.Close()
+                                                       Return text <> ""
+                                                   End Function)
+        Assert.Empty(Messages)
+        Assert.Contains("MESSRS: Cus " & u, text)
+        f.Close()
+    End Sub
+
     ''' <summary>Auto writes a credit and a debit line per sale price of the bill's booking, the first time and again when confirmed; every line takes the price's tax and the bill's filing type.</summary>
     <Fact>
     Public Sub AutoDebitCreditLinesTakeTheTaxAndTheFilingType()
@@ -331,6 +408,146 @@ Public Class OutboundTests
         Assert.Empty(Application.OpenForms.OfType(Of frmRPTAir)())
     End Sub
 
+    ''' <summary>Bill Air prints a bill whose cargo lines leave Gross blank on one row: no error, and the fields after the totals are filled.</summary>
+    <Fact>
+    Public Sub BillAirPrintsACargoRowWithNoGross()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, NVOCC_MASTER_BL_NO, shipper, continued) VALUES (@p0, @p1, @p2, @p3, 1)", bill, "HB" & u, "MB" & u, "Ship " & u)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '120.5', 2, 1)", bill)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 5, 'CTNS', 1, 1)", bill)
+        For Each old In Application.OpenForms.OfType(Of frmRPTAir)().ToList()
+            old.Close()
+        Next
+        Messages.Clear()
+        Ask("frmRPTAir", "HB" & u)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmRPTAir)().Single())
+        Assert.Empty(Messages)
+        Assert.Contains("TXTNVOCC: MB" & u, text)
+        Application.OpenForms.OfType(Of frmRPTAir)().Single().Close()
+    End Sub
+
+    ''' <summary>Bill Air with the ALL attach list writes "Attach list" in the first container slot, not in the last one used.</summary>
+    <Fact>
+    Public Sub BillAirAttachListGoesInTheFirstContainerSlot()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, "Ship " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, @p1, 'CTNS', '100', 2, 1)", bill, 10 * n)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRPTAir)().ToList()
+            old.Close()
+        Next
+        Ask("frmRPTAir", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRPTAir)().Single()
+        f.chkPrintAttachList.Checked = True : f.cboAttach.Text = "ALL"
+        Answer(Sub() f.cmdrefresh.PerformClick())
+        Dim text = ViewerText(f)
+        Assert.Contains("ContainerNo1: Attach list", text)
+        Assert.DoesNotContain("ContainerNo2: Attach list", text)
+        f.Close()
+    End Sub
+
+    ''' <summary>Debit/Credit Agent opens on a master bill before any agent is chosen without an error message.</summary>
+    <Fact>
+    Public Sub DebitCreditAgentOpensWithNoAgentChosen()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "MB" & u, bk)
+        For Each old In Application.OpenForms.OfType(Of frmRPTDebitCreditAgentFromBill)().ToList()
+            old.Close()
+        Next
+        Messages.Clear()
+        Ask("frmRPTDebitCreditAgentFromBill", "MB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRPTDebitCreditAgentFromBill)().Single()
+        Assert.Empty(Messages)
+        Assert.Contains("BL_NO: MB" & u, ViewerText(f))
+        f.Close()
+    End Sub
+
+    ''' <summary>Cargo Manifest with the ALL attach list writes "Attach list" in the first container slot, not in the last one used.</summary>
+    <Fact>
+    Public Sub CargoManifestAttachListGoesInTheFirstContainerSlot()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, "Ship " & u)
+        For Each n In {1, 2}
+            ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, @p1, 'CTNS', '100', 2, 1)", bill, 10 * n)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRptCargoManifest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptCargoManifest", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptCargoManifest)().Single()
+        f.chkPrintAttachList.Checked = True : f.cboAttach.Text = "ALL"
+        Answer(Sub() f.cmdrefresh.PerformClick())
+        Dim text = ViewerText(f)
+        Assert.Contains("ContainerNo1: Attach list", text)
+        Assert.DoesNotContain("ContainerNo2: Attach list", text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CargoManifestPrintsAHouseBillWithNoNumberOfOriginals()
+        Dim u = Unique()
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptCargoManifest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptCargoManifest", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptCargoManifest)().Single()
+        Assert.Equal(CrystalDecisions.Shared.PaperOrientation.Landscape, CType(f.ReportViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).PrintOptions.PaperOrientation)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FreightNotePrintsAHouseBillWithNoBooking()
+        Dim u = Unique()
+        ' No booking: no sailing date and no place of destination reach the print.
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptFreightNoteOutbound_House", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().Single()
+        Dim text = ViewerText(f)
+        Assert.Contains("BL_NO: HB" & u, text)
+        Assert.Matches("vessel: +/ +/ *(\r?\n|$)", text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FreightNoteListsTheBillsOceanFreight()
+        Dim u = Unique()
+        Dim blh = Guid.NewGuid.ToString, charge = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, continued) VALUES (@p0, @p1, @p2, 1)", blh, "HB" & u, "Ship " & u)
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, 'OCB', 'Ocean freight', 1)", charge)
+        ExecParams("INSERT INTO Freight_Charge_Master (blh_id, charge_id, Container_type, currency, PrePaid_Collect, quantity, unitpricesale, continued) VALUES (@p0, @p1, @p2, 'VND', 'COLLECT', 2, 1000000, 1)", blh, charge, "T" & u)
+        For Each old In Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptFreightNoteOutbound_House", "HB" & u)
+        Assert.Empty(Messages)
+        Dim f = Application.OpenForms.OfType(Of frmRptFreightNoteOutbound_House)().Single()
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+        Dim row = all(f).OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow).Single()
+        Assert.Equal("T" & u, row.Cells("Container_Type").Value)
+        Assert.Equal(2000000.0, CDbl(row.Cells("Total").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InstructionPrintsTakeAContainerWhoseGrossIsNotYetEntered()
+        Dim u = Unique(), id = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Consignee, continued) VALUES (@p0, @p1, @p2, 'EURO IMPORTS', 1)", id, "HB" & u, "Ship " & u)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CARTONS', 5, 1)", id)
+        For Each name In {"frmRptInstructionDetails", "frmRptLORLALIX"}
+            Messages.Clear()
+            Ask(name, "HB" & u)
+            Assert.Equal(name & ": ", name & ": " & String.Join("|", Messages))
+            Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType.Name = name).Close()
+        Next
+    End Sub
+
     <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
@@ -371,6 +588,26 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub ReportDebitOutAddsThePackagesWeightAndVolumeOfEveryContainer()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, POL, POD, sailingdate, eta, continued) VALUES (@p0, @p1, @p2, 'HOCHIMINH', 'ROTTERDAM', '12/20/2026', '01/10/2027', 1)", ob, "R" & u, "HB" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, customerid, debitcredit, currency, price, pricetruocthue, pricenotaxvnd, taxprice, pricethue) VALUES (@p0, @p1, 'Debit', 'USD', 2500000, 100, '2500000', '0', '0')", ob, cus)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C1', 10, 1000, 5)", ob)
+        ExecParams("INSERT INTO containertype (outboundid, containerno, sokien, sokg, sokhoi) VALUES (@p0, 'C2', 20, 500, 3)", ob)
+        For Each old In Application.OpenForms.OfType(Of frmReportDebitOut)().ToList()
+            old.Close()
+        Next
+        Ask("frmReportDebitOut", "HB" & u, "C" & u)
+        Assert.Empty(Messages)
+        Dim print = Application.OpenForms.OfType(Of frmReportDebitOut)().Single()
+        Dim text = ViewerText(print)
+        Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 30\r?$", text)
+        Assert.Matches("(?m)^Gross: Gross Weight : 1500\r?$", text)
+        Assert.Matches("(?m)^CBM: Meas : 8\r?$", text)
+        print.Close()
+    End Sub
+
+    <Fact>
     Public Sub GraphOutboundSumsACustomerWithDebitsOnly()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u), day = New Date(2100 + New Random().Next(5000), 8, 17)
         ExecParams("INSERT INTO outbound (blob_id, ref, sailingdate, continued) VALUES (@p0, @p1, @p2, 1)", ob, "R" & u, day.ToString("MM/dd/yyyy"))
@@ -395,6 +632,31 @@ Public Class OutboundTests
         Confirm(f.smnudelete)
         Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BL" & u & "'")))
         f.Close()
+    End Sub
+
+    ''' <summary>Report Cấn trừ totals every container of the shipment, and pays a VND credit balance in VND.</summary>
+    <Fact>
+    Public Sub ShipmentReportTotalsEveryContainerAndPaysAVndCreditBalanceInVnd()
+        Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, eta, continued) VALUES (@p0, @p1, '20-Dec-2026', 1)", ob, "HB" & u)
+        Dim charge = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO charge (charge_id, charge_code, charge, continued) VALUES (@p0, @p1, 'Freight', 1)", charge, "F" & u)
+        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Debit', 'VND', 100000, 100000)", ob, charge, cus)
+        ExecParams("INSERT INTO outboundfreight (outboundid, itemid, customerid, debitcredit, currency, price, pricetruocthue) VALUES (@p0, @p1, @p2, 'Credit', 'VND', 250000, 250000)", ob, charge, cus)
+        ExecParams("INSERT INTO containertype (outboundid, sokien, sokg, sokhoi) VALUES (@p0, 10, 1000, '5')", ob)
+        ExecParams("INSERT INTO containertype (outboundid, sokien, sokg, sokhoi) VALUES (@p0, 20, 500, '7')", ob)
+        For Each old In Application.OpenForms.OfType(Of frmReportCanTru)().ToList()
+            old.Close()
+        Next
+        Ask("frmReportCanTru", "HB" & u, "C" & u)
+        Assert.Empty(Messages)
+        Dim print = Application.OpenForms.OfType(Of frmReportCanTru)().Single(Function(p) Not p.IsDisposed)
+        Dim text = ViewerText(print)
+        print.Close()
+        Assert.Contains("No. Of Pkgs : 30", text)
+        Assert.Contains("Gross Weight : 1500", text)
+        Assert.Contains("Meas : 12", text)
+        Assert.Contains(" :  VND 150,000.000", text)
     End Sub
 
     <Fact>

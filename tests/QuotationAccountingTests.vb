@@ -114,6 +114,25 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Quotation Logistics: a Debit line that can't be saved (no unit price, so no amount) tells the user so.</summary>
+    <Fact>
+    Public Sub QuotationLogisticsDebitLineThatFailsToSaveShowsTheError()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotationLogistics)("LogisticsToolStripMenuItem4")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.AddToolStripMenuItem)
+        f.cbocusdebit.Text = "CUS " & U
+        f.cboitemdebit.Text = "C" & U
+        f.txtcurrdebit.Text = "USD"
+        f.txtquantitydebit.Text = "2"
+        Assert.NotEqual("", Click(f.cmdok_debit))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM logisticsfreight WHERE quotationid = '" & q & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
     ''' <summary>Edit of a Debit line with no Os / paycheck flag still fills the invoice boxes after them.</summary>
     <Fact>
     Public Sub QuotationDebitLineWithoutFlagsFillsItsInvoiceBoxes()
@@ -126,6 +145,41 @@ Public Class QuotationAccountingTests
         SelectRow(f.dgddebitGrid, "item_debit", "C" & U)
         Assert.Equal("", Click(f.EditToolStripMenuItem))
         Assert.Equal({"05/01/2027", "INV" & U}, {f.txtinvoicedebit.Text, f.txtinvoicenodebit.Text})
+        Answer(Sub() f.Close())
+    End Sub
+
+    ''' <summary>Quotation Inbound: choosing a Debit customer warns of its overdue unpaid shipments, also when the
+    ''' customer has an unpaid quotation line (no shipment, so no ETA).</summary>
+    <Fact>
+    Public Sub QuotationInboundDebitCustomerWarnsOfOverdueShipments()
+        Dim ib = Guid.NewGuid.ToString
+        ExecParams("UPDATE customer SET hancongno = '30' WHERE customer_id = @p0", Cus)
+        ExecParams("INSERT INTO inbound (blib_id, ref, eta, continued) VALUES (@p0, @p1, '01/05/2020', 1)", ib, "R" & U)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, quotationid, customerid, debitcredit, paycheck, price) VALUES (@p0, '{00000000-0000-0000-0000-000000000000}', @p1, @p2, 'Debit', 0, 100)", Guid.NewGuid.ToString, Guid.NewGuid.ToString, Cus)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, debitcredit, paycheck, price) VALUES (@p0, @p1, @p2, 'Debit', 0, 200)", Guid.NewGuid.ToString, ib, Cus)
+        Dim f = OpenByMenu(Of frmQuotationInbound)("InboundToolStripMenuItem2")
+        Messages.Clear()
+        Answer(Sub() f.cbocusdebit.Text = "CUS " & U)
+        Assert.Contains(Messages, Function(m) m.Contains("R" & U & ";"))
+        f.Close()
+    End Sub
+
+    ''' <summary>Quotation Inbound: a Debit line that cannot be saved (no customer chosen) says so, and nothing is stored.</summary>
+    <Fact>
+    Public Sub QuotationInboundDebitLineThatCannotBeSavedSaysSo()
+        Dim q = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO quotation (quotationid, quotationno, customer_id, continued, Editable, Approve) VALUES (@p0, @p1, @p2, 1, 1, 0)", q, "QI" & U, Cus)
+        Dim f = OpenByMenu(Of frmQuotationInbound)("InboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.AddToolStripMenuItem)
+        f.txtcurrdebit.Text = "USD"
+        f.txtquantitydebit.Text = "2"
+        f.txtunitpricedebit.Text = "150"
+        Assert.NotEqual("", Click(f.cmdok_debit))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM inboundfreight WHERE quotationid = '" & q & "'")))
         Answer(Sub() f.Close())
     End Sub
 
@@ -224,6 +278,24 @@ Public Class QuotationAccountingTests
         f.txt20gp.Text = "1250"
         Assert.Equal("", Click(f.Button2))
         Assert.Equal("first " & U, Scalar("SELECT remarks FROM ratedetail WHERE serviceid = '" & s & "' AND [20gp] = '1250'"))
+        f.Close()
+    End Sub
+
+    ''' <summary>Rate Details: after a withdrawal that fails (its rate was removed meanwhile), the next withdrawal still works.</summary>
+    <Fact>
+    Public Sub RateIsWithdrawnAfterAFailedWithdrawal()
+        Dim s = Service(0), gone = Guid.NewGuid.ToString, kept = Guid.NewGuid.ToString
+        For Each r In {gone, kept}
+            ExecParams("INSERT INTO ratedetail (ratedetailid, serviceid, indate, outdate, currency, [20gp], continued, Editable, approve) VALUES (@p0, @p1, '05/01/2031', '05/02/2031', 'USD', '1000', 1, 1, 0)", r, s)
+        Next
+        Dim f = OpenByMenu(Of frmRateDetail)("RateDetailsToolStripMenuItem")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "RateDetailId", gone)
+        ExecParams("DELETE FROM ratedetail WHERE ratedetailid = @p0", gone)
+        Confirm(f.smnuDelete)
+        SelectRow(f.dgdPort, "RateDetailId", kept)
+        Confirm(f.smnuDelete)
+        Assert.Equal(False, Scalar("SELECT continued FROM ratedetail WHERE ratedetailid = '" & kept & "'"))
         f.Close()
     End Sub
 
