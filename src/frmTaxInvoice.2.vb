@@ -97,6 +97,7 @@ LoiTimKiem:
         Try
             rsTaxInvoice = New ADODB.Recordset
             Dim mIndex As Integer = 0
+            Dim bEdit As Boolean = (mStatus = "Edit")
             ' End dimension variables
             ' Begin checking data
             If txtVAT.Text = "" Then
@@ -206,6 +207,8 @@ LoiTimKiem:
                 Else
                     QueryShipper("", 1, 0)
                 End If
+            ElseIf mStatus = "Add" Or mStatus = "Edit" Then
+                Exit Sub
             End If
 
 
@@ -274,13 +277,14 @@ LoiTimKiem:
             End If
             ' The list is queried again here so the details and rowno columns reflect any lines
             ' just added.
-            If mStatus = "Edit" Then
+            If bEdit Then
                 QueryShipper(" and SerialNo='" & Replace(txtSerialNO.Text.Trim, "'", "''") & "' ", 1, mIndex)
             Else
                 QueryShipper("", 1, 0)
             End If
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(rsTaxInvoice)
         End Try
 
     End Sub
