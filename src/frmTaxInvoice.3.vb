@@ -139,8 +139,11 @@ PROC_ERR:
             Dim checkphieu As String
             checkphieu = " select * from phieuthu where customer_id='" + Replace(cusId, "'", "''") + "' and billno='" + Replace(billnumber, "'", "''") + "' and continued=1 "
             ds_phieuthu = ReadDataSet(checkphieu)
-            If ds_phieuthu.Tables(0).Rows.Count > 0 Then
-            End If
+            ' Only a receipt of this very invoice stops a new one: another invoice of the same
+            ' customer and bill gets its own receipt.
+            For Each r As DataRow In ds_phieuthu.Tables(0).Rows
+                If String.Compare(r("taxinvoiceid").ToString.Trim("{"c, "}"c), Me.dgdTaxInvoice("taxinvoiceid", index).Value.ToString.Trim("{"c, "}"c), True) = 0 Then Exit Sub
+            Next
             'Insert vao phieu thu
             strSql = "SELECT top 1 * "
             strSql = strSql & "FROM phieuthu "
@@ -268,6 +271,7 @@ PROC_ERR:
                 End If
 
             End If
+            rs_detail.Close()
             If company <> "" Then
                 strsql_tax = "select * from handlingOutbound where continued=1 and bl_id='" + Replace(billId, "'", "''") + "'  and pricedebit <>0 and agencyname='" + Replace(company, "'", "''") + "' "
             End If
@@ -283,6 +287,8 @@ PROC_ERR:
         Exit Sub
 PROC_ERR:
         DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
+        CloseRecordset(rs)
+        CloseRecordset(rs_detail)
     End Sub
     Public Function checkSumTacDetailPhieuthu(ByVal cusId As String, ByVal taxinvoiceId As String) As Boolean
         'select taxdetail
@@ -337,6 +343,7 @@ PROC_ERR:
         m_cnnDG.Open()
 
         m_dataadapter.Fill(DataSetTmp, "ShipperList")
+        m_cnnDG.Close()
         oTable = DataSetTmp.Tables(0)
         dgdTaxInvoice.DataSource = DataSetTmp.Tables("ShipperList")
 
