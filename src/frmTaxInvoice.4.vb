@@ -542,8 +542,9 @@ ErrHandler:
 
     Private Sub cbobillnumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobillnumber.TextChanged
         If RadioOther.Checked Then Exit Sub
-        ' Every keystroke in the bill box re-runs the whole bill lookup, including its database
-        ' queries, except when RadioOther is checked.
+        ' The whole bill lookup, including its database queries, re-runs only when the text
+        ' matches a bill in the list, except when RadioOther is checked.
+        If cbobillnumber.FindStringExact(cbobillnumber.Text) < 0 Then Exit Sub
         cbobillnumber_Leave(sender, e)
     End Sub
 
