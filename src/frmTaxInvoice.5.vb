@@ -37,7 +37,7 @@ Partial Public Class frmTaxInvoice
             RefreshToolStripMenuItem_Click(sender, e)
             GroupBox4.Visible = False
         Catch ex As Exception
-
+            Call DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
     ''' <summary>
@@ -68,6 +68,7 @@ Partial Public Class frmTaxInvoice
         Exit Sub
 Err:
         Call DisplayMessage(True, msgErr(Me, Err.Description, ""), "", 48)
+        CloseRecordset(RsCustomer)
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -381,6 +382,7 @@ err:
                 rsx.Close()
             Catch ex As Exception
                 Call DisplayMessage(True, Err.Description, "", 48)
+                CloseRecordset(rsx)
             End Try
         Else
             Try
@@ -418,6 +420,7 @@ err:
                 rsx.Close()
             Catch ex As Exception
                 Call DisplayMessage(True, Err.Description, "", 48)
+                CloseRecordset(rsx)
             End Try
 
         End If
