@@ -15,6 +15,7 @@ Friend Class frmToolPassword
         On Error GoTo RollBackError
 
         Dim cmd As New Command
+        Dim cn As New Connection
 
         ' Exactly eight characters passes; only seven or fewer are rejected.
         If Len(txtNewPassword.Text) < 8 Then
@@ -23,7 +24,8 @@ Friend Class frmToolPassword
         End If
 
         If txtConfirmPassword.Text = txtNewPassword.Text Then
-            cmd.ActiveConnection = strconn
+            cn.Open(strconn)
+            cmd.ActiveConnection = cn
             If Len(txtOldPassword.Text) > 0 Then
                 cmd.CommandText = "Execute sp_password ?, ?"
                 cmd.Parameters.Append(cmd.CreateParameter("@old", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 128, txtOldPassword.Text))
@@ -36,6 +38,7 @@ Friend Class frmToolPassword
             ' appended after the old one.
             cmd.Parameters.Append(cmd.CreateParameter("@new", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 128, txtNewPassword.Text))
             cmd.Execute(, , CommandTypeEnum.adCmdText)
+            cn.Close()
 
             ' This runs only after Execute succeeds.
             Call ChangePass(txtOldPassword.Text, txtNewPassword.Text)
@@ -51,6 +54,7 @@ Friend Class frmToolPassword
         Exit Sub
 
 RollBackError:
+        If cn.State = ObjectStateEnum.adStateOpen Then cn.Close()
         If Err.Number = -2147217900 Then
             DisplayMessage(True, IIf(gLang = "E", "The old password is invalid. Please retype your password.", "Password củ sai. Chương trình từ chối thay đổi Password."), "", MsgBoxStyle.Exclamation)
         Else
