@@ -89,6 +89,7 @@ Partial Public Class frmCongno
                 mSql = mSql & "FROM congnoht "
                 mSql = mSql & "WHERE congnohtid = '" & Replace(mCongNoHTID, "'", "''") & "' and continued=1 "
                 mds.Open(mSql, strconn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, ADODB.CommandTypeEnum.adCmdText)
+                Try
                 With mds
                     ' When no active row matches mCongNoHTID, this save inserts a new record with
                     ' a fresh id. Otherwise the loaded row is overwritten field by field. So an
@@ -115,7 +116,9 @@ Partial Public Class frmCongno
                     .Fields("collect").Value = IIf(chkCollectHT.Checked, 1, 0)
                     .Update()
                 End With
-                mds.Close()
+                Finally
+                    CloseRecordset(mds)
+                End Try
                 cmdOKht.Enabled = False
                 dgdCongNohangTau.Enabled = True
                 QueryContainerOutboundNotify(" " + mFilter, 1, 0)
