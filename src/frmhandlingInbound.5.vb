@@ -53,6 +53,7 @@ Partial Public Class frmhandlingInbound
         ' at '0' do not trigger the confirmation.
         sSQL = " select * from handlinginbound where blib_id='" & Replace(blib_id, "'", "''") & "' and continued=1 and ((pricedebit<>'0')or (pricecredit<>'0')) "
         ds_return = ReadDataSet(sSQL)
+        Try
         If ds_return.Tables(0).Rows.Count > 0 Then
             Dim chuoithongbao As String = "Bill nay đã có ghi Debit/Credit, Bạn có muốn ghi thêm không? "
             ' If the user declines, nothing is written and no success message appears, but the
@@ -221,6 +222,9 @@ Partial Public Class frmhandlingInbound
 
             Next
         End If
+        Finally
+            CloseRecordset(rsdtb)
+        End Try
         ' No message is shown when the user declined or nothing was written.
         If check_update Then
             DisplayMessage(True, "Debit/Credit OK.", "", 48)
@@ -261,15 +265,18 @@ Partial Public Class frmhandlingInbound
 
     Private Sub txtPriceCreditTruocThue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriceCreditTruocThue.TextChanged
         Try
-            ' The credit total uses the same formula with the credit boxes. A change to
-            ' txtTaxPriceCredit alone does not run this.
+            ' The credit total uses the same formula with the credit boxes, and the credit tax
+            ' box's handler uses it too, so a change to either box refreshes the credit total.
             txtpricecredit.Text = FormatNumber((CDbl(txtQuantity.Text) * CDbl(txtPriceCreditTruocThue.Text)) + CDbl(txtTaxPriceCredit.Text) * (CDbl(txtQuantity.Text) * CDbl(txtPriceCreditTruocThue.Text)) / 100, 2)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub txtTaxPriceCredit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaxPriceCredit.TextChanged
-
+        Try
+            txtpricecredit.Text = FormatNumber((CDbl(txtQuantity.Text) * CDbl(txtPriceCreditTruocThue.Text)) + CDbl(txtTaxPriceCredit.Text) * (CDbl(txtQuantity.Text) * CDbl(txtPriceCreditTruocThue.Text)) / 100, 2)
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub txtQuantity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtQuantity.TextChanged
