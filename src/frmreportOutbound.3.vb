@@ -135,16 +135,16 @@ Partial Public Class frmreportOutbound
                     Dim ddienOFchien As Double = 0
                     Dim ddienOFchuathue As Double = 0
                     Dim dsOF2 As New DataSet
-                    Dim sNGAYdien, sNGAYHOADONdien As String
+                    Dim sNGAYdien As String = "", sNGAYHOADONdien As String = ""
                     For iThu = 1 To 20
                         ' Freight is any debit slot whose item contains O/F or A/F. The pre-tax
                         ' part is the gross divided by (1 + tax/100). Example: 1,100 at tax 10
-                        ' gives 1,000 in Q and 100 in R. The two dates come from the last matching
-                        ' slot.
+                        ' gives 1,000 in Q and 100 in R. A blank tax counts as zero. The two dates
+                        ' come from the last matching slot.
                         If ds1.Tables(0).Rows(iSTTsang).Item("itemsdebit" & iThu.ToString).ToString Like "*O/F*" Or ds1.Tables(0).Rows(iSTTsang).Item("itemsdebit" & iThu.ToString).ToString Like "*A/F*" Then
                             Try
                                 ddienOFchien = ddienOFchien + ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString
-                                ddienOFchuathue = ddienOFchuathue + ((ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString) / ((ds1.Tables(0).Rows(iSTTsang).Item("taxpricedebit" & iThu.ToString).ToString) / 100 + 1))
+                                ddienOFchuathue = ddienOFchuathue + ((ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString) / (TaxOrZero(ds1.Tables(0).Rows(iSTTsang).Item("taxpricedebit" & iThu.ToString).ToString) / 100 + 1))
                                 sNGAYdien = ds1.Tables(0).Rows(iSTTsang).Item("ngaydebit" & iThu.ToString).ToString()
                                 sNGAYHOADONdien = ds1.Tables(0).Rows(iSTTsang).Item("ngayhoadondebit" & iThu.ToString).ToString()
                             Catch ex As Exception
@@ -159,16 +159,16 @@ Partial Public Class frmreportOutbound
                     Dim dTGhienOF As Double = 0
                     Dim dTGhienOFCHUA As Double = 0
                     Dim dsOF As New DataSet
-                    Dim sNGAYtien, sNGAYNOTE As String
+                    Dim sNGAYtien As String = "", sNGAYNOTE As String = ""
                     For iThu = 1 To 20
                         ' The credit-side freight writes only the pre-tax amount and the last
-                        ' matching slot's date and note. No tax column is written for it.
+                        ' matching slot's date and invoice date. No tax column is written for it.
                         If ds1.Tables(0).Rows(iSTTsang).Item("itemsCredit" & iThu.ToString).ToString Like "*O/F*" Or ds1.Tables(0).Rows(iSTTsang).Item("itemsCredit" & iThu.ToString).ToString Like "*A/F*" Then
                             Try
                                 dTGhienOF = dTGhienOF + ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString
-                                dTGhienOFCHUA = dTGhienOFCHUA + ((ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString) / ((ds1.Tables(0).Rows(iSTTsang).Item("taxpriceCredit" & iThu.ToString).ToString) / 100 + 1))
+                                dTGhienOFCHUA = dTGhienOFCHUA + ((ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString) / (TaxOrZero(ds1.Tables(0).Rows(iSTTsang).Item("taxpriceCredit" & iThu.ToString).ToString) / 100 + 1))
                                 sNGAYtien = ds1.Tables(0).Rows(iSTTsang).Item("ngayCredit" & iThu.ToString).ToString()
-                                sNGAYNOTE = ds1.Tables(0).Rows(iSTTsang).Item("noteCredit" & iThu.ToString).ToString()
+                                sNGAYNOTE = ds1.Tables(0).Rows(iSTTsang).Item("ngayhoadonCredit" & iThu.ToString).ToString()
                             Catch ex As Exception
                             End Try
                         End If
@@ -180,15 +180,15 @@ Partial Public Class frmreportOutbound
                     Dim ddienLOCALOF As Double = 0
                     Dim ddienLOCALOFchuathue As Double = 0
                     Dim dsLOCALOF As New DataSet
-                    Dim SNGAY, sNGAYHOADON As String
+                    Dim SNGAY As String = "", sNGAYHOADON As String = ""
                     For iThu = 1 To 20
                         ' Local charges are picked by tax rate, not by item name. Any slot whose
                         ' tax text is not "0" is included, including freight slots already counted
-                        ' above.
+                        ' above. A blank tax fails the division first, so the slot is skipped whole.
                         If Not ds1.Tables(0).Rows(iSTTsang).Item("TAXPRICEDEBIT" & iThu.ToString).ToString = "0" Then
                             Try
-                                ddienLOCALOF = ddienLOCALOF + ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString
                                 ddienLOCALOFchuathue = ddienLOCALOFchuathue + ((ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString) / ((ds1.Tables(0).Rows(iSTTsang).Item("taxpricedebit" & iThu.ToString).ToString) / 100 + 1))
+                                ddienLOCALOF = ddienLOCALOF + ds1.Tables(0).Rows(iSTTsang).Item("pricedebit" & iThu.ToString).ToString
                                 SNGAY = ds1.Tables(0).Rows(iSTTsang).Item("ngaydebit" & iThu.ToString).ToString()
                                 sNGAYHOADON = ds1.Tables(0).Rows(iSTTsang).Item("ngayhoadondebit" & iThu.ToString).ToString()
                             Catch ex As Exception
@@ -203,12 +203,12 @@ Partial Public Class frmreportOutbound
                     Dim dTGhien As Double = 0
                     Dim dTGhienchua As Double = 0
                     Dim dsLOCALOFtien As New DataSet
-                    Dim sNGAYLOCAL, sNGAYHOADONLOCAL As String
+                    Dim sNGAYLOCAL As String = "", sNGAYHOADONLOCAL As String = ""
                     For iThu = 1 To 20
                         If Not ds1.Tables(0).Rows(iSTTsang).Item("TAXPRICECredit" & iThu.ToString).ToString = "0" Then
                             Try
-                                dTGhien = dTGhien + ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString
                                 dTGhienchua = dTGhienchua + ((ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString) / ((ds1.Tables(0).Rows(iSTTsang).Item("taxpriceCredit" & iThu.ToString).ToString) / 100 + 1))
+                                dTGhien = dTGhien + ds1.Tables(0).Rows(iSTTsang).Item("priceCredit" & iThu.ToString).ToString
                                 sNGAYLOCAL = ds1.Tables(0).Rows(iSTTsang).Item("ngayCredit" & iThu.ToString).ToString()
                                 sNGAYHOADONLOCAL = ds1.Tables(0).Rows(iSTTsang).Item("ngayhoadonCredit" & iThu.ToString).ToString()
                             Catch ex As Exception
@@ -267,12 +267,10 @@ Partial Public Class frmreportOutbound
                             End With
                         End If
                     Next
-                    Dim thuDebit As Integer = 0
-                    Dim thuCredit As Integer = 0
+                    Dim thuDebit As Double = 0
+                    Dim thuCredit As Double = 0
                     ' Tax amount per slot is quantity × unit price × exchange rate × tax/100.
-                    ' Example: 2 × 100 × 1 × 10/100 = 20. thuDebit and thuCredit are Integer, so
-                    ' each addition is rounded to a whole number. AW gets debit tax minus credit
-                    ' tax.
+                    ' Example: 2 × 100 × 1 × 10/100 = 20. AW gets debit tax minus credit tax.
                     For iThu = 0 To 20
                         Try
                             thuDebit = thuDebit + (ds1.Tables(0).Rows(iSTTsang).Item("quantityDEBIT" & iThu.ToString).ToString * ds1.Tables(0).Rows(iSTTsang).Item("unitpriceDEBIT" & iThu.ToString).ToString * ds1.Tables(0).Rows(iSTTsang).Item("tigiaDEBIT" & iThu.ToString).ToString * ds1.Tables(0).Rows(iSTTsang).Item("TAXPRICEDEBIT" & iThu.ToString).ToString / 100)
@@ -293,11 +291,11 @@ Partial Public Class frmreportOutbound
                         ' table Table14. Every bracketed header must match a column header in the
                         ' template exactly. If one does not, Excel rejects the formula, the Catch
                         ' swallows it, and the cell stays blank.
-                        oSheet.Range("As" & iSheetRow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        oSheet.Range("As" & iSheetRow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
                     Try
-                        oSheet.Range("Av" & iSheetRow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        oSheet.Range("Av" & iSheetRow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
                     ' closefile's text "False" means the job is open. Any other text, including an
@@ -402,11 +400,17 @@ strUserName.ToString & "_" & Now.ToString("yyyyMMddHHmmss") & ".xls"
         Finally
             ' Runs after the save, after the empty-sheet exit and after an error alike, so the
             ' Excel instance opened here is always closed.
-            oExcel.Quit()
+            If oExcel IsNot Nothing Then oExcel.Quit()
 
 
         End Try
 
 
     End Sub
+
+    ''' <summary>A tax field left blank counts as no tax.</summary>
+    Private Function TaxOrZero(ByVal value As String) As Double
+        If value.Trim() = "" Then Return 0
+        Return CDbl(value)
+    End Function
 End Class
