@@ -18,10 +18,11 @@ Partial Public Class frmreportOutbound
         Try
             ' Clear first so the list holds only names from the query.
             Me.txtsale.Items.Clear()
-            ' Only rows with Continued=1 appear; load failures are ignored, so the form still
+            ' Only rows with Continued=1 appear; load failures are shown to the user, and the form still
             ' opens.
             loadDataToObject(Me.txtsale, "Select salename From sale where Continued=1 ", "salename", "salename")
         Catch ex As Exception
+            MsgBox(msgErr(Me, ex.Message))
         End Try
 
     End Sub
