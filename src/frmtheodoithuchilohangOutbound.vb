@@ -20,6 +20,7 @@ Public Class frmtheodoithuchilohangOutbound
             End If
 
             ds = ReadDataSet(strSQL1)
+            If ds.Tables(0).Rows.Count = 0 Then Exit Sub
             Dim vndtotaltruocthue As Double = 0
             Dim vndtotal As Double = 0
             Dim usdtotaltruocthue As Double = 0
@@ -71,30 +72,48 @@ Public Class frmtheodoithuchilohangOutbound
                     ds11 = ReadDataSet(strSQL11)
                     If ds11.Tables(0).Rows.Count > 0 Then
                         For loop3 = 0 To ds11.Tables(0).Rows.Count - 1
-                            ' Only USD-currency charges add to the money totals, but the VND
-                            ' amount is summed from those same rows. Charges in other currencies
-                            ' still add their dates and units below.
+                            ' Only USD-currency charges add to the USD totals. The VND amount of
+                            ' every Debit charge is summed below, and charges in other currencies
+                            ' still add their dates and units.
                             If ds11.Tables(0).Rows(loop3).Item("currency").ToString = "USD" Then
                                 If ds11.Tables(0).Rows(loop3).Item("debitcredit").ToString = "Debit" Then
-                                    ' The price text is converted to Double implicitly. A null
-                                    ' price gives an empty string, which fails the conversion and
-                                    ' ends the report through the handler.
-                                    usddebit = usddebit + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
-                                    vnddebit = vnddebit + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                                    ' The price text is converted to Double implicitly, each in
+                                    ' its own Try. A null or empty price adds nothing.
+                                    Try
+                                        usddebit = usddebit + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
+                                    Catch ex As Exception
+
+                                    End Try
 
                                 End If
                                 If ds11.Tables(0).Rows(loop3).Item("debitcredit").ToString = "Credit" Then
-                                    usdcredit = usdcredit + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
-                                    vndcredit = vndcredit + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                                    Try
+                                        usdcredit = usdcredit + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
+                                    Catch ex As Exception
+
+                                    End Try
+                                    Try
+                                        vndcredit = vndcredit + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                                    Catch ex As Exception
+
+                                    End Try
 
                                 End If
-                                ' The rate kept is the one from the last USD charge of this bill.
-                                ' It resets to 0 for each bill.
-                                tigia1 = ds11.Tables(0).Rows(loop3).Item("tigia").ToString
+                                ' The rate kept is the one from the last USD charge of this bill
+                                ' whose rate converts. It resets to 0 for each bill.
+                                Try
+                                    tigia1 = ds11.Tables(0).Rows(loop3).Item("tigia").ToString
+                                Catch ex As Exception
+
+                                End Try
 
                             End If
                             If ds11.Tables(0).Rows(loop3).Item("DebitCredit").ToString = "Debit" Then
+                                Try
+                                    vnddebit = vnddebit + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                                Catch ex As Exception
 
+                                End Try
                                 ' Invoice dates of every Debit row are appended, whatever the
                                 ' currency.
                                 DataGridView1.Item("Column3", r).Value += ds11.Tables(0).Rows(loop3).Item("ngayhoadon").ToString & "; "
@@ -168,11 +187,27 @@ Public Class frmtheodoithuchilohangOutbound
                             ' The date is appended after the invoice number set just above.
                             DataGridView1.Item("Column3", r).Value += ds11.Tables(0).Rows(loop3).Item("ngayhoadon").ToString & ";"
                             DataGridView1.Item("Column4", r).Value = ds11.Tables(0).Rows(loop3).Item("charge_code").ToString
-                            DataGridView1.Item("Column5", r).Value = FormatNumber(ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString, 2)
-                            DataGridView1.Item("Column6", r).Value = FormatNumber(ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString, 0)
+                            Try
+                                DataGridView1.Item("Column5", r).Value = FormatNumber(ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString, 2)
+                            Catch ex As Exception
+
+                            End Try
+                            Try
+                                DataGridView1.Item("Column6", r).Value = FormatNumber(ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString, 0)
+                            Catch ex As Exception
+
+                            End Try
                             DataGridView1.Item("Column7", r).Value = ds11.Tables(0).Rows(loop3).Item("tigia").ToString
-                            usdtotaltruocthue = usdtotaltruocthue + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
-                            vndtotaltruocthue = vndtotaltruocthue + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                            Try
+                                usdtotaltruocthue = usdtotaltruocthue + ds11.Tables(0).Rows(loop3).Item("pricetruocthue").ToString
+                            Catch ex As Exception
+
+                            End Try
+                            Try
+                                vndtotaltruocthue = vndtotaltruocthue + ds11.Tables(0).Rows(loop3).Item("pricenotaxvnd").ToString
+                            Catch ex As Exception
+
+                            End Try
 
                             so = so + 1
                         Next
@@ -231,7 +266,7 @@ Public Class frmtheodoithuchilohangOutbound
         Try
             Try
 
-                If DataGridView1.RowCount = 0 Then Exit Sub
+                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Exit Sub
 
                 Call ExportXls.ExportExecel(DataGridView1, Me)
 
@@ -300,6 +335,7 @@ Public Class frmtheodoithuchilohangOutbound
 
                 End If
             Catch ex As Exception
+                MsgBox(msgErr(Me, ex.Message, ""))
             End Try
 
         Catch ex As Exception
