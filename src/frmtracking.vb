@@ -131,7 +131,7 @@ Public Class frmtracking
                     ' keeps everything after the first four characters, and Remove(4, 7) keeps the
                     ' first four. For "ABCU1234567" the prefix is "ABCU" and the unit number is
                     ' "1234567". A longer value leaves its extra characters in the prefix. A
-                    ' shorter one makes Remove(4, 7) throw, which the Catch swallows, so nothing
+                    ' shorter one makes Remove(4, 7) throw, which the Catch reports, so nothing
                     ' is navigated.
                     sql = "http://222.66.158.204/cargo_track/container_history_rst.jsp?unit_no=" & container.Remove(0, 4) & "%20&unit_prefix=" & container.Remove(4, 7) & "&checktime=30&bl_no_id="
 
@@ -141,7 +141,7 @@ Public Class frmtracking
             Me.Refresh()
             Label1.Text = "Xin chờ, hệ thống đang Tracking..."
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 
@@ -235,7 +235,7 @@ Public Class frmtracking
             WebBrowser2.Navigate(strHTMLPath)
             Dim body As String
 
-            body = ExtractBody(strHTMLPath)
+            body = ExtractBody(File.ReadAllText(strHTMLPath))
             Debug.WriteLine(body)
         Catch ex As Exception
 
@@ -399,7 +399,7 @@ Public Class frmtracking
 
 
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
 
     End Sub
