@@ -532,11 +532,10 @@ Public Class frmweeklyreportOutboundToHO
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
                     If Ds2.Tables(0).Rows.Count > 0 Then
-                        ' l flips once per port row and is not reset before the coload block, so
-                        ' the volume is written and summed only on rows where l is True at that
-                        ' moment. An aggregate without GROUP BY always returns one row, so the
-                        ' check above always passes and l flips on every port row.
-                        If l = True Then
+                        ' The volume is written and summed only on the first row of each port,
+                        ' found by comparing podcode with the previous row. An aggregate without
+                        ' GROUP BY always returns one row, so the check above always passes.
+                        If i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString Then
                             ' The raw sum is shown unformatted; a null sum shows an empty cell and
                             ' adds nothing to tongbird.
                             DataGridView1.Item("Column3", k).Value = Ds2.Tables(0).Rows(0)("sumkhoi").ToString
@@ -619,7 +618,7 @@ Public Class frmweeklyreportOutboundToHO
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
                     If Ds2.Tables(0).Rows.Count > 0 Then
-                        If l = True Then
+                        If i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString Then
                             DataGridView1.Item("Column3", k).Value = Ds2.Tables(0).Rows(0)("sumkhoi").ToString
                             Try
                                 tongbird = tongbird + CDbl(Ds2.Tables(0).Rows(0)("sumkhoi").ToString)
@@ -665,7 +664,7 @@ Public Class frmweeklyreportOutboundToHO
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                If DataGridView1.RowCount = 0 Then Return
+                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Return
                 ExportExecel(DataGridView1, Me)
             Catch ex As Exception
                 ' Export errors are shown through the form's message helper; the outer Try
