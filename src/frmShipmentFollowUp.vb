@@ -377,9 +377,8 @@ Public Class frmShipmentFollowUp
                         ' Profit per shipment is the Debit rows minus the Credit rows, each
                         ' pricenotaxvnd divided by its own tigia. For example, Debit 2,300,000 at
                         ' 23,000 gives 100, Credit 1,150,000 at 23,000 gives 50, and Column38
-                        ' shows 50. These conversions have no Try. An empty or non-numeric price
-                        ' or rate throws out to the handler at the end of the method, which stops
-                        ' the search and leaves only the rows already added.
+                        ' shows 50. Each conversion is in its own Try. An empty or non-numeric
+                        ' price or rate adds nothing to the profit.
                         Dim sDU As String = "select * from outboundfreight left join charge on outboundfreight.itemid=charge.charge_id where outboundid='" & SqlText(d.Tables(0).Rows(i).Item("blob_id").ToString) & "'  "
                         ' VB identifiers are case-insensitive, so sdu here is the sDU declared on
                         ' the line above and dataset is the DataSet type.
@@ -388,10 +387,18 @@ Public Class frmShipmentFollowUp
                             Dim n As Integer = 0
                             For n = 0 To dtDU.Tables(0).Rows.Count - 1
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Debit" Then
-                                    LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Credit" Then
-                                    thucTra = thucTra + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        thucTra = thucTra + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                     ' Only Credit charge names are collected here, for Column40.
                                     ' Debit charge names were already collected into Column23.
                                     dvt1 = dvt1 & dtDU.Tables(0).Rows(n).Item("dvt").ToString & "; "
@@ -735,17 +742,25 @@ Public Class frmShipmentFollowUp
                         Dim dvt2 As String = ""
                         ' Profit uses the same Debit minus Credit formula, with each amount
                         ' divided by its own tigia, as the outbound block above. An unparsable
-                        ' value ends the search in the same way.
+                        ' value adds nothing in the same way.
                         Dim sDU As String = "select * from inboundfreight left join charge on inboundfreight.itemid=charge.charge_id where inboundid='" & SqlText(d.Tables(0).Rows(i).Item("blib_id").ToString) & "'  "
                         dtDU = ReadDataSet(sDU)
                         If dtDU.Tables(0).Rows.Count > 0 Then
                             Dim n As Integer = 0
                             For n = 0 To dtDU.Tables(0).Rows.Count - 1
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Debit" Then
-                                    LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Credit" Then
-                                    thucTra2 = thucTra2 + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        thucTra2 = thucTra2 + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                     dvt2 = dvt2 & dtDU.Tables(0).Rows(n).Item("dvt").ToString & "; "
                                 End If
                             Next
@@ -1065,17 +1080,25 @@ Public Class frmShipmentFollowUp
                         Dim thucTra3 As Double = 0
                         Dim dvt2 As String = ""
                         ' This uses the same profit formula as the outbound block. An empty or
-                        ' non-numeric price or rate ends the search there.
+                        ' non-numeric price or rate adds nothing there.
                         Dim sDU As String = "select * from logisticsfreight left join charge on logisticsfreight.itemid=charge.charge_id where logisticsid='" & SqlText(d.Tables(0).Rows(i).Item("blob_id").ToString) & "'  "
                         dtDU = ReadDataSet(sDU)
                         If dtDU.Tables(0).Rows.Count > 0 Then
                             Dim n As Integer = 0
                             For n = 0 To dtDU.Tables(0).Rows.Count - 1
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Debit" Then
-                                    LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        LN = LN + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
                                 If dtDU.Tables(0).Rows(n).Item("debitcredit").ToString = "Credit" Then
-                                    thucTra3 = thucTra3 + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Try
+                                        thucTra3 = thucTra3 + CDbl(dtDU.Tables(0).Rows(n).Item("pricenotaxvnd").ToString) / CDbl(dtDU.Tables(0).Rows(n).Item("tigia").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                     dvt2 = dvt2 & dtDU.Tables(0).Rows(n).Item("dvt").ToString & "; "
                                 End If
                             Next
