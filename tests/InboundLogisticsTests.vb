@@ -505,4 +505,24 @@ Public Class InboundLogisticsTests
             objUserRightForm = New clsUserRightForm
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
+        Dim u = Unique()
+        For Each k In {"A", "B"}
+            Dim ib = Guid.NewGuid
+            ExecParams("INSERT INTO inbound (blib_id, ref, hbl, eta, continued) VALUES (@p0, @p1, @p2, '10-Jan-2026', 1)", ib, k & u, "H" & k & u)
+            ExecParams("INSERT INTO inboundfreight (inboundid, debitcredit, pricenotaxvnd, tigia) VALUES (@p0, 'Debit', '2300000', '23000')", ib)
+            ExecParams("INSERT INTO inboundfreight (inboundid, debitcredit, pricenotaxvnd, tigia) VALUES (@p0, 'Debit', '500000', '')", ib)
+        Next
+        Dim f = Open(Of frmShipmentFollowUp)(Main.ShipmentFollowUpToolStripMenuItem)
+        f.chkinbound.Checked = True
+        f.cboChinhanh.Text = u
+        f.dtpFrom.Value = New Date(2026, 1, 1) : f.dtpto.Value = New Date(2026, 1, 31)
+        Assert.Equal("", Click(f.Button1))
+        Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList
+        Assert.Equal({"A" & u, "B" & u}, rows.Select(Function(r) r.Cells("Column1").Value.ToString).OrderBy(Function(t) t))
+        Assert.All(rows, Sub(r) Assert.Equal("100", r.Cells("Column38").Value.ToString))
+        f.Close()
+    End Sub
 End Class
