@@ -330,6 +330,22 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub NewInvoiceWithAnInvoiceNumberInUseStaysOpenForCorrection()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        Click(f.NewToolStripMenuItem)
+        Pick(f.cboCustomer, "Buyer " & u)
+        f.txtSerialNO.Text = "AA/26" : f.txtInvoiceNo.Text = "I" & u : f.txtVAT.Text = "10" : f.txtExchange.Text = "1"
+        Assert.Contains("Số hóa đơn đã có", Click(f.cmdOK))
+        Assert.True(f.fraUpdate.Visible)
+        f.txtInvoiceNo.Text = "J" & u
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.False(f.fraUpdate.Visible)
+        Assert.Equal("AA/26|10", Scalar("SELECT serialno + '|' + VAT FROM taxinvoice WHERE invoiceno = 'J" & u & "'"))
+        f.Close()
+    End Sub
+
     ''' <summary>The layouts hold nine lines: an invoice of ten is not shown with zero totals after the warning.</summary>
     <Fact>
     Public Sub InvoiceOfTenLinesIsNotShownAfterTheWarning()
