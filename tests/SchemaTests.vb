@@ -377,6 +377,27 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu thu › Lập phiếu thu made twice for one invoice leaves one receipt; the customer's other invoice for the bill gets its own.</summary>
+    <Fact>
+    Public Sub TaxInvoiceGetsOneReceiptHoweverOftenItIsMade()
+        Dim u = Unique(), bl = Guid.NewGuid
+        Dim f = TaxInvoice(u, "10")
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bl, "BL" & u)
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, currency, pricedebit, continued) VALUES (@p0, @p1, 'VND', 3000000, 1)", bl, "Buyer " & u)
+        Click(f.XToolStripMenuItem1)
+        SelectRow(f.dgdTaxInvoice, "InvoiceNo", "I" & u)
+        Click(f.XToolStripMenuItem1)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM phieuthu WHERE billno = 'BL" & u & "'")))
+        Dim inv = Guid.NewGuid
+        ExecParams("INSERT INTO taxinvoice (taxinvoiceid, customer_id, serialno, invoiceno, dateinvoice, billnumber, methodpayment, VAT, VATShow, exchange, huy, continued) VALUES (@p0, @p1, 'AA/26', @p2, '12/10/2026', @p3, 'TM', '0', '0', 1, 0, 1)", inv, Scalar("SELECT customer_id FROM taxinvoice WHERE invoiceno = 'I" & u & "'"), "J" & u, "BL" & u)
+        ExecParams("INSERT INTO taxdetail (taxinvoiceid, stt, items, clucidat, quantity, unitprice, currency, exchangeRate, pricebantruocthue, taxpriceban, priceban, continued) VALUES (@p0, '1', 'OCEAN FREIGHT', 'OCEAN FREIGHT', 1, 500000, 'VND', 1, 500000, 0, 500000, 1)", inv)
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "InvoiceNo", "J" & u)
+        Click(f.XToolStripMenuItem1)
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM phieuthu WHERE billno = 'BL" & u & "'")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub InvoiceInOrOutKeepsTheTaxCodeAsTyped()
         Dim u = Unique()
