@@ -192,6 +192,25 @@ Public Class MoreScreenTests
         f.Close()
     End Sub
 
+    ''' <summary>Tax Invoice › New, Inbound: a bill number typed key by key is looked up once it is whole, with no "check the bill" box on the way.</summary>
+    <Fact>
+    Public Sub BillNumberTypedKeyByKeyIsLookedUpOnceWhole()
+        Dim u = Unique(), bill = "HB" & u
+        Dim f = OpenByMenu(Of frmTaxInvoice)(Function(m) m.TaxInvoiceToolStripMenuItem)
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, mbl, vessel, voyage, continued) VALUES (@p0, @p1, @p2, @p3, 'VESSEL', 'V1', 1)", Guid.NewGuid, "R" & u, bill, "M" & u)
+        Click(f.NewToolStripMenuItem)
+        f.RadioIn.Checked = True
+        Messages.Clear()
+        Answer(Sub()
+                   For i = 1 To bill.Length
+                       f.cbobillnumber.Text = bill.Substring(0, i)
+                   Next
+               End Sub)
+        Assert.Empty(Messages)
+        Assert.Equal("VESSEL/V1", f.txtvesselvoy.Text)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub QuotationPrintsItsTermsAndRates()
         Assert.True(Login())
