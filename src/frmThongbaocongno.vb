@@ -106,7 +106,7 @@ Public Class frmThongbaocongno
         Try
             ExportExecel(dgdListCongno, Me)
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
 
     End Sub
@@ -223,7 +223,11 @@ Public Class frmThongbaocongno
                     ChameCus = ReadDataSet(sqlCham)
                     Dim hanconano As Integer = 0
                     If ChameCus.Tables(0).Rows.Count > 0 Then
-                        hanconano = ChameCus.Tables(0).Rows(0).Item("hancongno").ToString
+                        Try
+                            hanconano = ChameCus.Tables(0).Rows(0).Item("hancongno").ToString
+                        Catch ex As Exception
+                            hanconano = 0
+                        End Try
                     End If
                     If dtt.Tables(0).Rows(i).Item("paycheckdebit" & k.ToString).ToString = "False" And dtt.Tables(0).Rows(i).Item("quantitydebit" & k.ToString).ToString <> "0" And dtt.Tables(0).Rows(i).Item("quantitydebit" & k.ToString).ToString <> "" Then
                         If CDate(uniqueidentifier.Getdate) >= CDate(dtt.Tables(0).Rows(i).Item("sailingdate").ToString).AddDays(hanconano) Then
@@ -1185,7 +1189,7 @@ Public Class frmThongbaocongno
             loadDataToObject(cbocus, sql, ValueColumn1, DisplayColumn1)
             loadDataToObject(cbocustra, sql, ValueColumn1, DisplayColumn1)
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 End Class
