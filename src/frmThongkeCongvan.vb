@@ -56,6 +56,7 @@ Public Class frmThongkeCongvan
             End If
             InsertAutoNumberToGrid(DataGridView1)
         Catch ex As Exception
+            General.DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 
@@ -103,6 +104,7 @@ Public Class frmThongkeCongvan
             End If
             InsertAutoNumberToGrid(DataGridView1)
         Catch ex As Exception
+            General.DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 
@@ -119,10 +121,11 @@ Public Class frmThongkeCongvan
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
+            Dim exApp As Excel.Application = Nothing
             Try
                 Try
                     Dim chuoiSo() As String = {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"}
-                    Dim exApp As New Excel.Application
+                    exApp = New Excel.Application
                     Dim exBooks As Excel.Workbooks
                     Dim exBook As Excel._Workbook
                     Dim exSheets As Excel.Sheets
@@ -139,7 +142,7 @@ Public Class frmThongkeCongvan
                     ' The template must contain a sheet named Sheet1.
                     exSheet = exSheets("Sheet1")
                     ' Test null worksheet.
-                    If exSheet Is Nothing Then exApp.Quit() : Exit Sub
+                    If exSheet Is Nothing Then Exit Sub
                     Dim trgased As DataSet = New DataSet()
                     Dim i As Integer
                     ' Data starts at sheet row 4, so the rows above keep the template's headings.
@@ -182,7 +185,6 @@ Public Class frmThongkeCongvan
                     ' Saving under a new name leaves the template unchanged.
                     exBook.SaveAs(fileName, 51, , , , , Excel.XlSaveAsAccessMode.xlExclusive)
                     exBook.Close(False)
-                    exApp.Quit()
                     Dim openAfterFinish As String = String.Concat("File name : ", fileName, " saved. Export file .pdf ?")
                     If General.ConfirmMessage(True, openAfterFinish) = 1 Then
                         Dim xlsFileName As String = fileName
@@ -211,6 +213,11 @@ Public Class frmThongkeCongvan
                     End If
                 Catch ex As Exception
                     General.DisplayMessage(True, Err.Description, "", 48)
+                Finally
+                    If exApp IsNot Nothing Then
+                        exApp.DisplayAlerts = False
+                        exApp.Quit()
+                    End If
                 End Try
             Catch ex As Exception
 
