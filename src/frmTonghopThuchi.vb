@@ -58,11 +58,11 @@ L0:
             list.Add(ds.Tables(0).Rows(i).Item("HBL").ToString)
 
         Next
+        dgdStatement.Rows.Clear()
         If ds.Tables(0).Rows.Count > 0 Then
-            dgdStatement.Rows.Clear()
             For i = 0 To ds.Tables(0).Rows.Count - 1
                 If chkFromTo.Checked = True Then
-                    strthu = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date & "' and ngay <= '" & dtpto.Value.Date & "' and billno='" & SqlText(ds.Tables(0).Rows(i).Item("HBL").ToString) & "' and continued=1 "
+                    strthu = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ngay <= '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and billno='" & SqlText(ds.Tables(0).Rows(i).Item("HBL").ToString) & "' and continued=1 "
                 Else
                     strthu = " select * from phieuthu where billno='" & SqlText(ds.Tables(0).Rows(i).Item("HBL").ToString) & "' and continued=1 "
 
@@ -119,7 +119,7 @@ L0:
         If ds1.Tables(0).Rows.Count > 0 Then
             For i = 0 To ds1.Tables(0).Rows.Count - 1
                 If chkFromTo.Checked = True Then
-                    strthu = " select * from phieuthu where ngay between '" & dtpFrom.Value.Date & "' and '" & dtpto.Value.Date & "' and billno='" & SqlText(ds1.Tables(0).Rows(i).Item("mblmawb").ToString) & "' and continued=1 "
+                    strthu = " select * from phieuthu where ngay between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and billno='" & SqlText(ds1.Tables(0).Rows(i).Item("mblmawb").ToString) & "' and continued=1 "
                 Else
                     strthu = " select * from phieuthu where billno='" & SqlText(ds1.Tables(0).Rows(i).Item("mblmawb").ToString) & "' and continued=1 "
                 End If
@@ -368,7 +368,7 @@ L0:
         Finally
             ' Quit runs on both success and failure, closing the Excel instance this click
             ' started.
-            xlapp.Quit()
+            If xlapp IsNot Nothing Then xlapp.Quit()
         End Try
     End Sub
 #End Region
@@ -419,10 +419,10 @@ L0:
                 If chkcus.Checked = True Then
                     ' The bank is matched with LIKE '%text%', so a partial name such as
                     ' "VIETCOMBANK" picks up both VIETCOMBANK-VN and VIETCOMBANK-USD rows.
-                    str = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date & "' and ngay <= '" & dtpto.Value.Date & "'  and continued=1 and bank like '%" & SqlText(cboBank.Text.Trim) & "%' and phieuthu.customer_id='" & SqlText(FindValueID(cbocus, cbocus.Text)) & "'  "
+                    str = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ngay <= '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and continued=1 and bank like '%" & SqlText(cboBank.Text.Trim) & "%' and phieuthu.customer_id='" & SqlText(FindValueID(cbocus, cbocus.Text)) & "'  "
 
                 Else
-                    str = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date & "' and ngay <= '" & dtpto.Value.Date & "'  and continued=1 and bank like '%" & SqlText(cboBank.Text.Trim) & "%'"
+                    str = " select * from phieuthu where ngay >= '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and ngay <= '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  and continued=1 and bank like '%" & SqlText(cboBank.Text.Trim) & "%'"
 
                 End If
 
@@ -592,7 +592,7 @@ L0:
             Dim ds As New DataSet
             Dim str As String
             ' Only an exact date match counts. If there is no row for this bank and day, the
-            ' opening balance is set to 0; if the query fails, the balance is left unchanged.
+            ' opening balance is set to 0; if the query fails, the balance is cleared and the error shown.
             str = "select * from accountbank where bank='" & SqlText(cboBank.Text.Trim) & "' and convert(datetime,ngay) ='" & DateTimePicker1.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'"
             ds = ReadDataSet(str)
             If ds.Tables(0).Rows.Count > 0 Then
@@ -605,14 +605,15 @@ L0:
                 txtsodu.Text = 0
             End If
         Catch ex As Exception
-
+            txtsodu.Text = ""
+            DisplayMessage(True, Err.Description, "", 48)
         End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim recADO As New ADODB.Recordset
         Try
             Dim cnt As Integer
-            Dim recADO As New ADODB.Recordset
             cnt = 0
             Dim str As String
             
@@ -642,7 +643,8 @@ L0:
                 .Close()
             End With
         Catch ex As Exception
-
+            DisplayMessage(True, Err.Description, "", 48)
+            CloseRecordset(recADO)
         End Try
     End Sub
 
