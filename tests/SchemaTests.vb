@@ -424,6 +424,27 @@ Public Class SchemaTests
     End Sub
 
     <Fact>
+    Public Sub ReceiptsAndPaymentsSummaryTakesThePeriodOnADayFirstClient()
+        Dim u = Unique(), cus = Customer("Payer " & u), culture = Threading.Thread.CurrentThread.CurrentCulture
+        For Each d In {"03", "20"}
+            ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, customer_id, ngay, noidung, sotien, tigia, currency, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'Thu', 1000000, 1, 'VND', 1)",
+                       Guid.NewGuid, "PT" & u & d, "BANK" & u, cus, "2031-03-" & d)
+        Next
+        Dim f = Open(Of frmTonghopThuchi)(Main.ToToolStripMenuItem)
+        f.cboBank.Text = "BANK" & u
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = New Date(2031, 3, 1) : f.dtpto.Value = New Date(2031, 3, 4)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal("", Click(f.Button1))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal({"PT" & u & "03"}, f.dgdStatement.Rows.Cast(Of DataGridViewRow).Select(Function(r) System.Convert.ToString(r.Cells("RECEIPTNUMBER").Value)).Where(Function(s) s <> "").ToArray)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub LogisticsShipmentIsSavedAfterEdit()
         Dim u = Unique()
         ExecParams("INSERT INTO logistics (blob_id, ref, hblhawb, mblmawb, vessel, eta, sailingdate, fcl, lcl, consol, air, closefile, continued, approve, editable, dateupdate, nodebit) " &
