@@ -277,16 +277,16 @@ err_trap:
         rowindex = dgdPort.CurrentRow.Index
         ' The row's Editable flag and the Approve right must both hold. Either one failing refuses
         ' the toggle.
-        If Not dgdPort.Item("Editable", rowindex).Value Or Not UserRightForm.UserRight("frmhandlingInbound", "Approve") Then
+        If (Not IsDBNull(dgdPort.Item("Editable", rowindex).Value) AndAlso Not dgdPort.Item("Editable", rowindex).Value) Or Not UserRightForm.UserRight("frmhandlingInbound", "Approve") Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation)
             QueryPort(mFilter, 1, rowindex)
         Else
             strSelect = "Select * from handlingInbound where handlingInboundid= '" & dgdPort.Item("handlingInboundid", rowindex).Value.ToString.Replace("'", "''") & "'"
             rsPortList.Open(strSelect, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
 
-            ' This toggles approval: an approved row becomes unapproved and the other way round.
-            ' Update(field, value) writes and saves in one call.
-            Approved = Not rsPortList.Fields("Approve").Value
+            ' This toggles approval: an approved row becomes unapproved and the other way round; a
+            ' null Approve counts as unapproved. Update(field, value) writes and saves in one call.
+            Approved = IsDBNull(rsPortList.Fields("Approve").Value) OrElse Not rsPortList.Fields("Approve").Value
             rsPortList.Update("Approve", Approved)
             rsPortList.Close()
         End If
@@ -301,13 +301,13 @@ err_trap:
         Dim rndom As New ADODB.Recordset
         ' A null Approve or Editable value is treated as allowed. Only an explicit True Approve or
         ' a False Editable blocks the delete.
-        If IsNothing(dgdPort.Item("Approve", index).Value) = False Then
+        If IsNothing(dgdPort.Item("Approve", index).Value) = False AndAlso IsDBNull(dgdPort.Item("Approve", index).Value) = False Then
             If dgdPort.Item("Approve", index).Value Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
         End If
-        If IsNothing(dgdPort.Item("Editable", index).Value) = False Then
+        If IsNothing(dgdPort.Item("Editable", index).Value) = False AndAlso IsDBNull(dgdPort.Item("Editable", index).Value) = False Then
             If Not dgdPort.Item("Editable", index).Value Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
@@ -354,8 +354,9 @@ err_trap:
         Dim blnEditable As Boolean
         intRowIndex = dgdPort.CurrentRow.Index
         If intRowIndex >= 0 Then
-            blnApproved = dgdPort.Item("Approve", intRowIndex).Value
-            blnEditable = dgdPort.Item("Editable", intRowIndex).Value
+            ' A null Approve or Editable value is treated as allowed, as in DeleteRow.
+            blnApproved = Not IsDBNull(dgdPort.Item("Approve", intRowIndex).Value) AndAlso dgdPort.Item("Approve", intRowIndex).Value
+            blnEditable = IsDBNull(dgdPort.Item("Editable", intRowIndex).Value) OrElse dgdPort.Item("Editable", intRowIndex).Value
             ' Editing needs all four: the form idle, the row unapproved, the row editable, and the
             ' Edit right.
             If mStatus = "Normal" And blnApproved = False And blnEditable = True And UserRightForm.UserRight("frmhandlingInbound", "Edit") Then
