@@ -507,6 +507,16 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundChargeCreditTotalFollowsItsTaxPercent()
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Click(f.smnuAdd)
+        f.txtQuantity.Text = "2" : f.txtTaxPriceCredit.Text = "0" : f.txtPriceCreditTruocThue.Text = "100"
+        f.txtTaxPriceCredit.Text = "10"
+        Assert.Equal("220.00", f.txtpricecredit.Text)
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
         Dim u = Unique()
         For Each k In {"A", "B"}
