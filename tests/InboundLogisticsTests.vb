@@ -517,6 +517,26 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundChargeWithNoApproveOrEditableFlagIsDeleted()
+        Dim u = Unique(), done = False
+        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1)", Guid.NewGuid, "Agent " & u, "N" & u)
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
+                                                      Dim s = TryCast(d, frmFilter)
+                                                      If s Is Nothing OrElse done Then Return False
+                                                      done = True
+                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("No")
+                                                      s.txtValue.Text = "N" & u
+                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
+                                                      Return True
+                                                  End Function)
+        SelectRow(f.dgdPort, "no", "N" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM handlinginbound WHERE [no] = 'N" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
         Dim u = Unique()
         For Each k In {"A", "B"}
