@@ -136,7 +136,7 @@ Partial Public Class frmreportOutbound
                     tthuof = 0
                     tongthuof = 0
                     Dim dsthuof As New DataSet
-                    Dim ngaythuof, billthuof As String
+                    Dim ngaythuof As String = Nothing, billthuof As String = Nothing
                     For sothu As Integer = 1 To 20
 
                         If dsOutbound.Tables(0).Rows(so).Item("itemsdebit" & sothu.ToString).ToString Like "*O/F*" Or dsOutbound.Tables(0).Rows(so).Item("itemsdebit" & sothu.ToString).ToString Like "*A/F*" Then
@@ -145,9 +145,9 @@ Partial Public Class frmreportOutbound
                                 ' Each O/F or A/F debit slot is split into net and tax as price /
                                 ' (tax / 100 + 1). For example, a price of 110 at 10 tax gives 100
                                 ' net, and the remaining 10 goes to column R. The gross is added
-                                ' before the net, so a slot whose tax does not parse still counts
-                                ' in full toward R.
-                                tongthuof = tongthuof + CDbl(dsOutbound.Tables(0).Rows(so).Item("pricedebit" & sothu.ToString).ToString) / (CDbl(dsOutbound.Tables(0).Rows(so).Item("taxpricedebit" & sothu.ToString).ToString) / 100 + 1)
+                                ' before the net, so a slot whose non-blank tax does not parse still
+                                ' counts in full toward R. A blank tax counts as zero.
+                                tongthuof = tongthuof + CDbl(dsOutbound.Tables(0).Rows(so).Item("pricedebit" & sothu.ToString).ToString) / (TaxOrZero(dsOutbound.Tables(0).Rows(so).Item("taxpricedebit" & sothu.ToString).ToString) / 100 + 1)
                                 ' The date and bill values come from the last matching slot, not
                                 ' the first.
                                 ngaythuof = dsOutbound.Tables(0).Rows(so).Item("ngaydebit" & sothu.ToString).ToString
@@ -165,17 +165,15 @@ Partial Public Class frmreportOutbound
                     tongchi = 0
                     tongchiof = 0
                     Dim dsChiof As New DataSet
-                    Dim billchiof, ngaychiof As String
+                    Dim billchiof As String = Nothing, ngaychiof As String = Nothing
                     For sothu As Integer = 1 To 20
 
                         If dsOutbound.Tables(0).Rows(so).Item("itemsCredit" & sothu.ToString).ToString Like "*O/F*" Or dsOutbound.Tables(0).Rows(so).Item("itemsCredit" & sothu.ToString).ToString Like "*A/F*" Then
                             Try
                                 tongchi = tongchi + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString)
-                                tongchiof = tongchiof + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString) / (CDbl(dsOutbound.Tables(0).Rows(so).Item("taxpriceCredit" & sothu.ToString).ToString) / 100 + 1)
+                                tongchiof = tongchiof + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString) / (TaxOrZero(dsOutbound.Tables(0).Rows(so).Item("taxpriceCredit" & sothu.ToString).ToString) / 100 + 1)
                                 ngaychiof = dsOutbound.Tables(0).Rows(so).Item("ngayCredit" & sothu.ToString).ToString
-                                ' On the credit side, the bill text comes from noteCredit, whereas
-                                ' the local credit block below uses ngayhoadonCredit.
-                                billchiof = dsOutbound.Tables(0).Rows(so).Item("noteCredit" & sothu.ToString).ToString
+                                billchiof = dsOutbound.Tables(0).Rows(so).Item("ngayhoadonCredit" & sothu.ToString).ToString
                             Catch ex As Exception
                             End Try
                         End If
@@ -189,7 +187,7 @@ Partial Public Class frmreportOutbound
                     tongthulocal = 0
                     tongthulocalfixtax = 0
                     Dim dsthulocal As New DataSet
-                    Dim billthulocal, ngaythulocal As String
+                    Dim billthulocal As String = Nothing, ngaythulocal As String = Nothing
                     For sothu As Integer = 1 To 20
 
                         ' Slots are picked by tax alone, so an O/F slot with non-zero tax is
@@ -197,8 +195,8 @@ Partial Public Class frmreportOutbound
                         ' its CDbl call fails and the slot is skipped.
                         If dsOutbound.Tables(0).Rows(so).Item("TAXPRICEDEBIT" & sothu.ToString).ToString <> "0" Then
                             Try
-                                tongthulocal = tongthulocal + CDbl(dsOutbound.Tables(0).Rows(so).Item("pricedebit" & sothu.ToString).ToString)
                                 tongthulocalfixtax = tongthulocalfixtax + CDbl(dsOutbound.Tables(0).Rows(so).Item("pricedebit" & sothu.ToString).ToString) / (CDbl(dsOutbound.Tables(0).Rows(so).Item("taxpricedebit" & sothu.ToString).ToString) / 100 + 1)
+                                tongthulocal = tongthulocal + CDbl(dsOutbound.Tables(0).Rows(so).Item("pricedebit" & sothu.ToString).ToString)
                                 ngaythulocal = dsOutbound.Tables(0).Rows(so).Item("ngaydebit" & sothu.ToString).ToString
                                 billthulocal = dsOutbound.Tables(0).Rows(so).Item("ngayhoadondebit" & sothu.ToString).ToString
                             Catch ex As Exception
@@ -214,13 +212,13 @@ Partial Public Class frmreportOutbound
                     tongchilocal = 0
                     tongchilocalfixtax = 0
                     Dim dschilocal As New DataSet
-                    Dim billchilocal, ngaychilocal As String
+                    Dim billchilocal As String = Nothing, ngaychilocal As String = Nothing
                     For sothu As Integer = 1 To 20
 
                         If dsOutbound.Tables(0).Rows(so).Item("TAXPRICECredit" & sothu.ToString).ToString <> "0" Then
                             Try
-                                tongchilocal = tongchilocal + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString)
                                 tongchilocalfixtax = tongchilocalfixtax + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString) / (CDbl(dsOutbound.Tables(0).Rows(so).Item("taxpriceCredit" & sothu.ToString).ToString) / 100 + 1)
+                                tongchilocal = tongchilocal + CDbl(dsOutbound.Tables(0).Rows(so).Item("priceCredit" & sothu.ToString).ToString)
                                 ngaychilocal = dsOutbound.Tables(0).Rows(so).Item("ngayCredit" & sothu.ToString).ToString
                                 billchilocal = dsOutbound.Tables(0).Rows(so).Item("ngayhoadonCredit" & sothu.ToString).ToString
                             Catch ex As Exception
@@ -279,7 +277,7 @@ Partial Public Class frmreportOutbound
 
                     ' tinh tong line 
                     ' tab of line
-                    Dim tlineof, tongtlineof As Integer
+                    Dim tlineof, tongtlineof As Double
                     tlineof = 0
                     tongtlineof = 0
                     ' This range starts at 0, unlike the 1 to 20 loops elsewhere. Any slot whose
@@ -311,12 +309,12 @@ Partial Public Class frmreportOutbound
                         ' with these exact header texts, accents included. If the write fails, the
                         ' catch leaves the cell empty.
                         oSheet.Range("As" & vrow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]" & _
-                            "-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                            "-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
                     Try
                         oSheet.Range("Av" & vrow).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]" & _
-                            "-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                            "-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
                     ' status
@@ -412,7 +410,7 @@ Partial Public Class frmreportOutbound
 
         Finally
             'cleanup
-            oExcel.Quit()
+            If oExcel IsNot Nothing Then oExcel.Quit()
 
         End Try
 
