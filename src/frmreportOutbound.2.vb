@@ -164,8 +164,8 @@ Partial Public Class frmreportOutbound
                     'thu o/f truoc thue
                     Dim TongthuTruocThueOF As Double = 0
                     Dim pricedebitTruoc As Double = 0
-                    Dim ngaythuTruocThue As String
-                    Dim ngayhoadonthuTruocThue As String
+                    Dim ngaythuTruocThue As String = Nothing
+                    Dim ngayhoadonthuTruocThue As String = Nothing
                     Dim Two_thu As New DataSet
                     For i = 1 To 20 Step 1
                         ' Only slots whose item text contains O/F or A/F count toward the pre-tax
@@ -174,11 +174,8 @@ Partial Public Class frmreportOutbound
                             Try
                                 pricedebitTruoc = pricedebitTruoc + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double)
                                 ' Pre-tax amount is price / (1 + tax/100), so 1100 at tax 10 gives
-                                ' 1000 here and 100 in column R. The price is added on the
-                                ' previous line first, so a slot whose tax cannot be read still
-                                ' counts in the full total but not in the pre-tax total, and its
-                                ' whole price lands in column R.
-                                TongthuTruocThueOF = TongthuTruocThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double) / ((CType(DsOutBound.Tables(0).Rows(Ordernumber)("taxpricedebit" & i.ToString()).ToString(), Double) / 100) + 1)
+                                ' 1000 here and 100 in column R. A blank tax counts as zero.
+                                TongthuTruocThueOF = TongthuTruocThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double) / ((TaxOrZero(DsOutBound.Tables(0).Rows(Ordernumber)("taxpricedebit" & i.ToString()).ToString()) / 100) + 1)
                                 ' When several slots match, the dates kept are those of the last
                                 ' matching slot; with no match they stay Nothing and the cells are
                                 ' left empty.
@@ -198,16 +195,16 @@ Partial Public Class frmreportOutbound
                     'chi o/f truoc thue
                     Dim TongchiTruocThueOF As Double = 0
                     Dim pricecreditTruoc As Double = 0
-                    Dim ngaychiTruocThue As String
-                    Dim ngayhoadonchiTruocThue As String
+                    Dim ngaychiTruocThue As String = Nothing
+                    Dim ngayhoadonchiTruocThue As String = Nothing
                     Dim Two_chi As New DataSet
                     For i = 1 To 20 Step 1
                         If ((DsOutBound.Tables(0).Rows(Ordernumber)("itemsCredit" & i.ToString()).ToString() Like "*O/F*") Or (DsOutBound.Tables(0).Rows(Ordernumber)("itemsCredit" & i.ToString()).ToString() Like "*A/F*")) Then
                             Try
                                 pricecreditTruoc = pricecreditTruoc + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double)
-                                TongchiTruocThueOF = TongchiTruocThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double) / ((CType(DsOutBound.Tables(0).Rows(Ordernumber)("taxpriceCredit" & i.ToString()).ToString(), Double) / 100) + 1)
+                                TongchiTruocThueOF = TongchiTruocThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double) / ((TaxOrZero(DsOutBound.Tables(0).Rows(Ordernumber)("taxpriceCredit" & i.ToString()).ToString()) / 100) + 1)
                                 ngaychiTruocThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngayCredit" & i.ToString()).ToString()
-                                ngayhoadonchiTruocThue = DsOutBound.Tables(0).Rows(Ordernumber)("noteCredit" & i.ToString()).ToString()
+                                ngayhoadonchiTruocThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngayhoadonCredit" & i.ToString()).ToString()
 
                             Catch ex As Exception
                             End Try
@@ -220,19 +217,18 @@ Partial Public Class frmreportOutbound
                     'Tong Du Thu Thue (O/F)
                     Dim TongthuThueOF As Double = 0
                     Dim pricedebitThue As Double = 0
-                    Dim ngaythuThue As String
-                    Dim ngayhoadonthuThue As String
+                    Dim ngaythuThue As String = Nothing
+                    Dim ngayhoadonthuThue As String = Nothing
                     Dim Two_thuThue As New DataSet
                     For i = 1 To 20 Step 1
                         ' Any slot whose tax text is not exactly "0" is counted here, whatever its
                         ' item.
                         If (DsOutBound.Tables(0).Rows(Ordernumber)("TAXPRICEDEBIT" & i.ToString()).ToString() <> "0") Then
                             Try
-                                pricedebitThue = pricedebitThue + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double)
-                                ' Same ordering as the O/F block: the price is added before the
-                                ' division, so an empty tax text (which passes the <> "0" test but
-                                ' fails conversion) puts the whole price into column Y.
+                                ' The division comes first, so an empty tax text (which passes the
+                                ' <> "0" test but fails conversion) skips the slot whole.
                                 TongthuThueOF = TongthuThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double) / ((CType(DsOutBound.Tables(0).Rows(Ordernumber)("taxpricedebit" & i.ToString()).ToString(), Double) / 100) + 1)
+                                pricedebitThue = pricedebitThue + CType(DsOutBound.Tables(0).Rows(Ordernumber)("pricedebit" & i.ToString()).ToString(), Double)
                                 ngaythuThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngaydebit" & i.ToString()).ToString()
                                 ngayhoadonthuThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngayhoadondebit" & i.ToString()).ToString()
                             Catch ex As Exception
@@ -246,14 +242,14 @@ Partial Public Class frmreportOutbound
                     'chi thue
                     Dim TongchiThueOF As Double = 0
                     Dim pricecreditThue As Double = 0
-                    Dim ngaychiThue As String
-                    Dim ngayhoadonchiThue As String
+                    Dim ngaychiThue As String = Nothing
+                    Dim ngayhoadonchiThue As String = Nothing
                     Dim Two_chiThue As New DataSet
                     For i = 1 To 20 Step 1
                         If (DsOutBound.Tables(0).Rows(Ordernumber)("TAXPRICECredit" & i.ToString()).ToString() <> "0") Then
                             Try
-                                pricecreditThue = pricecreditThue + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double)
                                 TongchiThueOF = TongchiThueOF + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double) / ((CType(DsOutBound.Tables(0).Rows(Ordernumber)("taxpriceCredit" & i.ToString()).ToString(), Double) / 100) + 1)
+                                pricecreditThue = pricecreditThue + CType(DsOutBound.Tables(0).Rows(Ordernumber)("priceCredit" & i.ToString()).ToString(), Double)
                                 ngaychiThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngayCredit" & i.ToString()).ToString()
                                 ngayhoadonchiThue = DsOutBound.Tables(0).Rows(Ordernumber)("ngayhoadonCredit" & i.ToString()).ToString()
                             Catch ex As Exception
@@ -307,8 +303,8 @@ Partial Public Class frmreportOutbound
 
                     'chenh tong thu tong chi 
 
-                    Dim tt As Integer = 0
-                    Dim tc As Integer = 0
+                    Dim tt As Double = 0
+                    Dim tc As Double = 0
                     'Tao bien luu so USD cua line
                     Dim UsdLine, UsdNonLine, pricetxt, ChiLine, ChiNonLine, priceC As Double
                     'Phan USD KO phai la line 
@@ -316,8 +312,7 @@ Partial Public Class frmreportOutbound
                     For ss = 0 To 20 Step 1
                         Try
                             ' Tax amount per slot is quantity × unit price × tigia × tax/100, e.g.
-                            ' 2 × 50 × 1 × 10/100 = 10. tt and tc are Integer, so the running
-                            ' total is rounded to a whole number after every slot.
+                            ' 2 × 50 × 1 × 10/100 = 10.
                             tt = tt + CType(DsOutBound.Tables(0).Rows(Ordernumber)("quantityDEBIT" & ss.ToString()).ToString(), Double) * CType(DsOutBound.Tables(0).Rows(Ordernumber)("unitpriceDEBIT" & ss.ToString()).ToString(), Double) * CType(DsOutBound.Tables(0).Rows(Ordernumber)("tigiaDEBIT" & ss.ToString()).ToString(), Double) * CType(DsOutBound.Tables(0).Rows(Ordernumber)("TAXPRICEDEBIT" & ss.ToString()).ToString(), Double) / 100
                         Catch ex As Exception
                         End Try
@@ -334,12 +329,12 @@ Partial Public Class frmreportOutbound
                         ' The formula uses structured references to Table14 and its exact header
                         ' texts, so the template's table name and headers must match. If Excel
                         ' rejects the formula, the cell is left as the template had it.
-                        objsheet.Range("As" & colExcel).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        objsheet.Range("As" & colExcel).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
 
                     Try
-                        objsheet.Range("Av" & colExcel).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        objsheet.Range("Av" & colExcel).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
 
@@ -424,7 +419,7 @@ Partial Public Class frmreportOutbound
         Finally
             ' Excel is closed after saving, so the saved file in Documents is the only lasting
             ' output, even though Excel was shown while filling.
-            ShowExcel.Quit()
+            If ShowExcel IsNot Nothing Then ShowExcel.Quit()
         End Try
     End Sub
 #End Region
