@@ -85,6 +85,27 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundBySailingDateSplitsUntaxedFreightAndShowsTheCreditInvoiceDate()
+        Dim u = Unique(), day = New Date(2000 + New Random().Next(40, 90), 6, 9)
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ' Freight sold and bought with the tax left empty, the bought freight with its invoice date and a note.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, sailingdate, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaycredit1, ngayhoadoncredit1, notecredit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/02/2071', '06/05/2071', @p5, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u, day.ToString("MM/dd/yyyy"), cus, "paid by agent " & u)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.dtpFromETD.Value = day : f.dtpToETD.Value = day
+        Dim files = Saved(Sub() f.cmdOk.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Assert.Equal("MB" & u, sheet.Range("c2").Value)
+        Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
+        Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
+        Assert.Equal(New Object() {0.0, 0.0, 0.0, 0.0}, New Object() {sheet.Range("x2").Value, sheet.Range("y2").Value, sheet.Range("ab2").Value, sheet.Range("ac2").Value})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
         Dim u = Unique()
         Assert.True(Login())
