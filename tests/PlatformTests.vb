@@ -106,6 +106,30 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundByBillLeavesTheDatesOfAShipmentWithoutThoseChargesEmpty()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, taxpricedebit1, ngaydebit1, ngayhoadondebit1, itemscredit1, pricecredit1, taxpricecredit1, ngaycredit1, ngayhoadoncredit1, itemscredit2, pricecredit2, taxpricecredit2, ngaycredit2, ngayhoadoncredit2, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1100, 10, '03/01/2031', '03/02/2031', 'THC', 220, 10, '03/03/2031', '03/04/2031', 'O/F', 500, 0, '03/05/2031', '03/06/2031', 1)",
+                   Guid.NewGuid, "OA" & u, "MB" & u & "A", cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, pricedebit1, taxpricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 300, 0, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtBillNo.Text = "MB" & u
+        Dim files = Saved(Sub() f.cmdOKBill.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Dim a = If(sheet.Range("c2").Value = "MB" & u & "A", 2, 3), b = 5 - a
+        Assert.Equal("MB" & u & "B", sheet.Range("c" & b).Value)
+        Assert.Equal(New Object() {"03/02/2031", "03/01/2031", "03/04/2031", "03/03/2031"}, New Object() {sheet.Range("s" & a).Value, sheet.Range("t" & a).Value, sheet.Range("ad" & a).Value, sheet.Range("ae" & a).Value})
+        For Each col In {"s", "t", "v", "w", "z", "aa", "ad", "ae"}
+            Assert.Null(sheet.Range(col & b).Value)
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
         Dim u = Unique()
         Assert.True(Login())
