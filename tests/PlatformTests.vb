@@ -130,6 +130,29 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundByHblSplitsUntaxedFreightAndKeepsEachShipmentsOwnDates()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, customerIDDebit1, itemsdebit1, pricedebit1, ngaydebit1, ngayhoadondebit1, itemscredit1, pricecredit1, taxpricecredit1, ngaycredit1, ngayhoadoncredit1, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1000, '04/01/2031', '04/02/2031', 'THC', 220, 10, '04/03/2031', '04/04/2031', 1)",
+                   Guid.NewGuid, "OA" & u, "HB" & u & "A", cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, customerIDDebit1, pricedebit1, taxpricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 300, 0, 1)",
+                   Guid.NewGuid, "OB" & u, "HB" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtHBL.Text = "HB" & u
+        Dim files = Saved(Sub() f.Button1.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Dim a = If(sheet.Range("i2").Value = 1000.0, 2, 3), b = 5 - a
+        Assert.Equal(New Object() {1000.0, 0.0, 0.0}, New Object() {sheet.Range("q" & a).Value, sheet.Range("r" & a).Value, sheet.Range("y" & a).Value})
+        Assert.Equal(New Object() {"04/02/2031", "04/01/2031", "04/04/2031", "04/03/2031"}, New Object() {sheet.Range("s" & a).Value, sheet.Range("t" & a).Value, sheet.Range("ad" & a).Value, sheet.Range("ae" & a).Value})
+        Assert.Null(sheet.Range("ad" & b).Value)
+        Assert.Null(sheet.Range("ae" & b).Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
         Dim u = Unique()
         Assert.True(Login())
