@@ -82,6 +82,7 @@ Partial Public Class frmreportOutbound
             ds = ReadDataSet(Sql)
             If ds.Tables(0).Rows.Count > 0 Then
                 For rownumber = 0 To ds.Tables(0).Rows.Count - 1
+                    ngayhoadon = "" : ngayhd = "" : ngayIcom = "" : note = "" : ngaycv = "" : ngayhdcv = "" : ngaydv = "" : ngayhddv = ""
                     xldSheet.Range("a" & i).Value2 = sno
                     xldSheet.Range("b" & i).Value2 = ds.Tables(0).Rows(rownumber).Item("salecode").ToString
                     xldSheet.Range("c" & i).Value2 = ds.Tables(0).Rows(rownumber).Item("mblmawb").ToString
@@ -158,12 +159,12 @@ Partial Public Class frmreportOutbound
                     For i1 = 1 To 20
                         ' Only lines whose item text contains "O/F" or "A/F" count here. containsD
                         ' keeps the gross price and containsC removes tax as price / (tax/100 +
-                        ' 1). For example, 110 at 10% gives 100 net, so R shows 10. When several
-                        ' slots match, the dates come from the last one.
+                        ' 1). For example, 110 at 10% gives 100 net, so R shows 10. A blank tax
+                        ' counts as zero. When several slots match, the dates come from the last one.
                         If ds.Tables(0).Rows(rownumber).Item("itemsdebit" & i1.ToString).ToString Like "*O/F*" Or ds.Tables(0).Rows(rownumber).Item("itemsdebit" & i1.ToString).ToString Like "*A/F*" Then
                             Try
                                 containsD = containsD + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString)
-                                containsC = containsC + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(rownumber).Item("taxpricedebit" & i1.ToString).ToString) / 100 + 1)
+                                containsC = containsC + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(rownumber).Item("taxpricedebit" & i1.ToString).ToString) / 100 + 1)
                                 ngayhoadon = ds.Tables(0).Rows(rownumber).Item("ngaydebit" & i1.ToString).ToString
                                 ngayhd = ds.Tables(0).Rows(rownumber).Item("ngayhoadondebit" & i1.ToString).ToString
                             Catch ex As Exception
@@ -184,14 +185,14 @@ Partial Public Class frmreportOutbound
                     Dim TKL = New System.Data.DataSet
                     For i1 = 1 To 20
 
-                        ' This is the bought-side freight net, worked the same way as Q. The note
-                        ' and date come from the last matching slot.
+                        ' This is the bought-side freight net, worked the same way as Q. The
+                        ' invoice date and date come from the last matching slot.
                         If ds.Tables(0).Rows(rownumber).Item("itemsCredit" & i1.ToString).ToString Like "*O/F*" Or ds.Tables(0).Rows(rownumber).Item("itemsCredit" & i1.ToString).ToString Like "*A/F*" Then
                             Try
                                 containsC1 = containsC1 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString)
-                                sumtong1 = sumtong1 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(rownumber).Item("taxpriceCredit" & i1.ToString).ToString) / 100 + 1)
+                                sumtong1 = sumtong1 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(rownumber).Item("taxpriceCredit" & i1.ToString).ToString) / 100 + 1)
                                 ngayIcom = ds.Tables(0).Rows(rownumber).Item("ngayCredit" & i1.ToString).ToString
-                                note = ds.Tables(0).Rows(rownumber).Item("noteCredit" & i1.ToString).ToString
+                                note = ds.Tables(0).Rows(rownumber).Item("ngayhoadonCredit" & i1.ToString).ToString
                             Catch ex As Exception
                             End Try
                         End If
@@ -213,8 +214,8 @@ Partial Public Class frmreportOutbound
                         ' as for Q and R.
                         If ds.Tables(0).Rows(rownumber).Item("TAXPRICEDEBIT" & i1.ToString).ToString <> "0" Then
                             Try
-                                containsC2 = containsC2 + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString)
                                 sumtong2 = sumtong2 + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(rownumber).Item("taxpricedebit" & i1.ToString).ToString) / 100 + 1)
+                                containsC2 = containsC2 + CDbl(ds.Tables(0).Rows(rownumber).Item("pricedebit" & i1.ToString).ToString)
                                 ngaycv = ds.Tables(0).Rows(rownumber).Item("ngaydebit" & i1.ToString).ToString
                                 ngayhdcv = ds.Tables(0).Rows(rownumber).Item("ngayhoadondebit" & i1.ToString).ToString
                             Catch ex As Exception
@@ -240,8 +241,8 @@ Partial Public Class frmreportOutbound
                         ' (tax part).
                         If ds.Tables(0).Rows(rownumber).Item("TAXPRICECredit" & i1.ToString).ToString <> "0" Then
                             Try
-                                containsC3 = containsC3 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString)
                                 sumtong3 = sumtong3 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(rownumber).Item("taxpriceCredit" & i1.ToString).ToString) / 100 + 1)
+                                containsC3 = containsC3 + CDbl(ds.Tables(0).Rows(rownumber).Item("priceCredit" & i1.ToString).ToString)
                                 ngaydv = ds.Tables(0).Rows(rownumber).Item("ngayCredit" & i1.ToString).ToString
                                 ngayhddv = ds.Tables(0).Rows(rownumber).Item("ngayhoadonCredit" & i1.ToString).ToString
                             Catch ex As Exception
@@ -310,10 +311,8 @@ Partial Public Class frmreportOutbound
 
                     Next
 
-                    ' sdg and ssp are Integer, so each += rounds to a whole number. A sum past the
-                    ' Integer range throws, and that slot is skipped by the Catch.
-                    Dim sdg As Integer = 0
-                    Dim ssp As Integer = 0
+                    Dim sdg As Double = 0
+                    Dim ssp As Double = 0
                     ' The tax amount per slot is quantity × unitprice × tigia × tax% / 100. For
                     ' example, 2 × 50 × 23000 × 10 / 100 = 230000. The loop starts at slot 0,
                     ' unlike the other loops, and any slot whose fields are missing or not numeric
@@ -340,11 +339,11 @@ Partial Public Class frmreportOutbound
                         ' each bracketed name must match a header of that table exactly. If Excel
                         ' rejects the formula, the Catch leaves this cell empty and the export
                         ' goes on. AV below gets the same formula.
-                        xldSheet.Range("As" & i).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        xldSheet.Range("As" & i).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
                     Try
-                        xldSheet.Range("Av" & i).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        xldSheet.Range("Av" & i).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
                     End Try
 
