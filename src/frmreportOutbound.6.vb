@@ -29,8 +29,8 @@ Partial Public Class frmreportOutbound
             Dim rowIndex As Integer
 
             Dim kythuat As Double = 0
-            Dim sale As Integer = 0
-            Dim sum As Integer = 0
+            Dim sale As Double = 0
+            Dim sum As Double = 0
             Dim strFilter As String
             Dim maxrowLoad As Integer
             Dim demcong As Integer
@@ -172,6 +172,8 @@ Partial Public Class frmreportOutbound
                     total_pttt = 0
                     tong_pttt = 0
                     Dim ds12 As New DataSet
+                    strDate = "" : strPathfileName = "" : strDate2 = "" : strPathfileName2 = ""
+                    strDate3 = "" : strPathfileName3 = "" : strDate4 = "" : strPathfileName4 = ""
                     For i8 = 1 To 20
                         ' Only debit slots whose item text contains O/F or A/F count. Like is
                         ' case-sensitive here, so "o/f" is not matched.
@@ -181,9 +183,9 @@ Partial Public Class frmreportOutbound
                                 total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("pricedebit" & i8.ToString).ToString)
                                 ' Net before tax is price / (tax% / 100 + 1). For example, a price
                                 ' of 110 with tax 10 gives 100 net, and column R gets 110 - 100 =
-                                ' 10. The date and invoice date written to S and T come from the
-                                ' last matching slot.
-                                tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("pricedebit" & i8.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpricedebit" & i8.ToString).ToString) / 100 + 1))
+                                ' 10. A blank tax counts as zero. The date and invoice date written
+                                ' to S and T come from the last matching slot.
+                                tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("pricedebit" & i8.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(row)("taxpricedebit" & i8.ToString).ToString) / 100 + 1))
                                 strDate = ds.Tables(0).Rows(row)("ngaydebit" & i8.ToString).ToString
                                 strPathfileName = ds.Tables(0).Rows(row)("ngayhoadondebit" & i8.ToString).ToString
                             Catch ex As Exception
@@ -202,15 +204,15 @@ Partial Public Class frmreportOutbound
 
                     For i4 = 1 To 20
                         ' Same O/F or A/F rule on the credit side. Only the net before tax is
-                        ' written, together with the credit note and date of the last matching
-                        ' slot.
+                        ' written, together with the credit invoice date and date of the last
+                        ' matching slot.
                         If ds.Tables(0).Rows(row)("itemsCredit" & i4.ToString).ToString Like "*O/F*" Or ds.Tables(0).Rows(row)("itemsCredit" & i4.ToString).ToString Like "*A/F*" Then
 
                             Try
                                 total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("priceCredit" & i4.ToString).ToString)
-                                tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("priceCredit" & i4.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpriceCredit" & i4.ToString).ToString) / 100 + 1))
+                                tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("priceCredit" & i4.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(row)("taxpriceCredit" & i4.ToString).ToString) / 100 + 1))
                                 strDate2 = ds.Tables(0).Rows(row)("ngayCredit" & i4.ToString).ToString
-                                strPathfileName2 = ds.Tables(0).Rows(row)("noteCredit" & i4.ToString).ToString
+                                strPathfileName2 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i4.ToString).ToString
                             Catch ex As Exception
 
                             End Try
@@ -231,8 +233,8 @@ Partial Public Class frmreportOutbound
                         If ds.Tables(0).Rows(row)("TAXPRICEDEBIT" & i2.ToString).ToString <> "0" Then
 
                             Try
-                                total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("pricedebit" & i2.ToString).ToString)
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("pricedebit" & i2.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpricedebit" & i2.ToString).ToString) / 100 + 1))
+                                total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("pricedebit" & i2.ToString).ToString)
                                 strDate3 = ds.Tables(0).Rows(row)("ngaydebit" & i2.ToString).ToString
                                 strPathfileName3 = ds.Tables(0).Rows(row)("ngayhoadondebit" & i2.ToString).ToString
                             Catch ex As Exception
@@ -255,8 +257,8 @@ Partial Public Class frmreportOutbound
                         If ds.Tables(0).Rows(row)("TAXPRICECredit" & i1.ToString).ToString <> "0" Then
 
                             Try
-                                total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("priceCredit" & i1.ToString).ToString)
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("priceCredit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpriceCredit" & i1.ToString).ToString) / 100 + 1))
+                                total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("priceCredit" & i1.ToString).ToString)
                                 strDate4 = ds.Tables(0).Rows(row)("ngayCredit" & i1.ToString).ToString
                                 strPathfileName4 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i1.ToString).ToString
                             Catch ex As Exception
@@ -330,8 +332,7 @@ Partial Public Class frmreportOutbound
                         End Try
 
                     Next
-                    ' Column AW is debit-side tax minus credit-side tax. Both are held in Integer
-                    ' variables, so each running total is rounded when it is stored.
+                    ' Column AW is debit-side tax minus credit-side tax.
                     xlWorkSheet1.Range("AW" & j).Value2 = FormatNumber((sum - sale).ToString, 0)
 
 
@@ -342,7 +343,7 @@ Partial Public Class frmreportOutbound
                         ' hold an Excel table named Table14 whose headers match these texts
                         ' exactly. If Excel rejects the formula, the empty Catch leaves the cell
                         ' as the template had it.
-                        xlWorkSheet1.Range("As" & j).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        xlWorkSheet1.Range("As" & j).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
 
                     Catch ex As Exception
 
@@ -350,7 +351,7 @@ Partial Public Class frmreportOutbound
                     Try
                         ' Column AV gets the same per-row formula as AS, under the same rule about
                         ' Table14 and its headers.
-                        xlWorkSheet1.Range("Av" & j).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
+                        xlWorkSheet1.Range("Av" & j).Value2 = "=Table14[[#This Row],[D/ THU O/F BÁN]]-Table14[[#This Row],[CHI O/F MUA]]+Table14[[#This Row],[D/ THU LOCAL BÁN]]-Table14[[#This Row],[CHI LOCAL MUA]]-Table14[[#This Row],[H/ HỒNG KHÁCH]]-Table14[[#This Row],[TIÊN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ KHÁCH]]-Table14[[#This Row],[H/ HỒNG LINE]]-Table14[[#This Row],[TiỀN CHARGE]]-Table14[[#This Row],[DƯ/ THIẾU CHARGE THUẾ LINE]]-Table14[[#This Row],[PHÍ PRICING]]-Table14[[#This Row],[PHÍ HANDLE HÀNG]]-Table14[[#This Row],[PHÍ N/ HÀNG]]-Table14[[#This Row],[PHÍ KHÁC ( HQ/ KO HD )]]"
                     Catch ex As Exception
 
                     End Try
@@ -440,8 +441,9 @@ Partial Public Class frmreportOutbound
             MsgBox("Không xuất được file excel" & vbNewLine & " Tắt chương trình Excel nếu đang mở và chạy lại chừơng trình ")
             MsgBox(Err.Description)
         Finally
-            ' Runs after both a successful save and a failure, so Excel is always asked to quit.
-            xlapp.Quit()
+            ' Runs after both a successful save and a failure, so Excel is always asked to quit
+            ' where it was started.
+            If xlapp IsNot Nothing Then xlapp.Quit()
         End Try
 
     End Sub
