@@ -106,6 +106,27 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundByCarrierWritesEachShipmentsOwnDatesAndNoTaxOnAnUntaxedPrice()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, taxpricedebit1, ngaydebit1, ngayhoadondebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 110, 10, '05/01/2031', '05/02/2031', 1)",
+                   Guid.NewGuid, "OB" & u & "A", "MA" & u, "CR" & u & "A", cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 1)",
+                   Guid.NewGuid, "OB" & u & "B", "MB" & u, "CR" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtMBLCarrier.Text = "CR" & u
+        Dim sheet = FirstSheet(Saved(Sub() f.Button3.PerformClick()).Single())
+        Assert.Empty(Messages)
+        Assert.Equal("05/01/2031", sheet.Range("t2").Value)
+        Assert.Equal("MB" & u, sheet.Range("c3").Value)
+        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text)
+        Assert.Equal(0.0, sheet.Range("y3").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReportOutboundBySailingDateSplitsUntaxedFreightAndShowsTheCreditInvoiceDate()
         Dim u = Unique(), day = New Date(2000 + New Random().Next(40, 90), 6, 9)
         Assert.True(Login())
