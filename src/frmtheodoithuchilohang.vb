@@ -31,6 +31,7 @@ Public Class frmtheodoithuchilohang
             End If
 
             ds = ReadDataSet(mySql)
+            If ds.Tables(0).Rows.Count = 0 Then Exit Sub
 
             '****************************** Luông Cash In****************************************
             tongvnd = 0
@@ -56,8 +57,6 @@ Public Class frmtheodoithuchilohang
             ' A Date's default ToString can include a midnight time; the Replace strips it where
             ' the culture renders it as "12:00:00 AM".
             DataGridView1.Item("Column4", 3).Value = CDate(Getdate).Date.ToString.Replace("12:00:00 AM", "")
-            ' Rows(0) is read before any count check, so an empty result throws here. The Catch
-            ' then reports it, and only the header rows stay in the grid.
             DataGridView1.Item("Column4", 4).Value = ds.Tables(0).Rows(0)("ref").ToString
             DataGridView1.Item("Column4", 5).Value = cboMBL.Text
             DataGridView1.Item("Column4", 6).Value = ds.Tables(0).Rows(0)("saycontainer").ToString
@@ -84,23 +83,44 @@ Public Class frmtheodoithuchilohang
                         For x = 0 To ds1.Tables(0).Rows.Count - 1
                             If ds1.Tables(0).Rows(x)("currency").ToString = "USD" Then
                                 If ds1.Tables(0).Rows(x)("debitcredit").ToString = "Debit" Then
-                                    ' Adding a String to a Double converts it at run time. An
-                                    ' empty or non-numeric amount throws, and the Catch ends the
-                                    ' whole report.
-                                    usdcost = usdcost + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
-                                    vndcost = vndcost + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                                    ' Adding a String to a Double converts it at run time, each
+                                    ' in its own Try. An empty or non-numeric amount adds nothing.
+                                    Try
+                                        usdcost = usdcost + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
                                 If ds1.Tables(0).Rows(x)("debitcredit").ToString = "Credit" Then
-                                    usdsale = usdsale + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
-                                    vndsale = vndsale + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                                    Try
+                                        usdsale = usdsale + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
+                                    Catch ex As Exception
+
+                                    End Try
+                                    Try
+                                        vndsale = vndsale + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
-                                ' tigia keeps the rate of the last USD line only. It stays 0 when
-                                ' a shipment has no USD lines.
-                                tigia = ds1.Tables(0).Rows(x)("tigia").ToString
+                                ' tigia keeps the rate of the last USD line whose rate converts.
+                                ' It stays 0 when a shipment has no USD lines.
+                                Try
+                                    tigia = ds1.Tables(0).Rows(x)("tigia").ToString
+                                Catch ex As Exception
+
+                                End Try
                             End If
                             ' DataRow column lookup ignores case, so "DebitCredit" reaches the
                             ' same column as "debitcredit" above.
                             If ds1.Tables(0).Rows(x)("DebitCredit").ToString = "Debit" Then
+                                ' The VND amount of every Debit line counts, whatever its currency;
+                                ' the USD column above takes USD lines only.
+                                Try
+                                    vndcost = vndcost + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                                Catch ex As Exception
+
+                                End Try
                                 ' Invoice dates of all Debit lines are appended with "; " into the
                                 ' shipment's Inv. No. cell.
                                 DataGridView1.Item("Column3", Y).Value += ds1.Tables(0).Rows(x)("ngayhoadon").ToString & "; "
@@ -168,19 +188,35 @@ Public Class frmtheodoithuchilohang
                             Dim sqlcheck As String
                             sqlcheck = "select * from taxinvoice where billnumber='" & SqlValue(ds.Tables(0).Rows(i)("hbl").ToString) & "'"
                             dscheck = ReadDataSet(sqlcheck)
+                            DataGridView1.Item("Column3", Y).Value = ds1.Tables(0).Rows(x)("ngayhoadon").ToString
                             If dscheck.Tables(0).Rows.Count > 0 Then
                                 DataGridView1.Item("Column3", Y).Value = dscheck.Tables(0).Rows(0)("invoiceno").ToString
                             End If
                             DataGridView1.Item("Column1", Y).Value = j1 + 1
                             DataGridView1.Item("Column2", Y).Value = ds1.Tables(0).Rows(x)("company").ToString
-                            DataGridView1.Item("Column3", Y).Value = ds1.Tables(0).Rows(x)("ngayhoadon").ToString
                             DataGridView1.Item("Column4", Y).Value = ds1.Tables(0).Rows(x)("charge_code").ToString
-                            DataGridView1.Item("Column5", Y).Value = FormatNumber(ds1.Tables(0).Rows(x)("pricetruocthue").ToString, 2)
-                            DataGridView1.Item("Column6", Y).Value = FormatNumber(ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString, 0)
+                            Try
+                                DataGridView1.Item("Column5", Y).Value = FormatNumber(ds1.Tables(0).Rows(x)("pricetruocthue").ToString, 2)
+                            Catch ex As Exception
+
+                            End Try
+                            Try
+                                DataGridView1.Item("Column6", Y).Value = FormatNumber(ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString, 0)
+                            Catch ex As Exception
+
+                            End Try
                             DataGridView1.Item("Column7", Y).Value = ds1.Tables(0).Rows(x)("tigia").ToString
                             ' These sums feed both the expense Total row and GROSS PROFIT.
-                            usdsell = usdsell + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
-                            vndsell = vndsell + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                            Try
+                                usdsell = usdsell + ds1.Tables(0).Rows(x)("pricetruocthue").ToString
+                            Catch ex As Exception
+
+                            End Try
+                            Try
+                                vndsell = vndsell + ds1.Tables(0).Rows(x)("pricenotaxvnd").ToString
+                            Catch ex As Exception
+
+                            End Try
                             j1 = j1 + 1
                         Next
                     End If
@@ -244,8 +280,8 @@ Public Class frmtheodoithuchilohang
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                ' Export is skipped when the grid has no rows at all.
-                If DataGridView1.RowCount = 0 Then Exit Sub
+                ' Export is skipped when the grid has no rows besides the new-row placeholder.
+                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Exit Sub
                 Call ExportExecel(DataGridView1, Me)
             Catch ex As Exception
                 MsgBox(msgErr(Me, ex.Message, ""))
@@ -309,7 +345,7 @@ Public Class frmtheodoithuchilohang
                 End If
 
             Catch ex As Exception
-
+                MsgBox(msgErr(Me, ex.Message, ""))
             End Try
         Catch ex As Exception
 
