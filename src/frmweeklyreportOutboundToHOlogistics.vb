@@ -431,11 +431,12 @@ Public Class frmweeklyreportOutboundToHOlogistics
 
                     End Try
 
+                    checkbox = (i = 0 OrElse ds.Tables(0).Rows(i)("podcode").ToString <> ds.Tables(0).Rows(i - 1)("podcode").ToString)
                     ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         ' This sum ignores debitcredit, so the Debit row and the other row of the
-                        ' same podcode get the same value. The alternating flag below keeps a
-                        ' port's volume from being written or added twice.
+                        ' same podcode get the same value. The flag, set only on a port's first
+                        ' row, keeps a port's volume from being written or added twice.
                         SQLStr = "select sum(convert(float,sokhoi)) as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline='ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
                                 & "'  and convert(datetime,sailingdate) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'  "
                     End If
@@ -454,11 +455,6 @@ Public Class frmweeklyreportOutboundToHOlogistics
                             Catch ex As Exception
                             End Try
                         End If
-                        ' The flag flips on every port row whose volume query returns a row, and
-                        ' it is not reset between the ALVARA and other-carrier loops. Volume is
-                        ' therefore written and summed only on alternate rows, counted across both
-                        ' sections.
-                        checkbox = Not checkbox
                     End If
                 Next
 
@@ -467,8 +463,8 @@ Public Class frmweeklyreportOutboundToHOlogistics
 
             '=========================================Other carrier================
             count = -300
-            ' The row-shade counter is restarted for this section, but the volume flag keeps its
-            ' state from the ALVARA loop.
+            ' The row-shade counter is restarted for this section, and the volume flag is set on
+            ' each row from the podcode.
             If UCase(cboChinhanh.Text) = "ALL" Then
 
                 SQLStrPort = "select sum(pricetruocthue) as sumfreight,podcode,debitcredit from logisticsfreight left join logistics on logistics.blob_id=logisticsfreight.logisticsid where  shippingline<>'ALVARA' " & _
@@ -524,6 +520,7 @@ Public Class frmweeklyreportOutboundToHOlogistics
 
                     End Try
 
+                    checkbox = (i = 0 OrElse ds.Tables(0).Rows(i)("podcode").ToString <> ds.Tables(0).Rows(i - 1)("podcode").ToString)
                     ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         SQLStr = "select sum(convert(float,sokhoi)) as sumkhoi from logistics left join containerlogistics on logistics.blob_id=containerlogistics.outboundid where shippingline<>'ALVARA' and podcode='" & Replace(ds.Tables(0).Rows(i)("podcode").ToString, "'", "''") _
@@ -544,7 +541,6 @@ Public Class frmweeklyreportOutboundToHOlogistics
                             Catch ex As Exception
                             End Try
                         End If
-                        checkbox = Not checkbox
                     End If
                 Next
 
@@ -557,8 +553,8 @@ Public Class frmweeklyreportOutboundToHOlogistics
             ' The Total is the Debit sums minus the other sums over both port sections. For
             ' example, Debit 1,200 and other 300 give 900.00.
             DataGridView1.Item("Column2", RowNumber).Value = FormatNumber(sumamountPort - sumPort, 2)
-            ' This holds only the volumes written to the grid, because the alternating flag skips
-            ' every other one.
+            ' This holds only the volumes written to the grid, because the flag skips the second
+            ' row of each port.
             DataGridView1.Item("Column3", RowNumber).Value = FormatNumber(sumsovan.ToString, 3)
             InsertAutoNumberToGrid(DataGridView1)
 
@@ -581,7 +577,7 @@ Public Class frmweeklyreportOutboundToHOlogistics
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                If DataGridView1.RowCount = 0 Then
+                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then
                     Exit Sub
                 End If
                 ' Export failures are reported through msgErr. The outer Try swallows anything
