@@ -314,6 +314,41 @@ Public Class InboundLogisticsTests
         Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
     End Sub
 
+    ''' <summary>Inbound shipment R+u (bill H+u) arriving on day: a USD debit, a VND debit and a USD credit line of customer CUS u.</summary>
+    Private Shared Sub InboundWithFreight(u As String, day As Date)
+        Dim ib = Guid.NewGuid, cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, eta, continued) VALUES (@p0, @p1, @p2, @p3, 1)", ib, "R" & u, "H" & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each line In {"USD,Debit,200,5000000,25000", "VND,Debit,500000,500000,1", "USD,Credit,160,4000000,25000"}
+            Dim v = line.Split(","c)
+            ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", Guid.NewGuid, ib, cus, v(0), v(1), v(2), v(3), v(4))
+        Next
+    End Sub
+
+    ''' <summary>Processing > Inbound > Payment on day: Ref No., ref R+u chosen, Search; gives back the report's grid.</summary>
+    Private Shared Function InboundPayment(u As String, day As Date) As DataGridView
+        Dim f = Open(Of frmtheodoithuchilohang)(Main.TheoDõiThuChiLôHàngALVARAToolStripMenuItem)
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button4))
+        f.cboMBL.SelectedIndex = f.cboMBL.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString = "R" & u)
+        Assert.Equal("", Click(f.Button1))
+        Return f.DataGridView1
+    End Function
+
+    Private Shared Function RowWith(grid As DataGridView, column As String, value As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+    End Function
+
+    <Fact>
+    Public Sub InboundPaymentCountsAVndDebitLineInTheCashInAndGrossProfit()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
+        InboundWithFreight(u, day)
+        Dim grid = InboundPayment(u, day)
+        Dim row = RowWith(grid, "Column4", "GROSS PROFIT")
+        Assert.Equal({"40.00", "1,500,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        grid.FindForm().Close()
+    End Sub
+
     <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
