@@ -350,6 +350,16 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundPaymentShowsTheTaxInvoiceNumberOfAnExpenseLine()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
+        InboundWithFreight(u, day)
+        ExecParams("INSERT INTO taxinvoice (billnumber, invoiceno) VALUES (@p0, @p1)", "H" & u, "INV" & u)
+        Dim grid = InboundPayment(u, day)
+        Assert.Equal("INV" & u, RowWith(grid, "Column2", "CUS " & u).Cells("Column3").Value)
+        grid.FindForm().Close()
+    End Sub
+
+    <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
         Dim text = PrintModal(Of frmRptDischargeList)(OpenInbound(u).DischargedListToolStripMenuItem, "ReportDischargeList")
