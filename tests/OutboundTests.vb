@@ -621,6 +621,35 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Outbound shipment R+u (master bill MB+u) sailing on day: a USD debit, a VND debit and a USD credit line;
+    ''' then Processing > Outbound > Payment Outbound on day with branch chosen: Ref No., ref R+u chosen, Search.
+    ''' </summary>
+    Private Shared Function OutboundPayment(u As String, day As Date, branch As String) As frmtheodoithuchilohangOutbound
+        Dim ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, sailingdate, continued) VALUES (@p0, @p1, @p2, @p3, 1)", ob, "R" & u, "MB" & u, day.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each line In {"USD,Debit,500,12500000,25000", "VND,Debit,1000000,1000000,1", "USD,Credit,350,8750000,25000"}
+            Dim v = line.Split(","c)
+            ExecParams("INSERT INTO outboundfreight (outboundid, customerid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", ob, cus, v(0), v(1), CDbl(v(2)), v(3), v(4))
+        Next
+        Dim f = Open(Of frmtheodoithuchilohangOutbound)("TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem")
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button4))
+        Pick(f.cboMBL, "R" & u)
+        Pick(f.cboChinhanh, branch)
+        Assert.Equal("", Click(f.Button1))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OutboundPaymentCountsAVndDebitLineInTheCashInAndGrossProfit()
+        Dim u = Unique()
+        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "ALL")
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column4").Value) = "GROSS PROFIT")
+        Assert.Equal({"150.00", "4,750,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()
