@@ -651,6 +651,14 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub OutboundPaymentForABranchNotInTheRefShowsNoErrorAndNoRows()
+        Dim u = Unique()
+        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "HPH")
+        Assert.Equal(0, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()
         Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
