@@ -281,6 +281,33 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' The Weekly Report To HO item's form run on day: ALVARA jobs in table (logistics or outbound, LCL) sailing on day at
+    ''' ports A+u and B+u, each with only a Debit freight line and one container, of volume 10 and 20; gives back the
+    ''' volume of the Total row.
+    ''' </summary>
+    Private Shared Function WeeklyTotalVolume(Of T As Form)(item As ToolStripMenuItem, table As String, freight As String, containers As String) As String
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5)
+        For Each pod In {"A", "B"}
+            Dim job = Guid.NewGuid
+            ExecParams("INSERT INTO " & table & " (blob_id, ref, shippingline, podcode, lcl, sailingdate, continued) VALUES (@p0, @p1, 'ALVARA', @p2, 'True', @p3, 1)", job, "R" & pod & u, pod & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+            ExecParams("INSERT INTO " & freight & " VALUES (@p0, 'Debit', 100)", job)
+            ExecParams("INSERT INTO " & containers & " (outboundid, sokhoi) VALUES (@p0, @p1)", job, If(pod = "A", "10", "20"))
+        Next
+        Dim f = Open(Of T)(item)
+        CType(f.Controls.Find("dtpFrom", True)(0), DateTimePicker).Value = day
+        CType(f.Controls.Find("dtpto", True)(0), DateTimePicker).Value = day
+        Assert.Equal("", Click(f.Controls.Find("Button1", True)(0)))
+        Dim grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+        WeeklyTotalVolume = System.Convert.ToString(grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column1").Value) = "Total").Cells("Column3").Value)
+        f.Close()
+    End Function
+
+    <Fact>
+    Public Sub WeeklyReportLogisticsAddsTheVolumeOfEveryPort()
+        Assert.Equal("30.000", WeeklyTotalVolume(Of frmweeklyreportOutboundToHOlogistics)(Main.LogisticsToolStripMenuItem6, "logistics", "logisticsfreight (logisticsid, debitcredit, pricetruocthue)", "containerlogistics"))
+    End Sub
+
     ''' <summary>Biên bản bàn giao chứng từ: an export gets a name of its own, so the handover files made before stay as they were.</summary>
     <Fact>
     Public Sub HandoverExportKeepsTheEarlierHandoverFiles()
