@@ -308,6 +308,11 @@ Public Class VisaTests
         Assert.Equal("30.000", WeeklyTotalVolume(Of frmweeklyreportOutboundToHOlogistics)(Main.LogisticsToolStripMenuItem6, "logistics", "logisticsfreight (logisticsid, debitcredit, pricetruocthue)", "containerlogistics"))
     End Sub
 
+    <Fact>
+    Public Sub WeeklyReportOutboundAddsTheVolumeOfEveryPort()
+        Assert.Equal("30.000", WeeklyTotalVolume(Of frmweeklyreportOutboundToHO)(Main.OutboundToolStripMenuItem4, "outbound", "outboundfreight (outboundid, debitcredit, pricetruocthue)", "containertype"))
+    End Sub
+
     ''' <summary>Biên bản bàn giao chứng từ: an export gets a name of its own, so the handover files made before stay as they were.</summary>
     <Fact>
     Public Sub HandoverExportKeepsTheEarlierHandoverFiles()
