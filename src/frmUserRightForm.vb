@@ -147,6 +147,7 @@ ErrLabel:
         Exit Sub
 ErrLabel:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
     End Sub
 
     Private Sub dbcDepartment_textChange(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles dbcDepartment.TextChanged
@@ -418,6 +419,7 @@ ErrLabel:
 
 ErrLabel:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
 
     End Sub
 
@@ -443,12 +445,12 @@ ErrLabel:
                 End If
 
                 dbcFormId.Text = dgdUserRight.Item("FormName", currRow).Value.ToString.Trim
-                chkAdd.Checked = IIf(IsDBNull(dgdUserRight.Item("URAdd", currRow).Value.ToString.Trim), False, dgdUserRight.Item("URAdd", currRow).Value)
-                chkDelete.Checked = IIf(IsDBNull(dgdUserRight.Item("URDelete", currRow).Value.ToString.Trim), False, dgdUserRight.Item("URDelete", currRow).Value)
-                chkView.Checked = IIf(IsDBNull(dgdUserRight.Item("URView", currRow).Value.ToString.Trim), False, dgdUserRight.Item("URView", currRow).Value)
-                chkEdit.Checked = IIf(IsDBNull(dgdUserRight.Item("UREdit", currRow).Value.ToString.Trim), False, dgdUserRight.Item("UREdit", currRow).Value)
-                chkExecute.Checked = IIf(IsDBNull(dgdUserRight.Item("URExecute", currRow).Value.ToString.Trim), False, dgdUserRight.Item("URExecute", currRow).Value)
-                chkApprove.Checked = IIf(IsDBNull(dgdUserRight.Item("URApprove", currRow).Value.ToString.Trim), False, dgdUserRight.Item("URApprove", currRow).Value)
+                chkAdd.Checked = IIf(IsDBNull(dgdUserRight.Item("URAdd", currRow).Value), False, dgdUserRight.Item("URAdd", currRow).Value)
+                chkDelete.Checked = IIf(IsDBNull(dgdUserRight.Item("URDelete", currRow).Value), False, dgdUserRight.Item("URDelete", currRow).Value)
+                chkView.Checked = IIf(IsDBNull(dgdUserRight.Item("URView", currRow).Value), False, dgdUserRight.Item("URView", currRow).Value)
+                chkEdit.Checked = IIf(IsDBNull(dgdUserRight.Item("UREdit", currRow).Value), False, dgdUserRight.Item("UREdit", currRow).Value)
+                chkExecute.Checked = IIf(IsDBNull(dgdUserRight.Item("URExecute", currRow).Value), False, dgdUserRight.Item("URExecute", currRow).Value)
+                chkApprove.Checked = IIf(IsDBNull(dgdUserRight.Item("URApprove", currRow).Value), False, dgdUserRight.Item("URApprove", currRow).Value)
             End If
             ReFormat()
             dbcFormId.Focus()
