@@ -102,6 +102,7 @@ Err_:
         Exit Sub
 Err_:
         MsgBox(msgErr(Me, Err.Description, ""))
+        CloseRecordset(rs)
     End Sub
 
     Private Sub frmTerminal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
@@ -354,6 +355,7 @@ Err_:
 
         sqlConnect.Open()
         myAdapter.Fill(ds, "TerminalList")
+        sqlConnect.Close()
 
         oTable = ds.Tables(0)
         dgdterminal.DataSource = ds.Tables("TerminalList")
@@ -379,6 +381,7 @@ Err_:
         Exit Sub
 Err_:
         MsgBox(msgErr(Me, Err.Description, ""))
+        If sqlConnect IsNot Nothing Then sqlConnect.Close()
     End Sub
 
     ''' <summary>
@@ -534,6 +537,7 @@ Err_:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 
