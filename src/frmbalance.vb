@@ -35,7 +35,7 @@ Public Class frmbalance
 
                 '--So Du Cuoi Ky
                 Dim tid2 As Date = CDate(dgdStatement.Item("ngay", i).Value.ToString)
-                If tid2.Date = DateTimePicker2.Value.Date Then
+                If tid2.Date <= DateTimePicker2.Value.Date Then
                     TextBox4.Text = FormatNumber(dgdStatement.Item("balance", i).Value.ToString, 0)
                 End If
 
@@ -72,7 +72,7 @@ Public Class frmbalance
         Try
             ExportXls.ExportExecel(dgdStatement, Me)
         Catch ex As Exception
-
+            General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub cboBank_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBank.SelectedIndexChanged
@@ -135,7 +135,12 @@ Public Class frmbalance
                             Dim tongth As Double = 0
                             If dsth.Tables(0).Rows.Count > 0 Then
                                 For j As Integer = 0 To dsth.Tables(0).Rows.Count - 1
-                                    tongth = tongth + CDbl(dsth.Tables(0).Rows(j)("sotien").ToString)
+                                    ' A receipt or payment with no amount adds nothing.
+                                    Try
+                                        tongth = tongth + CDbl(dsth.Tables(0).Rows(j)("sotien").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                 Next
                             End If
                             Try
@@ -154,7 +159,11 @@ Public Class frmbalance
                             Dim tongch As Double = 0
                             If dsch.Tables(0).Rows.Count > 0 Then
                                 For j As Integer = 0 To dsch.Tables(0).Rows.Count - 1
-                                    tongch = tongch + CDbl(dsch.Tables(0).Rows(j)("sotien").ToString)
+                                    Try
+                                        tongch = tongch + CDbl(dsch.Tables(0).Rows(j)("sotien").ToString)
+                                    Catch ex As Exception
+
+                                    End Try
                                 Next
                             End If
                             Try
@@ -164,10 +173,10 @@ Public Class frmbalance
                             Catch ex As Exception
                                 dgdStatement.Item("tongchi", m).Value = 0
                             End Try
-                            d = d.AddDays(1)
                         Catch ex As Exception
 
                         End Try
+                        d = d.AddDays(1)
                         ' This runs even if the day's queries failed, so the row then shows the
                         ' carried balance.
                         dgdStatement.Item("balance", m).Value = FormatNumber(TienDauKyDB.ToString, 0)
@@ -194,8 +203,10 @@ Public Class frmbalance
                 End If
                 InsertAutoNumberToGrid(dgdStatement)
             Catch ex As Exception
+                General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
             End Try
         Catch ex As Exception
+            General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
