@@ -159,6 +159,25 @@ Public Class MenuScreenTests
         f.Close()
     End Sub
 
+    ''' <summary>Tools > Permission > Forms: Edit of a right whose Approve flag was never set fills the panel, that box unticked.</summary>
+    <Fact>
+    Public Sub FormRightEditTakesARightWithNoApproveFlag()
+        Dim f = OpenByMenu(Of frmUserRightForm)(Function(m) m.mnuToolPermissionForm)
+        Dim usr = "r" & Unique().ToLower
+        ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Discontinued) VALUES (@p0, @p0, @p0, 'Management', 0)", usr)
+        ExecParams("INSERT INTO UserRightForm (Usr, FormId, URAdd, UREdit, URDelete, URView, URExecute, Discontinued, Editable) VALUES (@p0, 'frmListCustomer', 1, 0, 0, 1, 1, 0, 1)", usr)
+        Answer(Sub()
+                   f.dbcDepartment.Text = "Management"
+                   f.dbcSUser.Text = usr
+               End Sub)
+        Assert.Equal(1, f.dgdUserRight.RowCount)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.chkExecute.Checked)
+        Assert.False(f.chkApprove.Checked)
+        Click(f.cmdCancel)
+        Answer(Sub() f.Close())
+    End Sub
+
     <Fact>
     Public Sub ModifyTableWritesTheChangedRowBack()
         Dim f = OpenByMenu(Of frmModify)(Function(m) m.ModifyTableToolStripMenuItem)
