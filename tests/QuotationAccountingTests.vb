@@ -548,4 +548,18 @@ Public Class QuotationAccountingTests
         Assert.Equal(True, Scalar("SELECT Approve FROM actualfreight WHERE sohoadon = 'H" & U & "'"))
         f.Close()
     End Sub
+
+    ''' <summary>Balance: on the range that choosing a bank sets, OK shows the closing balance, today's.</summary>
+    <Fact>
+    Public Sub BalanceShowsTheClosingBalanceOfTheRangeTheBankSets()
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        ExecParams("INSERT INTO accountbank (accountbankid, bank, bankname, ngay, money) VALUES (@p0, 'MARITIME-USD', 'MARITIME-USD', @p1, 1000000)", Guid.NewGuid.ToString, today.AddDays(-2).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'MARITIME-USD', @p2, 500000, 'VND', 1)", Guid.NewGuid.ToString, "PT" & U, today.AddDays(-1))
+        ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'MARITIME-USD', @p2, 200000, 'VND', 1)", Guid.NewGuid.ToString, "PC" & U, today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        Dim f = OpenByMenu(Of frmbalance)("frmbalance")
+        Answer(Sub() f.cboBank.SelectedItem = "MARITIME-USD")
+        Assert.Equal("", Click(f.Button1))
+        Assert.Equal("1,300,000", f.TextBox4.Text)
+        f.Close()
+    End Sub
 End Class
