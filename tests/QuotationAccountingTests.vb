@@ -562,4 +562,18 @@ Public Class QuotationAccountingTests
         Assert.Equal("1,300,000", f.TextBox4.Text)
         f.Close()
     End Sub
+
+    ''' <summary>Balance: a receipt with no amount still moves the statement on to the next day, whose receipts are counted.</summary>
+    <Fact>
+    Public Sub BalanceGoesOnToTheNextDayAfterAReceiptWithNoAmount()
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        ExecParams("INSERT INTO accountbank (accountbankid, bank, bankname, ngay, money) VALUES (@p0, 'TIENMAT-HP', 'TIENMAT-HP', @p1, 1000000)", Guid.NewGuid.ToString, today.AddDays(-2).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, currency, continued) VALUES (@p0, @p1, 'TIENMAT-HP', @p2, 'VND', 1)", Guid.NewGuid.ToString, "PT0" & U, today.AddDays(-2))
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'TIENMAT-HP', @p2, 500000, 'VND', 1)", Guid.NewGuid.ToString, "PT1" & U, today.AddDays(-1))
+        Dim f = OpenByMenu(Of frmbalance)("frmbalance")
+        Answer(Sub() f.cboBank.SelectedItem = "TIENMAT-HP")
+        Assert.Equal(today.AddDays(-1).ToString, f.dgdStatement.Item("ngay", 2).Value)
+        Assert.Equal("500,000", f.dgdStatement.Item("tongthu", 2).Value)
+        f.Close()
+    End Sub
 End Class
