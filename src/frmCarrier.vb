@@ -454,6 +454,7 @@ ErrHandler:
 
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
     Private Sub smnuSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

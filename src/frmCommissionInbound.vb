@@ -648,6 +648,7 @@ ErrHandler:
 
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

@@ -480,6 +480,7 @@ ErrorHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            Call SetMenu(True)
         End Try
     End Sub
 

@@ -453,6 +453,7 @@ ErrHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            Call SetMenu(True)
         End Try
     End Sub
 

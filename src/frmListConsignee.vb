@@ -614,6 +614,7 @@ ErrorHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

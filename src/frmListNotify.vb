@@ -652,6 +652,7 @@ Err_Renamed:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

@@ -683,6 +683,7 @@ ErrHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

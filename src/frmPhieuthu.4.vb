@@ -132,6 +132,7 @@ Error_Handling:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            Call SetMenu(True)
         End Try
     End Sub
     Private Sub smnutaxinvoivedetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

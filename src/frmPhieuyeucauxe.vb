@@ -466,6 +466,7 @@ ErrorHandler:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

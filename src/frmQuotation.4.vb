@@ -332,6 +332,7 @@ ErrorHandler:
             End If
         Catch ex As Exception
             MsgBox(MsgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
 

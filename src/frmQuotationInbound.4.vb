@@ -295,6 +295,7 @@ L0:
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))
+            SetMenu(True)
         End Try
     End Sub
     Private Sub smnuSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

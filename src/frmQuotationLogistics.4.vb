@@ -133,6 +133,7 @@ Partial Public Class frmQuotationLogistics
             End If
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message))
+            SetMenu(True)
         End Try
 
     End Sub

@@ -627,6 +627,7 @@ Private Sub smnuExportExcel_Click(ByVal sender As System.Object, ByVal e As Syst
         End If
     Catch ex As Exception
         MsgBox(msgErr(Me, ex.Message, ""))
+        Call SetMenu(True)
     End Try
 End Sub
 Private Sub smnuSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
