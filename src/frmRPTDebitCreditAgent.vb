@@ -61,10 +61,12 @@ Public Class frmRPTDebitCreditAgent
             myadapter.Fill(OtablePrice)
         End If
         Option_Renamed.FreightnoteotherFN = False
+        cnn.Close()
 
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Handler:
+        If cnn IsNot Nothing Then cnn.Close()
         Me.Cursor = Cursors.Default
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
@@ -91,12 +93,14 @@ Err_Handler:
             otable.Clear()
         End If
         myadapter.Fill(olddataset, "CargoDesc")
+        cnn.Close()
         otable = olddataset.Tables(0)
 
 
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Handler:
+        If cnn IsNot Nothing Then cnn.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
     Public Function QueryaGENTtELfAX() As String
@@ -144,6 +148,7 @@ Err_Handler:
             OtableFreight.Tables(0).Clear()
         End If
         myadapter.Fill(OtableFreight.Tables(0))
+        cnn.Close()
 
         Dim mySQLsum As String
         ' Same filter as the display query, but as numbers. Each side counts only when its own
@@ -161,6 +166,7 @@ Err_Handler:
 
         Exit Sub
 Err_Handler:
+        If cnn IsNot Nothing Then cnn.Close()
         DisplayMessage(True, Err.Description, "", 48)
     End Sub
 
