@@ -106,12 +106,14 @@ ErrorHandler:
 
 
         sqlDa.Fill(dsCustomerInfo, "BillOfLadingList")
+        sqlConn.Close()
         ' Only one table is ever filled into this DataSet, so Tables(0) is BillOfLadingList.
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If sqlConn IsNot Nothing Then sqlConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 #End Region
@@ -165,11 +167,13 @@ ErrorHandler:
         If Not IsNothing(oTableBillOfLading) Then oTableBillOfLading.Clear()
 
         sqlDa.Fill(dsBillOfLading, "BillOfLadingList")
+        sqlConn.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If sqlConn IsNot Nothing Then sqlConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 #End Region
@@ -219,11 +223,13 @@ ErrorHandler:
         If Not IsNothing(oTableCargoInfo) Then oTableCargoInfo.Clear()
 
         sqlDa.Fill(dsCargoInfo, "BillOfLadingList")
+        sqlConn.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If sqlConn IsNot Nothing Then sqlConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
 #End Region
@@ -254,11 +260,13 @@ ErrorHandler:
         If Not IsNothing(oTableremarks) Then oTableremarks.Clear()
 
         sqlDa.Fill(sqlDs, "remarks")
+        sqlConn.Close()
         oTableremarks = sqlDs.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If sqlConn IsNot Nothing Then sqlConn.Close()
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     Sub QueryCountContainer()
