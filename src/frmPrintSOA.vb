@@ -144,6 +144,7 @@ Err_Handler:
             oTableBillOfLading.Clear()
         End If
         dataBillOfLadingList.Fill(dsBillOfLading, "BillOfLadingList")
+        linkDG.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
 
         Cursor = Cursors.Default
@@ -151,6 +152,7 @@ Err_Handler:
         Exit Sub
 
 Err_Handler:
+        If Not IsNothing(linkDG) Then linkDG.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -215,6 +217,7 @@ Err_Handler:
         ' As with customer info, the Fill target keeps the name "BillOfLadingList", and the
         ' earlier Clear stops rows from piling up across calls.
         dataCargoList.Fill(dsCargoInfo, "BillOfLadingList")
+        linkDG.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
 
         Cursor = Cursors.Default
@@ -222,6 +225,7 @@ Err_Handler:
         Exit Sub
 
 Err_Handler:
+        If Not IsNothing(linkDG) Then linkDG.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -248,10 +252,12 @@ Err_Handler:
         ' dsCargoList is new on every call, so oTableremarks always ends up as a fresh table. The
         ' Clear above only empties the previous one.
         dataCargoList.Fill(dsCargoList, "remarks")
+        linkDG.Close()
         oTableremarks = dsCargoList.Tables(0)
         Cursor = Cursors.Default
         Exit Sub
 Err_Handler:
+        If Not IsNothing(linkDG) Then linkDG.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
