@@ -1411,10 +1411,12 @@ Err_Query:
         objConnection.Open()
         If Not IsNothing(oTableCargoReMarks) Then oTableCargoReMarks.Clear()
         objAdapter.Fill(dsCargoRemarks, "CargoRemarks")
+        objConnection.Close()
         oTableCargoReMarks = dsCargoRemarks.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 Err_Query:
+        If Not IsNothing(objConnection) Then objConnection.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
