@@ -1069,8 +1069,10 @@ LoadError:
         tDA.Fill(dsCargoRemarks, "CargoRemarks")
         oTableCargoReMarks = dsCargoRemarks.Tables(0)
         Me.Cursor = Cursors.Default
+        tConnection.Dispose()
         Exit Sub
 LoadError:
+        If Not IsNothing(tConnection) Then tConnection.Dispose()
         MsgBox(msgErr(Me, Err.Description, ""))
         Exit Sub
     End Sub
