@@ -150,11 +150,13 @@ ErrorHandler:
             oTableCargoMarks.Clear()
         End If
         da.Fill(dsCargoMarks, "CargoMarks")
+        DB.Close()
         oTableCargoMarks = dsCargoMarks.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -175,11 +177,13 @@ ErrorHandler:
             oTableUnit.Clear()
         End If
         da.Fill(ds, "CargoMarks")
+        DB.Close()
         oTableUnit = ds.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     Sub QueryCargoDescription(Optional ByVal argCriteria As String = "", Optional ByVal index As Integer = 1, Optional ByVal location As Integer = 0)
@@ -197,11 +201,13 @@ ErrorHandler:
             oTableCargoDescription.Clear()
         End If
         da.Fill(dsCargoDescription, "CargoDesc")
+        DB.Close()
         oTableCargoDescription = dsCargoDescription.Tables(0)
         Me.Cursor = Cursors.Default
 
         Exit Sub
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -223,9 +229,11 @@ ErrorHandler:
         Me.Cursor = Cursors.WaitCursor
         DB.Open()
         da.Fill(oTable)
+        DB.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 errorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -254,6 +262,7 @@ errorHandler:
             oTable.Clear()
         End If
         da.Fill(oTable)
+        DB.Close()
         ' Runs after the Clear and Fill above, so price-bill rows are appended after the freight
         ' charges rather than replacing them. Being last, they take the later page slots and are
         ' the first to spill into the attachment.
@@ -262,6 +271,7 @@ errorHandler:
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -293,11 +303,13 @@ ErrorHandler:
             oTableCargoInfo.Clear()
         End If
         da.Fill(dsCargoInfo, "BillOfLadingList")
+        DB.Close()
         oTableCargoInfo = dsCargoInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
@@ -325,11 +337,13 @@ ErrorHandler:
             oTableBillOfLading.Clear()
         End If
         da.Fill(dsBillOfLading, "BillOfLadingList")
+        DB.Close()
         oTableBillOfLading = dsBillOfLading.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
     'Customer Info
@@ -357,11 +371,13 @@ ErrorHandler:
             oTableCustomerInfo.Clear()
         End If
         da.Fill(dsCustomerInfo, "BillOfLadingList")
+        DB.Close()
         oTableCustomerInfo = dsCustomerInfo.Tables(0)
         Me.Cursor = Cursors.Default
         Exit Sub
 
 ErrorHandler:
+        If Not IsNothing(DB) Then DB.Close()
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 #End Region
