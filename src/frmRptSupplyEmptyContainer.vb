@@ -86,9 +86,11 @@ L0:
 
         oTable = oDataSet.Tables(0)
 
+        oConn.Close()
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If oConn IsNot Nothing Then oConn.Close()
 
     End Sub
     ''' <summary>
