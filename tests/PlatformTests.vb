@@ -215,6 +215,26 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundByCarrierSplitsUntaxedFreightAndShowsTheCreditInvoiceDateAndTheWholeTax()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/02/2071', '06/05/2071', @p5, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u, "CR" & u, cus, "paid by agent " & u)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtMBLCarrier.Text = "CR" & u
+        Dim sheet = FirstSheet(Saved(Sub() f.Button3.PerformClick()).Single())
+        Assert.Empty(Messages)
+        Assert.Equal("MB" & u, sheet.Range("c2").Value)
+        Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
+        Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
+        Assert.Equal(11.0, sheet.Range("aw2").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
         Dim u = Unique()
         Assert.True(Login())
