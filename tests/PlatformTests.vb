@@ -85,48 +85,6 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
-    Public Sub ReportOutboundByLotWritesEachShipmentsOwnDatesAndNoTaxOnAnUntaxedPrice()
-        Dim u = Unique()
-        Assert.True(Login())
-        Dim cus = Guid.NewGuid
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, taxpricedebit1, ngaydebit1, ngayhoadondebit1, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 110, 10, '05/01/2031', '05/02/2031', 1)",
-                   Guid.NewGuid, "LOT" & u & "A", "MA" & u, cus)
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 1200, 1)",
-                   Guid.NewGuid, "LOT" & u & "B", "MB" & u, cus)
-        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
-        f.txtLot.Text = "LOT" & u
-        Dim sheet = FirstSheet(Saved(Sub() f.Button2.PerformClick()).Single())
-        Assert.Empty(Messages)
-        Assert.Equal("05/01/2031", sheet.Range("t2").Value)
-        Assert.Equal("MB" & u, sheet.Range("c3").Value)
-        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text)
-        Assert.Equal(0.0, sheet.Range("y3").Value)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ReportOutboundByCarrierWritesEachShipmentsOwnDatesAndNoTaxOnAnUntaxedPrice()
-        Dim u = Unique()
-        Assert.True(Login())
-        Dim cus = Guid.NewGuid
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, taxpricedebit1, ngaydebit1, ngayhoadondebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 110, 10, '05/01/2031', '05/02/2031', 1)",
-                   Guid.NewGuid, "OB" & u & "A", "MA" & u, "CR" & u & "A", cus)
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 1)",
-                   Guid.NewGuid, "OB" & u & "B", "MB" & u, "CR" & u & "B", cus)
-        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
-        f.txtMBLCarrier.Text = "CR" & u
-        Dim sheet = FirstSheet(Saved(Sub() f.Button3.PerformClick()).Single())
-        Assert.Empty(Messages)
-        Assert.Equal("05/01/2031", sheet.Range("t2").Value)
-        Assert.Equal("MB" & u, sheet.Range("c3").Value)
-        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text)
-        Assert.Equal(0.0, sheet.Range("y3").Value)
-        f.Close()
-    End Sub
-
-    <Fact>
     Public Sub ReportOutboundBySailingDateSplitsUntaxedFreightAndShowsTheCreditInvoiceDate()
         Dim u = Unique(), day = New Date(2000 + New Random().Next(40, 90), 6, 9)
         Assert.True(Login())
@@ -195,42 +153,54 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
-    Public Sub ReportOutboundByLotSplitsUntaxedFreightAndShowsTheCreditInvoiceDateAndTheWholeTax()
+    Public Sub ReportOutboundByLotWritesEachShipmentsOwnDatesAndSplitsUntaxedFreightAndTheWholeTax()
         Dim u = Unique()
         Assert.True(Login())
         Dim cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
-        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each.
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1000, 'O/F', 800, '06/02/2071', '06/05/2071', @p4, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
-                   Guid.NewGuid, "LOT" & u, "MB" & u, cus, "paid by agent " & u)
+        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each; then a
+        ' shipment with no dates and a price with no tax.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaydebit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1000, 'O/F', 800, '06/01/2071', '06/02/2071', '06/05/2071', @p4, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
+                   Guid.NewGuid, "LOT" & u & "A", "MB" & u & "A", cus, "paid by agent " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 1200, 1)",
+                   Guid.NewGuid, "LOT" & u & "B", "MB" & u & "B", cus)
         Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
         f.txtLot.Text = "LOT" & u
         Dim sheet = FirstSheet(Saved(Sub() f.Button2.PerformClick()).Single())
         Assert.Empty(Messages)
-        Assert.Equal("MB" & u, sheet.Range("c2").Value)
+        Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
         Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
         Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
         Assert.Equal(11.0, sheet.Range("aw2").Value)
+        Assert.Equal("06/01/2071", sheet.Range("t2").Value)
+        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
+        Assert.Equal(0.0, sheet.Range("y3").Value)
         f.Close()
     End Sub
 
     <Fact>
-    Public Sub ReportOutboundByCarrierSplitsUntaxedFreightAndShowsTheCreditInvoiceDateAndTheWholeTax()
+    Public Sub ReportOutboundByCarrierWritesEachShipmentsOwnDatesAndSplitsUntaxedFreightAndTheWholeTax()
         Dim u = Unique()
         Assert.True(Login())
         Dim cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
-        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each.
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/02/2071', '06/05/2071', @p5, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
-                   Guid.NewGuid, "OB" & u, "MB" & u, "CR" & u, cus, "paid by agent " & u)
+        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each; then a
+        ' shipment with no dates and a price with no tax.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaydebit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/01/2071', '06/02/2071', '06/05/2071', @p5, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
+                   Guid.NewGuid, "OB" & u & "A", "MB" & u & "A", "CR" & u & "A", cus, "paid by agent " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 1)",
+                   Guid.NewGuid, "OB" & u & "B", "MB" & u & "B", "CR" & u & "B", cus)
         Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
         f.txtMBLCarrier.Text = "CR" & u
         Dim sheet = FirstSheet(Saved(Sub() f.Button3.PerformClick()).Single())
         Assert.Empty(Messages)
-        Assert.Equal("MB" & u, sheet.Range("c2").Value)
+        Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
         Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
         Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
         Assert.Equal(11.0, sheet.Range("aw2").Value)
+        Assert.Equal("06/01/2071", sheet.Range("t2").Value)
+        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
+        Assert.Equal(0.0, sheet.Range("y3").Value)
         f.Close()
     End Sub
 
