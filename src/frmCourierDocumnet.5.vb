@@ -98,15 +98,15 @@ Partial Public Class frmCourierDocumnet
                 tg1 = "selling" : tg2 = "export"
                 Dim query As String
                 ' The two weight bounds are the same value, so only a rate row at exactly the
-                ' chargeable weight matches. The date and weight go into the SQL as text in the
-                ' current culture's format, so the database must accept that format.
+                ' chargeable weight matches. The date goes into the SQL as yyyyMMdd, which the server
+                ' reads in any culture; the weight goes in as text in the current culture's format.
                 query = "select DISTINCT Express_Rate.ID, Express_Rate.ZoneID, Express_Rate.Code,Express_Rate.Type,Express_Rate.weight, Express_Rate.price,PORT.PORT, Express_Rate.effDate,doc,express_zone.code as zone "
 
                 ' Selling rates are limited to codes quoted to the chosen customer through
                 ' express_quotation. The cost queries below leave out this customer filter.
                 query = query & " from (((express_rate left join express_quotation on express_rate.code=express_quotation.codeselling) left join express_zone on express_rate.zoneid=express_zone.id ) left join express_port_zone on express_port_zone.zoneid=express_zone.id) left join port on express_port_zone.portid=port.port_id " & _
                         " where port like '%" & Replace(txtnoiden.Text.Trim, "'", "''") & "%'" & _
-                        " and effdate<='" & dtpETD.Value.Date & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
+                        " and effdate<='" & dtpETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
                         " and express_rate.code like '%" & tg1 & "%' and type like '%" & tg2 & "%' and express_quotation.customerid='" & Replace(FindValueID(cbokhachhang, cbokhachhang.Text), "'", "''") & "' "
                 ' Cheapest rate first, so the first list item is the lowest price.
                 query = query & " " & _
@@ -145,7 +145,7 @@ Partial Public Class frmCourierDocumnet
 
                 query = query & " from (((express_rate left join express_quotation on express_rate.code=express_quotation.codeselling) left join express_zone on express_rate.zoneid=express_zone.id ) left join express_port_zone on express_port_zone.zoneid=express_zone.id) left join port on express_port_zone.portid=port.port_id " & _
                         " where port like '%" & Replace(txtnoidi.Text.Trim, "'", "''") & "%'" & _
-                        " and effdate<='" & dtpETD.Value.Date & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
+                        " and effdate<='" & dtpETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
                         " and express_rate.code like '%" & tg1 & "%' and type like '%" & tg2 & "%' and express_quotation.customerid='" & Replace(FindValueID(cbokhachhang, cbokhachhang.Text), "'", "''") & "' "
                 query = query & " " & _
                         " ORDER BY price "
@@ -181,7 +181,7 @@ Partial Public Class frmCourierDocumnet
 
                 query = query & " from (((express_rate left join express_quotation on express_rate.code=express_quotation.codeselling) left join express_zone on express_rate.zoneid=express_zone.id ) left join express_port_zone on express_port_zone.zoneid=express_zone.id) left join port on express_port_zone.portid=port.port_id " & _
                         " where port like '%" & Replace(txtnoiden.Text.Trim, "'", "''") & "%'" & _
-                        " and effdate<='" & dtpETD.Value.Date & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
+                        " and effdate<='" & dtpETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
                         " and express_rate.code like '%" & tg1 & "%' and type like '%" & tg2 & "%'  "
                 query = query & " " & _
                         " ORDER BY price "
@@ -215,7 +215,7 @@ Partial Public Class frmCourierDocumnet
 
                 query = query & " from (((express_rate left join express_quotation on express_rate.code=express_quotation.codeselling) left join express_zone on express_rate.zoneid=express_zone.id ) left join express_port_zone on express_port_zone.zoneid=express_zone.id) left join port on express_port_zone.portid=port.port_id " & _
                         " where port like '%" & Replace(txtnoidi.Text.Trim, "'", "''") & "%'" & _
-                        " and effdate<='" & dtpETD.Value.Date & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
+                        " and effdate<='" & dtpETD.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and weight >= '" & trongluong & "' and weight <= '" & trongluong & "'" & _
                         " and express_rate.code like '%" & tg1 & "%' and type like '%" & tg2 & "%'  "
                 query = query & " " & _
                         " ORDER BY price "
