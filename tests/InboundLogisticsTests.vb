@@ -360,6 +360,17 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundPaymentListsEveryLineWhenAFreightLineHasAnEmptyPriceAndRate()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
+        InboundWithFreight(u, day)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT @p0, blib_id, 'USD', 'Credit', '', '', '' FROM inbound WHERE ref = @p1", Guid.NewGuid, "R" & u)
+        Dim grid = InboundPayment(u, day)
+        Dim row = RowWith(grid, "Column4", "GROSS PROFIT")
+        Assert.Equal({"40.00", "1,500,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        grid.FindForm().Close()
+    End Sub
+
+    <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
         Dim text = PrintModal(Of frmRptDischargeList)(OpenInbound(u).DischargedListToolStripMenuItem, "ReportDischargeList")
