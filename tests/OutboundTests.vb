@@ -659,6 +659,17 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub OutboundPaymentListsEveryLineWhenAFreightLineHasAnEmptyPriceAndRate()
+        Dim u = Unique()
+        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "ALL")
+        ExecParams("INSERT INTO outboundfreight (outboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT blob_id, 'USD', 'Credit', NULL, '', '' FROM outbound WHERE ref = @p0", "R" & u)
+        Assert.Equal("", Click(f.Button1))
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column4").Value) = "GROSS PROFIT")
+        Assert.Equal({"150.00", "4,750,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()
         Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
