@@ -340,9 +340,10 @@ Public Class InboundLogisticsTests
     End Function
 
     <Fact>
-    Public Sub InboundPaymentCountsAVndDebitLineInTheCashInAndGrossProfit()
+    Public Sub InboundPaymentCountsAVndDebitLineAndPassesOverALineWithNoPriceOrRate()
         Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
         InboundWithFreight(u, day)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT @p0, blib_id, 'USD', 'Credit', '', '', '' FROM inbound WHERE ref = @p1", Guid.NewGuid, "R" & u)
         Dim grid = InboundPayment(u, day)
         Dim row = RowWith(grid, "Column4", "GROSS PROFIT")
         Assert.Equal({"40.00", "1,500,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
@@ -356,17 +357,6 @@ Public Class InboundLogisticsTests
         ExecParams("INSERT INTO taxinvoice (billnumber, invoiceno) VALUES (@p0, @p1)", "H" & u, "INV" & u)
         Dim grid = InboundPayment(u, day)
         Assert.Equal("INV" & u, RowWith(grid, "Column2", "CUS " & u).Cells("Column3").Value)
-        grid.FindForm().Close()
-    End Sub
-
-    <Fact>
-    Public Sub InboundPaymentListsEveryLineWhenAFreightLineHasAnEmptyPriceAndRate()
-        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
-        InboundWithFreight(u, day)
-        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT @p0, blib_id, 'USD', 'Credit', '', '', '' FROM inbound WHERE ref = @p1", Guid.NewGuid, "R" & u)
-        Dim grid = InboundPayment(u, day)
-        Dim row = RowWith(grid, "Column4", "GROSS PROFIT")
-        Assert.Equal({"40.00", "1,500,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
         grid.FindForm().Close()
     End Sub
 

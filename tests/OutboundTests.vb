@@ -642,9 +642,11 @@ Public Class OutboundTests
     End Function
 
     <Fact>
-    Public Sub OutboundPaymentCountsAVndDebitLineInTheCashInAndGrossProfit()
+    Public Sub OutboundPaymentCountsAVndDebitLineAndPassesOverALineWithNoPriceOrRate()
         Dim u = Unique()
         Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "ALL")
+        ExecParams("INSERT INTO outboundfreight (outboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT blob_id, 'USD', 'Credit', NULL, '', '' FROM outbound WHERE ref = @p0", "R" & u)
+        Assert.Equal("", Click(f.Button1))
         Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column4").Value) = "GROSS PROFIT")
         Assert.Equal({"150.00", "4,750,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
         f.Close()
@@ -655,17 +657,6 @@ Public Class OutboundTests
         Dim u = Unique()
         Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "HPH")
         Assert.Equal(0, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub OutboundPaymentListsEveryLineWhenAFreightLineHasAnEmptyPriceAndRate()
-        Dim u = Unique()
-        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "ALL")
-        ExecParams("INSERT INTO outboundfreight (outboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT blob_id, 'USD', 'Credit', NULL, '', '' FROM outbound WHERE ref = @p0", "R" & u)
-        Assert.Equal("", Click(f.Button1))
-        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column4").Value) = "GROSS PROFIT")
-        Assert.Equal({"150.00", "4,750,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
         f.Close()
     End Sub
 
