@@ -153,33 +153,7 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
-    Public Sub ReportOutboundByLotWritesEachShipmentsOwnDatesAndSplitsUntaxedFreightAndTheWholeTax()
-        Dim u = Unique()
-        Assert.True(Login())
-        Dim cus = Guid.NewGuid
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
-        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each; then a
-        ' shipment with no dates and a price with no tax.
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaydebit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1000, 'O/F', 800, '06/01/2071', '06/02/2071', '06/05/2071', @p4, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
-                   Guid.NewGuid, "LOT" & u & "A", "MB" & u & "A", cus, "paid by agent " & u)
-        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 1200, 1)",
-                   Guid.NewGuid, "LOT" & u & "B", "MB" & u & "B", cus)
-        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
-        f.txtLot.Text = "LOT" & u
-        Dim sheet = FirstSheet(Saved(Sub() f.Button2.PerformClick()).Single())
-        Assert.Empty(Messages)
-        Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
-        Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
-        Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
-        Assert.Equal(11.0, sheet.Range("aw2").Value)
-        Assert.Equal("06/01/2071", sheet.Range("t2").Value)
-        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
-        Assert.Equal(0.0, sheet.Range("y3").Value)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ReportOutboundByCarrierWritesEachShipmentsOwnDatesAndSplitsUntaxedFreightAndTheWholeTax()
+    Public Sub ReportOutboundByLotAndByCarrierWriteEachShipmentsOwnDatesAndSplitUntaxedFreightAndTheWholeTax()
         Dim u = Unique()
         Assert.True(Login())
         Dim cus = Guid.NewGuid
@@ -187,20 +161,22 @@ Public Class PlatformTests
         ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each; then a
         ' shipment with no dates and a price with no tax.
         ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaydebit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/01/2071', '06/02/2071', '06/05/2071', @p5, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
-                   Guid.NewGuid, "OB" & u & "A", "MB" & u & "A", "CR" & u & "A", cus, "paid by agent " & u)
+                   Guid.NewGuid, "LOT" & u & "A", "MB" & u & "A", "CR" & u & "A", cus, "paid by agent " & u)
         ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 1)",
-                   Guid.NewGuid, "OB" & u & "B", "MB" & u & "B", "CR" & u & "B", cus)
+                   Guid.NewGuid, "LOT" & u & "B", "MB" & u & "B", "CR" & u & "B", cus)
         Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtLot.Text = "LOT" & u
         f.txtMBLCarrier.Text = "CR" & u
-        Dim sheet = FirstSheet(Saved(Sub() f.Button3.PerformClick()).Single())
-        Assert.Empty(Messages)
-        Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
-        Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
-        Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
-        Assert.Equal(11.0, sheet.Range("aw2").Value)
-        Assert.Equal("06/01/2071", sheet.Range("t2").Value)
-        Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
-        Assert.Equal(0.0, sheet.Range("y3").Value)
+        For Each button In {f.Button2, f.Button3}
+            Dim sheet = FirstSheet(Saved(Sub() button.PerformClick()).Single())
+            Assert.Empty(Messages)
+            Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
+            Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
+            Assert.Equal(New Object() {"06/01/2071", "06/05/2071", "06/02/2071"}, New Object() {sheet.Range("t2").Value, sheet.Range("v2").Value, sheet.Range("w2").Value})
+            Assert.Equal(11.0, sheet.Range("aw2").Value)
+            Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
+            Assert.Equal(0.0, sheet.Range("y3").Value)
+        Next
         f.Close()
     End Sub
 

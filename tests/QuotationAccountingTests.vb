@@ -549,31 +549,23 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
-    ''' <summary>Balance: on the range that choosing a bank sets, OK shows the closing balance, today's.</summary>
+    ''' <summary>
+    ''' Balance: a receipt with no amount still moves the statement on to the next day, whose receipts are
+    ''' counted; on the range that choosing a bank sets, OK shows the closing balance, today's.
+    ''' </summary>
     <Fact>
-    Public Sub BalanceShowsTheClosingBalanceOfTheRangeTheBankSets()
+    Public Sub BalanceGoesOnPastAReceiptWithNoAmountAndShowsTheClosingBalanceOfTheRangeTheBankSets()
         Dim today = CDate(Scalar("SELECT GETDATE()")).Date
         ExecParams("INSERT INTO accountbank (accountbankid, bank, bankname, ngay, money) VALUES (@p0, 'MARITIME-USD', 'MARITIME-USD', @p1, 1000000)", Guid.NewGuid.ToString, today.AddDays(-2).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, currency, continued) VALUES (@p0, @p1, 'MARITIME-USD', @p2, 'VND', 1)", Guid.NewGuid.ToString, "PT0" & U, today.AddDays(-2))
         ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'MARITIME-USD', @p2, 500000, 'VND', 1)", Guid.NewGuid.ToString, "PT" & U, today.AddDays(-1))
         ExecParams("INSERT INTO phieuchi (Phieuchiid, sophieuchi, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'MARITIME-USD', @p2, 200000, 'VND', 1)", Guid.NewGuid.ToString, "PC" & U, today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
         Dim f = OpenByMenu(Of frmbalance)("frmbalance")
         Answer(Sub() f.cboBank.SelectedItem = "MARITIME-USD")
+        Assert.Equal(today.AddDays(-1).ToString, f.dgdStatement.Item("ngay", 2).Value)
         Assert.Equal("", Click(f.Button1))
         Assert.Equal("1,300,000", f.TextBox4.Text)
         f.Close()
     End Sub
 
-    ''' <summary>Balance: a receipt with no amount still moves the statement on to the next day, whose receipts are counted.</summary>
-    <Fact>
-    Public Sub BalanceGoesOnToTheNextDayAfterAReceiptWithNoAmount()
-        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
-        ExecParams("INSERT INTO accountbank (accountbankid, bank, bankname, ngay, money) VALUES (@p0, 'TIENMAT-HP', 'TIENMAT-HP', @p1, 1000000)", Guid.NewGuid.ToString, today.AddDays(-2).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
-        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, currency, continued) VALUES (@p0, @p1, 'TIENMAT-HP', @p2, 'VND', 1)", Guid.NewGuid.ToString, "PT0" & U, today.AddDays(-2))
-        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'TIENMAT-HP', @p2, 500000, 'VND', 1)", Guid.NewGuid.ToString, "PT1" & U, today.AddDays(-1))
-        Dim f = OpenByMenu(Of frmbalance)("frmbalance")
-        Answer(Sub() f.cboBank.SelectedItem = "TIENMAT-HP")
-        Assert.Equal(today.AddDays(-1).ToString, f.dgdStatement.Item("ngay", 2).Value)
-        Assert.Equal("500,000", f.dgdStatement.Item("tongthu", 2).Value)
-        f.Close()
-    End Sub
 End Class

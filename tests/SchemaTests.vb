@@ -366,25 +366,15 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu thu › Lập phiếu thu makes a receipt for the sum of the invoice's lines; made twice for one invoice it leaves one receipt; the customer's other invoice for the bill gets its own.</summary>
     <Fact>
-    Public Sub ReceiptOfATaxInvoiceIsForTheSumOfItsLines()
+    Public Sub ReceiptOfATaxInvoiceIsForTheSumOfItsLinesAndIsMadeOnce()
         Dim u = Unique(), bl = Guid.NewGuid
         Dim f = TaxInvoice(u, "10")
         ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bl, "BL" & u)
         ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, currency, pricedebit, continued) VALUES (@p0, @p1, 'VND', 3000000, 1)", bl, "Buyer " & u)
         Click(f.XToolStripMenuItem1)
         Assert.Equal(3000000.0, Scalar("SELECT sotien FROM phieuthu WHERE billno = 'BL" & u & "'"))
-        f.Close()
-    End Sub
-
-    ''' <summary>Phiếu thu › Lập phiếu thu made twice for one invoice leaves one receipt; the customer's other invoice for the bill gets its own.</summary>
-    <Fact>
-    Public Sub TaxInvoiceGetsOneReceiptHoweverOftenItIsMade()
-        Dim u = Unique(), bl = Guid.NewGuid
-        Dim f = TaxInvoice(u, "10")
-        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bl, "BL" & u)
-        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, currency, pricedebit, continued) VALUES (@p0, @p1, 'VND', 3000000, 1)", bl, "Buyer " & u)
-        Click(f.XToolStripMenuItem1)
         SelectRow(f.dgdTaxInvoice, "InvoiceNo", "I" & u)
         Click(f.XToolStripMenuItem1)
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM phieuthu WHERE billno = 'BL" & u & "'")))
