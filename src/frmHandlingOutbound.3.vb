@@ -14,14 +14,14 @@ Partial Public Class frmHandlingOutbound
         Dim rs As New ADODB.Recordset
         ' Approved rows and rows marked not editable are refused before the user's Delete right is
         ' checked, so even users with that right cannot remove them.
-        If Not IsNothing(dgdPort.Item("Approve", index).Value) Then
+        If Not IsNothing(dgdPort.Item("Approve", index).Value) AndAlso Not IsDBNull(dgdPort.Item("Approve", index).Value) Then
             If CBool(dgdPort.Item("Approve", index).Value) Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
                 Exit Sub
             End If
         End If
 
-        If Not IsNothing(dgdPort.Item("Editable", index).Value) Then
+        If Not IsNothing(dgdPort.Item("Editable", index).Value) AndAlso Not IsDBNull(dgdPort.Item("Editable", index).Value) Then
             If Not dgdPort.Item("Editable", index).Value Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
                 Exit Sub
@@ -87,8 +87,9 @@ PROC_ERR:
         Dim approve As Boolean
         index = dgdPort.CurrentRow.Index
         If index >= 0 Then
-            approve = CBool(dgdPort.Item("Approve", index).Value)
-            status = dgdPort.Item("Editable", index).Value
+            ' A null Approve or Editable value is treated as allowed, as in DeleteRow.
+            approve = Not IsDBNull(dgdPort.Item("Approve", index).Value) AndAlso CBool(dgdPort.Item("Approve", index).Value)
+            status = IsDBNull(dgdPort.Item("Editable", index).Value) OrElse dgdPort.Item("Editable", index).Value
             ' Editing needs all four: the form is not already in Add or Edit, the row is not
             ' approved, the row is editable, and the user has the Edit right.
             If mStatus = "Normal" And (Not approve) And (status) And UserRightForm.UserRight("frmHandlingOutbound", "Edit") Then
