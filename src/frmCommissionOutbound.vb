@@ -343,14 +343,15 @@ ErrorHandler:
         Dim blnApprove As Boolean
         Dim mIndex As Integer
         mIndex = dgdPort.CurrentRow.Index
-        If Not dgdPort.Item("Editable", mIndex).Value Or Not UserRightForm.UserRight("frmCommissionOutbound", "Approve") Then
+        If (Not IsDBNull(dgdPort.Item("Editable", mIndex).Value) AndAlso Not dgdPort.Item("Editable", mIndex).Value) Or Not UserRightForm.UserRight("frmCommissionOutbound", "Approve") Then
             General.DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             QueryPort(mFilter, 1, mIndex)
         Else
             strSQL = "Select * from Commissionoutbound where Commissionoutboundid= '" & dgdPort.Item("Commissionoutboundid", mIndex).Value.ToString() & "'"
 
             rsPortList.Open(strSQL, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-            blnApprove = Not rsPortList.Fields("Approve").Value
+            ' A null Approve counts as unapproved.
+            blnApprove = IsDBNull(rsPortList.Fields("Approve").Value) OrElse Not rsPortList.Fields("Approve").Value
             rsPortList.Update("Approve", blnApprove)
             rsPortList.Close()
         End If
@@ -367,13 +368,13 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         Dim strSQL As String
         Dim rsTemp As New ADODB.Recordset
-        If Not IsNothing(dgdPort.Item("Approve", index).Value) Then
+        If Not IsNothing(dgdPort.Item("Approve", index).Value) AndAlso Not IsDBNull(dgdPort.Item("Approve", index).Value) Then
             If (dgdPort.Item("Approve", index).Value) Then
                 General.DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
                 Exit Sub
             End If
         End If
-        If Not IsNothing(dgdPort.Item("Editable", index).Value) Then
+        If Not IsNothing(dgdPort.Item("Editable", index).Value) AndAlso Not IsDBNull(dgdPort.Item("Editable", index).Value) Then
             If Not (dgdPort.Item("Editable", index).Value) Then
                 General.DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
                 Exit Sub
@@ -422,8 +423,9 @@ ErrorHandler:
         Dim mIndex As Integer
         mIndex = dgdPort.CurrentRow.Index
         If Not mIndex < 0 Then
-            blnApprove = dgdPort.Item("Approve", mIndex).Value
-            blnEdit = dgdPort.Item("Editable", mIndex).Value
+            ' A null Approve or Editable value is treated as allowed, as in DeleteRow.
+            blnApprove = Not IsDBNull(dgdPort.Item("Approve", mIndex).Value) AndAlso dgdPort.Item("Approve", mIndex).Value
+            blnEdit = IsDBNull(dgdPort.Item("Editable", mIndex).Value) OrElse dgdPort.Item("Editable", mIndex).Value
 
             If mStatus = "Normal" And Not blnApprove And blnEdit And UserRightForm.UserRight("frmCommissionOutbound", "Edit") Then
                 dgdPort.Height = 306
