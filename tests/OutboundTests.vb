@@ -661,6 +661,21 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub FreightChargeLineWithNoApproveOrEditableFlagIsDeleted()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, approve, editable, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', NULL, NULL, 1)", bill, "Cus " & u, cus)
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(ScalarParams("SELECT continued FROM handlingoutbound WHERE bl_id = @p0", bill)))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()
         Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
