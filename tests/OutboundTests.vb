@@ -676,6 +676,20 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub CommissionOutboundDeletesALineWithNoApproveOrEditableFlag()
+        Dim u = Unique()
+        ExecParams("INSERT INTO Commissionoutbound (bl_no, price, currency, approve, editable, continued) VALUES (@p0, 10, 'USD', NULL, NULL, 1)", "BN" & u)
+        Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cbobillmaster.Text = "BL" & u : f.txtPrice.Text = "10"
+        Assert.Equal("", Click(f.cmdOK))
+        SelectRow(f.dgdPort, "bl_no", "BN" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BN" & u & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()
         Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
