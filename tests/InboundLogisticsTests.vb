@@ -582,6 +582,33 @@ Public Class InboundLogisticsTests
         Answer(Sub() f.Close())
     End Sub
 
+    ''' <summary>Freight &amp; Charges (Inbound) searched for a line No. N+u whose Approve and Editable are null, and that line chosen.</summary>
+    Private Shared Function InboundChargeWithNullFlags(u As String) As frmhandlingInbound
+        Dim done = False
+        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u)
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
+                                                      Dim s = TryCast(d, frmFilter)
+                                                      If s Is Nothing OrElse done Then Return False
+                                                      done = True
+                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("No")
+                                                      s.txtValue.Text = "N" & u
+                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
+                                                      Return True
+                                                  End Function)
+        SelectRow(f.dgdPort, "no", "N" & u)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEdit()
+        Dim u = Unique()
+        Dim f = InboundChargeWithNullFlags(u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Answer(Sub() f.Close())
+    End Sub
+
     <Fact>
     Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
         Dim u = Unique()
