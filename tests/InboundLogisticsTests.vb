@@ -610,6 +610,19 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundChargeWithNoApproveOrEditableFlagIsApproved()
+        Dim u = Unique()
+        Dim f = InboundChargeWithNullFlags(u)
+        Messages.Clear()
+        Dim r = f.dgdPort.CurrentRow.Index
+        f.dgdPort.CurrentCell = f.dgdPort.Rows(r).Cells("Approve")
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(f.dgdPort, {New DataGridViewCellEventArgs(f.dgdPort.Columns("Approve").Index, r)}))
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.True(CBool(Scalar("SELECT approve FROM handlinginbound WHERE [no] = 'N" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
         Dim u = Unique()
         For Each k In {"A", "B"}
