@@ -256,6 +256,7 @@ ErrHandler:
     End Sub
 
     Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem1.Click
+        Dim rs As ADODB.Recordset = Nothing
         Try
             If IsNothing(dgdCongnoKhachHang.CurrentRow) Then
                 Exit Sub
@@ -263,7 +264,6 @@ ErrHandler:
             Dim i As Integer
             i = dgdCongnoKhachHang.CurrentRow.Index
             Dim sSQL As String
-            Dim rs As ADODB.Recordset
             ' The customer grid keeps the congnokh id in its column named congnohtid1.
             sSQL = "select * from congnokh where congnokhid='" & Replace(dgdCongnoKhachHang.Item("congnohtid1", i).Value.ToString, "'", "''") & "' And Continued=1"
             rs = New ADODB.Recordset
@@ -278,6 +278,7 @@ ErrHandler:
             fCongnoKH()
         Catch ex As Exception
             MsgBox(ex.Message)
+            CloseRecordset(rs)
         End Try
     End Sub
 
@@ -425,9 +426,9 @@ ErrHandler:
     End Sub
 
     Private Sub cmdOkKH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOkKH.Click
+        Dim rs1 As New ADODB.Recordset
         Try
             Dim sSQL As String
-            Dim rs1 As New ADODB.Recordset
             Dim acRow As Integer = -1
             If dgdContianerOutboundNotify.RowCount > 0 Then acRow = dgdContianerOutboundNotify.CurrentRow.Index
             ' Nothing is written unless the check passes and the customer panel is in Add or Edit.
@@ -480,6 +481,7 @@ ErrHandler:
             fCongnoKH()
         Catch ex As Exception
             MsgBox(ex.Message)
+            CloseRecordset(rs1)
         End Try
     End Sub
 
