@@ -60,8 +60,9 @@ Partial Public Class frmBaocaoloinhuan
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                ' An empty first grid stops both exports, even when DataGridView2 has rows.
-                If Me.DataGridView1.RowCount = 0 Then
+                ' An empty first grid (no rows besides the new-row placeholder) stops both exports,
+                ' even when DataGridView2 has rows.
+                If Me.DataGridView1.RowCount = 0 OrElse (Me.DataGridView1.RowCount = 1 AndAlso Me.DataGridView1.Rows(0).IsNewRow) Then
                     Exit Sub
                 End If
                 ExportXls.ExportExecel(DataGridView1, Me)
