@@ -452,7 +452,7 @@ ErrorHandler:
         RowIndex = dgdPort.CurrentRow.Index
         ' A toggle needs both an Editable row and the Approve right. If either is missing, the
         ' rights message is shown.
-        If Not dgdPort("Editable", RowIndex).Value Or Not UserRightForm.UserRight("frmhandlingoutbound", "Approve") Then
+        If (Not IsDBNull(dgdPort("Editable", RowIndex).Value) AndAlso Not dgdPort("Editable", RowIndex).Value) Or Not UserRightForm.UserRight("frmhandlingoutbound", "Approve") Then
             DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             QueryPort(mFilter, 1, RowIndex)   'Neu bo 1 dong no se ko update
         Else
@@ -460,8 +460,9 @@ ErrorHandler:
             ' reading Approve fails and the handler shows the message.
             strSQL = "Select * from handlingoutbound where handlingoutboundid= '" + Replace(dgdPort("handlingoutboundid", RowIndex).Value.ToString, "'", "''") + "'"
             rsPortList.Open(strSQL, strconn, 2, 3, 1) 'adOpenDynamic, adLockOptimistic
-            ' Approve is flipped rather than set, so a second call withdraws the approval.
-            varApprove = Not rsPortList.Fields("Approve").Value
+            ' Approve is flipped rather than set, so a second call withdraws the approval; a null
+            ' Approve counts as unapproved.
+            varApprove = IsDBNull(rsPortList.Fields("Approve").Value) OrElse Not rsPortList.Fields("Approve").Value
             rsPortList.Update("Approve", varApprove)
             rsPortList.Close()
         End If
