@@ -364,14 +364,14 @@ ErrHandler:
 
         Dim rsPortList As New ADODB.Recordset
 
-        If Not IsNothing(dgdPort("Approve", index).Value) Then
+        If Not IsNothing(dgdPort("Approve", index).Value) AndAlso Not IsDBNull(dgdPort("Approve", index).Value) Then
             If CBool(dgdPort("Approve", index).Value) Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
         End If
 
-        If Not IsNothing(dgdPort("Editable", index).Value) Then
+        If Not IsNothing(dgdPort("Editable", index).Value) AndAlso Not IsDBNull(dgdPort("Editable", index).Value) Then
             If Not dgdPort("Editable", index).Value Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
