@@ -349,15 +349,15 @@ ErrorHandler:
         Dim strmess As String
 
         Dim rsPortList As New Recordset
-        ' A cell value of Nothing skips this check and does not block the delete.
-        If Not IsNothing(dgdPort("Approve", index).Value) Then
+        ' A cell value of Nothing or null skips this check and does not block the delete.
+        If Not IsNothing(dgdPort("Approve", index).Value) AndAlso Not IsDBNull(dgdPort("Approve", index).Value) Then
             If dgdPort("Approve", index).Value = True Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
                 Exit Sub
             End If
         End If
 
-        If Not IsNothing(dgdPort("Editable", index).Value) Then
+        If Not IsNothing(dgdPort("Editable", index).Value) AndAlso Not IsDBNull(dgdPort("Editable", index).Value) Then
             If Not dgdPort("Editable", index).Value Then
                 DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
                 Exit Sub
