@@ -562,26 +562,6 @@ Public Class InboundLogisticsTests
         Answer(Sub() f.Close())
     End Sub
 
-    <Fact>
-    Public Sub InboundChargeWithNoApproveOrEditableFlagIsDeleted()
-        Dim u = Unique(), done = False
-        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1)", Guid.NewGuid, "Agent " & u, "N" & u)
-        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
-        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
-                                                      Dim s = TryCast(d, frmFilter)
-                                                      If s Is Nothing OrElse done Then Return False
-                                                      done = True
-                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("No")
-                                                      s.txtValue.Text = "N" & u
-                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
-                                                      Return True
-                                                  End Function)
-        SelectRow(f.dgdPort, "no", "N" & u)
-        Confirm(f.smnudelete)
-        Assert.False(CBool(Scalar("SELECT continued FROM handlinginbound WHERE [no] = 'N" & u & "'")))
-        Answer(Sub() f.Close())
-    End Sub
-
     ''' <summary>Freight &amp; Charges (Inbound) searched for a line No. N+u whose Approve and Editable are null, and that line chosen.</summary>
     Private Shared Function InboundChargeWithNullFlags(u As String) As frmhandlingInbound
         Dim done = False
@@ -601,24 +581,23 @@ Public Class InboundLogisticsTests
     End Function
 
     <Fact>
-    Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEdit()
+    Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
         Dim u = Unique()
+        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u & "B")
         Dim f = InboundChargeWithNullFlags(u)
         Assert.Equal("", Click(f.smnuEdit))
         Assert.True(f.fraUpdate.Visible)
-        Answer(Sub() f.Close())
-    End Sub
-
-    <Fact>
-    Public Sub InboundChargeWithNoApproveOrEditableFlagIsApproved()
-        Dim u = Unique()
-        Dim f = InboundChargeWithNullFlags(u)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "no", "N" & u)
         Messages.Clear()
         Dim r = f.dgdPort.CurrentRow.Index
         f.dgdPort.CurrentCell = f.dgdPort.Rows(r).Cells("Approve")
         Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(f.dgdPort, {New DataGridViewCellEventArgs(f.dgdPort.Columns("Approve").Index, r)}))
         Assert.Equal("", String.Join("|", Messages))
         Assert.True(CBool(Scalar("SELECT approve FROM handlinginbound WHERE [no] = 'N" & u & "'")))
+        SelectRow(f.dgdPort, "no", "N" & u & "B")
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM handlinginbound WHERE [no] = 'N" & u & "B'")))
         Answer(Sub() f.Close())
     End Sub
 
