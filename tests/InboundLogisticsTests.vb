@@ -602,6 +602,26 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CommissionInboundDeletesALineWithNoApproveOrEditableFlag()
+        Dim u = Unique(), done = False
+        ExecParams("INSERT INTO CommissionInbound (blib_no, price, currency, approve, editable, continued) VALUES (@p0, 10, 'USD', NULL, NULL, 1)", "BN" & u)
+        Dim f = Open(Of frmCommissionInbound)(Main.CommissionToolStripMenuItem)
+        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
+                                                      Dim s = TryCast(d, frmFilter)
+                                                      If s Is Nothing OrElse done Then Return False
+                                                      done = True
+                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("Bill Inbound")
+                                                      s.txtValue.Text = "BN" & u
+                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
+                                                      Return True
+                                                  End Function)
+        SelectRow(f.dgdPort, "blib_no", "BN" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM CommissionInbound WHERE blib_no = 'BN" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
         Dim u = Unique()
         For Each k In {"A", "B"}
