@@ -661,31 +661,57 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
-    Public Sub FreightChargeLineWithNoApproveOrEditableFlagIsDeleted()
+    Public Sub FreightChargeLineWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
         Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
         ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
-        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, approve, editable, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', NULL, NULL, 1)", bill, "Cus " & u, cus)
+        For Each code In {"OF", "THC"}
+            ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, @p3, 300, 0, 'USD', NULL, NULL, 1, 0, 0)", bill, "Cus " & u, cus, code)
+        Next
         Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
         Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
         f.cboLOT.Text = "BK" & u
         Answer(Sub() f.cmdSLot.PerformClick())
-        SelectRow(f.dgdPort, "BL_No", "HB" & u)
+        SelectRow(f.dgdPort, "charge_code", "OF")
+        Assert.DoesNotContain("DBNull", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "charge_code", "OF")
+        Messages.Clear()
+        Dim r = f.dgdPort.CurrentRow.Index
+        f.dgdPort.CurrentCell = f.dgdPort.Rows(r).Cells("Approve")
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(f.dgdPort, {New DataGridViewCellEventArgs(f.dgdPort.Columns("Approve").Index, r)}))
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.True(CBool(ScalarParams("SELECT approve FROM handlingoutbound WHERE bl_id = @p0 AND charge_code = 'OF'", bill)))
+        SelectRow(f.dgdPort, "charge_code", "THC")
         Confirm(f.smnudelete)
-        Assert.False(CBool(ScalarParams("SELECT continued FROM handlingoutbound WHERE bl_id = @p0", bill)))
+        Assert.False(CBool(ScalarParams("SELECT continued FROM handlingoutbound WHERE bl_id = @p0 AND charge_code = 'THC'", bill)))
         f.Close()
     End Sub
 
     <Fact>
-    Public Sub CommissionOutboundDeletesALineWithNoApproveOrEditableFlag()
+    Public Sub CommissionOutboundOpensForEditApprovesAndDeletesALineWithNoApproveOrEditableFlag()
         Dim u = Unique()
-        ExecParams("INSERT INTO Commissionoutbound (bl_no, price, currency, approve, editable, continued) VALUES (@p0, 10, 'USD', NULL, NULL, 1)", "BN" & u)
+        For Each bl In {"BN" & u, "BM" & u}
+            ExecParams("INSERT INTO Commissionoutbound (bl_no, price, currency, approve, editable, continued, thanhtoan) VALUES (@p0, 10, 'USD', NULL, NULL, 1, 0)", bl)
+        Next
         Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
         Answer(Sub() f.smnuAdd.PerformClick())
         f.cbobillmaster.Text = "BL" & u : f.txtPrice.Text = "10"
         Assert.Equal("", Click(f.cmdOK))
         SelectRow(f.dgdPort, "bl_no", "BN" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "bl_no", "BN" & u)
+        Messages.Clear()
+        Dim r = f.dgdPort.CurrentRow.Index
+        f.dgdPort.CurrentCell = f.dgdPort.Rows(r).Cells("Approve")
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(f.dgdPort, {New DataGridViewCellEventArgs(f.dgdPort.Columns("Approve").Index, r)}))
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.True(CBool(Scalar("SELECT approve FROM Commissionoutbound WHERE BL_NO = 'BN" & u & "'")))
+        SelectRow(f.dgdPort, "bl_no", "BM" & u)
         Confirm(f.smnudelete)
-        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BN" & u & "'")))
+        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BM" & u & "'")))
         f.Close()
     End Sub
 
