@@ -16,25 +16,6 @@ Public Class FilterTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    ''' <summary>
-    ''' Clicks search, and in the frmFilter it shows chooses field, position (empty: as offered) and value, and
-    ''' OK, once the timer's turn is over, so that a message OK shows is answered too; a dialog that stays open
-    ''' after that is closed.
-    ''' </summary>
-    Private Shared Sub Search(search As Object, field As String, position As String, value As String)
-        Dim done = False
-        Answer(Sub() search.PerformClick(), Function(f As Form)
-                                                Dim d = TryCast(f, frmFilter)
-                                                If d Is Nothing OrElse done Then Return False
-                                                done = True
-                                                d.dbcField.SelectedIndex = d.dbcField.FindStringExact(field)
-                                                If position <> "" Then d.cboPosition.SelectedIndex = d.cboPosition.FindStringExact(position)
-                                                d.txtValue.Text = value
-                                                d.BeginInvoke(New Action(AddressOf d.cmdOK.PerformClick))
-                                                Return True
-                                            End Function)
-    End Sub
-
     Private Shared Function Column(grid As DataGridView, name As String) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) System.Convert.ToString(r.Cells(name).Value)).ToList
     End Function

@@ -564,18 +564,9 @@ Public Class InboundLogisticsTests
 
     ''' <summary>Freight &amp; Charges (Inbound) searched for a line No. N+u whose Approve and Editable are null, and that line chosen.</summary>
     Private Shared Function InboundChargeWithNullFlags(u As String) As frmhandlingInbound
-        Dim done = False
         ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u)
         Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
-        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
-                                                      Dim s = TryCast(d, frmFilter)
-                                                      If s Is Nothing OrElse done Then Return False
-                                                      done = True
-                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("No")
-                                                      s.txtValue.Text = "N" & u
-                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
-                                                      Return True
-                                                  End Function)
+        Search(f.smnuSearch, "No", "", "N" & u)
         SelectRow(f.dgdPort, "no", "N" & u)
         Return f
     End Function
@@ -589,11 +580,7 @@ Public Class InboundLogisticsTests
         Assert.True(f.fraUpdate.Visible)
         Click(f.cmdCancel)
         SelectRow(f.dgdPort, "no", "N" & u)
-        Messages.Clear()
-        Dim r = f.dgdPort.CurrentRow.Index
-        f.dgdPort.CurrentCell = f.dgdPort.Rows(r).Cells("Approve")
-        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(f.dgdPort, {New DataGridViewCellEventArgs(f.dgdPort.Columns("Approve").Index, r)}))
-        Assert.Equal("", String.Join("|", Messages))
+        Assert.Equal("", ClickCell(f.dgdPort, f.dgdPort.CurrentRow.Index, "Approve"))
         Assert.True(CBool(Scalar("SELECT approve FROM handlinginbound WHERE [no] = 'N" & u & "'")))
         SelectRow(f.dgdPort, "no", "N" & u & "B")
         Confirm(f.smnudelete)
@@ -603,18 +590,10 @@ Public Class InboundLogisticsTests
 
     <Fact>
     Public Sub CommissionInboundDeletesALineWithNoApproveOrEditableFlag()
-        Dim u = Unique(), done = False
+        Dim u = Unique()
         ExecParams("INSERT INTO CommissionInbound (blib_no, price, currency, approve, editable, continued) VALUES (@p0, 10, 'USD', NULL, NULL, 1)", "BN" & u)
         Dim f = Open(Of frmCommissionInbound)(Main.CommissionToolStripMenuItem)
-        Answer(Sub() f.smnuSearch.PerformClick(), Function(d As Form)
-                                                      Dim s = TryCast(d, frmFilter)
-                                                      If s Is Nothing OrElse done Then Return False
-                                                      done = True
-                                                      s.dbcField.SelectedIndex = s.dbcField.FindStringExact("Bill Inbound")
-                                                      s.txtValue.Text = "BN" & u
-                                                      s.BeginInvoke(New Action(AddressOf s.cmdOK.PerformClick))
-                                                      Return True
-                                                  End Function)
+        Search(f.smnuSearch, "Bill Inbound", "", "BN" & u)
         SelectRow(f.dgdPort, "blib_no", "BN" & u)
         Confirm(f.smnudelete)
         Assert.False(CBool(Scalar("SELECT continued FROM CommissionInbound WHERE blib_no = 'BN" & u & "'")))

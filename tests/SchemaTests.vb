@@ -25,15 +25,6 @@ Public Class SchemaTests
         CType(page.Parent, TabControl).SelectedTab = page
     End Sub
 
-    ''' <summary>Clicks the content of grid's cell (row, column), as a user's click on a check box does, and gives back the message boxes' texts.</summary>
-    Private Shared Function ClickCell(grid As DataGridView, row As Integer, column As String) As String
-        Dim col = grid.Columns(column).Index
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        Messages.Clear()
-        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))
-        Return String.Join("|", Messages)
-    End Function
-
     Private Shared Function Customer(name As String) As Guid
         Dim id = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", id, name)

@@ -156,4 +156,32 @@ Public Module TestHost
         Next
         Return Nothing
     End Function
+
+    ''' <summary>
+    ''' Clicks search, and in the frmFilter it shows chooses field, position (empty: as offered) and value, and
+    ''' OK, once the timer's turn is over, so that a message OK shows is answered too; a dialog that stays open
+    ''' after that is closed.
+    ''' </summary>
+    Public Sub Search(search As Object, field As String, position As String, value As String)
+        Dim done = False
+        Answer(Sub() search.PerformClick(), Function(f As Form)
+                                                Dim d = TryCast(f, frmFilter)
+                                                If d Is Nothing OrElse done Then Return False
+                                                done = True
+                                                d.dbcField.SelectedIndex = d.dbcField.FindStringExact(field)
+                                                If position <> "" Then d.cboPosition.SelectedIndex = d.cboPosition.FindStringExact(position)
+                                                d.txtValue.Text = value
+                                                d.BeginInvoke(New Action(AddressOf d.cmdOK.PerformClick))
+                                                Return True
+                                            End Function)
+    End Sub
+
+    ''' <summary>Clicks the content of grid's cell (row, column), as a user's click on a check box does, and gives back the message boxes' texts.</summary>
+    Public Function ClickCell(grid As DataGridView, row As Integer, column As String) As String
+        Dim col = grid.Columns(column).Index
+        grid.CurrentCell = grid.Rows(row).Cells(col)
+        Messages.Clear()
+        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))
+        Return String.Join("|", Messages)
+    End Function
 End Module
