@@ -537,6 +537,8 @@ ErrorHandler:
         InsertAutoNumberToGrid(Me.dgdTaxInvoice)
         If Me.dgdTaxInvoice.RowCount > 0 Then
             For i = 0 To Me.dgdTaxInvoice.RowCount - 1
+                ' A receipt with no amount adds nothing to the totals.
+                If IsDBNull(Me.dgdTaxInvoice.Item("sotien", i).Value) Then Continue For
                 If UCase(Me.dgdTaxInvoice.Item("Currency", i).Value.ToString) = "VND" Then
                     vnd = vnd + CDbl(Me.dgdTaxInvoice.Item("sotien", i).Value)
                 ElseIf UCase(Me.dgdTaxInvoice.Item("Currency", i).Value.ToString) = "USD" Then
