@@ -314,6 +314,52 @@ Public Class InboundLogisticsTests
         Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
     End Sub
 
+    ''' <summary>Inbound shipment R+u (bill H+u) arriving on day: a USD debit, a VND debit and a USD credit line of customer CUS u.</summary>
+    Private Shared Sub InboundWithFreight(u As String, day As Date)
+        Dim ib = Guid.NewGuid, cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inbound (blib_id, ref, hbl, eta, continued) VALUES (@p0, @p1, @p2, @p3, 1)", ib, "R" & u, "H" & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each line In {"USD,Debit,200,5000000,25000", "VND,Debit,500000,500000,1", "USD,Credit,160,4000000,25000"}
+            Dim v = line.Split(","c)
+            ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", Guid.NewGuid, ib, cus, v(0), v(1), v(2), v(3), v(4))
+        Next
+    End Sub
+
+    ''' <summary>Processing > Inbound > Payment on day: Ref No., ref R+u chosen, Search; gives back the report's grid.</summary>
+    Private Shared Function InboundPayment(u As String, day As Date) As DataGridView
+        Dim f = Open(Of frmtheodoithuchilohang)(Main.TheoDõiThuChiLôHàngALVARAToolStripMenuItem)
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button4))
+        f.cboMBL.SelectedIndex = f.cboMBL.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString = "R" & u)
+        Assert.Equal("", Click(f.Button1))
+        Return f.DataGridView1
+    End Function
+
+    Private Shared Function RowWith(grid As DataGridView, column As String, value As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells(column).Value) = value)
+    End Function
+
+    <Fact>
+    Public Sub InboundPaymentCountsAVndDebitLineAndPassesOverALineWithNoPriceOrRate()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
+        InboundWithFreight(u, day)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT @p0, blib_id, 'USD', 'Credit', '', '', '' FROM inbound WHERE ref = @p1", Guid.NewGuid, "R" & u)
+        Dim grid = InboundPayment(u, day)
+        Dim row = RowWith(grid, "Column4", "GROSS PROFIT")
+        Assert.Equal({"40.00", "1,500,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        grid.FindForm().Close()
+    End Sub
+
+    <Fact>
+    Public Sub InboundPaymentShowsTheTaxInvoiceNumberOfAnExpenseLine()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 1, 10)
+        InboundWithFreight(u, day)
+        ExecParams("INSERT INTO taxinvoice (billnumber, invoiceno) VALUES (@p0, @p1)", "H" & u, "INV" & u)
+        Dim grid = InboundPayment(u, day)
+        Assert.Equal("INV" & u, RowWith(grid, "Column2", "CUS " & u).Cells("Column3").Value)
+        grid.FindForm().Close()
+    End Sub
+
     <Fact>
     Public Sub DischargedListListsTheChosenBillsContainers()
         Dim u = Unique()
@@ -504,5 +550,73 @@ Public Class InboundLogisticsTests
             ExecParams("UPDATE UserRightForm SET UREdit = 1 WHERE Usr = 'dbo' AND FormId = 'mnuInbound'")
             objUserRightForm = New clsUserRightForm
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub InboundChargeCreditTotalFollowsItsTaxPercent()
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Click(f.smnuAdd)
+        f.txtQuantity.Text = "2" : f.txtTaxPriceCredit.Text = "0" : f.txtPriceCreditTruocThue.Text = "100"
+        f.txtTaxPriceCredit.Text = "10"
+        Assert.Equal("220.00", f.txtpricecredit.Text)
+        Answer(Sub() f.Close())
+    End Sub
+
+    ''' <summary>Freight &amp; Charges (Inbound) searched for a line No. N+u whose Approve and Editable are null, and that line chosen.</summary>
+    Private Shared Function InboundChargeWithNullFlags(u As String) As frmhandlingInbound
+        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u)
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Search(f.smnuSearch, "No", "", "N" & u)
+        SelectRow(f.dgdPort, "no", "N" & u)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
+        Dim u = Unique()
+        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u & "B")
+        Dim f = InboundChargeWithNullFlags(u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "no", "N" & u)
+        Assert.Equal("", ClickCell(f.dgdPort, f.dgdPort.CurrentRow.Index, "Approve"))
+        Assert.True(CBool(Scalar("SELECT approve FROM handlinginbound WHERE [no] = 'N" & u & "'")))
+        SelectRow(f.dgdPort, "no", "N" & u & "B")
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM handlinginbound WHERE [no] = 'N" & u & "B'")))
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
+    Public Sub CommissionInboundDeletesALineWithNoApproveOrEditableFlag()
+        Dim u = Unique()
+        ExecParams("INSERT INTO CommissionInbound (blib_no, price, currency, approve, editable, continued) VALUES (@p0, 10, 'USD', NULL, NULL, 1)", "BN" & u)
+        Dim f = Open(Of frmCommissionInbound)(Main.CommissionToolStripMenuItem)
+        Search(f.smnuSearch, "Bill Inbound", "", "BN" & u)
+        SelectRow(f.dgdPort, "blib_no", "BN" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM CommissionInbound WHERE blib_no = 'BN" & u & "'")))
+        Answer(Sub() f.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentFollowUpListsEveryShipmentWhenAFreightRateIsEmpty()
+        Dim u = Unique()
+        For Each k In {"A", "B"}
+            Dim ib = Guid.NewGuid
+            ExecParams("INSERT INTO inbound (blib_id, ref, hbl, eta, continued) VALUES (@p0, @p1, @p2, '10-Jan-2026', 1)", ib, k & u, "H" & k & u)
+            ExecParams("INSERT INTO inboundfreight (inboundid, debitcredit, pricenotaxvnd, tigia) VALUES (@p0, 'Debit', '2300000', '23000')", ib)
+            ExecParams("INSERT INTO inboundfreight (inboundid, debitcredit, pricenotaxvnd, tigia) VALUES (@p0, 'Debit', '500000', '')", ib)
+        Next
+        Dim f = Open(Of frmShipmentFollowUp)(Main.ShipmentFollowUpToolStripMenuItem)
+        f.chkinbound.Checked = True
+        f.cboChinhanh.Text = u
+        f.dtpFrom.Value = New Date(2026, 1, 1) : f.dtpto.Value = New Date(2026, 1, 31)
+        Assert.Equal("", Click(f.Button1))
+        Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList
+        Assert.Equal({"A" & u, "B" & u}, rows.Select(Function(r) r.Cells("Column1").Value.ToString).OrderBy(Function(t) t))
+        Assert.All(rows, Sub(r) Assert.Equal("100", r.Cells("Column38").Value.ToString))
+        f.Close()
     End Sub
 End Class

@@ -621,6 +621,92 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Outbound shipment R+u (master bill MB+u) sailing on day: a USD debit, a VND debit and a USD credit line;
+    ''' then Processing > Outbound > Payment Outbound on day with branch chosen: Ref No., ref R+u chosen, Search.
+    ''' </summary>
+    Private Shared Function OutboundPayment(u As String, day As Date, branch As String) As frmtheodoithuchilohangOutbound
+        Dim ob = Guid.NewGuid.ToString, cus = Customer(u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, sailingdate, continued) VALUES (@p0, @p1, @p2, @p3, 1)", ob, "R" & u, "MB" & u, day.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each line In {"USD,Debit,500,12500000,25000", "VND,Debit,1000000,1000000,1", "USD,Credit,350,8750000,25000"}
+            Dim v = line.Split(","c)
+            ExecParams("INSERT INTO outboundfreight (outboundid, customerid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", ob, cus, v(0), v(1), CDbl(v(2)), v(3), v(4))
+        Next
+        Dim f = Open(Of frmtheodoithuchilohangOutbound)("TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem")
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button4))
+        Pick(f.cboMBL, "R" & u)
+        Pick(f.cboChinhanh, branch)
+        Assert.Equal("", Click(f.Button1))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OutboundPaymentCountsAVndDebitLineAndPassesOverALineWithNoPriceOrRate()
+        Dim u = Unique()
+        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "ALL")
+        ExecParams("INSERT INTO outboundfreight (outboundid, currency, debitcredit, pricetruocthue, pricenotaxvnd, tigia) SELECT blob_id, 'USD', 'Credit', NULL, '', '' FROM outbound WHERE ref = @p0", "R" & u)
+        Assert.Equal("", Click(f.Button1))
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) System.Convert.ToString(r.Cells("Column4").Value) = "GROSS PROFIT")
+        Assert.Equal({"150.00", "4,750,000"}, {row.Cells("Column5").Value, row.Cells("Column6").Value})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OutboundPaymentForABranchNotInTheRefShowsNoErrorAndNoRows()
+        Dim u = Unique()
+        Dim f = OutboundPayment(u, New Date(2100 + New Random().Next(5000), 12, 10), "HPH")
+        Assert.Equal(0, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FreightChargeLineWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
+        Dim u = Unique(), cus = Customer(u), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, Booking(u, cus))
+        For Each code In {"OF", "THC"}
+            ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, @p3, 300, 0, 'USD', NULL, NULL, 1, 0, 0)", bill, "Cus " & u, cus, code)
+        Next
+        Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
+        Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
+        f.cboLOT.Text = "BK" & u
+        Answer(Sub() f.cmdSLot.PerformClick())
+        SelectRow(f.dgdPort, "charge_code", "OF")
+        Assert.DoesNotContain("DBNull", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "charge_code", "OF")
+        Assert.Equal("", ClickCell(f.dgdPort, f.dgdPort.CurrentRow.Index, "Approve"))
+        Assert.True(CBool(ScalarParams("SELECT approve FROM handlingoutbound WHERE bl_id = @p0 AND charge_code = 'OF'", bill)))
+        SelectRow(f.dgdPort, "charge_code", "THC")
+        Confirm(f.smnudelete)
+        Assert.False(CBool(ScalarParams("SELECT continued FROM handlingoutbound WHERE bl_id = @p0 AND charge_code = 'THC'", bill)))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CommissionOutboundOpensForEditApprovesAndDeletesALineWithNoApproveOrEditableFlag()
+        Dim u = Unique()
+        For Each bl In {"BN" & u, "BM" & u}
+            ExecParams("INSERT INTO Commissionoutbound (bl_no, price, currency, approve, editable, continued, thanhtoan) VALUES (@p0, 10, 'USD', NULL, NULL, 1, 0)", bl)
+        Next
+        Dim f = Open(Of frmCommissionOutbound)("CommissionToolStripMenuItem1")
+        Answer(Sub() f.smnuAdd.PerformClick())
+        f.cbobillmaster.Text = "BL" & u : f.txtPrice.Text = "10"
+        Assert.Equal("", Click(f.cmdOK))
+        SelectRow(f.dgdPort, "bl_no", "BN" & u)
+        Assert.Equal("", Click(f.smnuEdit))
+        Assert.True(f.fraUpdate.Visible)
+        Click(f.cmdCancel)
+        SelectRow(f.dgdPort, "bl_no", "BN" & u)
+        Assert.Equal("", ClickCell(f.dgdPort, f.dgdPort.CurrentRow.Index, "Approve"))
+        Assert.True(CBool(Scalar("SELECT approve FROM Commissionoutbound WHERE BL_NO = 'BN" & u & "'")))
+        SelectRow(f.dgdPort, "bl_no", "BM" & u)
+        Confirm(f.smnudelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM Commissionoutbound WHERE BL_NO = 'BM" & u & "'")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub CommissionOutboundDeletesTheChosenLine()
         Dim u = Unique()

@@ -85,6 +85,102 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub ReportOutboundBySailingDateSplitsUntaxedFreightAndShowsTheCreditInvoiceDate()
+        Dim u = Unique(), day = New Date(2000 + New Random().Next(40, 90), 6, 9)
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ' Freight sold and bought with the tax left empty, the bought freight with its invoice date and a note.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, sailingdate, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaycredit1, ngayhoadoncredit1, notecredit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/02/2071', '06/05/2071', @p5, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u, day.ToString("MM/dd/yyyy"), cus, "paid by agent " & u)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.dtpFromETD.Value = day : f.dtpToETD.Value = day
+        Dim files = Saved(Sub() f.cmdOk.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Assert.Equal("MB" & u, sheet.Range("c2").Value)
+        Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
+        Assert.Equal(New Object() {"06/05/2071", "06/02/2071"}, New Object() {sheet.Range("v2").Value, sheet.Range("w2").Value})
+        Assert.Equal(New Object() {0.0, 0.0, 0.0, 0.0}, New Object() {sheet.Range("x2").Value, sheet.Range("y2").Value, sheet.Range("ab2").Value, sheet.Range("ac2").Value})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportOutboundByBillLeavesTheDatesOfAShipmentWithoutThoseChargesEmpty()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, itemsdebit1, pricedebit1, taxpricedebit1, ngaydebit1, ngayhoadondebit1, itemscredit1, pricecredit1, taxpricecredit1, ngaycredit1, ngayhoadoncredit1, itemscredit2, pricecredit2, taxpricecredit2, ngaycredit2, ngayhoadoncredit2, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1100, 10, '03/01/2031', '03/02/2031', 'THC', 220, 10, '03/03/2031', '03/04/2031', 'O/F', 500, 0, '03/05/2031', '03/06/2031', 1)",
+                   Guid.NewGuid, "OA" & u, "MB" & u & "A", cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, customerIDDebit1, pricedebit1, taxpricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 300, 0, 1)",
+                   Guid.NewGuid, "OB" & u, "MB" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtBillNo.Text = "MB" & u
+        Dim files = Saved(Sub() f.cmdOKBill.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Dim a = If(sheet.Range("c2").Value = "MB" & u & "A", 2, 3), b = 5 - a
+        Assert.Equal("MB" & u & "B", sheet.Range("c" & b).Value)
+        Assert.Equal(New Object() {"03/02/2031", "03/01/2031", "03/04/2031", "03/03/2031"}, New Object() {sheet.Range("s" & a).Value, sheet.Range("t" & a).Value, sheet.Range("ad" & a).Value, sheet.Range("ae" & a).Value})
+        For Each col In {"s", "t", "v", "w", "z", "aa", "ad", "ae"}
+            Assert.Null(sheet.Range(col & b).Value)
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportOutboundByHblSplitsUntaxedFreightAndKeepsEachShipmentsOwnDates()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, customerIDDebit1, itemsdebit1, pricedebit1, ngaydebit1, ngayhoadondebit1, itemscredit1, pricecredit1, taxpricecredit1, ngaycredit1, ngayhoadoncredit1, continued) VALUES (@p0, @p1, @p2, @p3, 'O/F', 1000, '04/01/2031', '04/02/2031', 'THC', 220, 10, '04/03/2031', '04/04/2031', 1)",
+                   Guid.NewGuid, "OA" & u, "HB" & u & "A", cus)
+        ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, customerIDDebit1, pricedebit1, taxpricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, 300, 0, 1)",
+                   Guid.NewGuid, "OB" & u, "HB" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtHBL.Text = "HB" & u
+        Dim files = Saved(Sub() f.Button1.PerformClick())
+        Assert.Empty(Messages)
+        Dim sheet = FirstSheet(files.Single())
+        Dim a = If(sheet.Range("i2").Value = 1000.0, 2, 3), b = 5 - a
+        Assert.Equal(New Object() {1000.0, 0.0, 0.0}, New Object() {sheet.Range("q" & a).Value, sheet.Range("r" & a).Value, sheet.Range("y" & a).Value})
+        Assert.Equal(New Object() {"04/02/2031", "04/01/2031", "04/04/2031", "04/03/2031"}, New Object() {sheet.Range("s" & a).Value, sheet.Range("t" & a).Value, sheet.Range("ad" & a).Value, sheet.Range("ae" & a).Value})
+        Assert.Null(sheet.Range("ad" & b).Value)
+        Assert.Null(sheet.Range("ae" & b).Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportOutboundByLotAndByCarrierWriteEachShipmentsOwnDatesAndSplitUntaxedFreightAndTheWholeTax()
+        Dim u = Unique()
+        Assert.True(Login())
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Shipper " & u)
+        ' Freight sold and bought with the tax left empty, and two charges of 5.50 tax each; then a
+        ' shipment with no dates and a price with no tax.
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, itemsdebit1, pricedebit1, itemscredit1, pricecredit1, ngaydebit1, ngaycredit1, ngayhoadoncredit1, notecredit1, itemsdebit2, quantitydebit2, unitpricedebit2, tigiadebit2, taxpricedebit2, itemsdebit3, quantitydebit3, unitpricedebit3, tigiadebit3, taxpricedebit3, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'O/F', 1000, 'O/F', 800, '06/01/2071', '06/02/2071', '06/05/2071', @p5, 'THC', 1, 55, 1, 10, 'CFS', 1, 55, 1, 10, 1)",
+                   Guid.NewGuid, "LOT" & u & "A", "MB" & u & "A", "CR" & u & "A", cus, "paid by agent " & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, mblmawb, mblcarrier, customerIDDebit1, pricedebit1, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1200, 1)",
+                   Guid.NewGuid, "LOT" & u & "B", "MB" & u & "B", "CR" & u & "B", cus)
+        Dim f = OpenByMenu(Of frmreportOutbound)("frmreportOutbound")
+        f.txtLot.Text = "LOT" & u
+        f.txtMBLCarrier.Text = "CR" & u
+        For Each button In {f.Button2, f.Button3}
+            Dim sheet = FirstSheet(Saved(Sub() button.PerformClick()).Single())
+            Assert.Empty(Messages)
+            Assert.Equal(New Object() {"MB" & u & "A", "MB" & u & "B"}, New Object() {sheet.Range("c2").Value, sheet.Range("c3").Value})
+            Assert.Equal(New Object() {1000.0, 0.0, 800.0}, New Object() {sheet.Range("q2").Value, sheet.Range("r2").Value, sheet.Range("u2").Value})
+            Assert.Equal(New Object() {"06/01/2071", "06/05/2071", "06/02/2071"}, New Object() {sheet.Range("t2").Value, sheet.Range("v2").Value, sheet.Range("w2").Value})
+            Assert.Equal(11.0, sheet.Range("aw2").Value)
+            Assert.Equal("", sheet.Range("s3").Text & sheet.Range("t3").Text & sheet.Range("v3").Text & sheet.Range("w3").Text)
+            Assert.Equal(0.0, sheet.Range("y3").Value)
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TongHopThuChiReportSavedToDriveCGoesToTheExcelFolder()
         Dim u = Unique()
         Assert.True(Login())

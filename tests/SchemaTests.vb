@@ -25,15 +25,6 @@ Public Class SchemaTests
         CType(page.Parent, TabControl).SelectedTab = page
     End Sub
 
-    ''' <summary>Clicks the content of grid's cell (row, column), as a user's click on a check box does, and gives back the message boxes' texts.</summary>
-    Private Shared Function ClickCell(grid As DataGridView, row As Integer, column As String) As String
-        Dim col = grid.Columns(column).Index
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        Messages.Clear()
-        Answer(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(col, row)}))
-        Return String.Join("|", Messages)
-    End Function
-
     Private Shared Function Customer(name As String) As Guid
         Dim id = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", id, name)
@@ -330,6 +321,22 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub NewInvoiceWithAnInvoiceNumberInUseStaysOpenForCorrection()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        Click(f.NewToolStripMenuItem)
+        Pick(f.cboCustomer, "Buyer " & u)
+        f.txtSerialNO.Text = "AA/26" : f.txtInvoiceNo.Text = "I" & u : f.txtVAT.Text = "10" : f.txtExchange.Text = "1"
+        Assert.Contains("Số hóa đơn đã có", Click(f.cmdOK))
+        Assert.True(f.fraUpdate.Visible)
+        f.txtInvoiceNo.Text = "J" & u
+        Assert.Equal("", Click(f.cmdOK))
+        Assert.False(f.fraUpdate.Visible)
+        Assert.Equal("AA/26|10", Scalar("SELECT serialno + '|' + VAT FROM taxinvoice WHERE invoiceno = 'J" & u & "'"))
+        f.Close()
+    End Sub
+
     ''' <summary>The layouts hold nine lines: an invoice of ten is not shown with zero totals after the warning.</summary>
     <Fact>
     Public Sub InvoiceOfTenLinesIsNotShownAfterTheWarning()
@@ -350,14 +357,25 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Phiếu thu › Lập phiếu thu makes a receipt for the sum of the invoice's lines; made twice for one invoice it leaves one receipt; the customer's other invoice for the bill gets its own.</summary>
     <Fact>
-    Public Sub ReceiptOfATaxInvoiceIsForTheSumOfItsLines()
+    Public Sub ReceiptOfATaxInvoiceIsForTheSumOfItsLinesAndIsMadeOnce()
         Dim u = Unique(), bl = Guid.NewGuid
         Dim f = TaxInvoice(u, "10")
         ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bl, "BL" & u)
         ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, currency, pricedebit, continued) VALUES (@p0, @p1, 'VND', 3000000, 1)", bl, "Buyer " & u)
         Click(f.XToolStripMenuItem1)
         Assert.Equal(3000000.0, Scalar("SELECT sotien FROM phieuthu WHERE billno = 'BL" & u & "'"))
+        SelectRow(f.dgdTaxInvoice, "InvoiceNo", "I" & u)
+        Click(f.XToolStripMenuItem1)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM phieuthu WHERE billno = 'BL" & u & "'")))
+        Dim inv = Guid.NewGuid
+        ExecParams("INSERT INTO taxinvoice (taxinvoiceid, customer_id, serialno, invoiceno, dateinvoice, billnumber, methodpayment, VAT, VATShow, exchange, huy, continued) VALUES (@p0, @p1, 'AA/26', @p2, '12/10/2026', @p3, 'TM', '0', '0', 1, 0, 1)", inv, Scalar("SELECT customer_id FROM taxinvoice WHERE invoiceno = 'I" & u & "'"), "J" & u, "BL" & u)
+        ExecParams("INSERT INTO taxdetail (taxinvoiceid, stt, items, clucidat, quantity, unitprice, currency, exchangeRate, pricebantruocthue, taxpriceban, priceban, continued) VALUES (@p0, '1', 'OCEAN FREIGHT', 'OCEAN FREIGHT', 1, 500000, 'VND', 1, 500000, 0, 500000, 1)", inv)
+        Click(f.RefreshToolStripMenuItem)
+        SelectRow(f.dgdTaxInvoice, "InvoiceNo", "J" & u)
+        Click(f.XToolStripMenuItem1)
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM phieuthu WHERE billno = 'BL" & u & "'")))
         f.Close()
     End Sub
 
@@ -383,6 +401,27 @@ Public Class SchemaTests
         Assert.Equal("", Click(f.Button1))
         Assert.Equal("3,000,000", f.txttongchi.Text)
         Assert.Equal("1.00", f.dgdStatement.Rows(0).Cells("remark").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptsAndPaymentsSummaryTakesThePeriodOnADayFirstClient()
+        Dim u = Unique(), cus = Customer("Payer " & u), culture = Threading.Thread.CurrentThread.CurrentCulture
+        For Each d In {"03", "20"}
+            ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, customer_id, ngay, noidung, sotien, tigia, currency, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 'Thu', 1000000, 1, 'VND', 1)",
+                       Guid.NewGuid, "PT" & u & d, "BANK" & u, cus, "2031-03-" & d)
+        Next
+        Dim f = Open(Of frmTonghopThuchi)(Main.ToToolStripMenuItem)
+        f.cboBank.Text = "BANK" & u
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = New Date(2031, 3, 1) : f.dtpto.Value = New Date(2031, 3, 4)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal("", Click(f.Button1))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal({"PT" & u & "03"}, f.dgdStatement.Rows.Cast(Of DataGridViewRow).Select(Function(r) System.Convert.ToString(r.Cells("RECEIPTNUMBER").Value)).Where(Function(s) s <> "").ToArray)
         f.Close()
     End Sub
 
