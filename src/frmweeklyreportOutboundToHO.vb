@@ -521,6 +521,7 @@ Public Class frmweeklyreportOutboundToHO
                     End Try
                  
                     '<><><><><>----
+                    l = (i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString)
                     Ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         ' This volume query does not filter by debitcredit, so both rows of the
@@ -532,10 +533,11 @@ Public Class frmweeklyreportOutboundToHO
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
                     If Ds2.Tables(0).Rows.Count > 0 Then
-                        ' The volume is written and summed only on the first row of each port,
-                        ' found by comparing podcode with the previous row. An aggregate without
-                        ' GROUP BY always returns one row, so the check above always passes.
-                        If i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString Then
+                        ' l is set only on the first row of each port, found by comparing podcode
+                        ' with the previous row, so the volume is written and summed once a port.
+                        ' An aggregate without GROUP BY always returns one row, so the check above
+                        ' always passes.
+                        If l = True Then
                             ' The raw sum is shown unformatted; a null sum shows an empty cell and
                             ' adds nothing to tongbird.
                             DataGridView1.Item("Column3", k).Value = Ds2.Tables(0).Rows(0)("sumkhoi").ToString
@@ -546,7 +548,6 @@ Public Class frmweeklyreportOutboundToHO
 
                             End Try
                         End If
-                        l = Not l
 
                     End If
                 Next
@@ -607,6 +608,7 @@ Public Class frmweeklyreportOutboundToHO
                     End Try
 
                     '<><><><><>
+                    l = (i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString)
                     Ds2 = New DataSet
                     If UCase(cboChinhanh.Text) = "ALL" Then
                         sSQL1 = "select sum(convert(float,sokhoi)) as sumkhoi from outbound left join containertype on outbound.blob_id=containertype.outboundid where shippingline<>'ALVARA' and podcode='" & SqlText(Ds.Tables(0).Rows(i)("podcode").ToString) & "' and LCL='True' and convert(datetime,sailingdate) between '" & dtpfrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpto.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' "
@@ -618,7 +620,7 @@ Public Class frmweeklyreportOutboundToHO
                     End If
                     Ds2 = Module_CSCL.ReadDataSet(sSQL1)
                     If Ds2.Tables(0).Rows.Count > 0 Then
-                        If i = 0 OrElse Ds.Tables(0).Rows(i)("podcode").ToString <> Ds.Tables(0).Rows(i - 1)("podcode").ToString Then
+                        If l = True Then
                             DataGridView1.Item("Column3", k).Value = Ds2.Tables(0).Rows(0)("sumkhoi").ToString
                             Try
                                 tongbird = tongbird + CDbl(Ds2.Tables(0).Rows(0)("sumkhoi").ToString)
@@ -626,7 +628,6 @@ Public Class frmweeklyreportOutboundToHO
 
                             End Try
                         End If
-                        l = Not l
 
                     End If
                 Next
@@ -664,7 +665,7 @@ Public Class frmweeklyreportOutboundToHO
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Return
+                If GridIsEmpty(DataGridView1) Then Return
                 ExportExecel(DataGridView1, Me)
             Catch ex As Exception
                 ' Export errors are shown through the form's message helper; the outer Try
