@@ -32,4 +32,9 @@ Module ExportXls
             If owner IsNot Nothing Then owner.Cursor = Cursors.Default
         End Try
     End Sub
+
+    ''' <summary>True when the grid holds no rows besides the new-row placeholder, so an export would write none.</summary>
+    Public Function GridIsEmpty(ByVal grid As DataGridView) As Boolean
+        Return grid.RowCount = 0 OrElse (grid.RowCount = 1 AndAlso grid.Rows(0).IsNewRow)
+    End Function
 End Module

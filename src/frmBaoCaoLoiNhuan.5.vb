@@ -62,7 +62,7 @@ Partial Public Class frmBaocaoloinhuan
             Try
                 ' An empty first grid (no rows besides the new-row placeholder) stops both exports,
                 ' even when DataGridView2 has rows.
-                If Me.DataGridView1.RowCount = 0 OrElse (Me.DataGridView1.RowCount = 1 AndAlso Me.DataGridView1.Rows(0).IsNewRow) Then
+                If GridIsEmpty(Me.DataGridView1) Then
                     Exit Sub
                 End If
                 ExportXls.ExportExecel(DataGridView1, Me)

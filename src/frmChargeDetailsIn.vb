@@ -156,7 +156,7 @@ Err_:
    Private Sub cmdexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdexcel.Click
 
         Try
-            If Me.dgData.RowCount > 0 AndAlso Not (Me.dgData.RowCount = 1 AndAlso Me.dgData.Rows(0).IsNewRow) Then
+            If Not GridIsEmpty(Me.dgData) Then
                 ExportXls.ExportExecel(dgData, Me)
             End If
 

@@ -116,7 +116,7 @@ ErrorHandler:
 
     Private Sub cmdexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdexcel.Click
         Try
-            If dgData.RowCount > 0 AndAlso Not (dgData.RowCount = 1 AndAlso dgData.Rows(0).IsNewRow) Then
+            If Not GridIsEmpty(dgData) Then
                 ExportXls.ExportExecel(dgData, Me)
             End If
         Catch ex As Exception

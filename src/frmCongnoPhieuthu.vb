@@ -267,7 +267,7 @@ Public Class frmCongnoPhieuthu
     Private Sub cmdexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdexcel.Click
         Try
             ' Export is skipped when the grid has no rows besides the new-row placeholder.
-            If dgData.RowCount = 0 OrElse (dgData.RowCount = 1 AndAlso dgData.Rows(0).IsNewRow) Then Exit Sub
+            If GridIsEmpty(dgData) Then Exit Sub
             ExportExecel(dgData, Me)
         Catch ex As Exception
             MsgBox(msgErr(Me, ex.Message, ""))

@@ -281,7 +281,7 @@ Public Class frmtheodoithuchilohang
         Try
             Try
                 ' Export is skipped when the grid has no rows besides the new-row placeholder.
-                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Exit Sub
+                If GridIsEmpty(DataGridView1) Then Exit Sub
                 Call ExportExecel(DataGridView1, Me)
             Catch ex As Exception
                 MsgBox(msgErr(Me, ex.Message, ""))

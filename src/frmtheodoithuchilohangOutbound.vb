@@ -266,7 +266,7 @@ Public Class frmtheodoithuchilohangOutbound
         Try
             Try
 
-                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then Exit Sub
+                If GridIsEmpty(DataGridView1) Then Exit Sub
 
                 Call ExportXls.ExportExecel(DataGridView1, Me)
 

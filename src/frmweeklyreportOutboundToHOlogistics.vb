@@ -577,7 +577,7 @@ Public Class frmweeklyreportOutboundToHOlogistics
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Try
-                If DataGridView1.RowCount = 0 OrElse (DataGridView1.RowCount = 1 AndAlso DataGridView1.Rows(0).IsNewRow) Then
+                If GridIsEmpty(DataGridView1) Then
                     Exit Sub
                 End If
                 ' Export failures are reported through msgErr. The outer Try swallows anything
