@@ -562,20 +562,15 @@ Public Class InboundLogisticsTests
         Answer(Sub() f.Close())
     End Sub
 
-    ''' <summary>Freight &amp; Charges (Inbound) searched for a line No. N+u whose Approve and Editable are null, and that line chosen.</summary>
-    Private Shared Function InboundChargeWithNullFlags(u As String) As frmhandlingInbound
-        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u)
-        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
-        Search(f.smnuSearch, "No", "", "N" & u)
-        SelectRow(f.dgdPort, "no", "N" & u)
-        Return f
-    End Function
-
     <Fact>
     Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
         Dim u = Unique()
-        ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, "N" & u & "B")
-        Dim f = InboundChargeWithNullFlags(u)
+        For Each no In {"N" & u & "B", "N" & u}
+            ExecParams("INSERT INTO handlinginbound (handlinginboundid, agencyname, [no], charge_code, pricedebit, approve, editable, continued, thanhtoan, checkprint) VALUES (@p0, @p1, @p2, 'THC', 100, NULL, NULL, 1, 0, 0)", Guid.NewGuid, "Agent " & u, no)
+        Next
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        Search(f.smnuSearch, "No", "", "N" & u)
+        SelectRow(f.dgdPort, "no", "N" & u)
         Assert.Equal("", Click(f.smnuEdit))
         Assert.True(f.fraUpdate.Visible)
         Click(f.cmdCancel)
