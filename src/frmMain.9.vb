@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ' frmMain's menu items that the designer part lost, the handlers of its unjoined items, and one item
-' for each screen that nothing else opens (issue 15: reach every part from the program's start).
+' for each screen that nothing else opens, so that every part is reached from the program's start.
 Partial Friend Class frmMain
     Friend WithEvents mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuListCharge, mnuListCarrier As System.Windows.Forms.ToolStripMenuItem
@@ -179,7 +179,7 @@ Partial Friend Class frmMain
     Private Const MasterBillSql As String = "SELECT bl_id, BL_NO, ContainerOutBoundNotifyId FROM BillOfLading WHERE BL_NO = @p0 AND continued = 1"
 
     ''' <summary>
-    ''' A bill print (issue 26): asks for the bill number (the current bill proposed), finds its row by sql,
+    ''' A bill print: asks for the bill number (the current bill proposed), finds its row by sql,
     ''' lets choose set the globals the print reads from it and opens the print. A number that matches
     ''' nothing gets a message; an empty answer (Cancel) does nothing.
     ''' </summary>
