@@ -1,6 +1,6 @@
 Imports DALNOREL
 
-''' <summary>After login, each item of frmMain's menus opens its screen (issue: reach every part from the start).</summary>
+''' <summary>After login, each item of frmMain's menus opens its screen, so every part is reached from the start.</summary>
 Public Class MainMenuTests
     ''' <summary>Items that do their work in frmMain itself, or open only a message.</summary>
     Private Shared ReadOnly NoScreen As String() = {"mnuSystemLogin", "mnuSystemExit", "AlarmToolStripMenuItem", "ShowToolStripMenuItem",
