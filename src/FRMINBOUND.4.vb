@@ -1,4 +1,0 @@
-Partial Public Class frmInbound
-    Inherits System.Windows.Forms.Form
-
-End Class
