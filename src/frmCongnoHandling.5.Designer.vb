@@ -1,4 +1,0 @@
-Partial Class frmCongnoHandling
-    Inherits System.Windows.Forms.Form
-
-End Class
