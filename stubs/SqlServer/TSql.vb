@@ -255,8 +255,8 @@ Friend Class TSql
     Private Sub Functions(spid As Integer)
         Dim i = 0
         While i < L.Count
-            Dim t = L(i), call_ = i + 1 < L.Count AndAlso L(i + 1).Kind = TK.LParen
-            If t.Kind = TK.Word AndAlso call_ Then
+            Dim t = L(i), isCall = i + 1 < L.Count AndAlso L(i + 1).Kind = TK.LParen
+            If t.Kind = TK.Word AndAlso isCall Then
                 Select Case t.Text.ToLowerInvariant()
                     Case "isnull" : t.Text = "ifnull"
                     Case "left" : t.Text = "__left"
@@ -412,9 +412,9 @@ Friend Class TSql
                 If t.Is("null") Then Return i + 1
                 If IsKw(t) Then Return -1
                 If t.Kind = TK.Word AndAlso i + 1 < L.Count AndAlso L(i + 1).Kind = TK.LParen Then Return Match(i + 1) + 1
-                Dim j2 = i + 1
-                While j2 + 1 < L.Count AndAlso L(j2).Kind = TK.Dot AndAlso L(j2 + 1).IsName : j2 += 2 : End While
-                Return j2
+                Dim e = i + 1
+                While e + 1 < L.Count AndAlso L(e).Kind = TK.Dot AndAlso L(e + 1).IsName : e += 2 : End While
+                Return e
         End Select
         Return -1
     End Function
@@ -726,21 +726,21 @@ Friend Class TSql
             If t.Is("default") AndAlso i + 1 < d.Count Then
                 Dim j = i + 1, e = j + 1
                 If d(j).Kind = TK.LParen Then
-                    Dim dd = 0
+                    Dim depth = 0
                     e = j
                     Do
-                        If d(e).Kind = TK.LParen Then dd += 1
-                        If d(e).Kind = TK.RParen Then dd -= 1
+                        If d(e).Kind = TK.LParen Then depth += 1
+                        If d(e).Kind = TK.RParen Then depth -= 1
                         e += 1
-                    Loop While dd > 0 AndAlso e < d.Count
+                    Loop While depth > 0 AndAlso e < d.Count
                 ElseIf d(j).Kind = TK.Word AndAlso j + 1 < d.Count AndAlso d(j + 1).Kind = TK.LParen Then
-                    Dim dd = 0
+                    Dim depth = 0
                     e = j + 1
                     Do
-                        If d(e).Kind = TK.LParen Then dd += 1
-                        If d(e).Kind = TK.RParen Then dd -= 1
+                        If d(e).Kind = TK.LParen Then depth += 1
+                        If d(e).Kind = TK.RParen Then depth -= 1
                         e += 1
-                    Loop While dd > 0 AndAlso e < d.Count
+                    Loop While depth > 0 AndAlso e < d.Count
                 ElseIf d(j).Kind = TK.Op AndAlso j + 1 < d.Count Then
                     e = j + 2
                 End If
