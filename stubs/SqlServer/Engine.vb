@@ -137,7 +137,7 @@ Friend Module Conv
             Case "datetime", "smalldatetime", "datetime2"
                 Return Normalize("date", v)
             Case "date"
-                Return Canon(CDate(Date.ParseExact(CStr(Normalize("date", v)), "yyyy-MM-dd HH:mm:ss.fff", Inv)).Date)
+                Return Canon(Date.ParseExact(CStr(Normalize("date", v)), "yyyy-MM-dd HH:mm:ss.fff", Inv).Date)
             Case "uniqueidentifier" : Return Normalize("guid", v)
             Case "bit" : Return Normalize("bit", v)
             Case "int", "integer", "bigint", "smallint", "tinyint"
@@ -451,8 +451,7 @@ Friend Class Engine
                 End Select
         End Select
         If w0.StartsWith("sp_") Then Return Proc(st, 0, params)
-        Dim cat = Engine.Cat
-        Dim rw = New TSql(cat, DbName).Rewrite(st, Spid)
+        Dim rw = New TSql(Engine.Cat, DbName).Rewrite(st, Spid)
         For Each sql In rw.Sql
             r.Add(Query(sql, params, rw, w0))
         Next
@@ -570,17 +569,17 @@ Friend Class Engine
             End If
         End If
         Dim conv(rows.Count - 1) As Object
-        For Each kk In {k.Value, Kind.Float, Kind.NVarChar}
+        For Each candidate In {k.Value, Kind.Float, Kind.NVarChar}
             Dim ok = True, scale = 0
             For r = 0 To rows.Count - 1
                 Dim v = rows(r)(i)
                 If IsNull(v) Then conv(r) = DBNull.Value : Continue For
-                conv(r) = ToKind(kk, v)
+                conv(r) = ToKind(candidate, v)
                 If conv(r) Is Nothing Then ok = False : Exit For
-                If kk = Kind.Decimal Then scale = Math.Max(scale, (Decimal.GetBits(CDec(conv(r)))(3) >> 16) And &HFF)
+                If candidate = Kind.Decimal Then scale = Math.Max(scale, (Decimal.GetBits(CDec(conv(r)))(3) >> 16) And &HFF)
             Next
             If ok Then
-                res.Kinds(i) = kk : res.Scales(i) = scale
+                res.Kinds(i) = candidate : res.Scales(i) = scale
                 For r = 0 To rows.Count - 1 : rows(r)(i) = conv(r) : Next
                 Return
             End If
