@@ -145,16 +145,16 @@ Namespace ADODB
             Dim text As String = m.Groups(3).Value
             Dim quoted As Boolean = text.StartsWith("'") OrElse text.StartsWith("#")
             If quoted Then text = text.Substring(1, text.Length - 2).Replace("''", "'")
-            Dim step1 As Integer = If(SearchDirection < 0, -1, 1)
-            Dim i As Integer = mPos + SkipRecords * step1
+            Dim direction As Integer = If(SearchDirection < 0, -1, 1)
+            Dim i As Integer = mPos + SkipRecords * direction
             While i >= 0 AndAlso i < mTable.Rows.Count
                 If Matches(mTable.Rows(i)(column), op, text, quoted) Then
                     mPos = i
                     Exit Sub
                 End If
-                i += step1
+                i += direction
             End While
-            mPos = If(step1 > 0, mTable.Rows.Count, -1)
+            mPos = If(direction > 0, mTable.Rows.Count, -1)
         End Sub
 
         Private Shared Function Matches(value As Object, op As String, text As String, quoted As Boolean) As Boolean
