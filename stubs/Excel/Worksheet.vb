@@ -661,8 +661,7 @@ Namespace Microsoft.Office.Interop.Excel
         ' xlContinuous 1, xlDash -4115, xlDot -4118, xlDouble -4119, xlLineStyleNone -4142.
         Public Property LineStyle As Object
             Get
-                Dim st = Range.FirstStyle
-                Return If(Choose(st) = BorderStyle.None, -4142, 1)
+                Return If(Choose(Range.FirstStyle) = BorderStyle.None, -4142, 1)
             End Get
             Set(v As Object)
                 Select Case CInt(v)
