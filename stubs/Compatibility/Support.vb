@@ -14,7 +14,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         ' Shows Form owned by OwnerForm: Modal 1 waits in ShowDialog until it closes; 0 shows it
         ' beside the owner (or brings it to the front when it is already showing), as VB6's Show.
-        Public Sub ShowForm(Form As Form, Optional Modal As Integer = 0, Optional OwnerForm As Form = Nothing)
+        Public Sub ShowForm(Form As Form, Optional Modal As Integer = FormShowConstants.Modeless, Optional OwnerForm As Form = Nothing)
             If Modal = FormShowConstants.Modal Then
                 Form.ShowDialog(OwnerForm)
             ElseIf Form.Visible Then
