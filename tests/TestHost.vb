@@ -62,8 +62,8 @@ Public Module TestHost
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.Modal AndAlso Not (reply IsNot Nothing AndAlso reply(f)) Then
-                                       Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       Messages.Add(f.Text & ": " & If(text IsNot Nothing, text.GetValue(f), ""))
+                                       Dim textField = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       Messages.Add(f.Text & ": " & If(textField IsNot Nothing, textField.GetValue(f), ""))
                                        f.Close()
                                    End If
                                Next
