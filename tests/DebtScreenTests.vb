@@ -116,9 +116,9 @@ Public Class DebtScreenTests
         Assert.Equal(False, CBool(Scalar("SELECT paycheckdebit2 FROM outbound WHERE blob_id = '" & id & "'")))
     End Sub
 
-    ''' <summary>The rows of grid whose refCol holds r, each as its cols' texts joined by "|".</summary>
-    Private Shared Function Lines(grid As DataGridView, r As String, refCol As String, ParamArray cols As String()) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(x) System.Convert.ToString(x.Cells(refCol).Value) = r).Select(Function(x) String.Join("|", cols.Select(Function(c) System.Convert.ToString(x.Cells(c).Value)))).ToArray
+    ''' <summary>The rows of grid whose refCol holds ref, each as its cols' texts joined by "|".</summary>
+    Private Shared Function Lines(grid As DataGridView, ref As String, refCol As String, ParamArray cols As String()) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(x) System.Convert.ToString(x.Cells(refCol).Value) = ref).Select(Function(x) String.Join("|", cols.Select(Function(c) System.Convert.ToString(x.Cells(c).Value)))).ToArray
     End Function
 
     <Fact>
