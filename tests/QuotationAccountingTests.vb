@@ -41,8 +41,8 @@ Public Class QuotationAccountingTests
     Private Shared Function Cell(file As String, sheet As String, address As String) As String
         Using s = IO.File.OpenRead(file)
             Dim ws = NPOI.SS.UserModel.WorkbookFactory.Create(s).GetSheet(sheet)
-            Dim a As New NPOI.SS.Util.CellReference(address)
-            Return ws.GetRow(a.Row).GetCell(a.Col).ToString
+            Dim ref As New NPOI.SS.Util.CellReference(address)
+            Return ws.GetRow(ref.Row).GetCell(ref.Col).ToString
         End Using
     End Function
 
