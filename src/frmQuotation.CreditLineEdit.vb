@@ -44,7 +44,7 @@ Partial Public Class frmQuotation
                     reTextrate(mStatusRateCredit)
                     cmdok_credit.Enabled = True
                 Else
-                    DisplayMessage(True, CStr(IIf(gLang = "E", IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "Bạn cần được cấp quyền.")), "", 48)
+                    DisplayMessage(True, IIf(gLang = "E", IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "Bạn cần được cấp quyền."), "", 48)
                     Exit Sub
                 End If
             End If

@@ -37,7 +37,7 @@ Partial Public Class frmQuotationLogistics
                 txtinvoicenocredit.Enabled = True
                 cbovitri.Enabled = True
             Else
-                DisplayMessage(True, CStr(IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền")), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", 48)
             End If
         Catch ex As Exception
         End Try
@@ -245,7 +245,7 @@ Partial Public Class frmQuotationLogistics
                         ' The >= flags on the due day itself. For example, ETA day 1 with songay
                         ' 30 is flagged from day 31.
                         Try
-                            If CDate(Getdate()) >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
+                            If Getdate() >= CDate(dscn.Tables(0).Rows(i)("ETA").Tostring).AddDays(songay) Then
                                 ctucongno += dscn.Tables(0).Rows(i)("ref").Tostring + "; "
                             End If
                         Catch ex As Exception
