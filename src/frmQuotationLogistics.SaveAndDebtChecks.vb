@@ -137,9 +137,9 @@ Partial Public Class frmQuotationLogistics
     Private Sub cbocusdebit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocusdebit.Leave
         Try
             Dim sSql, vmess1 As String
-            Dim vmess As Double = 0
+            Dim tienno As Double = 0
             ' This is the customer's outstanding amount from tienCongno with mode "A".
-            vmess = tienCongno(FindValueID(cbocusdebit, cbocusdebit.Text), "A")
+            tienno = tienCongno(FindValueID(cbocusdebit, cbocusdebit.Text), "A")
             sSql = "select * from customer where customer_id = '" & Replace(FindValueID(cbocusdebit, cbocusdebit.Text), "'", "''") & "'"
             ' This fills the form-level ds, replacing whatever it held before.
             ds = ReadDataSet(sSql)
@@ -149,48 +149,48 @@ Partial Public Class frmQuotationLogistics
                     ' converted to a number. A non-numeric value throws, and the limit check is
                     ' skipped without a message. Exit Sub means that when the limit is reached,
                     ' the overdue-shipment check below never runs.
-                    If vmess >= ds.Tables(0).Rows(0)("Remarks_Customer").ToString Then
-                        DisplayMessage(True, "Hạn công nợ đã vượt quá.! (" + vmess.ToString + ")", "", 48)
+                    If tienno >= ds.Tables(0).Rows(0)("Remarks_Customer").ToString Then
+                        DisplayMessage(True, "Hạn công nợ đã vượt quá.! (" + tienno.ToString + ")", "", 48)
                         Exit Sub
                     End If
                 Catch ex As Exception
                 End Try
             End If
-            Dim ds2 As New System.Data.DataSet
+            Dim dsHancongno As New System.Data.DataSet
             Dim hancongno As Integer
             sSql = " select * from customer where customer_id= '" & Replace(FindValueID(cbocusdebit, cbocusdebit.Text), "'", "''") & "'"
-            ds2 = ReadDataSet(sSql)
+            dsHancongno = ReadDataSet(sSql)
             Try
                 ' When the customer has no usable hancongno, it falls back to 0 days, so any
                 ' unpaid shipment counts from its sailing date.
-                hancongno = ds2.Tables(0).Rows(0)("hancongno").ToString
+                hancongno = dsHancongno.Tables(0).Rows(0)("hancongno").ToString
             Catch ex As Exception
                 hancongno = 0
             End Try
             Dim intI As Integer
-            Dim temp2 As String = ""
-            Dim ds3 As New System.Data.DataSet
+            Dim ctucongno As String = ""
+            Dim dscn As New System.Data.DataSet
             Dim ngay As Date
             sSql = " select * from logisticsfreight left join logistics on logistics.blob_id =logisticsfreight.logisticsid where debitcredit='Debit' and customerid='" & Replace(FindValueID(cbocusdebit, cbocusdebit.Text), "'", "''") & "'"
-            ds3 = ReadDataSet(sSql)
-            If ds3.Tables(0).Rows.Count > 0 Then
-                For intI = 0 To ds3.Tables(0).Rows.Count - 1
+            dscn = ReadDataSet(sSql)
+            If dscn.Tables(0).Rows.Count > 0 Then
+                For intI = 0 To dscn.Tables(0).Rows.Count - 1
                     ' Only rows whose paycheck text is exactly "False" are checked. A null
                     ' paycheck becomes an empty string and is never reported.
-                    If ds3.Tables(0).Rows(intI)("paycheck").ToString = "False" Then
+                    If dscn.Tables(0).Rows(intI)("paycheck").ToString = "False" Then
                         ' A shipment is overdue from the date its sailing date plus hancongno days
                         ' is reached. For example, sailing on day 10 with 30 days allowed is
                         ' overdue from day 40 on. A sailingdate that CDate cannot read throws and
                         ' ends the whole check with no message.
-                        If Uniqueidentifier.Getdate >= CDate(ds3.Tables(0).Rows(intI)("sailingdate").ToString).AddDays(hancongno) Then
+                        If Uniqueidentifier.Getdate >= CDate(dscn.Tables(0).Rows(intI)("sailingdate").ToString).AddDays(hancongno) Then
                             ' Refs are joined with "; ", leaving a trailing separator.
-                            temp2 = temp2 + ds3.Tables(0).Rows(intI)("ref").ToString + "; "
+                            ctucongno = ctucongno + dscn.Tables(0).Rows(intI)("ref").ToString + "; "
                         End If
                     End If
                 Next
             End If
-            If temp2 <> "" Then
-                DisplayMessage(True, "Vượt quá ngày công nợ, với các lô hàng : " + temp2, "", 48)
+            If ctucongno <> "" Then
+                DisplayMessage(True, "Vượt quá ngày công nợ, với các lô hàng : " + ctucongno, "", 48)
             End If
         Catch ex As Exception
         End Try
@@ -220,15 +220,15 @@ Partial Public Class frmQuotationLogistics
                 End Try
             End If
 
-            Dim dsds As New DataSet
+            Dim dsHancongno As New DataSet
             Dim songay As Integer
-            Dim ngay As String
-            ngay = " select * from customer where customer_id= '" + Replace(FindValueID(cbocusdebit, cbocusdebit.Text), "'", "''") + "'"
-            dsds = ReadDataSet(ngay)
+            Dim hancongnoSql As String
+            hancongnoSql = " select * from customer where customer_id= '" + Replace(FindValueID(cbocusdebit, cbocusdebit.Text), "'", "''") + "'"
+            dsHancongno = ReadDataSet(hancongnoSql)
             Try
                 ' With blank or non-numeric hancongno, songay is 0, so unpaid shipments count as
                 ' overdue from their ETA day.
-                songay = CInt(dsds.Tables(0).Rows(0)("hancongno").Tostring)
+                songay = CInt(dsHancongno.Tables(0).Rows(0)("hancongno").Tostring)
             Catch ex As Exception
                 songay = 0
             End Try
