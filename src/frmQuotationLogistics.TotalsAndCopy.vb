@@ -11,14 +11,14 @@ Partial Public Class frmQuotationLogistics
                 "Where quotationid = @p0 and debitcredit = @p1"
             dgddebitGrid1.DataSource = ReadParams(strSQL, mQuotationId, "Debit")
             dgdCreditGrid1.DataSource = ReadParams(strSQL & " order by charge_code", mQuotationId, "Credit")
-            Dim dbldebittruocthue, dblcredittruocthue, dbldebitsauthue, dblcreditsauthue As Double
+            Dim dbldebittruocthue, dblcredittruocthue, dbldebitvnd, dblcreditvnd As Double
             For i As Integer = 0 To dgddebitGrid.RowCount - 1
                 Try
                     dbldebittruocthue = dbldebittruocthue + CDbl(dgddebitGrid.Item("pricetruocthue_debit", i).Value)
                 Catch slh As Exception ' a cell that is no number counts as zero
                 End Try
                 Try
-                    dbldebitsauthue = dbldebitsauthue + CDbl(dgddebitGrid.Item("pricenotaxvnd_debit", i).Value)
+                    dbldebitvnd = dbldebitvnd + CDbl(dgddebitGrid.Item("pricenotaxvnd_debit", i).Value)
                 Catch slh As Exception
                 End Try
             Next
@@ -28,16 +28,16 @@ Partial Public Class frmQuotationLogistics
                 Catch slh As Exception
                 End Try
                 Try
-                    dblcreditsauthue = dblcreditsauthue + CDbl(dgdCreditGrid.Item("pricenotaxvnd_credit", i).Value)
+                    dblcreditvnd = dblcreditvnd + CDbl(dgdCreditGrid.Item("pricenotaxvnd_credit", i).Value)
                 Catch slh As Exception
                 End Try
             Next
             txttongthuUSD.Text = FormatNumber(dbldebittruocthue, 2)
             txttongchiUSD.Text = FormatNumber(dblcredittruocthue, 2)
-            txttongthuVND.Text = FormatNumber(dbldebitsauthue, 2)
-            txttongchiVND.Text = FormatNumber(dblcreditsauthue, 2)
+            txttongthuVND.Text = FormatNumber(dbldebitvnd, 2)
+            txttongchiVND.Text = FormatNumber(dblcreditvnd, 2)
             txtprofitusd.Text = FormatNumber(dbldebittruocthue - dblcredittruocthue, 2)
-            txtprofitvnd.Text = FormatNumber(dbldebitsauthue - dblcreditsauthue, 0)
+            txtprofitvnd.Text = FormatNumber(dbldebitvnd - dblcreditvnd, 0)
         Catch slh As Exception
         End Try
     End Sub
