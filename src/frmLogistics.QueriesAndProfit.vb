@@ -28,22 +28,22 @@ Partial Public Class frmLogistics
 
     ''' <summary>Revenue (sum of debit pricenotaxvnd), cost (sum of credit pricenotaxvnd) and their difference.</summary>
     Public Sub profit()
-        Dim b As Double = 0
-        Dim bd As Double = 0
+        Dim revenue As Double = 0
+        Dim cost As Double = 0
         For i As Integer = 0 To dgddebitGrid.Rows.Count - 1
             Try
-                b = b + dgddebitGrid.Item("pricenotaxvnd_debit", i).Value
+                revenue = revenue + dgddebitGrid.Item("pricenotaxvnd_debit", i).Value
             Catch ex As Exception ' a cell that is no number (DBNull) counts as zero
             End Try
         Next
         For i As Integer = 0 To dgdCreditGrid.Rows.Count - 1
             Try
-                bd = bd + dgdCreditGrid.Item("pricenotaxvnd_credit", i).Value
+                cost = cost + dgdCreditGrid.Item("pricenotaxvnd_credit", i).Value
             Catch ex As Exception
             End Try
         Next
-        txttongthu.Text = FormatNumber(b, 0)
-        txttongchi.Text = FormatNumber(bd, 0)
-        txtprofit.Text = FormatNumber(b - bd, 0)
+        txttongthu.Text = FormatNumber(revenue, 0)
+        txttongchi.Text = FormatNumber(cost, 0)
+        txtprofit.Text = FormatNumber(revenue - cost, 0)
     End Sub
 End Class
