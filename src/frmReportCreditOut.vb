@@ -56,16 +56,16 @@ Public Class frmReportCreditOut
                 "WHERE visa_debitcredit.ServiceClientID = @p0 AND visa_debitcredit.debitcredit = 'Credit' "
             If customerid <> "" Then strSql = strSql & "AND visa_debitcredit.clientid = @p1 "
             Dim tb As DataTable = ReadParams(strSql & "ORDER BY pax, ngayphatsinhphi, note", gServiceClientID, customerid)
-            Dim count3 As Integer = 1
+            Dim lineNo As Integer = 1
             For i As Integer = 0 To tb.Rows.Count - 1
                 Dim r As DataRow = tb.Rows(i)
-                SetText(cryRpt, "txtitem" & count3, count3.ToString & "/" & r("tenphi").ToString & " " & r("pax").ToString & " " & r("note").ToString)
-                SetText(cryRpt, "txtUnitprice" & count3, FormatNumber(Val(r("pricenotaxvnd").ToString), 0))
-                SetText(cryRpt, "txtprice" & count3, FormatNumber(Val(r("pricethue").ToString), 0))
-                SetText(cryRpt, "txtvat" & count3, r("taxprice").ToString)
-                SetText(cryRpt, "txtpricevnd" & count3, FormatNumber(Val(r("price").ToString), 0))
+                SetText(cryRpt, "txtitem" & lineNo, lineNo.ToString & "/" & r("tenphi").ToString & " " & r("pax").ToString & " " & r("note").ToString)
+                SetText(cryRpt, "txtUnitprice" & lineNo, FormatNumber(Val(r("pricenotaxvnd").ToString), 0))
+                SetText(cryRpt, "txtprice" & lineNo, FormatNumber(Val(r("pricethue").ToString), 0))
+                SetText(cryRpt, "txtvat" & lineNo, r("taxprice").ToString)
+                SetText(cryRpt, "txtpricevnd" & lineNo, FormatNumber(Val(r("price").ToString), 0))
                 total = total + Val(r("price").ToString)
-                count3 += 1
+                lineNo += 1
             Next
             CUR = "VND"
             amountcredit = total

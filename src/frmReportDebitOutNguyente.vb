@@ -56,25 +56,25 @@ Public Class frmReportDebitOutNguyente
                 "WHERE visa_debitcredit.ServiceClientID = @p0 AND visa_debitcredit.debitcredit = 'Debit' "
             If customerid <> "" Then strSql = strSql & "AND visa_debitcredit.clientid = @p1 "
             Dim tb As DataTable = ReadParams(strSql & "ORDER BY pax, ngayphatsinhphi, note", gServiceClientID, customerid)
-            Dim count3 As Integer = 1
+            Dim lineNo As Integer = 1
             For i As Integer = 0 To tb.Rows.Count - 1
                 Dim r As DataRow = tb.Rows(i)
                 If IsDate(r("ngayphatsinhphi").ToString) Then
                     Dim d As Date = CDate(r("ngayphatsinhphi").ToString).Date
                     If d < frmOutbound.dtpfromdebit.Value.Date Or d > frmOutbound.dtptoDebit.Value.Date Then Continue For
                 End If
-                SetText(cryRpt, "txtitem" & count3, count3.ToString & "/" & r("tenphi").ToString & " " & r("pax").ToString & " " & r("note").ToString)
-                SetText(cryRpt, "txtcur" & count3, r("currency").ToString)
-                SetText(cryRpt, "txtquantity" & count3, FormatNumber(Val(r("quantity").ToString), 2))
-                SetText(cryRpt, "txtUnitprice" & count3, FormatNumber(Val(r("unitprice").ToString), 2))
-                SetText(cryRpt, "txtprice" & count3, FormatNumber(Val(r("pricetruocthue").ToString), 2))
-                SetText(cryRpt, "txttigia" & count3, FormatNumber(Val(r("tigia").ToString), 0))
-                SetText(cryRpt, "txtvat" & count3, r("taxprice").ToString)
-                SetText(cryRpt, "txtpricevnd" & count3, FormatNumber(Val(r("price").ToString), 0))
+                SetText(cryRpt, "txtitem" & lineNo, lineNo.ToString & "/" & r("tenphi").ToString & " " & r("pax").ToString & " " & r("note").ToString)
+                SetText(cryRpt, "txtcur" & lineNo, r("currency").ToString)
+                SetText(cryRpt, "txtquantity" & lineNo, FormatNumber(Val(r("quantity").ToString), 2))
+                SetText(cryRpt, "txtUnitprice" & lineNo, FormatNumber(Val(r("unitprice").ToString), 2))
+                SetText(cryRpt, "txtprice" & lineNo, FormatNumber(Val(r("pricetruocthue").ToString), 2))
+                SetText(cryRpt, "txttigia" & lineNo, FormatNumber(Val(r("tigia").ToString), 0))
+                SetText(cryRpt, "txtvat" & lineNo, r("taxprice").ToString)
+                SetText(cryRpt, "txtpricevnd" & lineNo, FormatNumber(Val(r("price").ToString), 0))
                 ' As in frmReportDebitNguyente, the total is in the currency of the last line.
                 CUR = r("currency").ToString
                 total = total + Val(r("pricetruocthue").ToString)
-                count3 += 1
+                lineNo += 1
             Next
             amountdebit = total
             SetText(cryRpt, "totalUSDVND", "Total   " & CUR & "  " & FormatNumber(total, 2))
