@@ -257,7 +257,7 @@ Partial Public Class frmLogistics
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdThemhinh.SelectedRows
-                If ConfirmMessage(True, "Bạn muốn xóa hình : " & row.Cells("path").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Bạn muốn xóa hình : " & row.Cells("path").Value.ToString) = MsgBoxResult.Ok Then
                     ExecParams("delete from dalnorel_hinh where hinhID = @p0", getID(row.Cells("hinhid").Value.ToString))
                 End If
             Next

@@ -394,7 +394,7 @@ Partial Public Class frmOutbound
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdtheodoi.SelectedRows
-                If ConfirmMessage(True, "Delete the Theo dõi : " & row.Cells("items").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Delete the Theo dõi : " & row.Cells("items").Value.ToString) = MsgBoxResult.Ok Then
                     copyHistory("theodoilohang", "theodoilohangid", row.Cells("theodoilohangID").Value.ToString, "history")
                     ExecParams("delete from theodoilohang where theodoilohangid = @p0", GuidOrNull(row.Cells("theodoilohangID").Value.ToString))
                 End If
@@ -489,7 +489,7 @@ Partial Public Class frmOutbound
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdcashloan.SelectedRows
-                If ConfirmMessage(True, "Delete the Cash Loan: " & row.Cells("Column3").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Delete the Cash Loan: " & row.Cells("Column3").Value.ToString) = MsgBoxResult.Ok Then
                     ExecParams("delete from notify where cl1 = @p0", row.Cells("Column1").Value.ToString)
                 End If
             Next
