@@ -308,7 +308,7 @@ ErrorHandler:   MsgBox(msgErr(Me, Err.Description, ""))
                 ' A failed history copy is ignored so that it never blocks the save itself.
                 Try
                     copyHistory("quotation", "quotationid", mQuotationId, "history")
-                Catch slh As Exception
+                Catch ex As Exception
                 End Try
                 strSQL = "SELECT * "
                 strSQL = strSQL & "FROM quotation "
@@ -355,7 +355,7 @@ ErrorHandler:   MsgBox(msgErr(Me, Err.Description, ""))
                 ' The debit grid is reloaded for the saved quotation id.
                 queryrate()
             End If
-        Catch slh As Exception
+        Catch ex As Exception
             MsgBox(msgErr(Me, Err.Description))
         End Try
     End Sub

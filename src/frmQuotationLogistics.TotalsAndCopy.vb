@@ -15,21 +15,21 @@ Partial Public Class frmQuotationLogistics
             For i As Integer = 0 To dgddebitGrid.RowCount - 1
                 Try
                     dbldebittruocthue = dbldebittruocthue + CDbl(dgddebitGrid.Item("pricetruocthue_debit", i).Value)
-                Catch slh As Exception ' a cell that is no number counts as zero
+                Catch ex As Exception ' a cell that is no number counts as zero
                 End Try
                 Try
                     dbldebitvnd = dbldebitvnd + CDbl(dgddebitGrid.Item("pricenotaxvnd_debit", i).Value)
-                Catch slh As Exception
+                Catch ex As Exception
                 End Try
             Next
             For i As Integer = 0 To dgdCreditGrid.RowCount - 1
                 Try
                     dblcredittruocthue = dblcredittruocthue + CDbl(dgdCreditGrid.Item("pricetruocthue_credit", i).Value)
-                Catch slh As Exception
+                Catch ex As Exception
                 End Try
                 Try
                     dblcreditvnd = dblcreditvnd + CDbl(dgdCreditGrid.Item("pricenotaxvnd_credit", i).Value)
-                Catch slh As Exception
+                Catch ex As Exception
                 End Try
             Next
             txttongthuUSD.Text = FormatNumber(dbldebittruocthue, 2)
@@ -38,7 +38,7 @@ Partial Public Class frmQuotationLogistics
             txttongchiVND.Text = FormatNumber(dblcreditvnd, 2)
             txtprofitusd.Text = FormatNumber(dbldebittruocthue - dblcredittruocthue, 2)
             txtprofitvnd.Text = FormatNumber(dbldebitvnd - dblcreditvnd, 0)
-        Catch slh As Exception
+        Catch ex As Exception
         End Try
     End Sub
 
