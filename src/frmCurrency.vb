@@ -76,7 +76,7 @@ Public Class frmCurrency
             If Not UserRight("frmCurrency", "Delete") Then NoRight() : Exit Sub
             If Not EditableRow() Then Exit Sub
             Dim r As DataGridViewRow = dgdCurrency.CurrentRow
-            If ConfirmMessage(True, "Delete the rate: " & r.Cells("currency").Value.ToString & " " & r.Cells("exchange").Value.ToString) <> 1 Then Exit Sub
+            If ConfirmMessage(True, "Delete the rate: " & r.Cells("currency").Value.ToString & " " & r.Cells("exchange").Value.ToString) <> MsgBoxResult.Ok Then Exit Sub
             ExecParams("DELETE FROM CURRENCY WHERE CurrencyID = @p0", r.Cells("CurrencyID").Value.ToString)
             blnUpdated = True
             QueryCurrency(r.Index)

@@ -253,7 +253,7 @@ Partial Public Class frmInbound
             End If
             For Each row As DataGridViewRow In dgdContainers.SelectedRows
                 Dim no As String = row.Cells("containerNo").Value.ToString
-                If ConfirmMessage(True, "Delete the Container: " & no) = 1 Then
+                If ConfirmMessage(True, "Delete the Container: " & no) = MsgBoxResult.Ok Then
                     ExecParams("delete from containerrepair where inboundid=@p0 and containerno=@p1", getID(mInboundID), no)
                 End If
             Next
@@ -325,7 +325,7 @@ Partial Public Class frmInbound
             End If
             For Each row As DataGridViewRow In dgddebitGrid.SelectedRows
                 Dim id As String = row.Cells("inboundfreightid_debit").Value.ToString
-                If ConfirmMessage(True, "Delete the Debit: " & row.Cells("item_debit").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Delete the Debit: " & row.Cells("item_debit").Value.ToString) = MsgBoxResult.Ok Then
                     copyHistory("inboundfreight", "inboundfreightid", id, "history")
                     ExecParams("delete from inboundfreight where inboundfreightid = @p0", getID(id))
                 End If
@@ -409,7 +409,7 @@ Partial Public Class frmInbound
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdThemhinh.SelectedRows
-                If ConfirmMessage(True, "Bạn muốn xóa hình : " & row.Cells("path").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Bạn muốn xóa hình : " & row.Cells("path").Value.ToString) = MsgBoxResult.Ok Then
                     ExecParams("delete from dalnorel_hinh where hinhID = @p0", getID(row.Cells("hinhid").Value.ToString))
                 End If
             Next
@@ -473,7 +473,7 @@ Partial Public Class frmInbound
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdcashloan.SelectedRows
-                If ConfirmMessage(True, "Delete the Cash Loan: " & row.Cells("Column3").Value.ToString) = 1 Then
+                If ConfirmMessage(True, "Delete the Cash Loan: " & row.Cells("Column3").Value.ToString) = MsgBoxResult.Ok Then
                     ExecParams("delete from notify where cl1 = @p0", row.Cells("Column1").Value.ToString)
                 End If
             Next

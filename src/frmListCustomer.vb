@@ -147,7 +147,7 @@ ErrHandler:
             DisplayMessage(True, "The client can not be removed. There are transactions that relate to this client.", "", 48)
             Exit Sub
         End If
-        If ConfirmMessage(True, "Delete the client: " & dgdList("company", index).Value.ToString) <> 1 Then Exit Sub
+        If ConfirmMessage(True, "Delete the client: " & dgdList("company", index).Value.ToString) <> MsgBoxResult.Ok Then Exit Sub
         ExecParams("UPDATE customer SET continued = 0 WHERE customer_id = @p0", id)
         blnUpdated = True
         QueryCustomer(index)

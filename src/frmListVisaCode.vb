@@ -122,7 +122,7 @@ ErrHandler:
             Exit Sub
         End If
         Dim index As Integer = dgdList.CurrentRow.Index
-        If ConfirmMessage(True, "Delete: " & dgdList(mMa, index).Value.ToString & " - " & dgdList(mTen, index).Value.ToString) <> 1 Then Exit Sub
+        If ConfirmMessage(True, "Delete: " & dgdList(mMa, index).Value.ToString & " - " & dgdList(mTen, index).Value.ToString) <> MsgBoxResult.Ok Then Exit Sub
         ExecParams("DELETE FROM " & mTable & " WHERE " & mKey & " = @p0", dgdList(mKey, index).Value.ToString)
         QueryList(index)
         Exit Sub
