@@ -23,14 +23,14 @@ ErrHandler:
     Private Sub cmdFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFind.Click
         On Error GoTo ErrHandler
         If txtFind.Text.Trim = "" Then
-            DisplayMessage(True, IIf(gLang = "E", "Type the text to search for.", "Xin nhập nội dung cần tìm."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Type the text to search for.", "Xin nhập nội dung cần tìm."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
         oTable = ReadParams(strSelect, "%" & txtFind.Text.Trim & "%")
         dgdList.DataSource = oTable
         Me.Cursor = Cursors.Default
-        If dgdList.RowCount = 0 Then DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
+        If dgdList.RowCount = 0 Then DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", MsgBoxStyle.Exclamation)
         InsertAutoNumberToGrid(dgdList)
         Exit Sub
 ErrHandler:

@@ -43,7 +43,7 @@ Public Class frmBaocaoThue
         Try
             Dim path As String = Application.StartupPath & "\ReportBaocaoThue.rpt"
             If Not IO.File.Exists(path) Then
-                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", 48)
+                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             oTable = InvoiceList(dtpFrom.Value, dtpTo.Value)

@@ -137,7 +137,7 @@ Partial Public Class frmCongnoHandling
     End Sub
 
     Private Sub Refuse()
-        DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+        DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>The payment of row e of grid, when it is neither approved nor locked and the user may edit debts.</summary>

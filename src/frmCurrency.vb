@@ -39,7 +39,7 @@ Public Class frmCurrency
     End Sub
 
     Private Function NoRight() As Boolean
-        DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+        DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         Return False
     End Function
 
@@ -102,11 +102,11 @@ Public Class frmCurrency
         Try
             Dim cur As String = UCase(Trim(txtCurrency.Text))
             If cur = "" Or cur.Length > 10 Then
-                DisplayMessage(True, "The currency is invalid. Please check again.", "", 48)
+                DisplayMessage(True, "The currency is invalid. Please check again.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If Not IsNumeric(txtExchange.Text) OrElse CDbl(txtExchange.Text) <= 0 Then
-                DisplayMessage(True, "The exchange rate is invalid. Please check again.", "", 48)
+                DisplayMessage(True, "The exchange rate is invalid. Please check again.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim location As Integer = 0

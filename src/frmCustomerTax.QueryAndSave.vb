@@ -43,12 +43,12 @@ Partial Public Class frmCustomerTax
         Try
             Dim id As String = FindValueID(cboCustomer, cboCustomer.Text)
             If id = "" Then
-                DisplayMessage(True, IIf(gLang = "E", "Please choose a customer.", "Xin chọn khách hàng."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Please choose a customer.", "Xin chọn khách hàng."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim isNew As Boolean = ReadParams("SELECT customer_id FROM CustomerTax WHERE customer_id = @p0", id).Rows.Count = 0
             If Not UserRightForm.UserRight("smnuother", IIf(isNew, "Add", "Edit")) Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If isNew Then ExecParams("INSERT INTO CustomerTax (customer_id) VALUES (@p0)", id)
@@ -107,7 +107,7 @@ Partial Public Class frmCustomerTax
     Private Sub DelateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelateToolStripMenuItem.Click
         Try
             If Not UserRightForm.UserRight("smnuother", "Delete") Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             For Each r As DataGridViewRow In dgdShipper.SelectedRows

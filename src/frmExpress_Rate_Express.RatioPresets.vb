@@ -19,7 +19,7 @@ Partial Public Class frmExpress_Rate_Express
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             If txtCode.Text.Trim = "" Then
-                DisplayMessage(True, "Code ?", "", 48)
+                DisplayMessage(True, "Code ?", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim values As New List(Of String)
@@ -31,9 +31,9 @@ Partial Public Class frmExpress_Rate_Express
             ExecParams("insert into [Option] (OptionId, frmName, OptionCode, optionname, optionvalue, continued) values (@p0, 'frmExpress_Rate_Express', 'tile', @p1, @p2, 1)", _
                 Guid.NewGuid, id.ToString, String.Join(";", values.ToArray))
             loadCombo()
-            DisplayMessage(True, "Saved.", "", 48)
+            DisplayMessage(True, "Saved.", "", MsgBoxStyle.Exclamation)
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -44,7 +44,7 @@ Partial Public Class frmExpress_Rate_Express
             If id = "" Then Exit Sub
             Dim tb As DataTable = ReadParams("select optionvalue from [Option] where frmName = 'frmExpress_Rate_Express' and OptionCode = 'tile' and optionname = @p0 and continued = 1", id.ToLower)
             If tb.Rows.Count = 0 Then
-                If sender Is Button4 Then DisplayMessage(True, "No ratios saved for this entry.", "", 48)
+                If sender Is Button4 Then DisplayMessage(True, "No ratios saved for this entry.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim values() As String = tb.Rows(0)(0).ToString.Split(";"c)
@@ -53,7 +53,7 @@ Partial Public Class frmExpress_Rate_Express
                 boxes(i).Text = values(i)
             Next
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

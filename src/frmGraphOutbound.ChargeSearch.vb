@@ -8,7 +8,7 @@ Partial Public Class frmGraphOutbound
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
             If chkFromTo.Checked = False AndAlso cboagencyname.Text = "" Then
-                General.DisplayMessage(True, "Xin nhập tên khách hàng.!", "", 48)
+                General.DisplayMessage(True, "Xin nhập tên khách hàng.!", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim sWhere As String = " where outbound.continued=1 and isnull(outboundfreight.paycheck,0)=" & IIf(chkThanhtoan.Checked, "1", "0")
@@ -37,7 +37,7 @@ Partial Public Class frmGraphOutbound
             InsertAutoNumberToGrid(dgddebitGrid_outbound)
             InsertAutoNumberToGrid(dgdCreditGrid_outbound)
         Catch ex As Exception
-            General.DisplayMessage(True, Err.Description, "", 48)
+            General.DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -28,7 +28,7 @@ Public Class frmHinh
                 PictureBox1.Image = New Bitmap(img)
             End Using
         Catch ex As Exception
-            DisplayMessage(True, "Không mở được hình: " & gHinh & vbCrLf & ex.Message, "", 48)
+            DisplayMessage(True, "Không mở được hình: " & gHinh & vbCrLf & ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class

@@ -78,7 +78,7 @@ Partial Public Class frmInbound
                 ' An empty grid is refused first, because CurrentRow would be Nothing and the next
                 ' line would throw.
                 If dgdHBL.RowCount = 0 Then
-                    DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                    DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
 

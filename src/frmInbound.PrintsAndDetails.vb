@@ -7,7 +7,7 @@ Partial Public Class frmInbound
     ''' <summary>Sets gInboundID and gBillNoInBound from the current bill row; False (with the message) when no row is selected.</summary>
     Private Function SelectInboundRow() As Boolean
         If dgdHBL.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 OrElse dgdHBL.CurrentRow Is Nothing Then
-            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
             Return False
         End If
         gInboundID = dgdHBL.Item("BLib_ID", dgdHBL.CurrentRow.Index).Value.ToString
@@ -347,7 +347,7 @@ Partial Public Class frmInbound
             QueryCredit(0)
             profit()
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -20,11 +20,11 @@ Public Class frmInputDataEmptyContainerIB
         Dim xl As Excel.Application = Nothing
         Try
             If Not System.IO.File.Exists(txtFile.Text.Trim) Then
-                DisplayMessage(True, IIf(gLang = "E", "The file does not exist: ", "Không có file: ") & txtFile.Text, "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "The file does not exist: ", "Không có file: ") & txtFile.Text, "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If Not (gIsCALTEZAAdmin Or UserRight("frmInputDataEmptyContainerIB", "Add")) Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Me.Cursor = Cursors.WaitCursor
@@ -54,7 +54,7 @@ Public Class frmInputDataEmptyContainerIB
             dgdList.DataSource = oTable
             InsertAutoNumberToGrid(dgdList)
             Me.Cursor = Cursors.Default
-            DisplayMessage(True, IIf(gLang = "E", "Imported: ", "Đã nhập: ") & oTable.Rows.Count & " container(s).", "", 64)
+            DisplayMessage(True, IIf(gLang = "E", "Imported: ", "Đã nhập: ") & oTable.Rows.Count & " container(s).", "", MsgBoxStyle.Information)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBox(msgErr(Me, ex.Message, ""))

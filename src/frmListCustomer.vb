@@ -115,7 +115,7 @@ ErrHandler:
             SetMenu(False)
             txtCode.Focus()
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -129,7 +129,7 @@ ErrHandler:
             reText(mStatus)
             SetMenu(False)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -138,13 +138,13 @@ ErrHandler:
         On Error GoTo ErrHandler
         If dgdList.CurrentRow Is Nothing Then Exit Sub
         If Not UserRight("frmListCustomer", "Delete") Then
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim index As Integer = dgdList.CurrentRow.Index
         Dim id As String = dgdList("customer_id", index).Value.ToString
         If CInt(ScalarParams("SELECT COUNT(*) FROM visa_serviceclient WHERE clientid = @p0", id)) > 0 Then
-            DisplayMessage(True, "The client can not be removed. There are transactions that relate to this client.", "", 48)
+            DisplayMessage(True, "The client can not be removed. There are transactions that relate to this client.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If ConfirmMessage(True, "Delete the client: " & dgdList("company", index).Value.ToString) <> MsgBoxResult.Ok Then Exit Sub
@@ -160,7 +160,7 @@ ErrHandler:
         On Error GoTo ErrHandler
         Dim location As Integer = 0
         If txtCompany.Text.Trim = "" Then
-            DisplayMessage(True, "The Name is invalid. Please check again.", "", 48)
+            DisplayMessage(True, "The Name is invalid. Please check again.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatus = "Add" Then

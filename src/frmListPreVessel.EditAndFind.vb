@@ -18,7 +18,7 @@ Partial Public Class frmListPreVessel
             mStatus = "Edit"
             reText(mStatus)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
         Exit Sub
 ErrorHandler:

@@ -96,7 +96,7 @@ ErrHandler:
             SetMenu(False)
             txtMa.Focus()
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -110,7 +110,7 @@ ErrHandler:
             mStatus = "Edit"
             SetMenu(False)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ ErrHandler:
         On Error GoTo ErrHandler
         If dgdList.CurrentRow Is Nothing Then Exit Sub
         If Not UserRight(mFormId, "Delete") Then
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim index As Integer = dgdList.CurrentRow.Index
@@ -134,7 +134,7 @@ ErrHandler:
         On Error GoTo ErrHandler
         Dim location As Integer = 0
         If txtMa.Text.Trim = "" Then
-            DisplayMessage(True, IIf(gLang = "E", "The code is invalid. Please check again.", "Mã không hợp lệ."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "The code is invalid. Please check again.", "Mã không hợp lệ."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatus = "Add" Then
