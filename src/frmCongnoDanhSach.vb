@@ -64,7 +64,7 @@ Partial Public MustInherit Class frmCongnoDanhSach
             f.Close()
             f = view()
         End If
-        ShowForm(f, 0, Me)
+        ShowForm(f, FormShowConstants.Modeless, Me)
     End Sub
 
     Private Sub ViewRow(ByVal index As Integer)

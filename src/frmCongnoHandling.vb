@@ -67,7 +67,7 @@ Partial Public Class frmCongnoHandling
     Private Sub smnuSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles smnuSearch.Click
         Try
             gNameForm = "frmCongno"
-            Support.ShowForm(frmFilter, 1, Me)
+            Support.ShowForm(frmFilter, FormShowConstants.Modal, Me)
             If frmFilter.strQuery <> "Cancel" Then
                 mFilter = frmFilter.strQuery
                 QueryContainerOutboundNotify(" " & mFilter)

@@ -32,7 +32,7 @@ ErrHandler:
 
     Private Sub smnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuSearch.Click
         On Error GoTo ErrHandler
-        ShowForm(frmFilterBaseMaster, 1, Me)
+        ShowForm(frmFilterBaseMaster, FormShowConstants.Modal, Me)
         If frmFilterBaseMaster.strQuery <> "Cancel" Then
             mFilter = frmFilterBaseMaster.strQuery
             QueryList()
