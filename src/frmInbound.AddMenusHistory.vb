@@ -73,7 +73,6 @@ Partial Public Class frmInbound
     Private Sub HistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryToolStripMenuItem.Click
         Try
             Try
-                Dim rowReader As New DataSet
 
                 ' An empty grid is refused first, because CurrentRow would be Nothing and the next
                 ' line would throw.
