@@ -5,7 +5,7 @@ Partial Public Class frmLogistics
     ''' <summary>Sets gLogisticsID and gBillNoInBound from the current bill row; False (with the message) when no row is selected.</summary>
     Private Function SelectLogisticsRow() As Boolean
         If dgdHBL.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 OrElse dgdHBL.CurrentRow Is Nothing Then
-            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
             Return False
         End If
         gLogisticsID = dgdHBL.Item("BLOB_ID", dgdHBL.CurrentRow.Index).Value.ToString

@@ -24,11 +24,11 @@ Partial Friend Class frmMain
         mnuListShipper = NewItem("mnuListShipper", "List Of Shippers") : mnuListConsignee = NewItem("mnuListConsignee", "List Of Consignees")
         mnuListNotify = NewItem("mnuListNotify", "List Of Notifies") : mnuListPreVessel = NewItem("mnuListPreVessel", "List Of Pre-Vessel")
         mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListShipper, mnuListConsignee, mnuListNotify, mnuListPreVessel, _
-            FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, 0, Me))})
+            FormItem("frmDALNOREL_BookingSea", "DALNOREL_Booking Sea", Sub() ShowForm(DALNOREL_BookingSea, FormShowConstants.Modeless, Me))})
         ' The freight charge list and the carriers list, beside the other freight lists (List > Items and
         ' List > Service are the visa items and services).
         mnuListCharge = NewItem("mnuListCharge", "List Charge")
-        mnuListCarrier = FormItem("mnuListCarrier", "List of Suppliers", Sub() ShowForm(frmCarrier, 0, Me))
+        mnuListCarrier = FormItem("mnuListCarrier", "List of Suppliers", Sub() ShowForm(frmCarrier, FormShowConstants.Modeless, Me))
         mnuList.DropDownItems.AddRange(New ToolStripItem() {mnuListCharge, mnuListCarrier})
 
         DocumentToolStripMenuItem = NewItem("DocumentToolStripMenuItem", "Inbound")
@@ -42,8 +42,8 @@ Partial Friend Class frmMain
         Dim mnuInbound As ToolStripMenuItem = NewItem("mnuInbound", "Inbound")
         mnuInbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem, InputBillNumberToolStripMenuItem2, HandlingFeeToolStripMenuItem1, CommissionToolStripMenuItem, giayUyQuyenToolStripMenuItem, _
             TheoDõiThuChiLôHàngALVARAToolStripMenuItem, mnuListShipperIB, mnuListConsigneeIB, mnuListNotifyIB, _
-            FormItem("frmChargeDetailsIn", "Charge Details In", Sub() ShowForm(frmChargeDetailsIn, 0, Me)), _
-            FormItem("frmReportDetailQuantityInbound", "Report (Detail Quantity Inbound)", Sub() ShowForm(frmReportDetailQuantityInbound, 0, Me))})
+            FormItem("frmChargeDetailsIn", "Charge Details In", Sub() ShowForm(frmChargeDetailsIn, FormShowConstants.Modeless, Me)), _
+            FormItem("frmReportDetailQuantityInbound", "Report (Detail Quantity Inbound)", Sub() ShowForm(frmReportDetailQuantityInbound, FormShowConstants.Modeless, Me))})
 
         DocumentToolStripMenuItem1 = NewItem("DocumentToolStripMenuItem1", "Service_Client")
         InputBillNumberToolStripMenuItem1 = NewItem("InputBillNumberToolStripMenuItem1", "Input Bill Number")
@@ -54,35 +54,35 @@ Partial Friend Class frmMain
         Dim mnuOutbound As ToolStripMenuItem = NewItem("mnuOutbound", "Outbound")
         mnuOutbound.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem1, InputBillNumberToolStripMenuItem1, BookingOrderToolStripMenuItem, HandlingFeeToolStripMenuItem, CommissionToolStripMenuItem1, _
             TheoDõiThuChiLôHàngPaymentALVARAToolStripMenuItem, _
-            FormItem("frmHandlingOutbound", "Freight & Charges (Outbound)", Sub() ShowForm(frmHandlingOutbound, 0, Me)), _
-            FormItem("frmChargeDetailsOut", "Charge Details Out", Sub() ShowForm(frmChargeDetailsOut, 0, Me)), _
-            FormItem("frmSupplyContainerOrder", "Supply Container Order", Sub() ShowForm(frmSupplyContainerOrder, 0, Me)), _
-            FormItem("frmtracking", "Tracking", Sub() ShowForm(frmtracking, 0, Me)), _
-            FormItem("frmGraphOutbound", "Graph Outbound", Sub() ShowForm(frmGraphOutbound, 0, Me)), _
-            FormItem("frmreportOutbound", "Report Outbound", Sub() ShowForm(frmreportOutbound, 0, Me)), _
-            BillItem("frmReportDebitOut", "Report Debit Out", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportDebitOut, 0, Me)), _
-            BillItem("frmReportCanTru", "Report Cấn trừ", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportCanTru, 0, Me)), _
-            BillItem("frmPrintOutboundJobprofit", "Job profit", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmPrintOutboundJobprofit, 0, Me))})
+            FormItem("frmHandlingOutbound", "Freight & Charges (Outbound)", Sub() ShowForm(frmHandlingOutbound, FormShowConstants.Modeless, Me)), _
+            FormItem("frmChargeDetailsOut", "Charge Details Out", Sub() ShowForm(frmChargeDetailsOut, FormShowConstants.Modeless, Me)), _
+            FormItem("frmSupplyContainerOrder", "Supply Container Order", Sub() ShowForm(frmSupplyContainerOrder, FormShowConstants.Modeless, Me)), _
+            FormItem("frmtracking", "Tracking", Sub() ShowForm(frmtracking, FormShowConstants.Modeless, Me)), _
+            FormItem("frmGraphOutbound", "Graph Outbound", Sub() ShowForm(frmGraphOutbound, FormShowConstants.Modeless, Me)), _
+            FormItem("frmreportOutbound", "Report Outbound", Sub() ShowForm(frmreportOutbound, FormShowConstants.Modeless, Me)), _
+            BillItem("frmReportDebitOut", "Report Debit Out", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportDebitOut, FormShowConstants.Modeless, Me)), _
+            BillItem("frmReportCanTru", "Report Cấn trừ", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmReportCanTru, FormShowConstants.Modeless, Me)), _
+            BillItem("frmPrintOutboundJobprofit", "Job profit", ShipmentSql, AddressOf ChooseShipmentCustomer, Sub() ShowForm(frmPrintOutboundJobprofit, FormShowConstants.Modeless, Me))})
         Dim mnuBillOfLading As ToolStripMenuItem = NewItem("mnuBillOfLading", "Bill of Lading")
         mnuListBillOfLadingMasterBase = NewItem("mnuListBillOfLadingMasterBase", "List Bill Of Lading Master")
         mnuBillOfLading.DropDownItems.AddRange(New ToolStripItem() {mnuListBillOfLadingMasterBase, _
-            BillItem("frmBillDALBEREN", "Bill DALBEREN", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillDALBEREN, 0, Me)), _
-            BillItem("frmBillLORLALIX", "Bill LORLALIX", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillLORLALIX, 0, Me)), _
-            BillItem("frmBillUnited", "Bill United", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillUnited, 0, Me)), _
-            BillItem("frmBillZircon", "Bill Zircon", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillZircon, 0, Me)), _
-            BillItem("frmPrintBillTramsmodal", "Print Bill Tramsmodal", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodal, 0, Me)), _
-            BillItem("frmPrintBillTramsmodalCargo", "Print Bill Tramsmodal Cargo", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodalCargo, 0, Me)), _
-            BillItem("frmPrintBillUS", "Print Bill US", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillUS, 0, Me)), _
-            BillItem("frmRPTAir", "Bill Air", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRPTAir, 0, Me)), _
-            FormItem("frmRptBillAlsazoOriginal", "Bill Alsazo Original", Sub() ShowForm(frmRptBillAlsazoOriginal, 0, Me)), _
-            BillItem("frmRptLORLALIX", "LORLALIX GLOBAL LOG", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptLORLALIX, 0, Me)), _
-            BillItem("frmRptInstructionAMS", "Instruction (AMS)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionAMS, 0, Me)), _
-            BillItem("frmRptInstructionDetails", "Instruction (Details)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionDetails, 0, Me)), _
-            BillItem("frmRptFreightNoteOutbound_House", "Freight Note", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptFreightNoteOutbound_House, 0, Me)), _
-            BillItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", MasterBillSql, AddressOf ChooseAgentBill, Sub() ShowForm(frmRPTDebitCreditAgentFromBill, 0, Me)), _
-            BillItem("frmRptCargoManifest", "Rpt Cargo Manifest", HouseBillSql, AddressOf ChooseManifestBill, Sub() ShowForm(frmRptCargoManifest, 0, Me)), _
-            BillItem("frmRptExportCargoManiFest", "Report Manifest Outbound", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRptExportCargoManiFest, 0, Me)), _
-            FormItem("MANIFEST", "MANIFEST", Sub() ShowForm(MANIFEST, 0, Me))})
+            BillItem("frmBillDALBEREN", "Bill DALBEREN", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillDALBEREN, FormShowConstants.Modeless, Me)), _
+            BillItem("frmBillLORLALIX", "Bill LORLALIX", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillLORLALIX, FormShowConstants.Modeless, Me)), _
+            BillItem("frmBillUnited", "Bill United", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillUnited, FormShowConstants.Modeless, Me)), _
+            BillItem("frmBillZircon", "Bill Zircon", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmBillZircon, FormShowConstants.Modeless, Me)), _
+            BillItem("frmPrintBillTramsmodal", "Print Bill Tramsmodal", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodal, FormShowConstants.Modeless, Me)), _
+            BillItem("frmPrintBillTramsmodalCargo", "Print Bill Tramsmodal Cargo", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillTramsmodalCargo, FormShowConstants.Modeless, Me)), _
+            BillItem("frmPrintBillUS", "Print Bill US", ShipmentSql, AddressOf ChooseShipment, Sub() ShowForm(frmPrintBillUS, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRPTAir", "Bill Air", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRPTAir, FormShowConstants.Modeless, Me)), _
+            FormItem("frmRptBillAlsazoOriginal", "Bill Alsazo Original", Sub() ShowForm(frmRptBillAlsazoOriginal, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptLORLALIX", "LORLALIX GLOBAL LOG", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptLORLALIX, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptInstructionAMS", "Instruction (AMS)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionAMS, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptInstructionDetails", "Instruction (Details)", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptInstructionDetails, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptFreightNoteOutbound_House", "Freight Note", HouseBillSql, AddressOf ChooseHouseBill, Sub() ShowForm(frmRptFreightNoteOutbound_House, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRPTDebitCreditAgentFromBill", "Debit/Credit Agent", MasterBillSql, AddressOf ChooseAgentBill, Sub() ShowForm(frmRPTDebitCreditAgentFromBill, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptCargoManifest", "Rpt Cargo Manifest", HouseBillSql, AddressOf ChooseManifestBill, Sub() ShowForm(frmRptCargoManifest, FormShowConstants.Modeless, Me)), _
+            BillItem("frmRptExportCargoManiFest", "Report Manifest Outbound", MasterBillSql, AddressOf ChooseMasterBill, Sub() ShowForm(frmRptExportCargoManiFest, FormShowConstants.Modeless, Me)), _
+            FormItem("MANIFEST", "MANIFEST", Sub() ShowForm(MANIFEST, FormShowConstants.Modeless, Me))})
         mnuOutbound.DropDownItems.Add(mnuBillOfLading)
 
         DocumentToolStripMenuItem2 = NewItem("DocumentToolStripMenuItem2", "Logistics")
@@ -90,7 +90,7 @@ Partial Friend Class frmMain
         ShipmentFollowUpToolStripMenuItem = NewItem("ShipmentFollowUpToolStripMenuItem", "Shipment Follow Up")
         Dim mnuLogistics As ToolStripMenuItem = NewItem("mnuLogistics", "Logistics")
         mnuLogistics.DropDownItems.AddRange(New ToolStripItem() {DocumentToolStripMenuItem2, InsertLcogistToolStripMenuItem, ShipmentFollowUpToolStripMenuItem, _
-            FormItem("frmPhieuyeucauxe", "Phiếu yêu cầu xe", Sub() ShowForm(frmPhieuyeucauxe, 0, Me))})
+            FormItem("frmPhieuyeucauxe", "Phiếu yêu cầu xe", Sub() ShowForm(frmPhieuyeucauxe, FormShowConstants.Modeless, Me))})
 
         DocumentToolStripMenuItem3 = NewItem("DocumentToolStripMenuItem3", "Courier Documnet")
         ImportRatesToolStripMenuItem = NewItem("ImportRatesToolStripMenuItem", "Economy Rates")
@@ -102,20 +102,20 @@ Partial Friend Class frmMain
         LogisticsToolStripMenuItem4 = NewItem("LogisticsToolStripMenuItem4", "Quotation Logistics")
         Dim mnuQuotation As ToolStripMenuItem = NewItem("mnuQuotation", "Quotation")
         mnuQuotation.DropDownItems.AddRange(New ToolStripItem() {OutboundToolStripMenuItem2, InboundToolStripMenuItem2, LogisticsToolStripMenuItem4, _
-            FormItem("frmProposalFCL", "Proposal FCL", Sub() ShowForm(frmProposalFCL, 0, Me)), _
-            FormItem("frmProposalLCL", "Proposal LCL", Sub() ShowForm(frmProposalLCL, 0, Me)), _
-            FormItem("frmProposalOther", "Proposal Other", Sub() ShowForm(frmProposalOther, 0, Me))})
+            FormItem("frmProposalFCL", "Proposal FCL", Sub() ShowForm(frmProposalFCL, FormShowConstants.Modeless, Me)), _
+            FormItem("frmProposalLCL", "Proposal LCL", Sub() ShowForm(frmProposalLCL, FormShowConstants.Modeless, Me)), _
+            FormItem("frmProposalOther", "Proposal Other", Sub() ShowForm(frmProposalOther, FormShowConstants.Modeless, Me))})
 
         RateDetailsToolStripMenuItem = NewItem("RateDetailsToolStripMenuItem", "Rate Details")
         Dim mnuPricing As ToolStripMenuItem = NewItem("mnuPricing", "Pricing")
         mnuPricing.DropDownItems.AddRange(New ToolStripItem() {RateDetailsToolStripMenuItem, _
-            FormItem("mnuShippingService", "Shipping Service", Sub() ShowForm(My.Forms.frmService, 0, Me)), _
-            FormItem("frmFreightTariff", "Freight Tariff", Sub() ShowForm(frmFreightTariff, 0, Me))})
+            FormItem("mnuShippingService", "Shipping Service", Sub() ShowForm(My.Forms.frmService, FormShowConstants.Modeless, Me)), _
+            FormItem("frmFreightTariff", "Freight Tariff", Sub() ShowForm(frmFreightTariff, FormShowConstants.Modeless, Me))})
 
         Dim mnuMarketingSale As ToolStripMenuItem = NewItem("mnuMarketingSale", "Marketing - Sale")
         mnuMarketingSale.DropDownItems.AddRange(New ToolStripItem() { _
-            FormItem("frmDALNOREL_Quotation", "DALNOREL_Quotation", Sub() ShowForm(frmDALNOREL_Quotation, 0, Me)), _
-            FormItem("frmICM", "ICM", Sub() ShowForm(frmICM, 0, Me))})
+            FormItem("frmDALNOREL_Quotation", "DALNOREL_Quotation", Sub() ShowForm(frmDALNOREL_Quotation, FormShowConstants.Modeless, Me)), _
+            FormItem("frmICM", "ICM", Sub() ShowForm(frmICM, FormShowConstants.Modeless, Me))})
         mnuInput.DropDownItems.AddRange(New ToolStripItem() {mnuInbound, mnuOutbound, mnuLogistics, mnuCourier, mnuQuotation, mnuPricing, mnuMarketingSale})
 
         OutboundToolStripMenuItem4 = NewItem("OutboundToolStripMenuItem4", "Weekly report Outbound To HO")
@@ -123,9 +123,9 @@ Partial Friend Class frmMain
         Dim WeeklyReportToHOToolStripMenuItem As ToolStripMenuItem = NewItem("WeeklyReportToHOToolStripMenuItem", "Weekly Report To HO")
         WeeklyReportToHOToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {OutboundToolStripMenuItem4, LogisticsToolStripMenuItem6})
         frmAdmin.DropDownItems.AddRange(New ToolStripItem() {WeeklyReportToHOToolStripMenuItem, _
-            FormItem("frmBaocaoDebitCreditStatementLog", "Statement Log", Sub() ShowForm(frmBaocaoDebitCreditStatementLog, 0, Me)), _
-            FormItem("frmVisaReportgeneral", "Report General", Sub() ShowForm(frmVisaReportgeneral, 0, Me)), _
-            FormItem("frmBienbangiaochungtu", "Biên bản bàn giao chứng từ", Sub() ShowForm(frmBienbangiaochungtu, 0, Me))})
+            FormItem("frmBaocaoDebitCreditStatementLog", "Statement Log", Sub() ShowForm(frmBaocaoDebitCreditStatementLog, FormShowConstants.Modeless, Me)), _
+            FormItem("frmVisaReportgeneral", "Report General", Sub() ShowForm(frmVisaReportgeneral, FormShowConstants.Modeless, Me)), _
+            FormItem("frmBienbangiaochungtu", "Biên bản bàn giao chứng từ", Sub() ShowForm(frmBienbangiaochungtu, FormShowConstants.Modeless, Me))})
 
         FreightToolStripMenuItem = NewItem("FreightToolStripMenuItem", "Công nợ Freight-Handling-Commission")
         HandlingComToolStripMenuItem = NewItem("HandlingComToolStripMenuItem", "Công nợ Handling-Commission")
@@ -145,20 +145,20 @@ Partial Friend Class frmMain
         CôngNợHàngNhậpToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {DanhSáchKháchHàngChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngĐãThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyChưaThanhToánToolStripMenuItem, DanhSáchKháchHàngCôngTyĐãThanhToánToolStripMenuItem})
         mnuPayment.DropDownItems.AddRange(New ToolStripItem() {FreightToolStripMenuItem, HandlingComToolStripMenuItem, CôngNợLogisticsToolStripMenuItem, CấnTrừCôngNợNhậpXuấtToolStripMenuItem, _
             CôngNợHàngXuấtToolStripMenuItem, CôngNợHàngNhậpToolStripMenuItem, _
-            FormItem("frmCongnoPhieuthu", "Công nợ phải thu", Sub() ShowForm(frmCongnoPhieuthu, 0, Me)), _
-            FormItem("frmDoichieuCongNoHoadon", "Đối chiếu công nợ - Hóa đơn", Sub() ShowForm(frmDoichieuCongNoHoadon, 0, Me)), _
-            FormItem("frmThongbaocongno", "Thông báo công nợ Out/In", Sub() ShowForm(frmThongbaocongno, 0, Me)), _
-            FormItem("frmThongbaocongnoCourier", "Công nợ Courier", Sub() ShowForm(frmThongbaocongnoCourier, 0, Me)), _
-            FormItem("frmCheckpay", "Check pay", Sub() ShowForm(frmCheckpay, 0, Me)), _
-            FormItem("frmCheckPayLog", "Check Pay Logistics", Sub() ShowForm(frmCheckPayLog, 0, Me)), _
-            FormItem("frmSOA", "Statement Of Accounts", Sub() ShowForm(frmSOA, 0, Me))})
+            FormItem("frmCongnoPhieuthu", "Công nợ phải thu", Sub() ShowForm(frmCongnoPhieuthu, FormShowConstants.Modeless, Me)), _
+            FormItem("frmDoichieuCongNoHoadon", "Đối chiếu công nợ - Hóa đơn", Sub() ShowForm(frmDoichieuCongNoHoadon, FormShowConstants.Modeless, Me)), _
+            FormItem("frmThongbaocongno", "Thông báo công nợ Out/In", Sub() ShowForm(frmThongbaocongno, FormShowConstants.Modeless, Me)), _
+            FormItem("frmThongbaocongnoCourier", "Công nợ Courier", Sub() ShowForm(frmThongbaocongnoCourier, FormShowConstants.Modeless, Me)), _
+            FormItem("frmCheckpay", "Check pay", Sub() ShowForm(frmCheckpay, FormShowConstants.Modeless, Me)), _
+            FormItem("frmCheckPayLog", "Check Pay Logistics", Sub() ShowForm(frmCheckPayLog, FormShowConstants.Modeless, Me)), _
+            FormItem("frmSOA", "Statement Of Accounts", Sub() ShowForm(frmSOA, FormShowConstants.Modeless, Me))})
         smnuOther.DropDownItems.AddRange(New ToolStripItem() { _
-            FormItem("frmHoadonvaora", "Hóa đơn (vào/ra)", Sub() ShowForm(frmHoadonvaora, 0, Me)), _
-            FormItem("frmCustomerTax", "Customer Tax", Sub() ShowForm(frmCustomerTax, 0, Me)), _
-            FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, 0, Me))})
+            FormItem("frmHoadonvaora", "Hóa đơn (vào/ra)", Sub() ShowForm(frmHoadonvaora, FormShowConstants.Modeless, Me)), _
+            FormItem("frmCustomerTax", "Customer Tax", Sub() ShowForm(frmCustomerTax, FormShowConstants.Modeless, Me)), _
+            FormItem("frmbalance", "Balance", Sub() ShowForm(frmbalance, FormShowConstants.Modeless, Me))})
 
-        mnuTool.DropDownItems.Add(FormItem("frm", "Form4", Sub() ShowForm(My.Forms.frm, 0, Me)))
-        mnuHelp.DropDownItems.Add(FormItem("help", "Help", Sub() ShowForm(My.Forms.help, 0, Me)))
+        mnuTool.DropDownItems.Add(FormItem("frm", "Form4", Sub() ShowForm(My.Forms.frm, FormShowConstants.Modeless, Me)))
+        mnuHelp.DropDownItems.Add(FormItem("help", "Help", Sub() ShowForm(My.Forms.help, FormShowConstants.Modeless, Me)))
     End Sub
 
     Private Function NewItem(ByVal name As String, ByVal text As String) As ToolStripMenuItem
@@ -259,33 +259,33 @@ Partial Friend Class frmMain
     End Sub
 
     Private Sub TaxInvoiceToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TaxInvoiceToolStripMenuItem.Click
-        OpenForm(Sub() ShowForm(frmTaxInvoice, 0, Me))
+        OpenForm(Sub() ShowForm(frmTaxInvoice, FormShowConstants.Modeless, Me))
     End Sub
 
     Private Sub frmApplyItemsToSuppliers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles frmApplyItemsToSuppliers.Click
-        OpenForm(Sub() ShowForm(frmApplyItemstoSupplier, 0, Me))
+        OpenForm(Sub() ShowForm(frmApplyItemstoSupplier, FormShowConstants.Modeless, Me))
     End Sub
 
     Private Sub mnuCurrency_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCurrency.Click
-        OpenForm(Sub() ShowForm(frmCurrency, 0, Me))
+        OpenForm(Sub() ShowForm(frmCurrency, FormShowConstants.Modeless, Me))
     End Sub
 
     Private Sub mnuOption_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOption.Click
-        OpenForm(Sub() ShowForm(frmOption, 0, Me))
+        OpenForm(Sub() ShowForm(frmOption, FormShowConstants.Modeless, Me))
     End Sub
 
     Private Sub smnuRegLicense_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuRegLicense.Click
-        OpenForm(Sub() ShowForm(frmRegLicense, 0, Me))
+        OpenForm(Sub() ShowForm(frmRegLicense, FormShowConstants.Modeless, Me))
     End Sub
 
     ''' <summary>List › Items: the visa items (visa_charges) that debit/credit lines and contracts choose.</summary>
     Private Sub mnuListTerminal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuListTerminal.Click
-        OpenForm(Sub() ShowForm(frmListVisaCharges, 0, Me))
+        OpenForm(Sub() ShowForm(frmListVisaCharges, FormShowConstants.Modeless, Me))
     End Sub
 
     ''' <summary>List › Service: the visa services (visa_service) that Services Client and the reports choose.</summary>
     Private Sub smnuCarrier_Click(ByVal sender As Object, ByVal e As EventArgs) Handles smnuCarrier.Click
-        OpenForm(Sub() ShowForm(frmListVisaService, 0, Me))
+        OpenForm(Sub() ShowForm(frmListVisaService, FormShowConstants.Modeless, Me))
     End Sub
 
     ''' <summary>

@@ -10,14 +10,14 @@ Public Class frmModify
 
     Private Function Allowed() As Boolean
         Allowed = gIsCALTEZAAdmin Or UserRight("frmModify", "Edit")
-        If Not Allowed Then DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+        If Not Allowed Then DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
     End Function
 
     Private Sub cmdLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoad.Click
         On Error GoTo ErrHandler
         ' A table name can not be a parameter: only a plain name is taken, and it is bracketed.
         If Not System.Text.RegularExpressions.Regex.IsMatch(txtTable.Text.Trim, "^[A-Za-z_][A-Za-z0-9_]*$") Then
-            DisplayMessage(True, IIf(gLang = "E", "The table name is invalid.", "Tên bảng không hợp lệ."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "The table name is invalid.", "Tên bảng không hợp lệ."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If Not Allowed() Then Exit Sub
@@ -86,13 +86,13 @@ ErrHandler:
             If sql <> "" Then n = n + ExecParams(sql, args.ToArray())
         Next
         oTable.AcceptChanges()
-        DisplayMessage(True, IIf(gLang = "E", "Saved: ", "Đã lưu: ") & n & " row(s).", "", 64)
+        DisplayMessage(True, IIf(gLang = "E", "Saved: ", "Đã lưu: ") & n & " row(s).", "", MsgBoxStyle.Information)
         Exit Sub
 ErrHandler:
         MsgBox(msgErr(Me, Err.Description, ""))
     End Sub
 
     Private Sub dgdList_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgdList.DataError
-        DisplayMessage(True, e.Exception.Message, "", 48)
+        DisplayMessage(True, e.Exception.Message, "", MsgBoxStyle.Exclamation)
     End Sub
 End Class

@@ -51,7 +51,7 @@ Public Class frmOption
 
     Private Sub smnuAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuAdd.Click
         If mStatus <> "Normal" Or Not UserRight("frmOption", "Add") Then
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         txtfrmName.Text = "" : txtDepartment.Text = "" : txtOptionCode.Text = "" : txtOptionName.Text = "" : txtOptionValue.Text = ""
@@ -63,7 +63,7 @@ Public Class frmOption
     Private Sub smnuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuEdit.Click
         If dgdOption.CurrentRow Is Nothing Then Exit Sub
         If mStatus <> "Normal" Or Not UserRight("frmOption", "Edit") Then
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim r As DataGridViewRow = dgdOption.CurrentRow
@@ -81,7 +81,7 @@ Public Class frmOption
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
             If Trim(txtOptionCode.Text) = "" Then
-                DisplayMessage(True, "The option code is invalid. Please check again.", "", 48)
+                DisplayMessage(True, "The option code is invalid. Please check again.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim location As Integer = 0

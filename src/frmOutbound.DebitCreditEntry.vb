@@ -65,13 +65,13 @@ Partial Public Class frmOutbound
             mStatusDebit = "Add"
             EnableControls(DebitControls, True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub EditToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem2.Click
         If dgddebitGrid.CurrentRow Is Nothing Then
-            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatusDebit = "Normal" And UserRightForm.UserRight("frmService", "Edit") Then
@@ -81,14 +81,14 @@ Partial Public Class frmOutbound
             RefreshDatadebitgrid(vitri)
             EnableControls(DebitControls, True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     ''' <summary>Delete (debit grid): each selected line after its own check and confirmation.</summary>
     Private Sub CancelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelToolStripMenuItem.Click
         If dgddebitGrid.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
-            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         For Each row As DataGridViewRow In dgddebitGrid.SelectedRows
@@ -110,7 +110,7 @@ Partial Public Class frmOutbound
             cmdcancel_debit_Click_1(sender, e)
             Querydebit()
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
         profit()
     End Sub
@@ -126,13 +126,13 @@ Partial Public Class frmOutbound
             mStatusCredit = "Add"
             EnableControls(CreditControls, True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub EditToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem3.Click
         If dgdCreditGrid.CurrentRow Is Nothing Then
-            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatusCredit = "Normal" And UserRightForm.UserRight("frmService", "Edit") Then
@@ -142,13 +142,13 @@ Partial Public Class frmOutbound
             RefreshDataCreditgrid(vitri)
             EnableControls(CreditControls, True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub DeleteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem2.Click
         If dgdCreditGrid.Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
-            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         For Each row As DataGridViewRow In dgdCreditGrid.SelectedRows
@@ -170,7 +170,7 @@ Partial Public Class frmOutbound
             cmdcancel_credit_Click(sender, e)
             QueryCredit()
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
         profit()
     End Sub
@@ -194,7 +194,7 @@ Partial Public Class frmOutbound
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
         If UCase(dgdCreditGrid.Columns(e.ColumnIndex).Name) <> "APPROVECREDIT" Or dgdCreditGrid.CurrentCellAddress.Y <> e.RowIndex Then Exit Sub
         If Not UserRightForm.UserRight("frmService", "Approve") Then
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Try
@@ -218,7 +218,7 @@ Partial Public Class frmOutbound
     Private Sub cbocusdebit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocusdebit.Leave
         Try
             Dim tb As DataTable = ReadParams("select Remarks_sale from customer where company = @p0", cbocusdebit.Text)
-            If tb.Rows.Count > 0 AndAlso tb.Rows(0)(0).ToString <> "" Then DisplayMessage(True, tb.Rows(0)(0).ToString, "", 48)
+            If tb.Rows.Count > 0 AndAlso tb.Rows(0)(0).ToString <> "" Then DisplayMessage(True, tb.Rows(0)(0).ToString, "", MsgBoxStyle.Exclamation)
         Catch ex As Exception
         End Try
     End Sub
@@ -367,13 +367,13 @@ Partial Public Class frmOutbound
             mStatusTheodoi = "Add"
             TheodoiEnable(True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub EditToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem4.Click
         If dgdtheodoi.CurrentRow Is Nothing Then
-            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatusTheodoi = "Normal" And UserRightForm.UserRight("frmService", "Edit") Then
@@ -383,14 +383,14 @@ Partial Public Class frmOutbound
             RefreshDatatheodoigrid(vitri)
             TheodoiEnable(True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub DeleteToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem3.Click
         Try
             If Not UserRightForm.UserRight("frmService", "Delete") Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdtheodoi.SelectedRows
@@ -423,7 +423,7 @@ Partial Public Class frmOutbound
             cmdcanceltheodoi_Click(sender, e)
             Querytheodoi()
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -459,7 +459,7 @@ Partial Public Class frmOutbound
             mStatusCashLoan = "Add"
             CashLoanEnable(True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -478,14 +478,14 @@ Partial Public Class frmOutbound
             mStatusCashLoan = "Edit"
             CashLoanEnable(True)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub DeleteToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem5.Click
         Try
             If Not UserRightForm.UserRight("frmService", "Delete") Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             For Each row As DataGridViewRow In dgdcashloan.SelectedRows
@@ -519,7 +519,7 @@ Partial Public Class frmOutbound
             cmdcancelCashloan_Click(sender, e)
             QueryCashloan()
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -556,7 +556,7 @@ Partial Public Class frmOutbound
     ''' <summary>The history of the service in the current row (frmViewHistory reads gViewHistory).</summary>
     Private Sub HistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryToolStripMenuItem.Click
         If dgdHBL.CurrentRow Is Nothing Then
-            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         vitri = dgdHBL.CurrentRow.Index
@@ -567,7 +567,7 @@ Partial Public Class frmOutbound
     ''' <summary>Writes the selected service as an EDIFACT message of the given directory (95B, 98B) to a file the user names.</summary>
     Private Sub ExportEDI(ByVal version As String)
         If dgdHBL.CurrentRow Is Nothing Then
-            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+            DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         Dim r As DataGridViewRow = dgdHBL.CurrentRow

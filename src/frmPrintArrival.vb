@@ -28,12 +28,12 @@ Public Class frmPrintArrival
         Try
             Dim path As String = Application.StartupPath & "\" & rptName & ".rpt"
             If Not IO.File.Exists(path) Then
-                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", 48)
+                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", MsgBoxStyle.Exclamation)
                 Return Nothing
             End If
             Dim ib As DataTable = ReadParams("SELECT * FROM inbound WHERE blib_id = @p0", gInboundID)
             If ib.Rows.Count = 0 Then
-                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                 Return Nothing
             End If
             Dim rpt As New ReportDocument

@@ -13,7 +13,7 @@ Public Class frmPrintQuotation
         Try
             Dim path As String = Application.StartupPath & "\ReportQuotation.rpt"
             If Not IO.File.Exists(path) Then
-                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", 48)
+                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim id As String = Trim(gQuotationID).Trim("{"c, "}"c)
@@ -28,7 +28,7 @@ Public Class frmPrintQuotation
                                   "Subject, routing, transittime AS schedule_Transit, frequency, validdate AS validity, terms AS Payment, quotation.salename, remarks " & _
                                   "FROM quotation LEFT JOIN customer ON quotation.customer_id = customer.customer_id WHERE quotationid = @p0", id)
                 If head.Rows.Count = 0 Then
-                    DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                    DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
                 Dim sql As String = ""
@@ -46,7 +46,7 @@ Public Class frmPrintQuotation
             rptDocument.SetDataSource(lines)
             CrystalReportViewer1.ReportSource = rptDocument
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class

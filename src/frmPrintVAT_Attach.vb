@@ -11,7 +11,7 @@ Public Class frmPrintVAT_Attach
         Try
             Dim path As String = Application.StartupPath & "\ReportVATAttach.rpt"
             If Not IO.File.Exists(path) Then
-                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", 48)
+                DisplayMessage(True, "Không có file Report:" & vbNewLine & path, "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim lines As DataTable = ReadParams("SELECT stt, items, container_type, quantity, unitprice, currency, exchangeRate, pricebantruocthue, taxpriceban, priceban " & _
@@ -45,7 +45,7 @@ Public Class frmPrintVAT_Attach
             rptDocument.SetDataSource(lines)
             CrystalReportViewer1.ReportSource = rptDocument
         Catch ex As Exception
-            DisplayMessage(True, ex.Message, "", 48)
+            DisplayMessage(True, ex.Message, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class

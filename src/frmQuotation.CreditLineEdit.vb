@@ -12,7 +12,7 @@ Partial Public Class frmQuotation
             ' shows the prompt.
             Dim rowCount As Integer = dgdCreditGrid.Rows.GetRowCount(DataGridViewElementStates.Selected)
             If rowCount = 0 Then
-                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If rowCount > 0 Then
@@ -44,7 +44,7 @@ Partial Public Class frmQuotation
                     reTextrate(mStatusRateCredit)
                     cmdok_credit.Enabled = True
                 Else
-                    DisplayMessage(True, IIf(gLang = "E", IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "Bạn cần được cấp quyền."), "", 48)
+                    DisplayMessage(True, IIf(gLang = "E", IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
             End If

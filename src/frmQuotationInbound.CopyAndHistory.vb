@@ -55,7 +55,7 @@ Partial Public Class frmQuotationInbound
         Try
             ds = New DataSet
             If dgdPort.RowCount = 0 Then
-                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             mRow = dgdPort.CurrentRow.Index
@@ -85,7 +85,7 @@ Partial Public Class frmQuotationInbound
     Private Sub txtcurrcredit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcurrcredit.TextChanged
         Try
             If UCase(txtcurrcredit.Text) = "VND" Then
-                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", 48)
+                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", MsgBoxStyle.Exclamation)
                 txtcurrcredit.Text = "USD"
             End If
         Catch ex As Exception
@@ -97,7 +97,7 @@ Partial Public Class frmQuotationInbound
             ' UCase catches any casing of VND. Replacing the text with USD raises TextChanged
             ' again, but USD does not match, so there is no loop.
             If UCase(txtcurrdebit.Text) = "VND" Then
-                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", 48)
+                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", MsgBoxStyle.Exclamation)
                 txtcurrdebit.Text = "USD"
             End If
         Catch ex As Exception

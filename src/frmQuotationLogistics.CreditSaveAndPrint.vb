@@ -15,7 +15,7 @@ Partial Public Class frmQuotationLogistics
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Try
             If dgdPort.RowCount = 0 OrElse dgdPort.CurrentRow Is Nothing Then
-                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             gQuotationID = dgdPort.Item("quotationID", dgdPort.CurrentRow.Index).Value.ToString.Trim
@@ -87,7 +87,7 @@ Partial Public Class frmQuotationLogistics
             queryrateCredit()
             tong()
         Catch ex As Exception
-            DisplayMessage(True, Err.Description, "", 48)
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
             Module_CSCL.CloseRecordset(rs)
         End Try
     End Sub

@@ -4,7 +4,7 @@ Partial Public Class frmQuotationLogistics
     Private Sub AddToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AddToolStripMenuItem1.Click
         Try
             If mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
-                DisplayMessage(True, "Sorry, Xin kiểm tra lại thông tin bảng báo giá.", "", 48)
+                DisplayMessage(True, "Sorry, Xin kiểm tra lại thông tin bảng báo giá.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             ' Both the "Normal" status and the Add right are needed. Either failing shows the
@@ -37,7 +37,7 @@ Partial Public Class frmQuotationLogistics
                 txtinvoicenocredit.Enabled = True
                 cbovitri.Enabled = True
             Else
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
         End Try
@@ -95,7 +95,7 @@ Partial Public Class frmQuotationLogistics
             ' shows the prompt.
             Dim rowCount As Integer = dgdCreditGrid.Rows.GetRowCount(DataGridViewElementStates.Selected)
             If rowCount = 0 Then
-                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", 48)
+                DisplayMessage(True, "Xin chọn 1 dòng dữ liệu để thao tác.", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If rowCount > 0 Then
@@ -118,7 +118,7 @@ Partial Public Class frmQuotationLogistics
         Try
             ds = New DataSet
             If dgdPort.RowCount = 0 Then
-                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             mRow = dgdPort.CurrentRow.Index
@@ -150,7 +150,7 @@ Partial Public Class frmQuotationLogistics
                     ' skipped without a message. Exit Sub means that when the limit is reached,
                     ' the overdue-shipment check below never runs.
                     If tienno >= ds.Tables(0).Rows(0)("Remarks_Customer").ToString Then
-                        DisplayMessage(True, "Hạn công nợ đã vượt quá.! (" + tienno.ToString + ")", "", 48)
+                        DisplayMessage(True, "Hạn công nợ đã vượt quá.! (" + tienno.ToString + ")", "", MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If
                 Catch ex As Exception
@@ -190,7 +190,7 @@ Partial Public Class frmQuotationLogistics
                 Next
             End If
             If ctucongno <> "" Then
-                DisplayMessage(True, "Vượt quá ngày công nợ, với các lô hàng : " + ctucongno, "", 48)
+                DisplayMessage(True, "Vượt quá ngày công nợ, với các lô hàng : " + ctucongno, "", MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
         End Try
@@ -445,7 +445,7 @@ ErrorHandler:   MsgBox(msgErr(Me, Err.Description, ""))
     Private Sub txtcurrcredit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcurrcredit.TextChanged
         Try
             If UCase(txtcurrcredit.Text) = "VND" Then
-                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", 48)
+                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", MsgBoxStyle.Exclamation)
                 txtcurrcredit.Text = "USD"
             End If
         Catch ex As Exception
@@ -457,7 +457,7 @@ ErrorHandler:   MsgBox(msgErr(Me, Err.Description, ""))
             ' UCase catches any casing of VND. Replacing the text with USD raises TextChanged
             ' again, but USD does not match, so there is no loop.
             If UCase(txtcurrdebit.Text) = "VND" Then
-                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", 48)
+                DisplayMessage(True, "Xin lỗi, DALNOREL chỉ chấp nhận Nguyên tệ (VND thể hiện phía sau.)", "", MsgBoxStyle.Exclamation)
                 txtcurrdebit.Text = "USD"
             End If
         Catch ex As Exception

@@ -50,7 +50,7 @@ Partial Public Class frmQuotationLogistics
         Dim rsSave As New ADODB.Recordset
         Try
             If mQuotationId = "" Or mQuotationId = "{00000000-0000-0000-0000-000000000000}" Then
-                DisplayMessage(True, "Sorry, Close and open again.!", "", 48)
+                DisplayMessage(True, "Sorry, Close and open again.!", "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             rsSave.Open("Select top 1 * From logisticsfreight ", strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)

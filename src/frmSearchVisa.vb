@@ -25,7 +25,7 @@ ErrHandler:
         oTable = ReadParams(strSelect, "%" & txtFind.Text.Trim & "%")
         dgdList.DataSource = oTable
         Me.Cursor = Cursors.Default
-        If dgdList.RowCount = 0 Then DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", 48)
+        If dgdList.RowCount = 0 Then DisplayMessage(True, IIf(gLang = "E", "No data.", "Không có dữ liệu!"), "", MsgBoxStyle.Exclamation)
         InsertAutoNumberToGrid(dgdList)
         Exit Sub
 ErrHandler:

@@ -56,7 +56,7 @@ Partial Public Class frmService
             reTextrate(mStatusRate)
             Button2.Enabled = True
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -67,7 +67,7 @@ Partial Public Class frmService
         Try
             If dgdrate.CurrentRow Is Nothing Then Exit Sub
             If Not UserRight("mnupricing", "Delete") Then
-                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn Phải Đựơc Cầp Quyền"), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If MsgBox(IIf(gLang = "E", "Delete this rate?", "Xóa giá này?"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub

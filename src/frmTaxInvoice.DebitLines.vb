@@ -13,7 +13,7 @@ Partial Public Class frmTaxInvoice
             Next
             If cbobillnumber.Items.Count > 0 Then cbobillnumber.SelectedIndex = 0
         Catch ex As Exception
-            DisplayMessage(True, Err.Description, "", 48)
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -25,7 +25,7 @@ Partial Public Class frmTaxInvoice
     Private Sub ViewHistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewHistoryToolStripMenuItem.Click
         Try
             If dgdTaxInvoice.RowCount = 0 OrElse dgdTaxInvoice.CurrentRow Is Nothing Then
-                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "No Data", "Không có Dữ Liệu"), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             gViewHistory = dgdTaxInvoice.Item("TaxInvoiceID", dgdTaxInvoice.CurrentRow.Index).Value.ToString
@@ -80,7 +80,7 @@ Partial Public Class frmTaxInvoice
             Next
             InsertAutoNumberToGrid(dgdCus1)
         Catch ex As Exception
-            DisplayMessage(True, Err.Description, "", 48)
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class frmTaxInvoice
             Next
             Button3_Click(sender, e)
         Catch ex As Exception
-            DisplayMessage(True, Err.Description, "", 48)
+            DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -63,7 +63,7 @@ ErrHandler:
             SetMenu(False)
             txtUsr.Focus()
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -84,7 +84,7 @@ ErrHandler:
             mStatus = "Edit"
             SetMenu(False)
         Else
-            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -95,12 +95,12 @@ ErrHandler:
         Dim department As String = FindValueID(cboDepartment, cboDepartment.Text)
         If department = "" Then department = cboDepartment.Text.Trim
         If txtUsr.Text.Trim = "" Then
-            DisplayMessage(True, IIf(gLang = "E", "The user is invalid. ", "Người sử dụng bất hợp lệ. "), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "The user is invalid. ", "Người sử dụng bất hợp lệ. "), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatus = "Add" Then
             If CInt(ScalarParams("SELECT COUNT(*) FROM UserList WHERE Usr = @p0", txtUsr.Text.Trim)) > 0 Then
-                DisplayMessage(True, IIf(gLang = "E", "The user already exists. ", "Người sử dụng đã có. "), "", 48)
+                DisplayMessage(True, IIf(gLang = "E", "The user already exists. ", "Người sử dụng đã có. "), "", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             ExecParams("INSERT INTO UserList (Usr, UsrID, Name, Department, Email, MOBILE, manager1, Discontinued) VALUES (@p0, @p0, @p1, @p2, @p3, @p4, @p5, @p6)", _

@@ -46,7 +46,7 @@ ErrHandler:
 
     Private Function Allowed(ByVal operation As String) As Boolean
         Allowed = gIsCALTEZAAdmin Or UserRight("frmUserRightDepartment", operation)
-        If Not Allowed Then DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+        If Not Allowed Then DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)
     End Function
 
     Private Sub cmdFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFind.Click
@@ -106,7 +106,7 @@ ErrHandler:
         Dim usr As String = FindValueID(cboUser, cboUser.Text)
         Dim department As String = FindValueID(cboDepartment, cboDepartment.Text)
         If usr = "" Or department = "" Then
-            DisplayMessage(True, IIf(gLang = "E", "The user or the department is invalid. ", "Người sử dụng hoặc bộ phận bất hợp lệ. "), "", 48)
+            DisplayMessage(True, IIf(gLang = "E", "The user or the department is invalid. ", "Người sử dụng hoặc bộ phận bất hợp lệ. "), "", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         If mStatus = "Add" Then
