@@ -1,7 +1,7 @@
 Imports DALNOREL
 
 ''' <summary>
-''' List > Items (the first commit's charge list, frmListCharge), List > DALNOREL_Booking Sea, List > List Of
+''' List > Items (the charge list, frmListCharge), List > DALNOREL_Booking Sea, List > List Of
 ''' Pre-Vessel and Tools > Option > Modify Table, each opened from frmMain's menu and worked through its controls.
 ''' </summary>
 Public Class ListToolTests

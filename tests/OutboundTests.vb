@@ -320,7 +320,7 @@ Public Class OutboundTests
         ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, ContainerOutBoundNotifyId) VALUES (@p0, @p1, @p2)", Guid.NewGuid.ToString, "MB-" & u, bk)
         ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO) VALUES (@p0, @p1)", Guid.NewGuid.ToString, "MC-" & u)
         Dim f = Open(Of frmListBaseMaster)("mnuListBillOfLadingMasterBase")
-        Messages.Clear() ' the item's alert when no current bill is set is the first commit's
+        Messages.Clear() ' the item's own alert when no current bill is set
         Answer(Sub() f.smnuSearch.PerformClick(), Function(d)
                                                        Dim dlg = TryCast(d, frmFilterBaseMaster)
                                                        If dlg Is Nothing Then Return False

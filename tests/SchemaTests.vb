@@ -2,7 +2,7 @@ Imports DALNOREL
 
 ''' <summary>
 ''' Jobs that stood only on the schema (database/01-schema.sql): a column's type, default or key that the
-''' first commit's code writes or reads otherwise. Each opens its screen from frmMain's menu and acts on its controls.
+''' program's code writes or reads otherwise. Each opens its screen from frmMain's menu and acts on its controls.
 ''' </summary>
 Public Class SchemaTests
     Public Sub New()

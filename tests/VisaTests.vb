@@ -75,7 +75,7 @@ Public Class VisaTests
         Answer(Sub() GetType(frmOutbound).GetMethod("cmdok_debit_Click_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o.cmdok_debit, EventArgs.Empty}))
         Assert.Equal("Fee " & u, Scalar("SELECT c.tenphi FROM visa_debitcredit d JOIN visa_charges c ON c.chargesid = d.chargesid WHERE d.serviceclientid = '" & job.ToString & "'"))
         Answer(Sub() o.cmdCancel.PerformClick())
-        ' A new service offers the charges too: Insert no longer empties the lists it has just filled.
+        ' A new service offers the charges too: Insert keeps the lists it has just filled.
         Answer(Sub() o.InsertToolStripMenuItem.PerformClick())
         Assert.Contains("Fee " & u, Texts(o.cboitemdebit))
         o.Close()
