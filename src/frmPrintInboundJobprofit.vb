@@ -579,7 +579,7 @@ L0:
             Dim txtprofit As Object = rpt.ReportDefinition.ReportObjects.Item("txtprofit")
             txtprofit.text = FormatNumber(profit, -1)
 
-            ngay = CDate(Getdate).Date.ToShortDateString
+            ngay = Getdate.Date.ToShortDateString
             ' The SOA document number prefers NODEBIT and falls back to ref. With no
             ' bill-of-lading row, the Try leaves it empty.
             Try

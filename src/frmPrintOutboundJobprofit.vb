@@ -603,7 +603,7 @@ ErrorHandler:
             cout = RptBOL.ReportDefinition.ReportObjects("txtprofit")
             cout.text = FormatNumber(total1)
 
-            ngay = CDate(Getdate).Date.ToShortDateString
+            ngay = Getdate.Date.ToShortDateString
             ' NODEBIT becomes the SOA document number, and a blank one falls back to ref. The
             ' empty Catch leaves sochungtu as "" when there is no bill row.
             Try

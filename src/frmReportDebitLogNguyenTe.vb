@@ -619,7 +619,7 @@ ErrorHandler:
             ' The note number and MBL are kept for Save to SOA. The number falls back to ref when
             ' NODEBIT is empty. With no bill row the exception is swallowed and sochungtu stays
             ' "".
-            ngay = CDate(uniqueidentifier.Getdate()).Date.ToShortDateString
+            ngay = uniqueidentifier.Getdate().Date.ToShortDateString
             Try
                 sochungtu = oTableBillOfLading.Rows(0).Item("NODEBIT").ToString
                 If sochungtu = "" Then

@@ -476,7 +476,7 @@ L0:
             End If
 
             'lay so total
-            ngay = CDate(Getdate()).Date.ToShortDateString
+            ngay = Getdate().Date.ToShortDateString
             If oTableBillOfLading.Rows.Count > 0 Then sochungtu = oTableBillOfLading.Rows(0)("NODEBIT").ToString
             customerid = gOutboundCusID
             Try

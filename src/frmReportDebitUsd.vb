@@ -851,7 +851,7 @@ ErrorHandler:
 
             ' ngay is today's date as text, in the short date pattern (no time part). It is not
             ' the print date picked on frmInBoundRemarks.
-            Me.ngay = CDate(Getdate()).Date.ToShortDateString
+            Me.ngay = Getdate().Date.ToShortDateString
             Try
 
                 Dim duedate As Object = oReport.ReportDefinition.ReportObjects("txtduedate")
