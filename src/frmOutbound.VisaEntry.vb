@@ -23,12 +23,12 @@ Partial Public Class frmOutbound
                 ds = ReadDataSet(sql)
                 ' The new ref is the highest numeric ref in visa_serviceclient plus one; refs that
                 ' are not whole numbers are passed over. A highest ref of 41 gives ref "42".
-                Dim dem As Integer = 0
+                Dim highestRef As Integer = 0
                 For Each r As DataRow In ds.Tables(0).Rows
                     Dim n As Integer
-                    If Integer.TryParse(r("ref").ToString(), n) AndAlso n > dem Then dem = n
+                    If Integer.TryParse(r("ref").ToString(), n) AndAlso n > highestRef Then highestRef = n
                 Next
-                txtref.Text = CStr(dem + 1)
+                txtref.Text = CStr(highestRef + 1)
                 QueryItem()
                 QueryHinhanh(0)
                 Querythemhinh(0)
