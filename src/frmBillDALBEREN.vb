@@ -743,174 +743,174 @@ L0:
                 ' from separate rows, so at most nine containers print. i counts the slots filled
                 ' so far and supplies the report object suffix; each block reads the columns of its
                 ' own slot.
-                If CStr((oTableCargoInfo.Rows(0)("containerno1").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno1").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno" & CStr(i)).ToString() & "    " & oTableCargoInfo.Rows(0)("seal" & CStr(i)).ToString()
+                    If oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
                         txtGross.Text = (oTableCargoInfo.Rows(0)("sokien" & i).ToString()) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg" & CStr(i)).ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi" & CStr(i)).ToString() & " CBM"
                     End If
                     ' sokien is a string added to a Double through implicit conversion. A
                     ' non-numeric value raises an error that jumps to L0 and closes the form.
-                    If CStr((oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
+                    If oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien" & CStr(i)).ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno2").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno2").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno2").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal2").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno2").ToString() & "    " & oTableCargoInfo.Rows(0)("seal2").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien2").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg2").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg2").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg2").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg2").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi2").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi2").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi2").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi2").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien2").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien2").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien2").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno3").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno3").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno3").ToString())) & "     " & CStr((oTableCargoInfo.Rows(0)("seal3").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno3").ToString() & "     " & oTableCargoInfo.Rows(0)("seal3").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien3").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg3").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg3").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg3").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg3").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi3").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi3").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi3").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi3").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien3").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien3").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien3").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno4").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno4").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno4").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal4").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno4").ToString() & "    " & oTableCargoInfo.Rows(0)("seal4").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien4").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg4").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg4").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg4").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg4").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi4").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi4").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi4").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi4").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien4").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien4").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien4").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno5").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno5").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno5").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal5").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno5").ToString() & "    " & oTableCargoInfo.Rows(0)("seal5").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien5").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg5").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg5").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg5").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg5").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi5").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi5").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi5").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi5").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien5").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien5").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien5").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno6").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno6").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno6").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal6").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno6").ToString() & "    " & oTableCargoInfo.Rows(0)("seal6").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien6").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg6").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg6").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg6").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg6").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi6").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi6").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi6").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi6").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien6").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien6").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien6").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno7").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno7").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno7").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal7").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno7").ToString() & "    " & oTableCargoInfo.Rows(0)("seal7").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien7").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg7").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg7").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg7").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg7").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi7").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi7").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi7").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi7").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien7").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien7").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien7").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno8").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno8").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno8").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal8").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno8").ToString() & "    " & oTableCargoInfo.Rows(0)("seal8").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien8").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg8").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg8").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg8").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg8").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi8").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi8").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi8").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi8").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien8").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien8").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien8").ToString())
                     i = i + 1
                 End If
-                If CStr((oTableCargoInfo.Rows(0)("containerno9").ToString())) <> "" Then
+                If oTableCargoInfo.Rows(0)("containerno9").ToString() <> "" Then
                     Dim txtContainerNo As Object = rptDoc.ReportDefinition.ReportObjects("containerno" & CStr(i))
-                    txtContainerNo.Text = CStr((oTableCargoInfo.Rows(0)("containerno9").ToString())) & "    " & CStr((oTableCargoInfo.Rows(0)("seal9").ToString()))
-                    If CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) <> "" Then
+                    txtContainerNo.Text = oTableCargoInfo.Rows(0)("containerno9").ToString() & "    " & oTableCargoInfo.Rows(0)("seal9").ToString()
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("amount" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokien9").ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokg9").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg9").ToString() <> "" Then
                         Dim txtGross As Object = rptDoc.ReportDefinition.ReportObjects("gross" & CStr(i))
-                        txtGross.Text = CStr((oTableCargoInfo.Rows(0)("sokg9").ToString())) & " KGS"
+                        txtGross.Text = oTableCargoInfo.Rows(0)("sokg9").ToString() & " KGS"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokhoi9").ToString())) <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi9").ToString() <> "" Then
                         Dim txtMeas As Object = rptDoc.ReportDefinition.ReportObjects("meas" & CStr(i))
-                        txtMeas.Text = CStr((oTableCargoInfo.Rows(0)("sokhoi9").ToString())) & " CBM"
+                        txtMeas.Text = oTableCargoInfo.Rows(0)("sokhoi9").ToString() & " CBM"
                     End If
-                    If CStr((oTableCargoInfo.Rows(0)("sokien9").ToString())) <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien9").ToString())
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString() <> "" Then TotalContainer = TotalContainer + (oTableCargoInfo.Rows(0)("sokien9").ToString())
                     i = i + 1
                 End If
                 ' totalp is the sum of sokien over the printed slots with the pkgs unit of row 0.
                 ' For example, sokien 10 and 15 with pkgs "CTNS" gives "25 CTNS".
                 Dim TotalP As Object = rptDoc.ReportDefinition.ReportObjects("totalp")
-                TotalP.Text = CStr((TotalContainer.ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString()))
+                TotalP.Text = TotalContainer.ToString() & " " & oTableCargoInfo.Rows(0)("pkgs").ToString()
             End If
 
         End If
