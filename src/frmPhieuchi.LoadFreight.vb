@@ -383,7 +383,7 @@ Err:
                         ' The sequence restarts at 1 when the current month or year differs from
                         ' those of the latest voucher, otherwise it continues. For example, after
                         ' "PC-7-dd03yy" a voucher in month 03 gets 8 and one in month 04 gets 1.
-                        If thang <> thang3 Or CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2) <> Mid(infor(2), 5, 2) Then
+                        If thang <> thang3 Or uniqueidentifier.Getdate().Year.ToString.Remove(0, 2) <> Mid(infor(2), 5, 2) Then
                             ID = 1
                         Else
                             ID = CInt(SOTT) + 1
@@ -399,7 +399,7 @@ Err:
 
             ' With no rows in phieuchi, the sequence starts at 1 and the month is still padded to
             ' two digits.
-            txtSophieuchi.Text = "PC-" & Math.Max(ID, 1).ToString & "-" & IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" & CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) & CDate(uniqueidentifier.Getdate()).Month.ToString("00") & CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2)
+            txtSophieuchi.Text = "PC-" & Math.Max(ID, 1).ToString & "-" & IIf(uniqueidentifier.Getdate().Day < 10, "0" & uniqueidentifier.Getdate().Day.ToString, uniqueidentifier.Getdate().Day.ToString) & uniqueidentifier.Getdate().Month.ToString("00") & uniqueidentifier.Getdate().Year.ToString.Remove(0, 2)
         Catch ex As Exception
             DisplayMessage(True, Err.Description, "", MsgBoxStyle.Exclamation)
 

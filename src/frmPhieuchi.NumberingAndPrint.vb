@@ -65,7 +65,7 @@ Partial Public Class frmPhieuchi
                     Try
                         ' Month and year are compared. A different month or year restarts the counter
                         ' at 1; the same month continues from the last counter plus one.
-                        If thang <> namtruoc OrElse a(2).Substring(4, 2) <> CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2) Then
+                        If thang <> namtruoc OrElse a(2).Substring(4, 2) <> uniqueidentifier.Getdate().Year.ToString.Remove(0, 2) Then
                             check = 1
                         Else
                             check = CInt(SOTT) + 1
@@ -80,7 +80,7 @@ Partial Public Class frmPhieuchi
             ' If the table is empty, the counter starts at 1. Day and month are padded to two
             ' digits and Remove(0, 2) keeps the last
             ' two year digits. Example: counter 7 on 5 March 2024 gives "VCGBN-7-050324".
-            txtSophieuchi.Text = "VCGBN-" & Math.Max(check, 1).ToString + "-" & IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" + CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) + CDate(uniqueidentifier.Getdate()).Month.ToString("00") + CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2)
+            txtSophieuchi.Text = "VCGBN-" & Math.Max(check, 1).ToString + "-" & IIf(uniqueidentifier.Getdate().Day < 10, "0" + uniqueidentifier.Getdate().Day.ToString, uniqueidentifier.Getdate().Day.ToString) + uniqueidentifier.Getdate().Month.ToString("00") + uniqueidentifier.Getdate().Year.ToString.Remove(0, 2)
         Catch ex As Exception
 
         End Try
@@ -138,7 +138,7 @@ Partial Public Class frmPhieuchi
                             thang = "12"
                     End Select
                     Try
-                        If thang <> namtruoc OrElse a(2).Substring(4, 2) <> CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2) Then
+                        If thang <> namtruoc OrElse a(2).Substring(4, 2) <> uniqueidentifier.Getdate().Year.ToString.Remove(0, 2) Then
                             check = 1
                         Else
                             check = CInt(SOTT) + 1
@@ -151,7 +151,7 @@ Partial Public Class frmPhieuchi
                 End Try
             End If
             ' Example: the first voucher of April on 1 April 2024 gives "MRGBN-1-010424".
-            txtSophieuchi.Text = "MRGBN-" & Math.Max(check, 1).ToString + "-" & IIf(CDate(uniqueidentifier.Getdate()).Day < 10, "0" + CDate(uniqueidentifier.Getdate()).Day.ToString, CDate(uniqueidentifier.Getdate()).Day.ToString) + CDate(uniqueidentifier.Getdate()).Month.ToString("00") + CDate(uniqueidentifier.Getdate()).Year.ToString.Remove(0, 2)
+            txtSophieuchi.Text = "MRGBN-" & Math.Max(check, 1).ToString + "-" & IIf(uniqueidentifier.Getdate().Day < 10, "0" + uniqueidentifier.Getdate().Day.ToString, uniqueidentifier.Getdate().Day.ToString) + uniqueidentifier.Getdate().Month.ToString("00") + uniqueidentifier.Getdate().Year.ToString.Remove(0, 2)
         Catch ex As Exception
 
         End Try

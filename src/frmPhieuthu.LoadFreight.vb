@@ -465,7 +465,7 @@ ErrHandler:
                 End Try
             Else
                 J = 1
-                thangg = CDate(Getdate).Month.ToString("00")
+                thangg = Getdate.Month.ToString("00")
             End If
 
             ' Builds "PT-<J>-<dd><MM><yy>". The day is padded to two digits, and Remove(0, 2)

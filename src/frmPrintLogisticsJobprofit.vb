@@ -590,7 +590,7 @@ L0:
             TXTPhi = myReport.ReportDefinition.ReportObjects("txtprofit")
             TXTPhi.Text = FormatNumber(Ldiff, TriState.True)
 
-            ngay = CDate(Getdate).Date.ToShortDateString
+            ngay = Getdate.Date.ToShortDateString
             Try
                 ' The document number is NODEBIT, or ref when NODEBIT is blank. With no bill row
                 ' the exception is swallowed and sochungtu stays "".

@@ -350,7 +350,7 @@ L0:
             Dim txtdate As CrystalDecisions.CrystalReports.Engine.TextObject
             txtdate = rptDocument.ReportDefinition.ReportObjects("txtngay")
             ' The short date pattern prints the date without any time text, in every culture.
-            txtdate.Text = "Date :  " & CDate(Getdate()).Date.ToShortDateString
+            txtdate.Text = "Date :  " & Getdate().Date.ToShortDateString
 
 
             With oTableCustomerInfo
@@ -651,7 +651,7 @@ L0:
             End If
             ' ngay is stored in SOA as this display string, so its format follows the machine's
             ' culture.
-            ngay = CDate(Getdate()).Date.ToShortDateString
+            ngay = Getdate().Date.ToShortDateString
             Try
                 ' The voucher number falls back to the ref column when NOcredit is blank. With no
                 ' bill-of-lading row the exception is swallowed and sochungtu stays "".

@@ -678,7 +678,7 @@ ErrHandler:
             Next
             txtphi.Text = strSource1
 
-            ngay = CDate(Getdate()).Date.ToShortDateString
+            ngay = Getdate().Date.ToShortDateString
             Try
                 Dim txtduedate = crReportDocument.ReportDefinition.ReportObjects.Item("txtduedate")
                 ' The due date is seven days after Getdate. The object is optional in the

@@ -708,7 +708,7 @@ Err:
             objtemp3.text = FormatNumber(tongcashvat + tonginvat + tongcashbank + tonginvnotvat + tongcashnotvat + tongcard, 0)
 
             ' ngay is saved to soa in the short date pattern, with no time text in any culture.
-            ngay = CDate(uniqueidentifier.Getdate()).Date.ToShortDateString
+            ngay = uniqueidentifier.Getdate().Date.ToShortDateString
             Try
                 ' The statement number falls back to ref when NOcredit is empty. Together with
                 ' customerid it is the key Save to SOA looks up.
