@@ -1323,7 +1323,7 @@ L0:
         ' closes the form.
         totalUSDVND1.text = "Sub Total:   VND " & FormatNumber(tongphi, 2) & "  VND " & FormatNumber(tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("sailingdate").ToString), 2) & "  VND " & FormatNumber(tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString), 2)
 
-        Dim tien As Double = CDbl(tongphi) + tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("sailingdate").ToString) + tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+        Dim tien As Double = tongphi + tonggoc * tigia("USD", dsOutbound.Tables(0).Rows(0)("sailingdate").ToString) + tongphinuocngoai * tigia(dvtphinuocngoai, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
         Dim tongcong As Object = d.ReportDefinition.ReportObjects("tongcong")
         tongcong.text = FormatNumber(tien, 0).ToString
 
