@@ -662,7 +662,7 @@ Public Class frmRptLORLALIX
                         oFieldSealNo = oRpt.ReportDefinition.ReportObjects("SealNo" & i + 1)
                         oFieldSealNo.Text = ""
                     Next
-                    ' The loop at 826 has just cleared ContainerNo1 again, so the marker is written
+                    ' The loop above has just cleared ContainerNo1 again, so the marker is written
                     ' back to ContainerNo1.
                     oFieldContNo = oRpt.ReportDefinition.ReportObjects("ContainerNo1")
                     oFieldContNo.Text = "Attach list"
