@@ -99,7 +99,7 @@ Friend Module Module_BookingReport
     End Function
 
     ''' <summary>
-    ''' Loads rptName.rpt beside the program as the kin do (a message when it is missing), sets its title and
+    ''' Loads rptName.rpt beside the program as the other report forms do (a message when it is missing), sets its title and
     ''' period texts and its data, applies the page settings and shows it in the viewer.
     ''' </summary>
     Public Function ShowBookingReport(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer, ByVal rptName As String, ByVal title As String, _

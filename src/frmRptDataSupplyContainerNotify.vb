@@ -17,7 +17,7 @@ Public Class frmRptDataSupplyContainerNotify
         printView()
     End Sub
 
-    ''' <summary>"2x20GP; 1x40HC" of the counts in row r (types of count 0 left out).</summary>
+    ''' <summary>"2x20GP; 1x40HC" of the counts given, one per container type (types of count 0 left out).</summary>
     Private Function ContText(ByVal counts() As Double) As String
         Dim s As String = ""
         For i As Integer = 0 To BookingContTypes.GetUpperBound(0)
