@@ -488,7 +488,7 @@ ErrorHandler:
             Dim prStrcontainer As String = ""
             Dim prGross As Double = 0
             Dim prMeas As Double = 0
-            Dim strCurency As String
+            Dim strGrossUnit As String
             Dim strCBMunit As String
 
 
@@ -530,7 +530,7 @@ ErrorHandler:
                     prMeas = prMeas + IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
 
                     ' The units shown next to the totals are taken from the last row only.
-                    strCurency = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    strGrossUnit = oTableCargoInfo.Rows(i)("GrossUnit").ToString
                     strCBMunit = oTableCargoInfo.Rows(i)("measUnit").ToString
                 Next
 
@@ -543,7 +543,7 @@ ErrorHandler:
 
 
                 ObjText = rpt.ReportDefinition.ReportObjects("Gross")
-                ObjText.Text = FormatNumber(prGross, 2) & strCurency
+                ObjText.Text = FormatNumber(prGross, 2) & strGrossUnit
 
 
                 ObjText = rpt.ReportDefinition.ReportObjects("CBM")
@@ -558,7 +558,7 @@ ErrorHandler:
 
                     prMeas = prMeas + IIf(oTableCargoInfo.Rows(i)("Meas").ToString.Trim.Length > 0, oTableCargoInfo.Rows(i)("Meas"), 0)
 
-                    strCurency = oTableCargoInfo.Rows(i)("GrossUnit").ToString
+                    strGrossUnit = oTableCargoInfo.Rows(i)("GrossUnit").ToString
                     strCBMunit = oTableCargoInfo.Rows(i)("measUnit").ToString
 
 
@@ -570,7 +570,7 @@ ErrorHandler:
                 Next
 
                 ObjText = rpt.ReportDefinition.ReportObjects("Gross")
-                ObjText.Text = FormatNumber(prGross, 2) & strCurency
+                ObjText.Text = FormatNumber(prGross, 2) & strGrossUnit
 
                 ObjText = rpt.ReportDefinition.ReportObjects("CBM")
                 ObjText.Text = FormatNumber(prMeas, 2) & strCBMunit
