@@ -425,11 +425,11 @@ ErrorHandler:
 
                 Dim desofgoodasamount As String = ""
 
-                Dim grosstotal As Double = 0
+                Dim volume As Double = 0
                 Dim MeaTotal As Double = 0
                 Dim grosstotalWeight As Double = 0
-                Dim gross As Double = 0
-                Dim meas As Double = 0
+                Dim packages As Double = 0
+                Dim weight As Double = 0
                 Dim grosstotaltemp As Double = 0
 
 
@@ -437,16 +437,16 @@ ErrorHandler:
 
                     ' A null or non-numeric value counts as 0 and does not stop the report.
                     Try
-                        gross += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokien").ToString())
+                        packages += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokien").ToString())
                     Catch
                     End Try
 
                     Try
-                        meas += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokg").ToString())
+                        weight += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokg").ToString())
                     Catch
                     End Try
                     Try
-                        grosstotal += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokhoi").ToString())
+                        volume += CDbl(oTableCargoInfo.Rows(cargoRow).Item("sokhoi").ToString())
                     Catch
                     End Try
                 Next
@@ -456,17 +456,17 @@ ErrorHandler:
 
 
                 txtamount = a.ReportDefinition.ReportObjects("txtamount")
-                txtamount.Text = "No. Of Pkgs : " & gross.ToString()
+                txtamount.Text = "No. Of Pkgs : " & packages.ToString()
 
                 Dim txtGross As TextObject
 
                 txtGross = a.ReportDefinition.ReportObjects("Gross")
-                txtGross.Text = "Gross Weight : " & meas.ToString()
+                txtGross.Text = "Gross Weight : " & weight.ToString()
 
                 Dim CBM As TextObject
 
                 CBM = a.ReportDefinition.ReportObjects("CBM")
-                CBM.Text = "Meas : " & grosstotal.ToString()
+                CBM.Text = "Meas : " & volume.ToString()
 
             End If
 
