@@ -47,8 +47,8 @@ Partial Public Class frmreportOutbound
             Dim strDate As String
             Dim strDate2, strDate3, strDate4 As String
             Dim intRow As Integer
-            Dim strPathfileName As String
-            Dim strPathfileName2, strPathfileName3, strPathfileName4 As String
+            Dim strInvoiceDate As String
+            Dim strInvoiceDate2, strInvoiceDate3, strInvoiceDate4 As String
             Dim rowtotal, a, b, c, d, f, g, h, k, l, m, n, o, p, count_pttt, tong_pttt, total_pttt As Double
             Dim tong_tongtien, i3, k3, o3, p3, q3, r3, s3, v3, w3, x3, y3, z3, aa3, ab3, ac3, ad3, ae3, af3, ag3, ah3 As Double
             Dim total As Double
@@ -172,8 +172,8 @@ Partial Public Class frmreportOutbound
                     total_pttt = 0
                     tong_pttt = 0
                     Dim ds12 As New DataSet
-                    strDate = "" : strPathfileName = "" : strDate2 = "" : strPathfileName2 = ""
-                    strDate3 = "" : strPathfileName3 = "" : strDate4 = "" : strPathfileName4 = ""
+                    strDate = "" : strInvoiceDate = "" : strDate2 = "" : strInvoiceDate2 = ""
+                    strDate3 = "" : strInvoiceDate3 = "" : strDate4 = "" : strInvoiceDate4 = ""
                     For i8 = 1 To 20
                         ' Only debit slots whose item text contains O/F or A/F count. Like is
                         ' case-sensitive here, so "o/f" is not matched.
@@ -187,7 +187,7 @@ Partial Public Class frmreportOutbound
                                 ' to S and T come from the last matching slot.
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("pricedebit" & i8.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(row)("taxpricedebit" & i8.ToString).ToString) / 100 + 1))
                                 strDate = ds.Tables(0).Rows(row)("ngaydebit" & i8.ToString).ToString
-                                strPathfileName = ds.Tables(0).Rows(row)("ngayhoadondebit" & i8.ToString).ToString
+                                strInvoiceDate = ds.Tables(0).Rows(row)("ngayhoadondebit" & i8.ToString).ToString
                             Catch ex As Exception
 
                             End Try
@@ -197,7 +197,7 @@ Partial Public Class frmreportOutbound
                     xlWorkSheet1.Range("q" & j).Value2 = FormatNumber(tong_pttt, 0).ToString
                     xlWorkSheet1.Range("r" & j).Value2 = FormatNumber(total_pttt - tong_pttt, 0).ToString
 
-                    xlWorkSheet1.Range("s" & j).Value2 = strPathfileName
+                    xlWorkSheet1.Range("s" & j).Value2 = strInvoiceDate
                     xlWorkSheet1.Range("t" & j).Value2 = strDate
                     tong_pttt = 0
                     total_pttt = 0
@@ -212,7 +212,7 @@ Partial Public Class frmreportOutbound
                                 total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("priceCredit" & i4.ToString).ToString)
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("priceCredit" & i4.ToString).ToString) / (TaxOrZero(ds.Tables(0).Rows(row)("taxpriceCredit" & i4.ToString).ToString) / 100 + 1))
                                 strDate2 = ds.Tables(0).Rows(row)("ngayCredit" & i4.ToString).ToString
-                                strPathfileName2 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i4.ToString).ToString
+                                strInvoiceDate2 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i4.ToString).ToString
                             Catch ex As Exception
 
                             End Try
@@ -221,7 +221,7 @@ Partial Public Class frmreportOutbound
 
                     Next
                     xlWorkSheet1.Range("u" & j).Value2 = FormatNumber(tong_pttt, 0).ToString
-                    xlWorkSheet1.Range("v" & j).Value2 = strPathfileName2
+                    xlWorkSheet1.Range("v" & j).Value2 = strInvoiceDate2
                     xlWorkSheet1.Range("w" & j).Value2 = strDate2
                     tong_pttt = 0
                     total_pttt = 0
@@ -236,7 +236,7 @@ Partial Public Class frmreportOutbound
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("pricedebit" & i2.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpricedebit" & i2.ToString).ToString) / 100 + 1))
                                 total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("pricedebit" & i2.ToString).ToString)
                                 strDate3 = ds.Tables(0).Rows(row)("ngaydebit" & i2.ToString).ToString
-                                strPathfileName3 = ds.Tables(0).Rows(row)("ngayhoadondebit" & i2.ToString).ToString
+                                strInvoiceDate3 = ds.Tables(0).Rows(row)("ngayhoadondebit" & i2.ToString).ToString
                             Catch ex As Exception
 
                             End Try
@@ -246,7 +246,7 @@ Partial Public Class frmreportOutbound
                     Next
                     xlWorkSheet1.Range("X" & j).Value2 = FormatNumber(tong_pttt, 0).ToString
                     xlWorkSheet1.Range("Y" & j).Value2 = FormatNumber(total_pttt - tong_pttt, 0).ToString
-                    xlWorkSheet1.Range("Z" & j).Value2 = strPathfileName3
+                    xlWorkSheet1.Range("Z" & j).Value2 = strInvoiceDate3
                     xlWorkSheet1.Range("AA" & j).Value2 = strDate3
                     tong_pttt = 0
                     total_pttt = 0
@@ -260,7 +260,7 @@ Partial Public Class frmreportOutbound
                                 tong_pttt = tong_pttt + (CDbl(ds.Tables(0).Rows(row)("priceCredit" & i1.ToString).ToString) / (CDbl(ds.Tables(0).Rows(row)("taxpriceCredit" & i1.ToString).ToString) / 100 + 1))
                                 total_pttt = total_pttt + CDbl(ds.Tables(0).Rows(row)("priceCredit" & i1.ToString).ToString)
                                 strDate4 = ds.Tables(0).Rows(row)("ngayCredit" & i1.ToString).ToString
-                                strPathfileName4 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i1.ToString).ToString
+                                strInvoiceDate4 = ds.Tables(0).Rows(row)("ngayhoadonCredit" & i1.ToString).ToString
                             Catch ex As Exception
 
                             End Try
@@ -270,7 +270,7 @@ Partial Public Class frmreportOutbound
                     Next
                     xlWorkSheet1.Range("AB" & j).Value2 = FormatNumber(tong_pttt, 0).ToString
                     xlWorkSheet1.Range("AC" & j).Value2 = FormatNumber(total_pttt - tong_pttt, 0).ToString
-                    xlWorkSheet1.Range("AD" & j).Value2 = strPathfileName4
+                    xlWorkSheet1.Range("AD" & j).Value2 = strInvoiceDate4
                     xlWorkSheet1.Range("AE" & j).Value2 = strDate4
                     xlWorkSheet1.Range("AF" & j).Value2 = ds.Tables(0).Rows(row)("COMCUS").ToString
 
