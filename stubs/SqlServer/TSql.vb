@@ -725,17 +725,10 @@ Friend Class TSql
             If t.Is("collate") Then i += 2 : Continue While
             If t.Is("default") AndAlso i + 1 < d.Count Then
                 Dim j = i + 1, e = j + 1
-                If d(j).Kind = TK.LParen Then
+                Dim isCall = d(j).Kind = TK.Word AndAlso j + 1 < d.Count AndAlso d(j + 1).Kind = TK.LParen
+                If d(j).Kind = TK.LParen OrElse isCall Then
                     Dim depth = 0
-                    e = j
-                    Do
-                        If d(e).Kind = TK.LParen Then depth += 1
-                        If d(e).Kind = TK.RParen Then depth -= 1
-                        e += 1
-                    Loop While depth > 0 AndAlso e < d.Count
-                ElseIf d(j).Kind = TK.Word AndAlso j + 1 < d.Count AndAlso d(j + 1).Kind = TK.LParen Then
-                    Dim depth = 0
-                    e = j + 1
+                    e = If(isCall, j + 1, j)
                     Do
                         If d(e).Kind = TK.LParen Then depth += 1
                         If d(e).Kind = TK.RParen Then depth -= 1
