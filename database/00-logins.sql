@@ -1,5 +1,5 @@
 -- DALNOREL logins. Run in database DALNOREL. The administrator logs in as dbo (database owner, so USER_NAME() = 'dbo');
--- lock is the fixed login of frmCongno.CheckLockBooking (it updates FreightSale).
+-- lock is the login of frmCongno.CheckLockBooking (it updates FreightSale), named with its password in src/App.config.
 CREATE LOGIN [dbo] WITH PASSWORD = N'dalnorel', CHECK_POLICY = OFF
 GO
 ALTER AUTHORIZATION ON DATABASE::[DALNOREL] TO [dbo]

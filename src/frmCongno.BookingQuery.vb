@@ -107,7 +107,7 @@ ErrHandler:
         Cn = New SqlConnection
         Try
             'Lock Booking
-            strconnLock = "Data Source='" & strServer & "'; User ID='lock'; password='YOUR_DB_PASSWORD'; Initial Catalog='" & strDatabase & "'"
+            strconnLock = "Data Source='" & strServer & "'; User ID='" & System.Configuration.ConfigurationManager.AppSettings("LockUser") & "'; password='" & System.Configuration.ConfigurationManager.AppSettings("LockPassword") & "'; Initial Catalog='" & strDatabase & "'"
 
 
             Cn = New SqlConnection(strconnLock)
