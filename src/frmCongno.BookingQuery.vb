@@ -117,7 +117,7 @@ ErrHandler:
             sql4 = sql4 + " Where ContaineroutboundNotifyID "
             sql4 = sql4 + " In (Select ContainerOutboundNotifyID "
             sql4 = sql4 + " from ContainerOutboundNotify Inner Join SailingSchedule On ContainerOutboundNotify.SailingScheduleID=SailingSchedule.SailingScheduleID "
-            sql4 = sql4 + " where ETD-'" & GetServerDate().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'<=1)"
+            sql4 = sql4 + " where SailingSchedule.ETD-'" & GetServerDate().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'<=1)"
             objCommand = New SqlCommand("", Cn)
             objCommand.CommandType = CommandType.Text
 
