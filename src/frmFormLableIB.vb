@@ -377,7 +377,7 @@ ErrHandler:
                     Next
 
                 Next
-                .Text = Arr1(0)
+                .Text = ssubTitleValue
 
             End With
 

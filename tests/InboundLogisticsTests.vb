@@ -181,8 +181,12 @@ Public Class InboundLogisticsTests
     <Fact>
     Public Sub FormLabelPrintsTheChosenInboundBill()
         Dim u = Unique()
-        Dim text = PrintModal(Of frmFormLableIB)(OpenInbound(u).FormLableInBoundToolStripMenuItem, "RptFormLabel")
+        Dim f = OpenInbound(u)
+        ' A shipper of two lines prints both.
+        ExecParams("UPDATE billofladingib SET shipper = @p0 WHERE blib_no = @p1", "Ship " & u & vbCrLf & "Road " & u, "H" & u)
+        Dim text = PrintModal(Of frmFormLableIB)(f.FormLableInBoundToolStripMenuItem, "RptFormLabel")
         Assert.Contains("Consignee_1: Consignee " & u, text)
+        Assert.Matches("shipper_1: Ship " & u & " +Road " & u, text)
     End Sub
 
     ''' <summary>Cấn trừ De/Cre totals every container of the bill, and pays a VND credit balance in VND.</summary>
