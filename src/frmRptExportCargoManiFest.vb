@@ -762,7 +762,7 @@ ErrorHandler:
         QueryNotify(Notify3, "Notify3_ID")
 
         ' Charge count above this value sends the form into the attachment branch.
-        Dim MaxLinesDetail As Integer = 16 '  Insert detail into freightcharge
+        Dim MaxLinesDetail As Integer = 15 '  Insert detail into freightcharge
 
         'Phan Detail
         Dim SumTotal As Double

@@ -498,6 +498,28 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds.</summary>
+    <Fact>
+    Public Sub ManifestOutboundPrintsEachOfSixteenCharges()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bill, "MB" & u)
+        For n = 1 To 16
+            Dim charge = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "C" & n & "-" & u)
+            ExecParams("INSERT INTO Freight_Charge_Master (bl_id, charge_id, currency, quantity, Amount, PrePaid_Collect, continued) VALUES (@p0, @p1, 'USD', 1, 10, 'COLLECT', 1)", bill, charge)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptExportCargoManiFest", "MB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().Single()
+        Dim text = ViewerText(f)
+        For n = 1 To 16
+            Assert.Contains("C" & n & "-" & u, text)
+        Next
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub FreightNotePrintsAHouseBillWithNoBooking()
         Dim u = Unique()
