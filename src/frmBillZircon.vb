@@ -361,15 +361,16 @@ ErrorHandler:
             Dim txtConsignee As CrystalDecisions.CrystalReports.Engine.TextObject
             Dim txtNotify As CrystalDecisions.CrystalReports.Engine.TextObject
             ' The layout must have Shipper_1 to Shipper_6, Consignee_1 to Consignee_6 and Notify_1
-            ' to Notify_6, and the customer row must have columns of the same names.
+            ' to Notify_6. Line i of the row's Shipper, Consignee and Notify text fills the objects
+            ' numbered i, and an object past the text's last line is left blank.
             For i As Integer = 1 To 6
-                strShipper = oTableCustomerInfo.Rows(0)("Shipper_" & i).ToString
+                strShipper = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 txtShippper = rprt.ReportDefinition.ReportObjects("Shipper_" & i)
                 txtShippper.Text = strShipper
-                strConsignee = oTableCustomerInfo.Rows(0)("Consignee_" & i).ToString
+                strConsignee = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 txtConsignee = rprt.ReportDefinition.ReportObjects("Consignee_" & i)
                 txtConsignee.Text = strConsignee
-                strNotify = oTableCustomerInfo.Rows(0)("Notify_" & i).ToString
+                strNotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 txtNotify = rprt.ReportDefinition.ReportObjects("Notify_" & i)
                 txtNotify.Text = strNotify
             Next
