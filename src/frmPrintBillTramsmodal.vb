@@ -360,24 +360,24 @@ L0:
         objBLNo.Text = gBillNoInBound
         'Shipper, Consignee, Notify 
         If oTableCustomerInfo.Rows.Count > 0 Then
-            ' Expects columns and report objects Shipper_1 to Shipper_6, Consignee_1 to
-            ' Consignee_6 and Notify_1 to Notify_6. A missing one raises an error that jumps to
-            ' L0.
+            ' Expects report objects Shipper_1 to Shipper_6, Consignee_1 to Consignee_6 and
+            ' Notify_1 to Notify_6, filled with line i of the Shipper, Consignee and Notify text
+            ' (blank past its last line). A missing object raises an error that jumps to L0.
             For i As Integer = 1 To 6
                 Dim strShipper As String
-                strShipper = oTableCustomerInfo.Rows(0)("Shipper_" & i).ToString
+                strShipper = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 Dim objShipper As CrystalDecisions.CrystalReports.Engine.TextObject
                 objShipper = RpDoc.ReportDefinition.ReportObjects("Shipper_" & i)
                 objShipper.Text = strShipper
 
                 Dim strConsignee As String
-                strConsignee = oTableCustomerInfo.Rows(0)("Consignee_" & i).ToString
+                strConsignee = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 Dim objConsignee As CrystalDecisions.CrystalReports.Engine.TextObject
                 objConsignee = RpDoc.ReportDefinition.ReportObjects("Consignee_" & i)
                 objConsignee.Text = strConsignee
 
                 Dim strNotify As String
-                strNotify = oTableCustomerInfo.Rows(0)("Notify_" & i).ToString
+                strNotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""
                 Dim objNotify As CrystalDecisions.CrystalReports.Engine.TextObject
                 objNotify = RpDoc.ReportDefinition.ReportObjects("Notify_" & i)
                 objNotify.Text = strNotify
