@@ -341,17 +341,17 @@ ErrorHandler:
         Dim sNotify As String
         Dim sPortOfDischarge As String
         If oTableCustomerInfo.Rows.Count > 0 Then
-            ' i runs from 1 to 6, reading columns Shipper_1 to Shipper_6, Consignee_1 to 6 and
-            ' Notify_1 to 6 into text objects of the same names, so the template must have all
-            ' eighteen.
+            ' i runs from 1 to 6, putting line i of the Shipper, Consignee and Notify text (blank
+            ' past its last line) into text objects Shipper_1 to Shipper_6, Consignee_1 to 6 and
+            ' Notify_1 to 6, so the template must have all eighteen.
             While i < 7
-                sShipper = oTableCustomerInfo.Rows(0)("Shipper_" & i).ToString   'strShipper1 là đối tượng công ty nhập
+                sShipper = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""   'strShipper1 là đối tượng công ty nhập
                 CType(oRpt.ReportDefinition.ReportObjects("Shipper_" & i), CrystalDecisions.CrystalReports.Engine.TextObject).Text = sShipper
 
-                sConsignee = oTableCustomerInfo.Rows(0)("Consignee_" & i).ToString   'strConsignee1 là đối tượng công ty xuất
+                sConsignee = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""   'strConsignee1 là đối tượng công ty xuất
                 CType(oRpt.ReportDefinition.ReportObjects("Consignee_" & i), CrystalDecisions.CrystalReports.Engine.TextObject).Text = sConsignee
 
-                sNotify = oTableCustomerInfo.Rows(0)("Notify_" & i).ToString   'strNotify1 là đối tượng công ty xuất
+                sNotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i - 1) & ""   'strNotify1 là đối tượng công ty xuất
                 CType(oRpt.ReportDefinition.ReportObjects("Notify_" & i), CrystalDecisions.CrystalReports.Engine.TextObject).Text = sNotify
 
                 i = i + 1
