@@ -351,19 +351,19 @@ L0:
         Dim i1 As Integer
         If oTableCustomerInfo.Rows.Count > 0 Then
             For i1 = 1 To 6
-                ContactPerson = oTableCustomerInfo.Rows(0)("Shipper_" & i1).ToString()
+                ContactPerson = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i1 - 1) & ""
 
                 Shipper = crpt.ReportDefinition.ReportObjects("Shipper_" & i1)
 
                 Shipper.Text = ContactPerson
 
-                ContactPerson = oTableCustomerInfo.Rows(0)("Consignee_" & i1).ToString()
+                ContactPerson = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i1 - 1) & ""
 
                 Consignee = crpt.ReportDefinition.ReportObjects("Consignee_" & i1)
 
                 Consignee.Text = ContactPerson
 
-                ContactPerson = oTableCustomerInfo.Rows(0)("Notify_" & i1).ToString()
+                ContactPerson = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(i1 - 1) & ""
 
                 Notify = crpt.ReportDefinition.ReportObjects("Notify_" & i1)
 
