@@ -360,15 +360,15 @@ Err:
             Dim intCountCustomer As Integer
             For intCountCustomer = 1 To 6
 
-                strShipper = oTableCustomerInfo.Rows(0)("Shipper_" & intCountCustomer).ToString
+                strShipper = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(intCountCustomer - 1) & ""
                 ' Cosignee
                 Dim txtCosignee As CrystalDecisions.CrystalReports.Engine.TextObject
                 Dim strCosignee As String
-                strCosignee = oTableCustomerInfo.Rows(0)("Consignee_" & intCountCustomer).ToString
+                strCosignee = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(intCountCustomer - 1) & ""
                 ' NotifyTo
                 Dim txtNotify As CrystalDecisions.CrystalReports.Engine.TextObject
                 Dim strNotify As String
-                strNotify = oTableCustomerInfo.Rows(0)("Notify_" & intCountCustomer).ToString
+                strNotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(intCountCustomer - 1) & ""
 
                 txtShipper = DirectCast(ReportDocument1.ReportDefinition.ReportObjects("Shipper_" & intCountCustomer), CrystalDecisions.CrystalReports.Engine.TextObject)
                 txtShipper.Text = strShipper
