@@ -290,16 +290,16 @@ L0:
         If oTableCustomerInfo.Rows.Count > 0 Then
             Dim j As Integer
             For j = 1 To 6
-                strShipper = oTableCustomerInfo.Rows(0)("Shipper_" & j).ToString
+                strShipper = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
 
 
                 txtShipper = rptDoc.ReportDefinition.ReportObjects("Shipper_" & j)
                 txtShipper.Text = strShipper
-                strConsignee = oTableCustomerInfo.Rows(0)("Consignee_" & j).ToString
+                strConsignee = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
                 txtConsignee = rptDoc.ReportDefinition.ReportObjects("Consignee_" & j)
                 txtConsignee.Text = strConsignee
 
-                strNotify = oTableCustomerInfo.Rows(0)("Notify_" & j).ToString
+                strNotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
                 txtNotify = rptDoc.ReportDefinition.ReportObjects("Notify_" & j)
                 txtNotify.Text = strNotify
             Next
