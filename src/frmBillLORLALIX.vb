@@ -324,20 +324,21 @@ Err_Renamed:
         Dim tmp As String
         Dim tmpvalue As String
         If (oTableCustomerInfo.Rows.Count > 0) Then
-            ' This reads six numbered Shipper_, Consignee_ and Notify_ columns from row 0. The
-            ' layout must have text objects with the same six names.
+            ' Line Cnt of row 0's Shipper, Consignee and Notify text (blank past its last line)
+            ' goes to the text objects Shipper_, Consignee_ and Notify_ numbered Cnt, 1 to 6, which
+            ' the layout must have.
             For Cnt = 1 To 6
-                tmp = oTableCustomerInfo.Rows(0).Item("Shipper_" & Cnt).ToString()
+                tmp = Split(oTableCustomerInfo.Rows(0).Item("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(Cnt - 1) & ""
                 Dim rShipper As CrystalDecisions.CrystalReports.Engine.TextObject
                 rShipper = myReportDocument.ReportDefinition.ReportObjects("Shipper_" & Cnt)
                 rShipper.Text = tmp
-                tmpvalue = oTableCustomerInfo.Rows(0).Item("Consignee_" & Cnt).ToString()
+                tmpvalue = Split(oTableCustomerInfo.Rows(0).Item("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(Cnt - 1) & ""
                 Dim rConsignee As CrystalDecisions.CrystalReports.Engine.TextObject
                 rConsignee = myReportDocument.ReportDefinition.ReportObjects("Consignee_" & Cnt)
                 rConsignee.Text = tmpvalue
 
                 Dim tmptemp As String
-                tmptemp = oTableCustomerInfo.Rows(0).Item("Notify_" & Cnt).ToString()
+                tmptemp = Split(oTableCustomerInfo.Rows(0).Item("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(Cnt - 1) & ""
                 Dim rNotify As CrystalDecisions.CrystalReports.Engine.TextObject
                 rNotify = myReportDocument.ReportDefinition.ReportObjects("Notify_" & Cnt)
                 rNotify.Text = tmptemp
