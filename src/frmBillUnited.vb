@@ -383,23 +383,23 @@ ErrorHandler:
         Dim ObjText As CrystalDecisions.CrystalReports.Engine.TextObject
 
         If oTableCustomerInfo.Rows.Count > 0 Then
-            ' Row 0 must carry the columns Shipper_1..6, Consignee_1..6 and Notify_1..6, and
-            ' report objects with the same names must exist. A single missing name raises an error
-            ' into the handler.
+            ' Line j of row 0's Shipper, Consignee and Notify text (blank past its last line) goes
+            ' to the report objects Shipper_j, Consignee_j and Notify_j, 1 to 6, which must exist.
+            ' A single missing name raises an error into the handler.
             For j As Integer = 1 To 6
-                Dim psInfoShipper As String = oTableCustomerInfo.Rows(0)("Shipper_" & j).ToString
+                Dim psInfoShipper As String = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
 
                 ObjText = rpt.ReportDefinition.ReportObjects("Shipper_" & j)
                 ObjText.Text = psInfoShipper
 
 
-                Dim psInfoConsignee As String = oTableCustomerInfo.Rows(0)("Consignee_" & j).ToString
+                Dim psInfoConsignee As String = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
 
                 ObjText = rpt.ReportDefinition.ReportObjects("Consignee_" & j)
                 ObjText.Text = psInfoConsignee
 
 
-                Dim psInfoNotify As String = oTableCustomerInfo.Rows(0)("Notify_" & j).ToString
+                Dim psInfoNotify As String = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(j - 1) & ""
 
                 ObjText = rpt.ReportDefinition.ReportObjects("Notify_" & j)
                 ObjText.Text = psInfoNotify
