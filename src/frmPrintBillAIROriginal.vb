@@ -332,15 +332,15 @@ L0:
         If oTableCustomerInfo.Rows.Count > 0 Then
             Dim nIndex As Integer
             For nIndex = 1 To 6
-                strCustomerName = oTableCustomerInfo.Rows(0)("Shipper_" & nIndex).ToString()
+                strCustomerName = Split(oTableCustomerInfo.Rows(0)("Shipper").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(nIndex - 1) & ""
                 oFieldNotify = oReport.ReportDefinition.ReportObjects("Shipper_" & nIndex)
                 oFieldNotify.Text = strCustomerName
 
-                strCustomerAddress = oTableCustomerInfo.Rows(0)("Consignee_" & nIndex).ToString()
+                strCustomerAddress = Split(oTableCustomerInfo.Rows(0)("Consignee").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(nIndex - 1) & ""
                 oFieldCustomerAddress = oReport.ReportDefinition.ReportObjects("Consignee_" & nIndex)
                 oFieldCustomerAddress.Text = strCustomerAddress
 
-                strnotify = oTableCustomerInfo.Rows(0)("Notify_" & nIndex).ToString()
+                strnotify = Split(oTableCustomerInfo.Rows(0)("Notify").ToString.Replace(vbLf, ""), vbCr).ElementAtOrDefault(nIndex - 1) & ""
                 oFieldCustomerName = oReport.ReportDefinition.ReportObjects("Notify_" & nIndex)
                 oFieldCustomerName.Text = strnotify
             Next
