@@ -186,6 +186,12 @@ ErrHandler:
             End If
             Dim i As Integer
             i = dgdCongNohangTau.CurrentRow.Index
+            ' Deleting asks what editing asks: an entry not approved, marked editable, and the
+            ' Edit right on frmCongNo. Otherwise the same access message is shown.
+            If CBool(dgdCongNohangTau.Item("Approve2", i).Value) Or Not CBool(dgdCongNohangTau.Item("Editalbe2", i).Value) Or Not UserRight("frmCongNo", "Edit") Then
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                Exit Sub
+            End If
             Dim sSQL As String
             ' The filter on Continued=1 means a row already deleted yields an empty recordset.
             ' Assigning the field then raises an error, which the Catch shows.

@@ -224,6 +224,19 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub CongnoCarrierDebtDeleteLeavesAnApprovedEntry()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr P', 0, 0, 1)", id, "BL" & u, "HT" & u)
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() c.smnuEdit.PerformClick())
+        c.fraUpdate.SelectedTab = c.TabPage2
+        SelectRow(c.dgdCongNohangTau, "sohd", "HT" & u)
+        Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnoht WHERE continued = 1 AND sohoadon = 'HT" & u & "'")))
+    End Sub
+
+    <Fact>
     Public Sub CongnoCustomerPaymentEditKeepsItsFileNumber()
         Dim u = Unique(), id = Booking(u, 1200, 1000)
         ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0)", id, CStr(CLng("&H" & Left(u, 6))), "KH" & u)
