@@ -269,6 +269,11 @@ ErrHandler:
             End If
             Dim i As Integer
             i = dgdCongnoKhachHang.CurrentRow.Index
+            ' As for carrier debts, deleting asks what editing asks.
+            If CBool(dgdCongnoKhachHang.Item("Approve1", i).Value) Or Not CBool(dgdCongnoKhachHang.Item("Editable1", i).Value) Or Not UserRight("frmCongNo", "Edit") Then
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                Exit Sub
+            End If
             Dim sSQL As String
             ' The customer grid keeps the congnokh id in its column named congnohtid1.
             sSQL = "select * from congnokh where congnokhid='" & Replace(dgdCongnoKhachHang.Item("congnohtid1", i).Value.ToString, "'", "''") & "' And Continued=1"

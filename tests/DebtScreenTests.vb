@@ -224,9 +224,10 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
-    Public Sub CongnoCarrierDebtDeleteLeavesAnApprovedEntry()
+    Public Sub CongnoCarrierAndCustomerDebtDeleteLeavesAnApprovedEntry()
         Dim u = Unique(), id = Booking(u, 1200, 1000)
         ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr P', 0, 0, 1)", id, "BL" & u, "HT" & u)
+        ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0, 1)", id, CStr(CLng("&H" & Left(u, 6))), "KH" & u)
         Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
         SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
         Answer(Sub() c.smnuEdit.PerformClick())
@@ -234,6 +235,9 @@ Public Class DebtScreenTests
         SelectRow(c.dgdCongNohangTau, "sohd", "HT" & u)
         Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnoht WHERE continued = 1 AND sohoadon = 'HT" & u & "'")))
+        SelectRow(c.dgdCongnoKhachHang, "sohdKH", "KH" & u)
+        Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem1))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnokh WHERE continued = 1 AND sohoadon = 'KH" & u & "'")))
     End Sub
 
     <Fact>
