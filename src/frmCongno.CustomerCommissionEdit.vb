@@ -41,6 +41,11 @@ Partial Public Class frmCongno
         Try
             If IsNothing(dgdCongnoCC.CurrentRow) Then Exit Sub
             Dim i As Integer = dgdCongnoCC.CurrentRow.Index
+            ' Closing an entry asks what editing it asks: not approved, editable, and the Edit right.
+            If CBool(dgdCongnoCC("ccapprove", i).Value) Or Not CBool(dgdCongnoCC("ccEditable", i).Value) Or Not UserRightForm.UserRight("frmCongNo", "Edit") Then
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                Exit Sub
+            End If
 
             Dim id As String = dgdCongnoCC("CongnoCommissioncusid", i).Value.ToString
             ' Only entries still carrying forward (Continued=1) match, so closing an entry sets it

@@ -194,6 +194,11 @@ ErrHandler:
             ' CurrentRow is Nothing on an empty grid, so the retire is skipped.
             If IsNothing(dgCongnoHandling.CurrentRow) Then Exit Sub
             index = dgCongnoHandling.CurrentRow.Index
+            ' Retiring asks what editing asks: not approved, editable, and the Edit right.
+            If CBool(dgCongnoHandling.Item("handlingapprove", index).Value) Or Not CBool(dgCongnoHandling.Item("handlingEditable", index).Value) Or Not UserRightForm.UserRight("frmCongNo", "Edit") Then
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                Exit Sub
+            End If
             ' Retiring sets Continued to 0 instead of deleting the row. The query only matches
             ' rows still at Continued=1, so a row already retired gives an empty recordset and the
             ' field write raises an error that the Catch shows.
@@ -266,6 +271,11 @@ ErrHandler:
         Try
             If IsNothing(dgdCongnoCS.CurrentRow) Then Exit Sub
             index = dgdCongnoCS.CurrentRow.Index
+            ' As for handling rows, retiring asks what editing asks.
+            If CBool(dgdCongnoCS.Item("csapprove", index).Value) Or Not CBool(dgdCongnoCS.Item("csEditable", index).Value) Or Not UserRightForm.UserRight("frmCongNo", "Edit") Then
+                DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.", "Bạn cần được cấp quyền."), "", 48)
+                Exit Sub
+            End If
             ' The commission-sale row is retired the same way, by setting Continued to 0. An
             ' already retired row leaves the recordset empty, and the Catch reports the resulting
             ' error.

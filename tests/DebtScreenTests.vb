@@ -224,10 +224,13 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
-    Public Sub CongnoCarrierAndCustomerDebtDeleteLeavesAnApprovedEntry()
+    Public Sub CongnoDebtDeleteLeavesAnApprovedEntry()
         Dim u = Unique(), id = Booking(u, 1200, 1000)
         ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr P', 0, 0, 1)", id, "BL" & u, "HT" & u)
         ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0, 1)", id, CStr(CLng("&H" & Left(u, 6))), "KH" & u)
+        For Each t In {"congnohandling", "CongnoCommissionsale", "CongnoCommissionCus"}
+            ExecParams("INSERT INTO " & t & " (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 10, 'USD', 1, @p2, 0, 0, 1)", id, "BL" & u, "X" & u)
+        Next
         Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
         SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
         Answer(Sub() c.smnuEdit.PerformClick())
@@ -238,6 +241,12 @@ Public Class DebtScreenTests
         SelectRow(c.dgdCongnoKhachHang, "sohdKH", "KH" & u)
         Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem1))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnokh WHERE continued = 1 AND sohoadon = 'KH" & u & "'")))
+        For Each t In {Tuple.Create("congnohandling", c.TabPage1, c.dgCongnoHandling, "handlingsohoadon", c.DeleteToolStripMenuItem2), Tuple.Create("CongnoCommissionsale", c.TabPage4, c.dgdCongnoCS, "CSSohoadon", c.DeleteToolStripMenuItem3), Tuple.Create("CongnoCommissionCus", c.TabPage3, c.dgdCongnoCC, "CCsohoadon", c.DeleteToolStripMenuItem4)}
+            c.fraUpdate.SelectedTab = t.Item2
+            SelectRow(t.Item3, t.Item4, "X" & u)
+            Assert.Contains("access rigth", Click(t.Item5))
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM " & t.Item1 & " WHERE continued = 1 AND sohoadon = 'X" & u & "'")))
+        Next
     End Sub
 
     <Fact>
