@@ -154,9 +154,9 @@ Public Class frmSOA
 
                     End Try
                 End If
-                ' The "90 & over" bucket reaches back only six months. Rows older than that, or
-                ' dated after today, fall in no bucket.
-                If CDate(dgdView.Item("ngay", i).Value).Date >= CDate(date90).Date AndAlso CDate(dgdView.Item("ngay", i).Value).Date <= CDate(date60).Date.AddDays(-1) Then
+                ' The "90 & over" bucket takes every row before the 60-day start, however old.
+                ' Rows dated after today fall in no bucket.
+                If CDate(dgdView.Item("ngay", i).Value).Date <= CDate(date60).Date.AddDays(-1) Then
                     Try
                         My90 += CDbl(dgdView.Item("total", i).Value)
                     Catch ex As Exception

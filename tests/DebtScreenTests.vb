@@ -57,6 +57,20 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub StatementOfAccountsAgesALineOlderThanSixMonthsAsNinetyAndOver()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString, old = Date.Today.AddMonths(-8)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO soa (soaid, customerid, ngay, sochungtu, amountdebit, amountcredit, thuho, chiho, total, cur, iol) VALUES (@p0, @p1, @p2, @p3, 500, 0, '0', '0', 500, 'USD', 'O')", Guid.NewGuid.ToString, cus, old.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), "DN" & u)
+        Dim f = Open(Of frmSOA)(MenuItem(Main.MainMenu1.Items, "frmSOA"))
+        f.dtpFrom.Value = old.AddDays(-1)
+        f.dtpto.Value = Date.Today
+        f.cboagencyname.Text = "Cus " & u
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal({"500.00", "500.00"}, {f.txt90Over.Text, f.txtcurrent.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub StatementOfAccountsWithNoCustomerChosenListsNoLine()
         Dim u = Unique(), cus = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
