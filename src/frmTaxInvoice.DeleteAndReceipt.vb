@@ -246,6 +246,9 @@ PROC_ERR:
                 Else
                     strsql_billofladingIB = " select blh_id from billoflading_house where blh_no='" + Replace(billnumber, "'", "''") + "' and continued=1 "
                     ds_billofladingIB = ReadDataSet(strsql_billofladingIB)
+                    ' A bill number found nowhere has no charge to mark, so it ends as when no
+                    ' charge matches: the receipt stays saved.
+                    If ds_billofladingIB.Tables(0).Rows.Count = 0 Then Exit Sub
                     ' House bill ids are matched against bl_id in handlingoutbound, the same table
                     ' used for outbound bills.
                     strsql_handlingIB = " select * from handlingoutbound where bl_id='" + Replace(ds_billofladingIB.Tables(0).Rows(0)("blh_id").ToString(), "'", "''") + "' and agencyname like N'%" + Replace(company, "'", "''") + "%' and continued=1 and pricedebit <>0 "

@@ -379,6 +379,16 @@ Public Class SchemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Lập phiếu thu for an invoice whose bill number no bill holds makes the receipt with no error.</summary>
+    <Fact>
+    Public Sub ReceiptOfATaxInvoiceOfAnUnknownBillIsMadeWithNoError()
+        Dim u = Unique()
+        Dim f = TaxInvoice(u, "10")
+        Assert.DoesNotContain("no row", Click(f.XToolStripMenuItem1))
+        Assert.Equal(3000000.0, Scalar("SELECT sotien FROM phieuthu WHERE billno = 'BL" & u & "'"))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub InvoiceInOrOutKeepsTheTaxCodeAsTyped()
         Dim u = Unique()
