@@ -481,14 +481,15 @@ Err_Handler:
             txtTitle.Text = "DEBIT NOTE"
 
         End If
-        ' With no collect freight rows, the profit-share line is hidden and the balance field
-        ' shows the handling fee with its currency instead. This overrides the text set above.
+        ' With no collect freight rows, the profit-share line is hidden and, when a live bill
+        ' exists, the balance field shows its handling fee with its currency instead. This
+        ' overrides the text set above.
         If OtableFreight.Tables(0).Rows.Count > 0 Then
         Else
             'hide
 
             myReportDocument.ReportDefinition.ReportObjects.Item("txthandlingfee").ObjectFormat.EnableSuppress = True
-            txtpaytoevlato.Text = QueryHandingFeeCurr(otable.Rows(0).Item("bl_id").ToString) + " " + "(Handling Fee)"
+            If otable.Rows.Count > 0 Then txtpaytoevlato.Text = QueryHandingFeeCurr(otable.Rows(0).Item("bl_id").ToString) + " " + "(Handling Fee)"
 
         End If
 

@@ -133,6 +133,29 @@ Public Class DebtTests
     End Sub
 
     <Fact>
+    Public Sub CreditAgentNoteOfANotifyWithNoBillOrCollectFreightIsShown()
+        Booking(Unique(), Nothing, New Date(2031, 4, 10))
+        Dim notify = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno) VALUES (@p0, @p1)", notify, Unique())
+        Dim c = Congno(), doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+        DALNOREL.My.MyProject.Forms.frmSaleSerCharge.mContainerOutboundNotifyId = notify
+        Messages.Clear()
+        Try
+            Answer(Sub() c.CreditToolStripMenuItem1.PerformClick(), Function(d)
+                                                                        Dim r = TryCast(d, frmRPTDebitCreditAgent)
+                                                                        If r Is Nothing Then Return False
+                                                                        doc = r.CrystalReportViewer1.ReportSource
+                                                                        r.Close()
+                                                                        Return True
+                                                                    End Function)
+        Finally
+            DALNOREL.My.MyProject.Forms.frmSaleSerCharge.mContainerOutboundNotifyId = Nothing
+        End Try
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Equal("USD 0", doc.ReportDefinition.ReportObjects("txtpaytoevlato").Text)
+    End Sub
+
+    <Fact>
     Public Sub SaleSurchargePrintsTheBookingOrEveryBookingOfItsVessel()
         Dim u = Unique(), vessel = Guid.NewGuid.ToString, sailing = Guid.NewGuid.ToString
         ExecParams("INSERT INTO Vessel (Vessel_ID, vessel) VALUES (@p0, @p1)", vessel, "VSL " & u)
