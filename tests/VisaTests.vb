@@ -281,6 +281,23 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub ProfitReportCustomerSearchCountsAVndLineInTheVndTotalsOnly()
+        Dim u = Unique(), cus = Guid.NewGuid, job = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Client " & u, "TX" & u)
+        ExecParams("INSERT INTO outbound (blob_id, ref, continued) VALUES (@p0, @p1, 1)", job, "R" & u)
+        For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
+            ExecParams("INSERT INTO outboundfreight (outboundid, debitcredit, customerid, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3, @p4)", job, cus, l(0), l(1), l(2))
+        Next
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.txtfindCus.Text = "TX" & u
+        Answer(Sub() f.Button27.PerformClick())
+        f.cbocusdebit.SelectedIndex = 0
+        Assert.Equal("", Click(f.Button6))
+        Assert.Equal({"R" & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", 0).Value, f.DataGridView1.Item("Column9", 0).Value, f.DataGridView1.Item("Column16", 0).Value})
+        f.Close()
+    End Sub
+
     ''' <summary>
     ''' The Weekly Report To HO item's form run on day: ALVARA jobs in table (logistics or outbound, LCL) sailing on day at
     ''' ports A+u and B+u, each with only a Debit freight line and one container, of volume 10 and 20; gives back the
