@@ -467,41 +467,43 @@ Partial Public Class frmBaocaoloinhuan
                                 If ds3.Tables(0).Rows.Count > 0 Then
 
                                     For freight As Integer = 0 To ds3.Tables(0).Rows.Count - 1
-                                        If ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD" Then
+                                        If ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD" Or ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is in VND, not USD.
+                                            Dim isUsd As Boolean = ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD"
 
 
                                             '--------------------------------------------------2 cai nay set tam de test------------------------------------
                                             If ds3.Tables(0).Rows(freight)("debitcredit").ToString = "Debit" Then
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
-                                                    handlingDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then handlingDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     handlingDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" Or UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" Then
-                                                    ofDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then ofDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     ofDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
 
-                                                    serviceDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then serviceDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     serviceDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
-                                                charge_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                If isUsd Then charge_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                 collectOTVND += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                             End If
                                             If ds3.Tables(0).Rows(freight)("debitcredit").ToString = "Credit" Then
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" Or UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" Then
-                                                    ofCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then ofCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     ofCreditVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
                                                 If Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
 
-                                                    serviceCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then serviceCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     serviceCreditVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
-                                                expense_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                If isUsd Then expense_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                 expenseOTVND += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                             End If
                                         End If
@@ -736,41 +738,43 @@ Partial Public Class frmBaocaoloinhuan
 
 
                                     For freight As Integer = 0 To ds3.Tables(0).Rows.Count - 1
-                                        If ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD" Then
+                                        If ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD" Or ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is in VND, not USD.
+                                            Dim isUsd As Boolean = ds3.Tables(0).Rows(freight)("currency").ToString.Trim = "USD"
 
 
                                             '--------------------------------------------------2 cai nay set tam de test------------------------------------
                                             If ds3.Tables(0).Rows(freight)("debitcredit").ToString = "Debit" Then
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
-                                                    handlingDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then handlingDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     handlingDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" Or UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" Then
-                                                    ofDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then ofDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     ofDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
-                                                    serviceDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then serviceDebitUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     serviceDebitVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
-                                                charge_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                If isUsd Then charge_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                 collectOTVND += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                             End If
 
                                             '--------------neu credit --------------------
                                             If ds3.Tables(0).Rows(freight)("debitcredit").ToString = "Credit" Then
                                                 If UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" Or UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" Then
-                                                    ofCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then ofCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     ofCreditVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
                                                 If Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*OF*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*O/F*" And Not UCase(ds3.Tables(0).Rows(freight)("charge").ToString) Like "*HANDLING*" Then
-                                                    serviceCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                    If isUsd Then serviceCreditUsd += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                     serviceCreditVnd += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                                 End If
 
-                                                expense_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
+                                                If isUsd Then expense_Price += ds3.Tables(0).Rows(freight)("pricetruocthue").ToString
                                                 expenseOTVND += ds3.Tables(0).Rows(freight)("pricenotaxvnd").ToString
                                             End If
                                         End If

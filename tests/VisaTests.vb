@@ -283,18 +283,23 @@ Public Class VisaTests
 
     <Fact>
     Public Sub ProfitReportCustomerSearchCountsAVndLineInTheVndTotalsOnly()
-        Dim u = Unique(), cus = Guid.NewGuid, job = Guid.NewGuid
+        Dim u = Unique(), cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Client " & u, "TX" & u)
-        ExecParams("INSERT INTO outbound (blob_id, ref, continued) VALUES (@p0, @p1, 1)", job, "R" & u)
-        For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
-            ExecParams("INSERT INTO outboundfreight (outboundid, debitcredit, customerid, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3, @p4)", job, cus, l(0), l(1), l(2))
+        For Each t In {"outbound (blob_id|outboundfreight (outboundid", "inbound (blib_id|inboundfreight (inboundid", "logistics (blob_id|logisticsfreight (logisticsid"}
+            Dim job = Guid.NewGuid
+            ExecParams("INSERT INTO " & t.Split("|"c)(0) & ", ref, continued) VALUES (@p0, @p1, 1)", job, t.Substring(0, 2) & u)
+            For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
+                ExecParams("INSERT INTO " & t.Split("|"c)(1) & ", debitcredit, customerid, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3, @p4)", job, cus, l(0), l(1), l(2))
+            Next
         Next
         Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
         f.txtfindCus.Text = "TX" & u
         Answer(Sub() f.Button27.PerformClick())
         f.cbocusdebit.SelectedIndex = 0
         Assert.Equal("", Click(f.Button6))
-        Assert.Equal({"R" & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", 0).Value, f.DataGridView1.Item("Column9", 0).Value, f.DataGridView1.Item("Column16", 0).Value})
+        For r = 0 To 2
+            Assert.Equal({{"ou", "in", "lo"}(r) & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", r).Value, f.DataGridView1.Item("Column9", r).Value, f.DataGridView1.Item("Column16", r).Value})
+        Next
         f.Close()
     End Sub
 
