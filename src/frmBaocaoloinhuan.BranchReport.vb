@@ -287,18 +287,21 @@ Partial Public Class frmBaocaoloinhuan
                                 Dim dslogi As New DataSet
                                 Dim txtitem As String = ""
                                 ' The left join keeps freight lines with no matching charge. Their
-                                ' charge_code is then blank, so a USD line of that kind falls into
-                                ' the service-charge buckets.
+                                ' charge_code is then blank, so a USD or VND line of that kind falls
+                                ' into the service-charge buckets.
                                 sts = "select * from outboundfreight left join charge on outboundfreight.itemid =charge.charge_id  where outboundid='" & Replace(dsOutboundfreight1.Tables(0).Rows(tamrowIndex)("blob_id").ToString, "'", "''") & "' "
 
                                 dslogi = ReadDataSet(sts)
                                 If dslogi.Tables(0).Rows.Count > 0 Then
 
                                     For j1 As Integer = 0 To dslogi.Tables(0).Rows.Count - 1
-                                        ' Only lines whose currency is exactly USD after trimming
-                                        ' are counted. Every other currency is left out of all
-                                        ' totals, including profit.
-                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Then
+                                        ' Only lines whose currency is exactly USD or VND after
+                                        ' trimming are counted. Every other currency is left out of
+                                        ' all totals, including profit.
+                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Or dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD"
                                             ' debitcredit is compared case-sensitively to "Debit"
                                             ' and "Credit". Any other value adds nothing.
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Debit" Then
@@ -313,44 +316,44 @@ Partial Public Class frmBaocaoloinhuan
                                                     ' loop catches it, so the outer handler shows the
                                                     ' error and the report stops with only the rows
                                                     ' built so far.
-                                                    handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     handlingnotaxoutband = handlingnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 ' Any code containing OF is counted as ocean
                                                 ' freight, including a longer word that merely
                                                 ' contains those letters.
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectOFnotaxoutband = collectOFnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 ' Everything that is neither handling nor ocean
-                                                ' freight counts as a service charge, so each USD
-                                                ' Debit line lands in at least one bucket.
+                                                ' freight counts as a service charge, so each USD or
+                                                ' VND Debit line lands in at least one bucket.
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*HANDLING*" = False Then
-                                                    collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectservicechargenotaxoutband = collectservicechargenotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
-                                                ' Every USD Debit line adds to the debit total,
-                                                ' whatever its bucket. Example: Debit 500 handling
+                                                ' Every USD Debit line adds to both debit totals,
+                                                ' a VND one to the VND total only, whatever its bucket. Example: Debit 500 handling
                                                 ' and 300 O/F, with Credit 600 O/F, give Column9
                                                 ' 800.00, Column10 600.00 and Column11 200.00.
-                                                profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxVND = profitnotaxVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                             End If
                                             ' Credit lines have no handling bucket. Handling costs
                                             ' end up in the service-charge expense.
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Credit" Then
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndOF = pricenotaxvndOF + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False Then
-                                                    pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndservicecharge = pricenotaxvndservicecharge + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                                 End If
 
-                                                profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxextraVND = profitnotaxextraVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                             End If
@@ -596,39 +599,42 @@ Partial Public Class frmBaocaoloinhuan
                                 If dslogi.Tables(0).Rows.Count > 0 Then
 
                                     For j1 As Integer = 0 To dslogi.Tables(0).Rows.Count - 1
-                                        ' Same USD, Debit/Credit and substring rules as the
+                                        ' Same USD/VND, Debit/Credit and substring rules as the
                                         ' outbound charges, with the same failure on a blank
                                         ' amount.
-                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Then
+                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Or dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD"
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Debit" Then
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*HANDLING*" Then
-                                                    handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     handlingnotaxoutband = handlingnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectOFnotaxoutband = collectOFnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*HANDLING*" = False Then
-                                                    collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectservicechargenotaxoutband = collectservicechargenotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
 
-                                                profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxVND = profitnotaxVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                             End If
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Credit" Then
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndOF = pricenotaxvndOF + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False Then
-                                                    pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndservicecharge = pricenotaxvndservicecharge + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                                 End If
 
-                                                profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxextraVND = profitnotaxextraVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                             End If
@@ -862,36 +868,39 @@ Partial Public Class frmBaocaoloinhuan
                                 dslogi = ReadDataSet(sts)
                                 If dslogi.Tables(0).Rows.Count > 0 Then
                                     For j1 As Integer = 0 To dslogi.Tables(0).Rows.Count - 1
-                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Then
+                                        If dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD" Or dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = dslogi.Tables(0).Rows(j1)("currency").ToString.Trim = "USD"
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Debit" Then
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*HANDLING*" Then
-                                                    handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then handlingoutband = handlingoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     handlingnotaxoutband = handlingnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectOFoutband = collectOFoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectOFnotaxoutband = collectOFnotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*HANDLING*" = False Then
-                                                    collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectservicechargenotaxoutband = collectservicechargenotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
 
-                                                profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxVND = profitnotaxVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                             End If
                                             If dslogi.Tables(0).Rows(j1)("debitcredit").ToString = "Credit" Then
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" Or UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" Then
-                                                    pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueOF = pricetruocthueOF + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndOF = pricenotaxvndOF + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*OF*" = False And UCase(dslogi.Tables(0).Rows(j1)("charge_code").ToString) Like "*O/F*" = False Then
-                                                    pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                    If isUsd Then pricetruocthueservicecharge = pricetruocthueservicecharge + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     pricenotaxvndservicecharge = pricenotaxvndservicecharge + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                                 End If
 
-                                                profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
+                                                If isUsd Then profitextraVND = profitextraVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxextraVND = profitnotaxextraVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
 
                                             End If

@@ -8,8 +8,8 @@ Partial Public Class frmBaocaoloinhuan
     ''' <summary>
     ''' Builds the profit report. Each checked section (outbound, inbound, logistics) adds one grid
     ''' row per ref from the date range. DataGridView2 then gets the totals per service category and
-    ''' DataGridView1 a totals row. Money comes only from USD freight lines: debit lines count as
-    ''' revenue and credit lines as cost.
+    ''' DataGridView1 a totals row. Money comes only from USD and VND freight lines (VND ones in
+    ''' the VND columns only): debit lines count as revenue and credit lines as cost.
     ''' </summary>
     Public Sub iol()
         Try
@@ -241,10 +241,12 @@ Partial Public Class frmBaocaoloinhuan
                                     If dsFreightFinancial.Tables(0).Rows.Count > 0 Then
                                         For k = 0 To dsFreightFinancial.Tables(0).Rows.Count - 1
                                             ' Only lines whose trimmed currency is exactly "USD"
-                                            ' count. A line in any other currency, or written
-                                            ' "usd", adds nothing to any column, including the VND
-                                            ' ones.
-                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Then
+                                            ' or "VND" count. A line in any other currency, or
+                                            ' written "usd", adds nothing to any column.
+                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Or dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "VND" Then
+                                                ' A VND line counts in the VND sums only: its pricetruocthue is
+                                                ' in VND, not USD.
+                                                Dim isUsd As Boolean = dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD"
 
                                                 ' debitcredit is compared case-sensitively with
                                                 ' "Debit" here and "Credit" below. A line with any
@@ -258,7 +260,7 @@ Partial Public Class frmBaocaoloinhuan
                                                         ' handler shows the error and the rest of the report
                                                         ' is not built. Rows already written stay in the
                                                         ' grid.
-                                                        dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
+                                                        If isUsd Then dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
                                                         dbl_Debit = dbl_Debit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString    'doanh thu chua thue vnd
                                                     End If
                                                     ' "*OF*" alone would not match "O/F" because of the
@@ -268,11 +270,11 @@ Partial Public Class frmBaocaoloinhuan
                                                     ' treated as ocean freight.
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
 
-                                                        dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dbl_Credit = dbl_Credit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
-                                                    ' A USD debit line lands here only when its code
-                                                    ' matches none of HANDLING, OF and O/F. Freight
+                                                    ' A USD or VND debit line lands here only when its
+                                                    ' code matches none of HANDLING, OF and O/F. Freight
                                                     ' lines with no charge row through the left join
                                                     ' read charge_code as "", so they fall into this
                                                     ' bucket too. A code holding both HANDLING and OF is
@@ -281,15 +283,16 @@ Partial Public Class frmBaocaoloinhuan
                                                     ' CollectServicecharge comes out larger than
                                                     ' Column16 for the row.
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*HANDLING*" Then
-                                                        dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther = dblOther + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
-                                                    ' Every USD debit line reaches these two totals
-                                                    ' whatever its code. The first feeds Column9 with
-                                                    ' the pre-tax USD price. The second holds the VND
-                                                    ' pricenotaxvnd of debit lines and feeds Column16,
-                                                    ' even though its name says credit and USD.
-                                                    dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                    ' Every USD or VND debit line reaches these two
+                                                    ' totals whatever its code. The first, for USD lines
+                                                    ' only, feeds Column9 with the pre-tax USD price. The
+                                                    ' second holds the VND pricenotaxvnd of debit lines
+                                                    ' and feeds Column16, even though its name says
+                                                    ' credit and USD.
+                                                    If isUsd Then dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                     dbl_CreditUSD_CurrentMonth = dbl_CreditUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
                                                 ' Credit lines split into only two buckets, OF/O/F
@@ -300,15 +303,15 @@ Partial Public Class frmBaocaoloinhuan
                                                 If dsFreightFinancial.Tables(0).Rows(k)("debitcredit").ToString = "Credit" Then
 
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1FCL = dblOther_OCEANORDER1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1LCL = dblOther_OCEANORDER1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
 
-                                                    dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
+                                                    If isUsd Then dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
                                                     dblDemCont_CurrentMonth = dblDemCont_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
 
@@ -535,39 +538,42 @@ Partial Public Class frmBaocaoloinhuan
                                     dsFreightFinancial = ReadDataSet(sqlfreightfinacial)
                                     If dsFreightFinancial.Tables(0).Rows.Count > 0 Then
                                         For k = 0 To dsFreightFinancial.Tables(0).Rows.Count - 1
-                                            ' The USD-only filter and the debit/credit buckets
+                                            ' The USD/VND filter and the debit/credit buckets
                                             ' follow the same rules as the outbound pass.
-                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Then
+                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Or dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "VND" Then
+                                                ' A VND line counts in the VND sums only: its pricetruocthue is
+                                                ' in VND, not USD.
+                                                Dim isUsd As Boolean = dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD"
 
                                                 If dsFreightFinancial.Tables(0).Rows(k)("debitcredit").ToString = "Debit" Then
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*HANDLING*" Then
-                                                        dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
+                                                        If isUsd Then dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
                                                         dbl_Debit = dbl_Debit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString    'doanh thu chua thue vnd
                                                     End If
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
 
-                                                        dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dbl_Credit = dbl_Credit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*HANDLING*" Then
-                                                        dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther = dblOther + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
-                                                    dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                    If isUsd Then dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                     dbl_CreditUSD_CurrentMonth = dbl_CreditUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
                                                 If dsFreightFinancial.Tables(0).Rows(k)("debitcredit").ToString = "Credit" Then
 
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1FCL = dblOther_OCEANORDER1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1LCL = dblOther_OCEANORDER1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
 
-                                                    dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
+                                                    If isUsd Then dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
                                                     dblDemCont_CurrentMonth = dblDemCont_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
 
@@ -778,37 +784,40 @@ Partial Public Class frmBaocaoloinhuan
                                     dsFreightFinancial = ReadDataSet(sqlfreightfinacial)
                                     If dsFreightFinancial.Tables(0).Rows.Count > 0 Then
                                         For k = 0 To dsFreightFinancial.Tables(0).Rows.Count - 1
-                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Then
+                                            If dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD" Or dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "VND" Then
+                                                ' A VND line counts in the VND sums only: its pricetruocthue is
+                                                ' in VND, not USD.
+                                                Dim isUsd As Boolean = dsFreightFinancial.Tables(0).Rows(k)("currency").ToString.Trim = "USD"
 
                                                 If dsFreightFinancial.Tables(0).Rows(k)("debitcredit").ToString = "Debit" Then
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*HANDLING*" Then
-                                                        dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
+                                                        If isUsd Then dbl_DebitUSD = dbl_DebitUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString   'doanh thu truoc thue
                                                         dbl_Debit = dbl_Debit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString    'doanh thu chua thue vnd
                                                     End If
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
 
-                                                        dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dbl_CreditUSD = dbl_CreditUSD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dbl_Credit = dbl_Credit + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*HANDLING*" Then
-                                                        dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_USD = dblOther_USD + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther = dblOther + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
-                                                    dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                    If isUsd Then dbl_DebitUSD_CurrentMonth = dbl_DebitUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                     dbl_CreditUSD_CurrentMonth = dbl_CreditUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
                                                 If dsFreightFinancial.Tables(0).Rows(k)("debitcredit").ToString = "Credit" Then
 
                                                     If UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" Or UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1FCL = dblOther_LOCALLIST1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1FCL = dblOther_OCEANORDER1FCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
                                                     If Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*OF*" And Not UCase(dsFreightFinancial.Tables(0).Rows(k)("charge_code").ToString) Like "*O/F*" Then
-                                                        dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
+                                                        If isUsd Then dblOther_LOCALLIST1LCL = dblOther_LOCALLIST1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString
                                                         dblOther_OCEANORDER1LCL = dblOther_OCEANORDER1LCL + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                     End If
 
-                                                    dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
+                                                    If isUsd Then dblOther_TotalUSD_CurrentMonth = dblOther_TotalUSD_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricetruocthue").ToString    'chi phi truoc thue
                                                     dblDemCont_CurrentMonth = dblDemCont_CurrentMonth + dsFreightFinancial.Tables(0).Rows(k)("pricenotaxvnd").ToString
                                                 End If
 

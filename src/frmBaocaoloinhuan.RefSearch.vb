@@ -283,10 +283,13 @@ Partial Public Class frmBaocaoloinhuan
 
 
                                     For I = 0 To Ds5.Tables(0).Rows.Count - 1
-                                        ' Only lines whose trimmed currency is USD reach any sum.
-                                        ' Lines in other currencies add nothing to this row's
+                                        ' Only lines whose trimmed currency is USD or VND reach any
+                                        ' sum. Lines in other currencies add nothing to this row's
                                         ' money columns.
-                                        If Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Then
+                                        If Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Or Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD"
 
                                             ' Debit lines are the collected side and feed Column9
                                             ' and Column16. Credit lines are the paid side and
@@ -300,24 +303,24 @@ Partial Public Class frmBaocaoloinhuan
                                                 ' buckets. The third bucket only takes names
                                                 ' matching neither.
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handling = handling + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handling = handling + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     handling1 = handling1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 ' Like "*OF*" matches OF anywhere in the upper-cased
                                                 ' name, so "*O/F*" only adds names that are written
                                                 ' with the slash.
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOC = FCLOC + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOC = FCLOC + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     FCLOC1 = FCLOC1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    feeexp = feeexp + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then feeexp = feeexp + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     feeexp1 = feeexp1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                ' These totals take every Debit USD line once,
+                                                ' These totals take every Debit line once,
                                                 ' whatever its bucket. They are not the sum of the
                                                 ' three buckets when buckets overlap.
-                                                sumhandlingcols = sumhandlingcols + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingcols = sumhandlingcols + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingbuy = sumhandlingbuy + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                             ' Credit lines have no HANDLING bucket. A credit
@@ -326,20 +329,20 @@ Partial Public Class frmBaocaoloinhuan
                                             If Ds5.Tables(0).Rows(I)("debitcredit").ToString = "Credit" Then
 
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOCbuy = FCLOCbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOCbuy = FCLOCbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     ' The VND amount of credit freight lines accumulates
                                                     ' in feeimppbuy, which is shown as ExpenseOF.
                                                     feeimppbuy = feeimppbuy + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handlingbuy = handlingbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handlingbuy = handlingbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     ' The VND amount of credit lines that are neither
                                                     ' freight nor handling accumulates in
                                                     ' sumhandlingbuy1, which is shown as
                                                     ' ExpenseServicecharge.
                                                     sumhandlingbuy1 = sumhandlingbuy1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                sumhandlingexpense = sumhandlingexpense + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingexpense = sumhandlingexpense + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingexpense1 = sumhandlingexpense1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                         End If
@@ -591,36 +594,39 @@ Partial Public Class frmBaocaoloinhuan
 
 
                                     For I = 0 To dataFreight.Tables(0).Rows.Count - 1
-                                        If dataFreight.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Then
+                                        If dataFreight.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Or dataFreight.Tables(0).Rows(I)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = dataFreight.Tables(0).Rows(I)("currency").ToString.Trim = "USD"
 
                                             If dataFreight.Tables(0).Rows(I)("debitcredit").ToString = "Debit" Then
 
                                                 If UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handling = handling + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handling = handling + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     handling1 = handling1 + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOC = FCLOC + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOC = FCLOC + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     FCLOC1 = FCLOC1 + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    feeexp = feeexp + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then feeexp = feeexp + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     feeexp1 = feeexp1 + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                sumhandlingcols = sumhandlingcols + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingcols = sumhandlingcols + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingbuy = sumhandlingbuy + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                             If dataFreight.Tables(0).Rows(I)("debitcredit").ToString = "Credit" Then
 
                                                 If UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOCbuy = FCLOCbuy + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOCbuy = FCLOCbuy + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     feeimppbuy = feeimppbuy + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(dataFreight.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handlingbuy = handlingbuy + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handlingbuy = handlingbuy + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     sumhandlingbuy1 = sumhandlingbuy1 + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                sumhandlingexpense = sumhandlingexpense + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingexpense = sumhandlingexpense + dataFreight.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingexpense1 = sumhandlingexpense1 + dataFreight.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                         End If
@@ -849,36 +855,39 @@ Partial Public Class frmBaocaoloinhuan
 
 
                                     For I = 0 To Ds5.Tables(0).Rows.Count - 1
-                                        If Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Then
+                                        If Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD" Or Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "VND" Then
+                                            ' A VND line counts in the VND sums only: its pricetruocthue is
+                                            ' in VND, not USD.
+                                            Dim isUsd As Boolean = Ds5.Tables(0).Rows(I)("currency").ToString.Trim = "USD"
 
                                             If Ds5.Tables(0).Rows(I)("debitcredit").ToString = "Debit" Then
 
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handling = handling + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handling = handling + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     handling1 = handling1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOC = FCLOC + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOC = FCLOC + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     FCLOC1 = FCLOC1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    feeexp = feeexp + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then feeexp = feeexp + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     feeexp1 = feeexp1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                sumhandlingcols4 = sumhandlingcols4 + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingcols4 = sumhandlingcols4 + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingbuy4 = sumhandlingbuy4 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                             If Ds5.Tables(0).Rows(I)("debitcredit").ToString = "Credit" Then
 
                                                 If UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" Or UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" Then
-                                                    FCLOCbuy = FCLOCbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then FCLOCbuy = FCLOCbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     feeimppbuy = feeimppbuy + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
                                                 If Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*OF*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*O/F*" And Not UCase(Ds5.Tables(0).Rows(I)("charge").ToString) Like "*HANDLING*" Then
-                                                    handlingbuy = handlingbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                    If isUsd Then handlingbuy = handlingbuy + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                     sumhandlingbuy1 = sumhandlingbuy1 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                                 End If
-                                                sumhandlingexpense5 = sumhandlingexpense5 + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
+                                                If isUsd Then sumhandlingexpense5 = sumhandlingexpense5 + Ds5.Tables(0).Rows(I)("pricetruocthue").ToString
                                                 sumhandlingexpense6 = sumhandlingexpense6 + Ds5.Tables(0).Rows(I)("pricenotaxvnd").ToString
                                             End If
                                         End If

@@ -282,6 +282,24 @@ Public Class VisaTests
     End Sub
 
     <Fact>
+    Public Sub ProfitReportByDateOrRefCountsAVndLineInTheVndTotalsOnly()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5), job = Guid.NewGuid
+        ExecParams("INSERT INTO outbound (blob_id, ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", job, "R" & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
+            ExecParams("INSERT INTO outboundfreight (outboundid, debitcredit, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3)", job, l(0), l(1), l(2))
+        Next
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.chkoutbound.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        f.txtref.Text = "R" & u
+        For Each button In {f.Button1, f.Button4}
+            Assert.Equal("", Click(button))
+            Assert.Equal({"R" & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", 0).Value, f.DataGridView1.Item("Column9", 0).Value, f.DataGridView1.Item("Column16", 0).Value})
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ProfitReportCustomerSearchCountsAVndLineInTheVndTotalsOnly()
         Dim u = Unique(), cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Client " & u, "TX" & u)
