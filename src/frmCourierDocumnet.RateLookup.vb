@@ -14,9 +14,11 @@ Partial Public Class frmCourierDocumnet
             End If
             If txtnoidi.Text = "" Then
                 General.DisplayMessage(True, "Xin chọn nơi đi.!", "", MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
             If txtnoiden.Text = "" Then
                 General.DisplayMessage(True, "Xin chọn nơi đến.!", "", MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
             If cboloaihang.Text = "" Then
                 General.DisplayMessage(True, "Xin chọn loại hàng.!", "", MsgBoxStyle.Exclamation)
