@@ -32,10 +32,15 @@ Partial Public Class frmExpress_Rate_Express
       Dim xlWorkBook As Excel._Workbook
       Dim xlWorkSheet As Excel._Worksheet
       Dim xlWorkBooks As Excel.Workbooks
+      ' The EXCEL processes this import starts. The Finally block kills no other, such as one the
+      ' user has open.
+      Dim psOwn As Process() = {}
 
       Try
          ' Excel is started hidden, and the Finally block quits it on every path.
+         Dim psOthers As Process() = System.Diagnostics.Process.GetProcessesByName("EXCEL")
          xlApp = New Excel.ApplicationClass
+         psOwn = System.Diagnostics.Process.GetProcessesByName("EXCEL").Where(Function(p) Not psOthers.Any(Function(o) o.Id = p.Id)).ToArray()
          xlApp.Visible = False
          xlWorkBooks = xlApp.Workbooks
          Dim strFileName As String = txtFileName.Text
@@ -2134,8 +2139,9 @@ Partial Public Class frmExpress_Rate_Express
          xlApp = Nothing
          Dim ps As Process()
 
-         ' After Quit, kills the first process named EXCEL in the returned list, if any.
-         ps = System.Diagnostics.Process.GetProcessesByName("EXCEL")
+         ' After Quit, kills the first process named EXCEL that this import started and that still
+         ' runs, if any.
+         ps = System.Diagnostics.Process.GetProcessesByName("EXCEL").Where(Function(p) psOwn.Any(Function(o) o.Id = p.Id)).ToArray()
          If ps.Length > 0 Then
             ps(0).Kill()
          End If

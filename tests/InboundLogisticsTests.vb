@@ -475,6 +475,29 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub EconomyRatesImportLeavesTheUsersOwnExcelRunning()
+        Dim u = Unique()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        xl.Workbooks.Add().SaveAs(path)
+        xl.Quit()
+        ' A program named EXCEL that the user has open while the import runs.
+        Dim exe = IO.Path.Combine(IO.Path.GetTempPath(), "xl" & u, "EXCEL")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(exe))
+        IO.File.Copy("/bin/sleep", exe)
+        Dim userExcel = Process.Start(exe, "300")
+        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
+        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.txtDRow.Text = "0" : f.txtDRowEnd.Text = "0"
+        Dim said = Click(f.Button1)
+        Dim killed = userExcel.WaitForExit(500)
+        If Not killed Then userExcel.Kill()
+        Assert.Contains("Import Complete.!", said)
+        Assert.False(killed)
+        IO.File.Delete(path)
+        IO.Directory.Delete(IO.Path.GetDirectoryName(exe), True)
+    End Sub
+
+    <Fact>
     Public Sub CarRequestPrintsTheSelectedRequest()
         Dim u = Unique()
         For Each name In {"A" & u, "B" & u}
