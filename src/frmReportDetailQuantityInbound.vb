@@ -117,6 +117,7 @@ ErrLine:
 
         Dim bt As DataTable
         bt = QueryBill()
+        If bt Is Nothing Then Exit Sub
         If bt.Rows.Count = 0 Then
             MsgBox("No data")
             Exit Sub

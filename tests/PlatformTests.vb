@@ -223,6 +223,21 @@ Public Class PlatformTests
         f.Close()
     End Sub
 
+    ''' <summary>A bill query that fails (here the login is refused) shows its error and ends the export, instead of crashing on the missing table.</summary>
+    <Fact>
+    Public Sub DetailQuantityInboundStopsWhenTheBillQueryFails()
+        Dim f = OpenByMenu(Of frmReportDetailQuantityInbound)("frmReportDetailQuantityInbound")
+        Dim conn = strconnDG
+        strconnDG = New SqlClient.SqlConnectionStringBuilder(conn) With {.Password = "wrong"}.ConnectionString
+        Try
+            Assert.Empty(Saved(Sub() f.cmdOk.PerformClick()))
+        Finally
+            strconnDG = conn
+        End Try
+        Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub ArrivalNoticeALVARASavesIntoTheALVARAFolder()
         Dim u = Unique()
