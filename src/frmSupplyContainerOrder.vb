@@ -6,8 +6,8 @@ Public Class frmSupplyContainerOrder
 
     ''' <summary>
     ''' Loads the booking row joined to its customer, only where Continued = 1. Any error jumps to
-    ''' the handler, which only closes the connection, so the caller only learns of failure through
-    ''' an empty or unchanged table.
+    ''' the handler, which closes the connection and shows the error; the caller then gets an empty
+    ''' or unchanged table.
     ''' </summary>
     Public Sub QueryBooking(ByRef oTable As DataTable)
         On Error GoTo ErrorHandler
@@ -38,6 +38,7 @@ Public Class frmSupplyContainerOrder
 ErrorHandler:
         oConn.Close()
         Me.Cursor = Cursors.Default
+        DisplayMessage(True, Err.Description, "", 48)
     End Sub
     ''' <summary>
     ''' Loads the vessel and voyage text, ETD and close time for the same booking, again only where

@@ -243,6 +243,21 @@ Public Class BookingReportTests
         n.Close()
     End Sub
 
+    ''' <summary>Supply Container Order whose booking can't be read (here the login is refused) shows the error, not only a blank order.</summary>
+    <Fact>
+    Public Sub SupplyContainerOrderShowsWhyItsBookingWasNotRead()
+        Assert.True(Login())
+        Dim item = MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder")
+        Dim conn = strconnDG
+        strconnDG = New SqlClient.SqlConnectionStringBuilder(conn) With {.Password = "wrong"}.ConnectionString
+        Try
+            Open(Of frmSupplyContainerOrder)(item).Close()
+        Finally
+            strconnDG = conn
+        End Try
+        Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
+    End Sub
+
     ''' <summary>Booking Waiting lists a cancelled booking; after Restore, closing it requeries the booking list on that booking, not on none ("No data.").</summary>
     <Fact>
     Public Sub BookingWaitingRestoresABooking()
