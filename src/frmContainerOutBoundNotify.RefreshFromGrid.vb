@@ -27,7 +27,7 @@ Partial Public Class frmContainerOutBoundNotify
             ' match only the first row is used.
             sqlstr = "select * from ContainerOutboundNotify where bookingno='" & mbookingno.Replace("'", "''") & "' and continued=1 "
             ds = ReadDataSet(sqlstr)
-            ' With no matching row, the six receipt-term boxes are not cleared and keep whatever
+            ' With no matching row, the six receipt-term boxes are cleared, so none keeps what
             ' the previously shown booking put there.
             If ds.Tables(0).Rows.Count > 0 Then
                 ' The assignments below run in order, and one missing column stops the rest of
@@ -44,6 +44,13 @@ Partial Public Class frmContainerOutBoundNotify
 
                 End Try
 
+            Else
+                txtplaceofreceipt.Text = ""
+                txtlcl_quantity1.Text = ""
+                txtdelivery.Text = ""
+                txtDFP.Text = ""
+                txtDFC.Text = ""
+                txtOTC.Text = ""
             End If
             ' Both calls run before any grid field is copied. RefreshBookingEDI gets the form's
             ' mContainerOutboundNotifyId as it currently stands, not a value read from the

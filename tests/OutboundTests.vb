@@ -857,4 +857,24 @@ Public Class OutboundTests
         Assert.Equal(Today, CDate(ScalarParams("SELECT BookingDate FROM ContainerOutboundNotify WHERE BookingNo = @p0 AND continued = 1", "BK" & u)).Date)
         f.Close()
     End Sub
+
+    ''' <summary>Edit on a booking cancelled elsewhere since the list was loaded: its receipt terms are not those of the booking edited before.</summary>
+    <Fact>
+    Public Sub EditOfABookingCancelledSinceTheListLoadedKeepsNoReceiptTermsOfTheBookingBefore()
+        Dim u = Unique(), cus = Customer(u), a = Booking(u, cus), b = Booking(u & "B", cus)
+        ExecParams("UPDATE ContainerOutboundNotify SET placeofreceipt = 'HCM CY' WHERE ContainerOutBoundNotifyId = @p0", a)
+        Dim f = OpenBookingOn(a)
+        Click(f.smnuEdit)
+        Assert.Equal("HCM CY", f.txtplaceofreceipt.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        ExecParams("UPDATE ContainerOutboundNotify SET continued = 0 WHERE ContainerOutBoundNotifyId = @p0", b)
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = b)
+        f.dgdContianerOutboundNotify.ClearSelection()
+        f.dgdContianerOutboundNotify.CurrentCell = row.Cells("BookingNo")
+        row.Selected = True
+        Click(f.smnuEdit)
+        Assert.Equal("", f.txtplaceofreceipt.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
 End Class
