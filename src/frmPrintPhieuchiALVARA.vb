@@ -99,14 +99,10 @@ Public Class frmPrintPhieuchiALVARA
             xlsBook.SaveAs(FileName, 51)
 
             ' Export file excel to pdf 
-            Dim objExcel As Object = New Microsoft.Office.Interop.Excel.Application
-            objExcel.ScreenUpdating = False
-            Dim WorkBook As Microsoft.Office.Interop.Excel.Workbook = objExcel.Workbooks.Open(FileName, UpdateLinks:=False, ReadOnly:=False)
             ' Only page 1 to 1 is exported. Replace strips every "xlsx" in the path, so
             ' "CashLoan-7.xlsx" becomes "CashLoan-7.pdf".
-            WorkBook.ExportAsFixedFormat(XlFixedFormatType.xlTypePDF, FileName.Replace("xlsx", "") & "pdf", XlFixedFormatQuality.xlQualityStandard, True, True, 1, 1, False)
-            WorkBook.Close(False)
-            objExcel.Quit()
+            xlsBook.ExportAsFixedFormat(XlFixedFormatType.xlTypePDF, FileName.Replace("xlsx", "") & "pdf", XlFixedFormatQuality.xlQualityStandard, True, True, 1, 1, False)
+            xlsBook.Close(False)
         Catch ex As Exception
             MsgBox("Không xuất được file excel" + vbCrLf + " Tắt chương trình Excel nếu đang mở và chạy lại chừơng trình ")
             MsgBox(Err.Description)
