@@ -131,7 +131,7 @@ Public Class frmCongvan
 
 
         Catch ex As Exception
-
+            MsgBox(msgErr(Me, Err.Description))
         End Try
     End Sub
 

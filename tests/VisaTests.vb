@@ -136,6 +136,20 @@ Public Class VisaTests
     End Sub
 
     <Fact>
+    Public Sub SaveOfAPersonWithACompanyNotInTheListSaysItFailed()
+        Dim u = Unique()
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, continued, Approve) VALUES (@p0, @p1, 1, 0)", Guid.NewGuid, "CV-" & u)
+        Dim f = Open(Of frmCongvan)(Main.ThêmKháchVàoCôngVănToolStripMenuItem)
+        Click(f.Button5)
+        f.cboCongvan.Text = "CV-" & u
+        f.cboCustomer.Text = "No such company " & u
+        f.cbohovaten.Text = "ONE " & u
+        Assert.NotEqual("", Click(f.cmdOkVisa))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM visa_chitietcongvan WHERE hovaten = 'ONE " & u & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ItemsListAddsFindsEditsAndDeletesVisaCharges()
         Dim u = Unique()
         Dim f = Open(Of frmListVisaCharges)(Main.mnuListTerminal)
