@@ -107,7 +107,7 @@ ErrHandler:
         Cn = New SqlConnection
         Try
             'Lock Booking
-            strconnLock = "Data Source='" & strServer & "'; User ID='lock'; password='YOUR_DB_PASSWORD'; Initial Catalog='" & strDatabase & "'"
+            strconnLock = "Data Source='" & strServer & "'; User ID='" & System.Configuration.ConfigurationManager.AppSettings("LockUser") & "'; password='" & System.Configuration.ConfigurationManager.AppSettings("LockPassword") & "'; Initial Catalog='" & strDatabase & "'"
 
 
             Cn = New SqlConnection(strconnLock)
@@ -117,7 +117,7 @@ ErrHandler:
             sql4 = sql4 + " Where ContaineroutboundNotifyID "
             sql4 = sql4 + " In (Select ContainerOutboundNotifyID "
             sql4 = sql4 + " from ContainerOutboundNotify Inner Join SailingSchedule On ContainerOutboundNotify.SailingScheduleID=SailingSchedule.SailingScheduleID "
-            sql4 = sql4 + " where ETD-'" & GetServerDate().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'<=1)"
+            sql4 = sql4 + " where SailingSchedule.ETD-'" & GetServerDate().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'<=1)"
             objCommand = New SqlCommand("", Cn)
             objCommand.CommandType = CommandType.Text
 

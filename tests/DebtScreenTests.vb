@@ -57,6 +57,20 @@ Public Class DebtScreenTests
     End Sub
 
     <Fact>
+    Public Sub StatementOfAccountsAgesALineOlderThanSixMonthsAsNinetyAndOver()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString, old = Date.Today.AddMonths(-8)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
+        ExecParams("INSERT INTO soa (soaid, customerid, ngay, sochungtu, amountdebit, amountcredit, thuho, chiho, total, cur, iol) VALUES (@p0, @p1, @p2, @p3, 500, 0, '0', '0', 500, 'USD', 'O')", Guid.NewGuid.ToString, cus, old.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), "DN" & u)
+        Dim f = Open(Of frmSOA)(MenuItem(Main.MainMenu1.Items, "frmSOA"))
+        f.dtpFrom.Value = old.AddDays(-1)
+        f.dtpto.Value = Date.Today
+        f.cboagencyname.Text = "Cus " & u
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal({"500.00", "500.00"}, {f.txt90Over.Text, f.txtcurrent.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub StatementOfAccountsWithNoCustomerChosenListsNoLine()
         Dim u = Unique(), cus = Guid.NewGuid.ToString
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Cus " & u)
@@ -221,6 +235,32 @@ Public Class DebtScreenTests
         c.txtsotien.Text = "450"
         Answer(Sub() c.cmdOKht.PerformClick())
         Assert.Equal("BL" & u & " Mr P", Scalar("SELECT bl_no + ' ' + nguoi FROM congnoht WHERE sotien = 450 AND sohoadon = 'HT" & u & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CongnoDebtDeleteLeavesAnApprovedEntry()
+        Dim u = Unique(), id = Booking(u, 1200, 1000)
+        ExecParams("INSERT INTO congnoht (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Mr P', 0, 0, 1)", id, "BL" & u, "HT" & u)
+        ExecParams("INSERT INTO congnokh (ContainerOutBoundNotifyId, filenokh, sotien, loaitiente, tigia, sohoadon, nguoi, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 300, 'USD', 1, @p2, 'Ms P', 0, 0, 1)", id, CStr(CLng("&H" & Left(u, 6))), "KH" & u)
+        For Each t In {"congnohandling", "CongnoCommissionsale", "CongnoCommissionCus"}
+            ExecParams("INSERT INTO " & t & " (ContainerOutBoundNotifyId, BL_NO, sotien, loaitiente, tigia, sohoadon, dathanhtoan, collect, Approve) VALUES (@p0, @p1, 10, 'USD', 1, @p2, 0, 0, 1)", id, "BL" & u, "X" & u)
+        Next
+        Dim c = Open(Of frmCongno)(Main.FreightToolStripMenuItem)
+        SelectRow(c.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", id)
+        Answer(Sub() c.smnuEdit.PerformClick())
+        c.fraUpdate.SelectedTab = c.TabPage2
+        SelectRow(c.dgdCongNohangTau, "sohd", "HT" & u)
+        Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnoht WHERE continued = 1 AND sohoadon = 'HT" & u & "'")))
+        SelectRow(c.dgdCongnoKhachHang, "sohdKH", "KH" & u)
+        Assert.Contains("access rigth", Click(c.DeleteToolStripMenuItem1))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM congnokh WHERE continued = 1 AND sohoadon = 'KH" & u & "'")))
+        For Each t In {Tuple.Create("congnohandling", c.TabPage1, c.dgCongnoHandling, "handlingsohoadon", c.DeleteToolStripMenuItem2), Tuple.Create("CongnoCommissionsale", c.TabPage4, c.dgdCongnoCS, "CSSohoadon", c.DeleteToolStripMenuItem3), Tuple.Create("CongnoCommissionCus", c.TabPage3, c.dgdCongnoCC, "CCsohoadon", c.DeleteToolStripMenuItem4)}
+            c.fraUpdate.SelectedTab = t.Item2
+            SelectRow(t.Item3, t.Item4, "X" & u)
+            Assert.Contains("access rigth", Click(t.Item5))
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM " & t.Item1 & " WHERE continued = 1 AND sohoadon = 'X" & u & "'")))
+        Next
     End Sub
 
     <Fact>

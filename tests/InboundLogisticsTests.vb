@@ -181,8 +181,12 @@ Public Class InboundLogisticsTests
     <Fact>
     Public Sub FormLabelPrintsTheChosenInboundBill()
         Dim u = Unique()
-        Dim text = PrintModal(Of frmFormLableIB)(OpenInbound(u).FormLableInBoundToolStripMenuItem, "RptFormLabel")
+        Dim f = OpenInbound(u)
+        ' A shipper of two lines prints both.
+        ExecParams("UPDATE billofladingib SET shipper = @p0 WHERE blib_no = @p1", "Ship " & u & vbCrLf & "Road " & u, "H" & u)
+        Dim text = PrintModal(Of frmFormLableIB)(f.FormLableInBoundToolStripMenuItem, "RptFormLabel")
         Assert.Contains("Consignee_1: Consignee " & u, text)
+        Assert.Matches("shipper_1: Ship " & u & " +Road " & u, text)
     End Sub
 
     ''' <summary>Cấn trừ De/Cre totals every container of the bill, and pays a VND credit balance in VND.</summary>
@@ -468,6 +472,29 @@ Public Class InboundLogisticsTests
         Assert.DoesNotContain("not a valid value", Click(f.Button1))
         Assert.Equal(40.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND r.weight = 1.5 AND r.price <> 0 AND z.pwd = 'PW" & u & "'")))
         IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub EconomyRatesImportLeavesTheUsersOwnExcelRunning()
+        Dim u = Unique()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        xl.Workbooks.Add().SaveAs(path)
+        xl.Quit()
+        ' A program named EXCEL that the user has open while the import runs.
+        Dim exe = IO.Path.Combine(IO.Path.GetTempPath(), "xl" & u, "EXCEL")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(exe))
+        IO.File.Copy("/bin/sleep", exe)
+        Dim userExcel = Process.Start(exe, "300")
+        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
+        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.txtDRow.Text = "0" : f.txtDRowEnd.Text = "0"
+        Dim said = Click(f.Button1)
+        Dim killed = userExcel.WaitForExit(500)
+        If Not killed Then userExcel.Kill()
+        Assert.Contains("Import Complete.!", said)
+        Assert.False(killed)
+        IO.File.Delete(path)
+        IO.Directory.Delete(IO.Path.GetDirectoryName(exe), True)
     End Sub
 
     <Fact>

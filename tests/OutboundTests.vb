@@ -498,6 +498,28 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds.</summary>
+    <Fact>
+    Public Sub ManifestOutboundPrintsEachOfSixteenCharges()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bill, "MB" & u)
+        For n = 1 To 16
+            Dim charge = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "C" & n & "-" & u)
+            ExecParams("INSERT INTO Freight_Charge_Master (bl_id, charge_id, currency, quantity, Amount, PrePaid_Collect, continued) VALUES (@p0, @p1, 'USD', 1, 10, 'COLLECT', 1)", bill, charge)
+        Next
+        For Each old In Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().ToList()
+            old.Close()
+        Next
+        Ask("frmRptExportCargoManiFest", "MB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().Single()
+        Dim text = ViewerText(f)
+        For n = 1 To 16
+            Assert.Contains("C" & n & "-" & u, text)
+        Next
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub FreightNotePrintsAHouseBillWithNoBooking()
         Dim u = Unique()
@@ -833,6 +855,26 @@ Public Class OutboundTests
         f.cboNextVessel.SelectedIndex = f.cboNextVessel.FindStringExact("NEXT " & u & " - N1")
         Answer(Sub() f.cmdOkDelay.PerformClick())
         Assert.Equal(Today, CDate(ScalarParams("SELECT BookingDate FROM ContainerOutboundNotify WHERE BookingNo = @p0 AND continued = 1", "BK" & u)).Date)
+        f.Close()
+    End Sub
+
+    ''' <summary>Edit on a booking cancelled elsewhere since the list was loaded: its receipt terms are not those of the booking edited before.</summary>
+    <Fact>
+    Public Sub EditOfABookingCancelledSinceTheListLoadedKeepsNoReceiptTermsOfTheBookingBefore()
+        Dim u = Unique(), cus = Customer(u), a = Booking(u, cus), b = Booking(u & "B", cus)
+        ExecParams("UPDATE ContainerOutboundNotify SET placeofreceipt = 'HCM CY' WHERE ContainerOutBoundNotifyId = @p0", a)
+        Dim f = OpenBookingOn(a)
+        Click(f.smnuEdit)
+        Assert.Equal("HCM CY", f.txtplaceofreceipt.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        ExecParams("UPDATE ContainerOutboundNotify SET continued = 0 WHERE ContainerOutBoundNotifyId = @p0", b)
+        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = b)
+        f.dgdContianerOutboundNotify.ClearSelection()
+        f.dgdContianerOutboundNotify.CurrentCell = row.Cells("BookingNo")
+        row.Selected = True
+        Click(f.smnuEdit)
+        Assert.Equal("", f.txtplaceofreceipt.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
         f.Close()
     End Sub
 End Class

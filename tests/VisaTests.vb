@@ -136,6 +136,20 @@ Public Class VisaTests
     End Sub
 
     <Fact>
+    Public Sub SaveOfAPersonWithACompanyNotInTheListSaysItFailed()
+        Dim u = Unique()
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, continued, Approve) VALUES (@p0, @p1, 1, 0)", Guid.NewGuid, "CV-" & u)
+        Dim f = Open(Of frmCongvan)(Main.ThêmKháchVàoCôngVănToolStripMenuItem)
+        Click(f.Button5)
+        f.cboCongvan.Text = "CV-" & u
+        f.cboCustomer.Text = "No such company " & u
+        f.cbohovaten.Text = "ONE " & u
+        Assert.NotEqual("", Click(f.cmdOkVisa))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM visa_chitietcongvan WHERE hovaten = 'ONE " & u & "'")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ItemsListAddsFindsEditsAndDeletesVisaCharges()
         Dim u = Unique()
         Dim f = Open(Of frmListVisaCharges)(Main.mnuListTerminal)
@@ -278,6 +292,46 @@ Public Class VisaTests
         f.txtfindCus.Text = "TX" & u
         Answer(Sub() f.Button27.PerformClick())
         Assert.Equal({"TX" & u & "1-Active " & u}, Texts(f.cbocusdebit))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportByDateOrRefCountsAVndLineInTheVndTotalsOnly()
+        Dim u = Unique(), day = New Date(2100 + New Random().Next(5000), 3, 5), job = Guid.NewGuid
+        ExecParams("INSERT INTO outbound (blob_id, ref, continued, datereport) VALUES (@p0, @p1, 1, @p2)", job, "R" & u, day.ToString("dd-MMM-yyyy", Globalization.CultureInfo.InvariantCulture))
+        For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
+            ExecParams("INSERT INTO outboundfreight (outboundid, debitcredit, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3)", job, l(0), l(1), l(2))
+        Next
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.chkoutbound.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        f.txtref.Text = "R" & u
+        For Each button In {f.Button1, f.Button4}
+            Assert.Equal("", Click(button))
+            Assert.Equal({"R" & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", 0).Value, f.DataGridView1.Item("Column9", 0).Value, f.DataGridView1.Item("Column16", 0).Value})
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProfitReportCustomerSearchCountsAVndLineInTheVndTotalsOnly()
+        Dim u = Unique(), cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, taxcode, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Client " & u, "TX" & u)
+        For Each t In {"outbound (blob_id|outboundfreight (outboundid", "inbound (blib_id|inboundfreight (inboundid", "logistics (blob_id|logisticsfreight (logisticsid"}
+            Dim job = Guid.NewGuid
+            ExecParams("INSERT INTO " & t.Split("|"c)(0) & ", ref, continued) VALUES (@p0, @p1, 1)", job, t.Substring(0, 2) & u)
+            For Each l In {New Object() {"USD", 100, "2400000"}, New Object() {"VND", 500000, "500000"}}
+                ExecParams("INSERT INTO " & t.Split("|"c)(1) & ", debitcredit, customerid, currency, pricetruocthue, pricenotaxvnd) VALUES (@p0, 'Debit', @p1, @p2, @p3, @p4)", job, cus, l(0), l(1), l(2))
+            Next
+        Next
+        Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
+        f.txtfindCus.Text = "TX" & u
+        Answer(Sub() f.Button27.PerformClick())
+        f.cbocusdebit.SelectedIndex = 0
+        Assert.Equal("", Click(f.Button6))
+        For r = 0 To 2
+            Assert.Equal({{"ou", "in", "lo"}(r) & u, "100.00", "2,900,000"}, {f.DataGridView1.Item("Column2", r).Value, f.DataGridView1.Item("Column9", r).Value, f.DataGridView1.Item("Column16", r).Value})
+        Next
         f.Close()
     End Sub
 
