@@ -9,7 +9,7 @@ Public Class frmSOA
             Dim i As Integer
             Dim RowColor As Integer
             Dim row As Integer
-            Dim date30, date60, date90 As String
+            Dim date30, date60 As String
 
             RowColor = &HFFFF00FF
             row = 0
@@ -135,7 +135,6 @@ Public Class frmSOA
             cm = CDate(uniqueidentifier.Getdate()).Date.ToString.Replace("12:00:00 AM", "")
             date30 = CDate(uniqueidentifier.Getdate()).Date.AddMonths(-1).Date.ToString.Replace("12:00:00 AM", "")
             date60 = CDate(uniqueidentifier.Getdate()).Date.AddMonths(-2).Date.ToString.Replace("12:00:00 AM", "")
-            date90 = CDate(uniqueidentifier.Getdate()).Date.AddMonths(-6).Date.ToString.Replace("12:00:00 AM", "")
             For i = 0 To dgdView.Rows.Count - 1
                 ' The 30-day bucket runs from one month back through today, both days included.
                 If CDate(dgdView.Item("ngay", i).Value).Date >= CDate(date30).Date AndAlso CDate(dgdView.Item("ngay", i).Value).Date <= CDate(cm).Date Then
