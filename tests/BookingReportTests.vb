@@ -248,13 +248,7 @@ Public Class BookingReportTests
     Public Sub SupplyContainerOrderShowsWhyItsBookingWasNotRead()
         Assert.True(Login())
         Dim item = MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder")
-        Dim conn = strconnDG
-        strconnDG = New SqlClient.SqlConnectionStringBuilder(conn) With {.Password = "wrong"}.ConnectionString
-        Try
-            Open(Of frmSupplyContainerOrder)(item).Close()
-        Finally
-            strconnDG = conn
-        End Try
+        WithLoginRefused(Sub() Open(Of frmSupplyContainerOrder)(item).Close())
         Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
     End Sub
 

@@ -227,13 +227,7 @@ Public Class PlatformTests
     <Fact>
     Public Sub DetailQuantityInboundStopsWhenTheBillQueryFails()
         Dim f = OpenByMenu(Of frmReportDetailQuantityInbound)("frmReportDetailQuantityInbound")
-        Dim conn = strconnDG
-        strconnDG = New SqlClient.SqlConnectionStringBuilder(conn) With {.Password = "wrong"}.ConnectionString
-        Try
-            Assert.Empty(Saved(Sub() f.cmdOk.PerformClick()))
-        Finally
-            strconnDG = conn
-        End Try
+        WithLoginRefused(Sub() Assert.Empty(Saved(Sub() f.cmdOk.PerformClick())))
         Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
         f.Close()
     End Sub

@@ -147,6 +147,17 @@ Public Module TestHost
         row.Selected = True
     End Sub
 
+    ''' <summary>Runs action with a wrong password in strconnDG, so that every query it makes is refused at login.</summary>
+    Public Sub WithLoginRefused(action As Action)
+        Dim conn = strconnDG
+        strconnDG = New SqlClient.SqlConnectionStringBuilder(conn) With {.Password = "wrong"}.ConnectionString
+        Try
+            action()
+        Finally
+            strconnDG = conn
+        End Try
+    End Sub
+
     ''' <summary>The menu item named name among items and their drop-downs, at any depth.</summary>
     Public Function MenuItem(items As ToolStripItemCollection, name As String) As ToolStripMenuItem
         For Each i In items.OfType(Of ToolStripMenuItem)()
