@@ -868,10 +868,7 @@ Public Class OutboundTests
         Assert.Equal("HCM CY", f.txtplaceofreceipt.Text)
         Answer(Sub() f.cmdCancel.PerformClick())
         ExecParams("UPDATE ContainerOutboundNotify SET continued = 0 WHERE ContainerOutBoundNotifyId = @p0", b)
-        Dim row = f.dgdContianerOutboundNotify.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ContainerOutBoundNotifyId").Value.ToString = b)
-        f.dgdContianerOutboundNotify.ClearSelection()
-        f.dgdContianerOutboundNotify.CurrentCell = row.Cells("BookingNo")
-        row.Selected = True
+        SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", b)
         Click(f.smnuEdit)
         Assert.Equal("", f.txtplaceofreceipt.Text)
         Answer(Sub() f.cmdCancel.PerformClick())
