@@ -333,10 +333,11 @@ Partial Public Class frmBaocaoloinhuan
                                                     If isUsd Then collectservicechargeoutband = collectservicechargeoutband + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                     collectservicechargenotaxoutband = collectservicechargenotaxoutband + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                                 End If
-                                                ' Every USD Debit line adds to both debit totals,
-                                                ' a VND one to the VND total only, whatever its bucket. Example: Debit 500 handling
-                                                ' and 300 O/F, with Credit 600 O/F, give Column9
-                                                ' 800.00, Column10 600.00 and Column11 200.00.
+                                                ' Every USD Debit line adds to both debit totals, a
+                                                ' VND one to the VND total only, whatever its bucket.
+                                                ' Example: Debit 500 handling and 300 O/F, with Credit
+                                                ' 600 O/F, give Column9 800.00, Column10 600.00 and
+                                                ' Column11 200.00.
                                                 If isUsd Then profitVND = profitVND + dslogi.Tables(0).Rows(j1)("pricetruocthue").ToString
                                                 profitnotaxVND = profitnotaxVND + dslogi.Tables(0).Rows(j1)("pricenotaxvnd").ToString
                                             End If
