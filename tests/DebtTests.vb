@@ -136,7 +136,7 @@ Public Class DebtTests
     Public Sub CreditAgentNoteOfANotifyWithNoBillOrCollectFreightIsShown()
         Booking(Unique(), Nothing, New Date(2031, 4, 10))
         Dim notify = Guid.NewGuid.ToString
-        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno) VALUES (@p0, @p1)", notify, Unique())
+        ExecParams("INSERT INTO ContainerOutBoundNotify (ContainerOutBoundNotifyId, fileno) VALUES (@p0, @p1)", notify, CStr(CLng("&H" & Left(Unique(), 6))))
         Dim c = Congno(), doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         DALNOREL.My.MyProject.Forms.frmSaleSerCharge.mContainerOutboundNotifyId = notify
         Messages.Clear()
