@@ -805,9 +805,9 @@ ErrorHandler:
             If oTableCargoInfo.Rows.Count > 0 Then
                 ' The nine container slots are numbered columns of the single Outbound row
                 ' (containerno, seal, sokien, sokg and sokhoi, 1 to 9), not rows of the table.
-                ' Each block tests a fixed column number but reads columns and writes report
-                ' objects by CountB. CountB advances only when a slot is printed, so the two agree
-                ' only while the filled slots run from 1 without gaps.
+                ' Each block reads the columns of its own slot and writes the report objects
+                ' numbered CountB, which advances only when a slot is printed, so an empty slot
+                ' leaves no gap in the printed lines.
                 If oTableCargoInfo.Rows(0)("containerno1").ToString <> "" Then
                     Dim txtcontainerno_1 As Object
 
@@ -847,30 +847,30 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno2").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal2").ToString
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien2").ToString & _
                                                  " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg2").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg2").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi2").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi2").ToString & _
                                                         " CBM"
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien2").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien2").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -880,31 +880,31 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "     " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno3").ToString & _
+                                                        "     " & oTableCargoInfo.Rows(0)("seal3").ToString
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien3").ToString & _
                                                          " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg3").ToString <> "" Then
 
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg3").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi3").ToString <> "" Then
 
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi3").ToString & _
                                                     " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien3").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien3").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -915,30 +915,30 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno4").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal4").ToString
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien4").ToString & _
                                                          " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg4").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg4").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi4").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi4").ToString & _
                                                           " CBM"
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien4").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien4").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -948,29 +948,29 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno5").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal5").ToString
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien5").ToString & _
                                                " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg5").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg5").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi5").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi5").ToString & _
                                                        " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien5").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien5").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -979,29 +979,29 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno6").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal6").ToString
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien6").ToString & _
                                                " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg6").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg6").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi6").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi6").ToString & _
                                                        " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien6").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien6").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -1011,29 +1011,29 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno7").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal7").ToString
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien7").ToString & _
                                                " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg7").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg7").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi7").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi7").ToString & _
                                                        " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien7").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien7").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -1042,29 +1042,29 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno8").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal8").ToString
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien8").ToString & _
                                                " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg8").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg8").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi8").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi8").ToString & _
                                                        " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien8").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien8").ToString
                     End If
                     CountB = CountB + 1
                 End If
@@ -1073,29 +1073,29 @@ ErrorHandler:
                     Dim txtcontainerno_1 As Object
 
                     txtcontainerno_1 = rprt.ReportDefinition.ReportObjects("containerno" & CountB)
-                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno" & CountB).ToString & _
-                                                        "    " & oTableCargoInfo.Rows(0)("seal" & CountB).ToString
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
+                    txtcontainerno_1.Text = oTableCargoInfo.Rows(0)("containerno9").ToString & _
+                                                        "    " & oTableCargoInfo.Rows(0)("seal9").ToString
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString <> "" Then
                         Dim txtamount_1 As Object
                         txtamount_1 = rprt.ReportDefinition.ReportObjects("amount" & CountB)
-                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien" & CountB).ToString & _
+                        txtamount_1.Text = oTableCargoInfo.Rows(0)("sokien9").ToString & _
                                                " " & oTableCargoInfo.Rows(0)("pkgs").ToString
 
                     End If
-                    If oTableCargoInfo.Rows(0)("sokg" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokg9").ToString <> "" Then
                         Dim txtgross_1 As Object
                         txtgross_1 = rprt.ReportDefinition.ReportObjects("gross" & CountB)
-                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg" & CountB).ToString & _
+                        txtgross_1.Text = oTableCargoInfo.Rows(0)("sokg9").ToString & _
                                                " KGS"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString <> "" Then
+                    If oTableCargoInfo.Rows(0)("sokhoi9").ToString <> "" Then
                         Dim txtmeas_1 As Object
                         txtmeas_1 = rprt.ReportDefinition.ReportObjects("meas" & CountB)
-                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi" & CountB).ToString & _
+                        txtmeas_1.Text = oTableCargoInfo.Rows(0)("sokhoi9").ToString & _
                                                        " CBM"
                     End If
-                    If oTableCargoInfo.Rows(0)("sokien" & CountB).ToString <> "" Then
-                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien" & CountB).ToString
+                    If oTableCargoInfo.Rows(0)("sokien9").ToString <> "" Then
+                        Camountt = Camountt + oTableCargoInfo.Rows(0)("sokien9").ToString
                     End If
                     CountB = CountB + 1
                 End If

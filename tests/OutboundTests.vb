@@ -591,6 +591,23 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub ZirconBillPrintsASlotAfterAnEmptyFirstSlot()
+        Dim u = Unique()
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, continued, pkgs, containerno2, seal2, sokien2) " &
+                   "VALUES (@p0, @p1, @p2, @p3, 1, 'CTNS', 'CN2', 'SL2', 10)", Guid.NewGuid.ToString, "HB" & u, "MB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmBillZircon)().ToList()
+            old.Close()
+        Next
+        Ask("frmBillZircon", "HB" & u)
+        Assert.Empty(Messages)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmBillZircon)().Single())
+        ' Container slot 1 is empty: slot 2 prints on the first line, and the total counts it.
+        Assert.Matches("containerno1: CN2 +SL2", text)
+        Assert.Contains("totalp: 10.00 CTNS", text)
+        Application.OpenForms.OfType(Of frmBillZircon)().Single().Close()
+    End Sub
+
+    <Fact>
     Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, POL, POD, sailingdate, eta, continued) VALUES (@p0, @p1, @p2, 'HOCHIMINH', 'ROTTERDAM', '12/20/2026', '01/10/2027', 1)", ob, "R" & u, "HB" & u)
