@@ -73,8 +73,8 @@ Partial Public Class frmExpress_Rate_Express
          Dim recno As Integer
          Dim priced As Double = 0
          Dim myDataSet As New DataSet
-         ' Holds the zone id between lookups and is replaced only when a zone row is found.
-         Dim ls_zoneid As String = "{00000000-0000-0000-0000-000000000000}"
+         ' Holds the zone id of the last lookup, or this empty id when no zone row was found.
+         Dim ls_zoneid As String = "00000000-0000-0000-0000-000000000000"
          Dim ls_name As String
          Dim tempsql As String
          Dim ls_code As String
@@ -190,9 +190,11 @@ Partial Public Class frmExpress_Rate_Express
                   ' the first matching zone row is used.
                   SQl = "select * from express_zone where code='" + xlscolumn(i - 1).ToString + "' and pwd='" + cboPwD.Text.Replace("'", "''") + "'  "
                   myDataSet = ReadDataSet(SQl)
-                  ' With no matching zone, ls_zoneid keeps the id found by an earlier lookup.
+                  ' With no matching zone, ls_zoneid is the empty id, not an earlier column's zone.
                   If myDataSet.Tables(0).Rows.Count > 0 Then
                      ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                  Else
+                     ls_zoneid = "00000000-0000-0000-0000-000000000000"
                   End If
                   ' Checked writes a cost row under txtCode and then a selling row under
                   ' TXTCodegiaBan. Unchecked writes only the selling row.
@@ -473,6 +475,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -682,6 +686,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -891,6 +897,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1090,6 +1098,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1268,6 +1278,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1443,6 +1455,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1620,6 +1634,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         ' Only this lookup uses top 1, so it fetches at most one match. Like the
@@ -1798,6 +1814,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1975,6 +1993,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
