@@ -693,12 +693,12 @@ Partial Public Class frmExpress_Rate_Express
                         strsql1 = "SELECT * "
                         strsql1 = strsql1 & "FROM express_rate "
                         SQl = strsql1
-                        ' P2 to P9 look up an existing row by code, zone, weight and doc before
-                        ' writing. Re-importing a matching row therefore updates it in place
-                        ' instead of appending.
+                        ' P2 to P9 look up an existing row by code, zone, weight and doc (with or
+                        ' without its "-end" tag) before writing. Re-importing a matching row
+                        ' therefore updates it in place instead of appending.
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P2' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P2','P2-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            ' With no match a new row is appended with a fresh id. With a match,
@@ -741,7 +741,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P2'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P2','P2-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -808,7 +808,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P2'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P2','P2-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -906,7 +906,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P3' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P3','P3-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -944,7 +944,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P3'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P3','P3-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1009,7 +1009,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P3'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P3','P3-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1107,7 +1107,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P4' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P4','P4-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1145,7 +1145,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P4'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P4','P4-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1204,7 +1204,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P4'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P4','P4-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1287,7 +1287,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P5' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P5','P5-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1325,7 +1325,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P5'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P5','P5-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1381,7 +1381,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P5'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P5','P5-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1464,7 +1464,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P6' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P6','P6-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1502,7 +1502,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P6'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P6','P6-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1559,7 +1559,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P6'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P6','P6-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1645,7 +1645,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P7' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P7','P7-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1683,7 +1683,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P7'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P7','P7-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1740,7 +1740,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P7'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P7','P7-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1823,7 +1823,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P8' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P8','P8-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1861,7 +1861,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P8'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P8','P8-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1918,7 +1918,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P8'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P8','P8-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -2002,7 +2002,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P9' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P9','P9-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -2040,7 +2040,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P9'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P9','P9-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -2097,7 +2097,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P9'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P9','P9-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
