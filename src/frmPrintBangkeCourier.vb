@@ -400,7 +400,7 @@ L0:
                     ' Each cell below has its own empty Catch, so a bad value leaves that one cell
                     ' with its template text and the other rows still print.
                     Try
-                        If dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString() = "USD" Then
+                        If dsInvoiceCourier.Tables(0).Rows(i)("cur").ToString() = "USD" Then
                             pp.text = FormatNumber(CDbl(dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString()) * tigia("USD", ""), 0)
                         Else
                             pp.text = FormatNumber(CDbl(dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString()), 0)
@@ -413,7 +413,7 @@ L0:
                     Dim st As Object = rptInvoice.ReportDefinition.ReportObjects("st" & i1.ToString)
 
                     Try
-                        If dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString() = "USD" Then
+                        If dsInvoiceCourier.Tables(0).Rows(i)("cur").ToString() = "USD" Then
                             st.text = FormatNumber(CDbl(dsInvoiceCourier.Tables(0).Rows(i)("cuocdebit").ToString()) * tigia("USD", ""), 0)
                         Else
                             st.text = FormatNumber(CDbl(dsInvoiceCourier.Tables(0).Rows(i)("cuocdebit").ToString()), 0)
@@ -426,7 +426,7 @@ L0:
                     Dim a As Object = rptInvoice.ReportDefinition.ReportObjects("a" & i1.ToString)
 
                     Try
-                        If dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString() = "USD" Then
+                        If dsInvoiceCourier.Tables(0).Rows(i)("cur").ToString() = "USD" Then
 
                             a.text = FormatNumber(CDbl(dsInvoiceCourier.Tables(0).Rows(i)("cuocdebit").ToString()) * tigia("USD", "") + CDbl(dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString()) * tigia("USD", ""), 0)
                         Else
@@ -438,7 +438,7 @@ L0:
                     End Try
 
                     Try
-                        If dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString() = "USD" Then
+                        If dsInvoiceCourier.Tables(0).Rows(i)("cur").ToString() = "USD" Then
                             ' Each amount is rounded to whole units with FormatNumber(…, 0) and
                             ' converted back with CDbl before it is added, so the total is the sum
                             ' of the figures printed in the rows. For example, 1,234.6 and 100.4
@@ -460,7 +460,7 @@ L0:
                     End Try
 
                     Try
-                        If dsInvoiceCourier.Tables(0).Rows(i)("phuphidebit").ToString() = "USD" Then
+                        If dsInvoiceCourier.Tables(0).Rows(i)("cur").ToString() = "USD" Then
                             ' Row VAT is (rounded charge + rounded surcharge) multiplied by
                             ' vatPhanTramDebit as stored, so that column must hold a fraction, not
                             ' a percent. For example, (1,235 + 100) × 0.1 = 133.5, while a stored

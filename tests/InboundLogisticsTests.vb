@@ -523,6 +523,27 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CourierFeeStatementConvertsAUsdDocumentToVnd()
+        Dim u = Unique()
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, Customer_Code, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Cus " & u, "C" & u)
+        ExecParams("INSERT INTO courierdocument (courierid, ngayps, khachhangid, hawb, cuocdebit, phuphidebit, vatphantramdebit, cur, checkprint, continued, approve, editable, [close]) VALUES (@p0, '01/05/2026', @p1, @p2, 100, 10, 0.1, 'USD', 1, 1, 0, 1, 0)", Guid.NewGuid, cus, "CH" & u)
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        f.cbokhachhangDebit.Text = "Cus " & u : f.TextBox2.Text = "01/01/2026" : f.TextBox3.Text = "01/31/2026" : f.chkBangke.Checked = True
+        Dim text As String = Nothing
+        Answer(Sub() f.Button12.PerformClick(), Function(w As Form)
+                                                    If Not TypeOf w Is frmPrintBangkeCourier Then Return False
+                                                    text = PrintToFile(w.Controls.Find("CrystalReportViewer1", True).Single(), "ReportbangkeCourier")
+                                                    w.Close()
+                                                    Return True
+                                                End Function)
+        Dim rate = tigia("USD", "")
+        Assert.Contains("st1: " & FormatNumber(100 * rate, 0), text)
+        Assert.Contains("a1: " & FormatNumber(110 * rate, 0), text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub EconomyRatesImportLeavesTheUsersOwnExcelRunning()
         Dim u = Unique()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
