@@ -168,12 +168,13 @@ Partial Public Class frmCourierDocumnet
     End Sub
 
     ''' <summary>
-    ''' The debit surcharge is based on TextBox1 alone. The total uses whatever txtVATdebit
-    ''' currently holds, because VAT is not recomputed here.
+    ''' The debit surcharge is based on TextBox1 alone. VAT is recomputed on the new surcharge
+    ''' before the total.
     ''' </summary>
     Private Sub txtphanTramPhuphiDebit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiDebit.Leave
         Try
             txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
+            txtPhanTramVATDebit_Leave(sender, e)
             Try
                 txtAmountdebit.Text = FormatNumber(CDbl(TextBox1.Text) + CDbl(txtPhiAdmin.Text) + CDbl(txtVATdebit.Text) + CDbl(txtphuphiDebit.Text), 2)
 
@@ -189,6 +190,7 @@ Partial Public Class frmCourierDocumnet
     Private Sub txtphanTramPhuphiDebit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiDebit.TextChanged
         Try
             txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
+            txtPhanTramVATDebit_TextChanged(sender, e)
             Try
                 txtAmountdebit.Text = FormatNumber(CDbl(TextBox1.Text) + CDbl(txtPhiAdmin.Text) + CDbl(txtVATdebit.Text) + CDbl(txtphuphiDebit.Text), 2)
 

@@ -544,6 +544,20 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CourierDebitSurchargeChangeRecomputesVatAndTotal()
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        Click(f.AddToolStripMenuItem)
+        f.chkManualDebit.Checked = True
+        f.TextBox1.Text = "100" : f.txtphanTramPhuphiDebit.Text = "0.1" : f.txtphanTramPhiAdmin.Text = "0" : f.txtPhanTramVATDebit.Text = "0.1"
+        Assert.Equal("121.00", f.txtAmountdebit.Text)
+        ' The user types a new surcharge rate and leaves the field.
+        f.txtphanTramPhuphiDebit.Text = "0.2"
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtphanTramPhuphiDebit, {EventArgs.Empty})
+        Assert.Equal("20.00|12.00|132.00", f.txtphuphiDebit.Text & "|" & f.txtVATdebit.Text & "|" & f.txtAmountdebit.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub EconomyRatesImportLeavesTheUsersOwnExcelRunning()
         Dim u = Unique()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
