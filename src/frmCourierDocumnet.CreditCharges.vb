@@ -276,9 +276,9 @@ Partial Public Class frmCourierDocumnet
 
     Private Sub txtphanTramPhuphiCredit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiCredit.Leave
         Try
-            ' Only the surcharge and total are refreshed here, so txtVATcredit still reflects the
-            ' earlier surcharge until the VAT rate field is left.
+            ' The surcharge, then VAT on the new surcharge, then the total are refreshed here.
             txtphuphiCredit.Text = FormatNumber(CDbl(txtCuocphicredit.Text) * CDbl(txtphanTramPhuphiCredit.Text), 2)
+            txtPhanTramVATCredit_Leave(sender, e)
             Try
                 txtAmountcredit.Text = FormatNumber(CDbl(txtCuocphicredit.Text) + CDbl(txtVATcredit.Text) + CDbl(txtphuphiCredit.Text), 2)
 
