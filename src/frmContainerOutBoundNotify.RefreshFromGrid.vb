@@ -58,10 +58,6 @@ Partial Public Class frmContainerOutBoundNotify
             QueryVessel()
             RefreshBookingEDI(mContainerOutboundNotifyId)
 
-            ' Inside this block the cells are assigned without ToString. A DBNull cell therefore
-            ' throws, and the empty catch skips every later field in the block. Those boxes keep
-            ' the previous booking's text. Reordering these lines changes which fields survive a
-            ' null.
             Try
                 Try
                     txtBKcarrier.Text = dgdContianerOutboundNotify.Item("bkcarrier", index).Value.ToString
@@ -69,18 +65,18 @@ Partial Public Class frmContainerOutBoundNotify
 
                 End Try
 
-                txtmbl.Text = dgdContianerOutboundNotify.Item("mbl", index).Value()
-                txthbl.Text = dgdContianerOutboundNotify.Item("hbl", index).Value()
-                txtconnvsl.Text = dgdContianerOutboundNotify.Item("connvsl", index).Value()
-                txtvoy.Text = dgdContianerOutboundNotify.Item("voy", index).Value()
-                txtetdTS.Text = dgdContianerOutboundNotify.Item("etdts", index).Value()
-                txttypec.Text = dgdContianerOutboundNotify.Item("type_", index).Value()
+                txtmbl.Text = dgdContianerOutboundNotify.Item("mbl", index).Value.ToString
+                txthbl.Text = dgdContianerOutboundNotify.Item("hbl", index).Value.ToString
+                txtconnvsl.Text = dgdContianerOutboundNotify.Item("connvsl", index).Value.ToString
+                txtvoy.Text = dgdContianerOutboundNotify.Item("voy", index).Value.ToString
+                txtetdTS.Text = dgdContianerOutboundNotify.Item("etdts", index).Value.ToString
+                txttypec.Text = dgdContianerOutboundNotify.Item("type_", index).Value.ToString
 
-                txtshipper.Text = dgdContianerOutboundNotify.Item("shipper", index).Value()
-                txtConsignee.Text = dgdContianerOutboundNotify.Item("consignee", index).Value()
-                txtnotify.Text = dgdContianerOutboundNotify.Item("notify", index).Value()
-                txtsr.Text = dgdContianerOutboundNotify.Item("sr", index).Value()
-                txtbr.Text = dgdContianerOutboundNotify.Item("br", index).Value()
+                txtshipper.Text = dgdContianerOutboundNotify.Item("shipper", index).Value.ToString
+                txtConsignee.Text = dgdContianerOutboundNotify.Item("consignee", index).Value.ToString
+                txtnotify.Text = dgdContianerOutboundNotify.Item("notify", index).Value.ToString
+                txtsr.Text = dgdContianerOutboundNotify.Item("sr", index).Value.ToString
+                txtbr.Text = dgdContianerOutboundNotify.Item("br", index).Value.ToString
             Catch ex As Exception
 
             End Try

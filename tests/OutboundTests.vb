@@ -891,4 +891,22 @@ Public Class OutboundTests
         Answer(Sub() f.cmdCancel.PerformClick())
         f.Close()
     End Sub
+
+    ''' <summary>Edit on a booking with no master bill after one with bills: its house bill shows, not the bills of the booking before.</summary>
+    <Fact>
+    Public Sub EditOfABookingWithNoMasterBillShowsItsOwnHouseBill()
+        Dim u = Unique(), cus = Customer(u), a = Booking(u, cus), b = Booking(u & "B", cus)
+        ExecParams("UPDATE ContainerOutboundNotify SET mbl = 'MBL-A', hbl = 'HBL-A' WHERE ContainerOutBoundNotifyId = @p0", a)
+        ExecParams("UPDATE ContainerOutboundNotify SET hbl = 'HBL-B' WHERE ContainerOutBoundNotifyId = @p0", b)
+        Dim f = OpenBookingOn(a)
+        Click(f.smnuEdit)
+        Assert.Equal("HBL-A", f.txthbl.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", b)
+        Click(f.smnuEdit)
+        Assert.Equal("", f.txtmbl.Text)
+        Assert.Equal("HBL-B", f.txthbl.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
 End Class
