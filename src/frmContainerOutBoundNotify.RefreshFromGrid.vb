@@ -124,14 +124,14 @@ Partial Public Class frmContainerOutBoundNotify
             txtCold.Text = dgdContianerOutboundNotify.Item("Cold", index).Value.ToString
             txtVentilation.Text = dgdContianerOutboundNotify.Item("Ventilation", index).Value.ToString
             txtSpencialEquipment.Text = dgdContianerOutboundNotify.Item("SpecialEquipment", index).Value.ToString
-            ' These six lines rely on late-bound conversion of the cell to Boolean. A DBNull or
-            ' non-Boolean text cell throws and ends the whole load here.
-            chkLoCalcargo.Checked = dgdContianerOutboundNotify.Item("LocalCargo", index).Value
-            chkEmptyMoving.Checked = dgdContianerOutboundNotify.Item("EmptyMoving", index).Value
-            chkTranSiteCargo.Checked = dgdContianerOutboundNotify.Item("TransiteCargo", index).Value
-            chkSlotExchange.Checked = dgdContianerOutboundNotify.Item("SlotExchange", index).Value
-            chkFOBCargo.Checked = dgdContianerOutboundNotify.Item("FOBCargo", index).Value
-            chkSOC.Checked = dgdContianerOutboundNotify.Item("SOC", index).Value
+            ' A null flag leaves its box unticked. Other text goes through CBool, so text that is
+            ' not a Boolean still throws and ends the whole load here.
+            chkLoCalcargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("LocalCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("LocalCargo", index).Value)
+            chkEmptyMoving.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("EmptyMoving", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("EmptyMoving", index).Value)
+            chkTranSiteCargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("TransiteCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("TransiteCargo", index).Value)
+            chkSlotExchange.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("SlotExchange", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("SlotExchange", index).Value)
+            chkFOBCargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("FOBCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("FOBCargo", index).Value)
+            chkSOC.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("SOC", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("SOC", index).Value)
             txtMWMP.Text = dgdContianerOutboundNotify.Item("MaxWMainPort", index).Value.ToString
             txtMWL.Text = dgdContianerOutboundNotify.Item("MaxWLocal", index).Value.ToString
             cboEmptyContainerPlace.Text = dgdContianerOutboundNotify.Item("EmptyContainerPlace", index).Value.ToString

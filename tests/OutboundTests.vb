@@ -909,4 +909,17 @@ Public Class OutboundTests
         Answer(Sub() f.cmdCancel.PerformClick())
         f.Close()
     End Sub
+
+    ''' <summary>Edit on a booking whose cargo flags were never set: the boxes are unticked and the fields after them load.</summary>
+    <Fact>
+    Public Sub EditOfABookingWithNoCargoFlagsLoadsTheFieldsAfterThem()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("UPDATE ContainerOutboundNotify SET MaxWMainPort = '25' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        Dim f = OpenBookingOn(bk)
+        Click(f.smnuEdit)
+        Assert.False(f.chkSOC.Checked)
+        Assert.Equal("25", f.txtMWMP.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
 End Class
