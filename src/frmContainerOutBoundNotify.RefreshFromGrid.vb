@@ -137,9 +137,7 @@ Partial Public Class frmContainerOutBoundNotify
             cboEmptyContainerPlace.Text = dgdContianerOutboundNotify.Item("EmptyContainerPlace", index).Value.ToString
             txtPackingWay.Text = dgdContianerOutboundNotify.Item("PackingWay", index).Value.ToString
             txtCustomsLiquidate.Text = dgdContianerOutboundNotify.Item("CustomsLiquiDate", index).Value.ToString
-            ' Unlike its neighbours this has no ToString, so a DBNull cell throws here and ends
-            ' the load.
-            txtReturnPlace.Text = dgdContianerOutboundNotify.Item("FullReturnContainerPlace", index).Value
+            txtReturnPlace.Text = dgdContianerOutboundNotify.Item("FullReturnContainerPlace", index).Value.ToString
             DTPNgayCapCont.Text = dgdContianerOutboundNotify.Item("NgayCapCont", index).Value.ToString
             txtgio1.Text = dgdContianerOutboundNotify.Item("gio1", index).Value.ToString
             txtgio2.Text = dgdContianerOutboundNotify.Item("gio2", index).Value.ToString
