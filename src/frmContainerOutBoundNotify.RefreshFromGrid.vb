@@ -185,9 +185,10 @@ Partial Public Class frmContainerOutBoundNotify
             DateTimePicker8.Text = dgdContianerOutboundNotify.Item("BD", index).Value.ToString
             ' When the cell holds a Boolean, True becomes -1 in glockorder through VB's conversion
             ' rules, not 1. False becomes 0. When the cell holds a number, any non-zero value
-            ' ticks chkCheckOrder. glockorder then keeps that number as it stands.
-            chkCheckOrder.Checked = dgdContianerOutboundNotify.Item("lockorder", index).Value
-            glockorder = dgdContianerOutboundNotify.Item("lockorder", index).Value
+            ' ticks chkCheckOrder. glockorder then keeps that number as it stands. A null cell
+            ' leaves the box unticked and glockorder 0.
+            chkCheckOrder.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("lockorder", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("lockorder", index).Value)
+            glockorder = IIf(IsDBNull(dgdContianerOutboundNotify.Item("lockorder", index).Value), 0, dgdContianerOutboundNotify.Item("lockorder", index).Value)
             dtpLeavingDate.Text = dgdContianerOutboundNotify.Item("ETD", index).Value.ToString
             dtpETA.Text = dgdContianerOutboundNotify.Item("ETA", index).Value.ToString
             txtPreVoyNo.Text = dgdContianerOutboundNotify.Item("voyno", index).Value.ToString

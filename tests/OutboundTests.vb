@@ -914,12 +914,13 @@ Public Class OutboundTests
     <Fact>
     Public Sub EditOfABookingWithNoCargoFlagsLoadsTheFieldsAfterThem()
         Dim u = Unique(), bk = Booking(u, Customer(u))
-        ExecParams("UPDATE ContainerOutboundNotify SET MaxWMainPort = '25', ContactUs = 'Ms Lan' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        ExecParams("UPDATE ContainerOutboundNotify SET MaxWMainPort = '25', ContactUs = 'Ms Lan', cont1 = 'TGHU1234567' WHERE ContainerOutBoundNotifyId = @p0", bk)
         Dim f = OpenBookingOn(bk)
         Click(f.smnuEdit)
         Assert.False(f.chkSOC.Checked)
         Assert.Equal("25", f.txtMWMP.Text)
         Assert.Equal("Ms Lan", f.txtContactUs.Text)
+        Assert.Equal("TGHU1234567", f.txtc1.Text)
         Answer(Sub() f.cmdCancel.PerformClick())
         f.Close()
     End Sub
