@@ -181,12 +181,12 @@ Err_Handler:
                 cbotenCongty.Text = PortData.Tables(0).Rows(0)("company").ToString
                 cboloaihinhdichvu.Text = PortData.Tables(0).Rows(0)("servicename").ToString
                 ' Both dates share one Try, so a blank or unparseable booking date also skips the
-                ' execution date. The pickers then keep their earlier values.
+                ' execution date. The pickers then keep their earlier values, and the error is shown.
                 Try
                     txtNGAYBOOKING.Value = CDate(PortData.Tables(0).Rows(0)("ngaybooking").ToString)
                     txtNgaythuchien.Value = CDate(PortData.Tables(0).Rows(0)("ngaythuchien").ToString)
                 Catch ex As Exception
-
+                    MsgBox(msgErr(Me, Err.Description))
                 End Try
 
                 txtghichu.Text = PortData.Tables(0).Rows(0)("ghichu").ToString

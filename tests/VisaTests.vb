@@ -434,4 +434,15 @@ Public Class VisaTests
         Assert.Equal("||", Scalar("SELECT ISNULL(donViGuiKhach, '') + '|' + ISNULL(ghichu, '') + '|' + ISNULL(trangthai, '') FROM visa_congvan WHERE socongvan = 'CV2-" & u & "'"))
         f.Close()
     End Sub
+
+    ''' <summary>Edit on a service with no booking date: the dates that could not be read, and so not changed, are reported.</summary>
+    <Fact>
+    Public Sub EditOfAServiceWithNoBookingDateSaysTheDatesWereNotRead()
+        Dim u = Unique(), job = NewJob(u)
+        ExecParams("UPDATE visa_serviceclient SET ngaybooking = NULL WHERE ServiceClientID = @p0", job)
+        Dim o = EditJob(u)
+        Assert.Contains("Date", Assert.Single(Messages))
+        Answer(Sub() o.cmdCancel.PerformClick())
+        o.Close()
+    End Sub
 End Class
