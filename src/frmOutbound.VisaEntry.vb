@@ -315,6 +315,7 @@ Partial Public Class frmOutbound
                 Queryvisa(0)
                 hidetext(False)
             Catch ex As Exception
+                MsgBox(msgErr(Me, Err.Description))
                 CloseRecordset(odReS)
             End Try
         Catch ex As Exception

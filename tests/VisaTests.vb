@@ -445,4 +445,19 @@ Public Class VisaTests
         Answer(Sub() o.cmdCancel.PerformClick())
         o.Close()
     End Sub
+
+    ''' <summary>Save of an applicant typed in, not one of the client's persons: the failed save is reported and nothing is written.</summary>
+    <Fact>
+    Public Sub SaveOfAnApplicantNotInTheListSaysItFailed()
+        Dim u = Unique(), job = NewJob(u)
+        Dim o = EditJob(u)
+        Click(o.AddToolStripMenuItem6)
+        o.txtsocv.Text = "CV-" & u
+        o.cbohovaten.Text = "NOT LISTED " & u
+        Answer(Sub() GetType(frmOutbound).GetMethod("Button3_Click_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o.cmdOkVisa, EventArgs.Empty}))
+        Assert.NotEmpty(Messages)
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM visa_visa WHERE ServiceClientID = @p0", job)))
+        Answer(Sub() o.cmdCancel.PerformClick())
+        o.Close()
+    End Sub
 End Class
