@@ -48,7 +48,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         Dim oConn As New SqlClient.SqlConnection(strconnDG)
         Dim oDataSet As New System.Data.DataSet
-        Dim strSQL As String = "Select Vessel.Vessel +' - '+ Voyno as Vessel,ETD,ContainerOutboundNotify.CloseTime "
+        Dim strSQL As String = "Select Vessel.Vessel +' - '+ SailingSchedule.Voyno as Vessel,SailingSchedule.ETD,ContainerOutboundNotify.CloseTime "
         strSQL += " from ((ContainerOutboundNotify inner join SailingSchedule On SailingSchedule.SailingScheduleID=ContainerOutboundNotify.SailingScheduleID) "
         strSQL += " Inner Join Vessel on Vessel.Vessel_ID=SailingSchedule.Vessel_ID ) "
         strSQL &= " Where ContainerOutboundNotify.ContainerOutboundNotifyID=@BookingID" & _
@@ -179,10 +179,10 @@ ErrorHandler:
                 XuatTrenTau.Text = oTable.Rows(0).Item("Vessel").ToString
 
                 Dim DiNgay As TextObject = rpt.ReportDefinition.ReportObjects.Item("DiNgay")
-                DiNgay.Text = CDate(oTable.Rows(0).Item("ETD").ToString)
+                DiNgay.Text = If(oTable.Rows(0).Item("ETD").ToString = "", "", CStr(CDate(oTable.Rows(0).Item("ETD").ToString)))
 
                 Dim NgayHetHan As TextObject = rpt.ReportDefinition.ReportObjects.Item("NgayHetHan")
-                NgayHetHan.Text = oTable.Rows(0).Item("CloseTime")
+                NgayHetHan.Text = oTable.Rows(0).Item("CloseTime").ToString
             End If
 
             ' The viewer holds this same ReportDocument, so the margin and orientation changes

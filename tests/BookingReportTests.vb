@@ -252,6 +252,20 @@ Public Class BookingReportTests
         Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
     End Sub
 
+    ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank.</summary>
+    <Fact>
+    Public Sub SupplyContainerOrderShowsTheVesselOfItsSchedule()
+        Dim u = Unique()
+        Assert.True(Login())
+        AddBookings(u)
+        gBookingID = Scalar("SELECT ContainerOutBoundNotifyId FROM ContainerOutboundNotify WHERE BookingNo = 'B1" & u & "'").ToString
+        Dim f = Open(Of frmSupplyContainerOrder)(MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder"))
+        Assert.Equal("", String.Join("|", Messages))
+        Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
+        Assert.Equal({"V" & u & " - F" & u, "", ""}, {"XuatTrenTau", "DiNgay", "NgayHetHan"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
+        f.Close()
+    End Sub
+
     ''' <summary>Booking Waiting lists a cancelled booking; after Restore, closing it requeries the booking list on that booking, not on none ("No data.").</summary>
     <Fact>
     Public Sub BookingWaitingRestoresABooking()
