@@ -71,6 +71,7 @@ ErrorHandler:
 ErrorHandler:
         oConn.Close()
         Me.Cursor = Cursors.Default
+        DisplayMessage(True, Err.Description, "", 48)
     End Sub
 
     ''' <summary>

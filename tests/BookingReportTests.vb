@@ -252,6 +252,15 @@ Public Class BookingReportTests
         Assert.Contains(Messages, Function(m) m.Contains("Login failed"))
     End Sub
 
+    ''' <summary>Supply Container Order whose vessel can't be read either (login refused) shows that error too, after the booking's.</summary>
+    <Fact>
+    Public Sub SupplyContainerOrderShowsWhyItsVesselWasNotRead()
+        Assert.True(Login())
+        Dim item = MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder")
+        WithLoginRefused(Sub() Open(Of frmSupplyContainerOrder)(item).Close())
+        Assert.Equal(2, Messages.Where(Function(m) m.Contains("Login failed")).Count)
+    End Sub
+
     ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank.</summary>
     <Fact>
     Public Sub SupplyContainerOrderShowsTheVesselOfItsSchedule()
