@@ -90,8 +90,10 @@ L0:
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        Dim strErr As String = Err.Description
         If oConn IsNot Nothing Then oConn.Close()
-
+        Me.Cursor = Cursors.Default
+        DisplayMessage(True, strErr, "", vbExclamation)
     End Sub
     ''' <summary>
     ''' Strips the midnight time text that a DateTime's string form carries under a 12-hour culture.
