@@ -66,7 +66,7 @@ L0:
 
         ' With SQL Server's default null handling, a NULL Voyno makes the whole Vessel value NULL.
         ' A vessel "SEA STAR" with voyage "045N" gives "SEA STAR 045N".
-        Dim strItemSQL As String = "Select Vessel.Vessel +' '+ Voyno as Vessel,ETD  "
+        Dim strItemSQL As String = "Select Vessel.Vessel +' '+ SailingSchedule.Voyno as Vessel,SailingSchedule.ETD  "
         strItemSQL &= " from ((ContainerOutboundNotify inner join SailingSchedule On SailingSchedule.SailingScheduleID=ContainerOutboundNotify.SailingScheduleID) "
         strItemSQL &= " Inner Join Vessel on Vessel.Vessel_ID=SailingSchedule.Vessel_ID ) "
         strItemSQL &= " Where ContainerOutboundNotify.ContainerOutboundNotifyID=@BookingID "
