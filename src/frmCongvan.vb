@@ -352,10 +352,10 @@ Public Class frmCongvan
                     cboquoctichhiennay.Text = ds.Tables(0).Rows(0).Item("quoctichhiennay").ToString
                     txtsohochieu.Text = ds.Tables(0).Rows(0).Item("sohochieu").ToString
                     cboLoaihochieu.Text = ds.Tables(0).Rows(0).Item("loaihochieu").ToString
-                    ' An empty or unreadable date makes CDate throw. The surrounding Catch
-                    ' swallows it, and every field after this one keeps its previous value.
-                    dtpxinNCTu.Value = CDate(ds.Tables(0).Rows(0).Item("xinnctu").ToString)
-                    dtpxinNCden.Value = CDate(ds.Tables(0).Rows(0).Item("xinncden").ToString)
+                    ' An empty or unreadable date leaves its picker as it was, and the fields
+                    ' after it are still filled.
+                    If IsDate(ds.Tables(0).Rows(0).Item("xinnctu").ToString) Then dtpxinNCTu.Value = CDate(ds.Tables(0).Rows(0).Item("xinnctu").ToString)
+                    If IsDate(ds.Tables(0).Rows(0).Item("xinncden").ToString) Then dtpxinNCden.Value = CDate(ds.Tables(0).Rows(0).Item("xinncden").ToString)
                     txtnghenghiep.Text = ds.Tables(0).Rows(0).Item("nghenghiep").ToString
                     txtnoilamviec.Text = ds.Tables(0).Rows(0).Item("noilamviec").ToString
                     txtlamviectai.Text = ds.Tables(0).Rows(0).Item("lamviectai").ToString

@@ -135,6 +135,21 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit of a person whose requested-from date is empty still fills the fields after that date.</summary>
+    <Fact>
+    Public Sub EditOfAPersonWithNoRequestedDateFillsTheFieldsAfterIt()
+        Dim u = Unique(), cv = Guid.NewGuid
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, continued, Approve) VALUES (@p0, @p1, 1, 0)", cv, "CV-" & u)
+        ExecParams("INSERT INTO visa_chitietcongvan (chitietcongvanid, congvanid, hovaten, nghenghiep, tinhtrang, continued, Approve) VALUES (@p0, @p1, @p2, 'Engineer', 'Waiting', 1, 0)", Guid.NewGuid, cv, "ONE " & u)
+        Dim f = Open(Of frmCongvan)(Main.ThêmKháchVàoCôngVănToolStripMenuItem)
+        f.cboCongvan.Text = "CV-" & u
+        Answer(Sub() f.Button1.PerformClick())
+        SelectRow(f.DataGridView1, "hovaten", "ONE " & u)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal({"Engineer", "Waiting"}, {f.txtnghenghiep.Text, f.txttinhtrang.Text})
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub SaveOfAPersonWithACompanyNotInTheListSaysItFailed()
         Dim u = Unique()
