@@ -27,10 +27,11 @@ Public Class frmbalance
             ' skipped; the totals row's date cell holds "Tổng cộng", which CDate cannot parse.
             For i As Integer = 0 To dgdStatement.Rows.Count - 3
                 Dim tid As Date = CDate(dgdStatement.Item("ngay", i).Value.ToString).Date
-                ' The opening balance is the balance on the day before From. If no row has that
-                ' date, the box stays empty.
-                If tid = (DateTimePicker1.Value.Date.AddDays(-1)) Then
-                    TextBox1.Text = FormatNumber(dgdStatement.Item("balance", i).Value.ToString, 0)
+                ' The opening balance is the balance on the day before From: From's balance less
+                ' its receipts plus its payments, so From may be the first row. If no row has
+                ' From's date, the box stays empty.
+                If tid = DateTimePicker1.Value.Date Then
+                    TextBox1.Text = FormatNumber(CDbl(dgdStatement.Item("balance", i).Value.ToString) - CDbl(dgdStatement.Item("tongthu", i).Value.ToString) + CDbl(dgdStatement.Item("tongchi", i).Value.ToString), 0)
                 End If
 
                 '--So Du Cuoi Ky

@@ -549,6 +549,19 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Balance on the range that choosing a bank sets: OK shows the bank's opening amount as the opening balance.</summary>
+    <Fact>
+    Public Sub BalanceShowsTheOpeningAmountOnTheRangeTheBankSets()
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        ExecParams("INSERT INTO accountbank (accountbankid, bank, bankname, ngay, money) VALUES (@p0, 'TIENMAT-HP', 'TIENMAT-HP', @p1, 1000000)", Guid.NewGuid.ToString, today.AddDays(-2).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        ExecParams("INSERT INTO phieuthu (phieuthuid, sophieuthu, bank, ngay, sotien, currency, continued) VALUES (@p0, @p1, 'TIENMAT-HP', @p2, 500000, 'VND', 1)", Guid.NewGuid.ToString, "PT" & U, today.AddDays(-1))
+        Dim f = OpenByMenu(Of frmbalance)("frmbalance")
+        Answer(Sub() f.cboBank.SelectedItem = "TIENMAT-HP")
+        Assert.Equal("", Click(f.Button1))
+        Assert.Equal({"1,000,000", "1,500,000"}, {f.TextBox1.Text, f.TextBox4.Text})
+        f.Close()
+    End Sub
+
     ''' <summary>
     ''' Balance: a receipt with no amount still moves the statement on to the next day, whose receipts are
     ''' counted; on the range that choosing a bank sets, OK shows the closing balance, today's.
