@@ -51,8 +51,9 @@ ErrLine:
             sql = sql & " POL,POD,DEL,DEST,descriptionofgoods "
             sql = sql & " From BillOfLadingib  "
             ' Consignee is a prefix match, and single quotes are doubled so the text stays inside
-            ' the literal. The dates are inserted as text in the machine's date format.
-            sql = sql & " Where BillOfLadingib.Continued=1 And ETA between '" & dtpFrom.Value.Date & "' and '" & dtpTo.Value.Date & "' and consignee like '" & cboshipper.Text.Trim.Replace("'", "''") & "%'  Order By BLib_NO "
+            ' the literal. ETA is read as a date and the range is sent as yyyyMMdd, which the
+            ' server reads the same in any culture.
+            sql = sql & " Where BillOfLadingib.Continued=1 And convert(datetime,ETA) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and consignee like '" & cboshipper.Text.Trim.Replace("'", "''") & "%'  Order By BLib_NO "
 
             QueryBill = ReadTable(sql)
 
@@ -90,7 +91,7 @@ ErrLine:
             sSQL = sSQL & " "
             ' This filter must stay identical to the one in QueryBill, so that MaxContainer covers
             ' the same bills the report writes.
-            sSQL = sSQL & " Where BillOfLadingib.Continued=1 And ETA between '" & dtpFrom.Value.Date & "' and '" & dtpTo.Value.Date & "' and consignee like '" & cboshipper.Text.Trim.Replace("'", "''") & "%'   "
+            sSQL = sSQL & " Where BillOfLadingib.Continued=1 And convert(datetime,ETA) between '" & dtpFrom.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & dtpTo.Value.Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "' and consignee like '" & cboshipper.Text.Trim.Replace("'", "''") & "%'   "
             sSQL = sSQL & " And Cargoib.Continued=1 "
             sSQL = sSQL & " Group By Cargoib.BLib_ID "
             sSQL = sSQL & " order By MaxContainer DESC "

@@ -223,6 +223,27 @@ Public Class PlatformTests
         f.Close()
     End Sub
 
+    ''' <summary>Detail Quantity Inbound run on a day-first machine (en-GB) still finds the bill whose ETA is in the range.</summary>
+    <Fact>
+    Public Sub DetailQuantityInboundFindsTheBillOnADayFirstMachine()
+        Dim u = Unique(), eta = New Date(2000 + New Random().Next(40, 90), 3, 11), culture = Threading.Thread.CurrentThread.CurrentCulture
+        Assert.True(Login())
+        ExecParams("INSERT INTO billofladingib (blib_id, blib_no, consignee, pol, pod, dest, eta, continued) VALUES (@p0, @p1, @p2, 'SHANGHAI', 'HO CHI MINH', 'HCM', @p3, 1)",
+                   Guid.NewGuid, "BL" & u, "CONSIGNEE " & u, eta.ToString("MM/dd/yyyy"))
+        Dim f = OpenByMenu(Of frmReportDetailQuantityInbound)("frmReportDetailQuantityInbound")
+        f.cboshipper.Text = "CONSIGNEE " & u
+        f.dtpFrom.Value = eta : f.dtpTo.Value = eta
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Dim files = Saved(Sub() f.cmdOk.PerformClick())
+            Assert.Empty(Messages)
+            Assert.Equal("BL" & u, FirstSheet(files.Single()).Range("a2").Value)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        f.Close()
+    End Sub
+
     ''' <summary>A bill query that fails (here the login is refused) shows its error and ends the export, instead of crashing on the missing table.</summary>
     <Fact>
     Public Sub DetailQuantityInboundStopsWhenTheBillQueryFails()
