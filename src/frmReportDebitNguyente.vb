@@ -582,6 +582,7 @@ ErrHandler:
             dsmembersearch = ReadDataSet(strmemsearch)
             Dim tgia As Double
             tgia = 0
+            Dim manyCur As Boolean = False
             If (dsmembersearch.Tables(0).Rows.Count > 0) Then
                 For i As Integer = 0 To dsmembersearch.Tables(0).Rows.Count - 1
                     ' Each charge row fills the next numbered set of objects: txtitem1, txtcur1
@@ -601,10 +602,12 @@ ErrHandler:
                     End If
                     Dim name = crReportDocument.ReportDefinition.ReportObjects.Item("txtcur" & START)
                     name.Text = dsmembersearch.Tables(0).Rows(i).Item("currency").ToString
-                    ' CUR ends up as the currency of the last charge row, and the due-to line and
-                    ' the amount in words use it for the whole total. CUR is a field that PrintRpt
+                    ' CUR ends up as the currency of the charge rows, and the due-to line and the
+                    ' amount in words use it for the whole total. Rows in more than one currency
+                    ' set manyCur, and the total is then taken in VND. CUR is a field that PrintRpt
                     ' does not reset. With no charge rows it keeps the previous run's currency,
                     ' and it is empty on the first run.
+                    If i > 0 And CUR <> dsmembersearch.Tables(0).Rows(i).Item("currency").ToString Then manyCur = True
                     CUR = dsmembersearch.Tables(0).Rows(i).Item("currency").ToString
 
                     Dim quantity = crReportDocument.ReportDefinition.ReportObjects.Item("txtquantity" & START)
@@ -633,12 +636,19 @@ ErrHandler:
                     START = START + 1
                 Next
             End If
+            ' Amounts in different currencies are not added together: the total is then the sum
+            ' of txtpricevnd, in VND.
+            If manyCur Then
+                requestVND = requestUSD
+                CUR = "VND"
+            End If
             Dim txtsayusd = crReportDocument.ReportDefinition.ReportObjects.Item("txtsayusd")
             Dim txtsayvnd = crReportDocument.ReportDefinition.ReportObjects.Item("txtsayVND")
             '------------------------------Display Total Amount----------------------------------------------------------
             Dim txttotal = crReportDocument.ReportDefinition.ReportObjects.Item("totalUSDVND")
 
-            ' The total and the due-to line both use the sum of txtprice.
+            ' The total and the due-to line both use the sum of txtprice, or of txtpricevnd when
+            ' the rows are in more than one currency.
             txttotal.Text = FormatNumber(requestVND, 2)
 
 

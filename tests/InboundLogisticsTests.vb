@@ -318,6 +318,31 @@ Public Class InboundLogisticsTests
         Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
     End Sub
 
+    <Fact>
+    Public Sub InboundDebitNoteInOriginalCurrencyTotalsLinesOfTwoCurrenciesInVnd()
+        Dim u = Unique()
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'VND', '1', '500000', '500000', '1', '0', 500000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
+        Click(f.DebitToolStripMenuItem)
+        f.cboCusDebitIn.SelectedIndex = 0
+        f.CHKUSd.Checked = True
+        Dim text As String = Nothing
+        Messages.Clear()
+        Answer(Sub() f.Button10.PerformClick(), Function(r As Form)
+                                                     If Not TypeOf r Is frmReportDebitNguyente Then Return False
+                                                     text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDebitnguyente")
+                                                     r.Close()
+                                                     Return True
+                                                 End Function)
+        Assert.Equal("", String.Join("|", Messages))
+        Assert.Matches("(?m)^txtDUETO: .*:  VND 5,500,000\.00\r?$", text)
+    End Sub
+
     ''' <summary>Inbound shipment R+u (bill H+u) arriving on day: a USD debit, a VND debit and a USD credit line of customer CUS u.</summary>
     Private Shared Sub InboundWithFreight(u As String, day As Date)
         Dim ib = Guid.NewGuid, cus = Guid.NewGuid
