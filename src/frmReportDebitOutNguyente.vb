@@ -57,6 +57,7 @@ Public Class frmReportDebitOutNguyente
             If customerid <> "" Then strSql = strSql & "AND visa_debitcredit.clientid = @p1 "
             Dim tb As DataTable = ReadParams(strSql & "ORDER BY pax, ngayphatsinhphi, note", gServiceClientID, customerid)
             Dim lineNo As Integer = 1
+            Dim totalVnd As Double = 0, manyCur As Boolean = False
             For i As Integer = 0 To tb.Rows.Count - 1
                 Dim r As DataRow = tb.Rows(i)
                 If IsDate(r("ngayphatsinhphi").ToString) Then
@@ -71,11 +72,18 @@ Public Class frmReportDebitOutNguyente
                 SetText(cryRpt, "txttigia" & lineNo, FormatNumber(Val(r("tigia").ToString), 0))
                 SetText(cryRpt, "txtvat" & lineNo, r("taxprice").ToString)
                 SetText(cryRpt, "txtpricevnd" & lineNo, FormatNumber(Val(r("price").ToString), 0))
-                ' As in frmReportDebitNguyente, the total is in the currency of the last line.
+                ' As in frmReportDebitNguyente, the total is in the currency of the lines, or in
+                ' VND from their VND amounts when they are in more than one currency.
+                If lineNo > 1 And CUR <> r("currency").ToString Then manyCur = True
                 CUR = r("currency").ToString
                 total = total + Val(r("pricetruocthue").ToString)
+                totalVnd = totalVnd + Val(r("price").ToString)
                 lineNo += 1
             Next
+            If manyCur Then
+                total = totalVnd
+                CUR = "VND"
+            End If
             amountdebit = total
             SetText(cryRpt, "totalUSDVND", "Total   " & CUR & "  " & FormatNumber(total, 2))
             SetText(cryRpt, "txtDUETO", "TOTAL AMOUNT DUE :  " & CUR & " " & FormatNumber(total, 2))
