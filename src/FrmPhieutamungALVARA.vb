@@ -73,9 +73,9 @@ Public Class FrmPhieutamungALVARA
                 xlSht.Range("i10").Value2 = dsbooking.Tables(0).Rows(rdr).Item("sophieuchi").ToString
                 xlSht.Range("c12").Value2 = dsbooking.Tables(0).Rows(rdr).Item("company").ToString
                 xlSht.Range("c13").Value2 = dsbooking.Tables(0).Rows(rdr).Item("sotaikhoan").ToString
-                ' The amount in words is always requested with "VND", whatever currency is written
-                ' to E10.
-                xlSht.Range("f11").Value2 = ENumberToWord(dsbooking.Tables(0).Rows(rdr).Item("sotien").ToString, "VND")
+                ' The amount in words is in the currency written to E10; a voucher with no currency
+                ' is read as VND.
+                xlSht.Range("f11").Value2 = ENumberToWord(dsbooking.Tables(0).Rows(rdr).Item("sotien").ToString, IIf(dsbooking.Tables(0).Rows(rdr).Item("currency").ToString = "", "VND", dsbooking.Tables(0).Rows(rdr).Item("currency").ToString))
 
                 '----
                 xlSht.Range("i19").Value2 = dsbooking.Tables(0).Rows(rdr).Item("olc").ToString

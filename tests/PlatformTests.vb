@@ -309,6 +309,23 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
+    Public Sub PaymentApprovalALVARAWritesTheAmountInWordsInTheVouchersCurrency()
+        Dim u = Unique()
+        Assert.True(Login())
+        ExecParams("INSERT INTO phieuchi (phieuchiid, sophieuchi, noidung, currency, sotien, tigia, ngay, continued) VALUES (@p0, @p1, 'Chi tam ung', 'USD', 150, 23000, '2031-03-04', 1)",
+                   Guid.NewGuid, "PC" & u)
+        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
+        Answer(Sub() f.RefreshToolStripMenuItem.PerformClick())
+        SelectRow(f.dgdTaxInvoice, "Sophieuchi", "PC" & u)
+        Answer(Sub() f.ALVARAToolStripMenuItem.PerformClick())
+        Dim print = Application.OpenForms.OfType(Of FrmPhieutamungALVARA)().Last()
+        Dim sheet = FirstSheet(Saved(Sub() print.Button1.PerformClick()).Single())
+        Assert.Equal({"USD", "One hundred fifty US dollars"}, {sheet.Range("e10").Value, sheet.Range("f11").Value})
+        print.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PaymentApprovalALVARASavesIntoTheALVARAFolder()
         Dim u = Unique()
         Assert.True(Login())
