@@ -82,9 +82,10 @@ Public Class frmPrintPhieuchiALVARA
                 xlsSheet.Range("a8").Value2 = ds.Tables(0).Rows(iRow).Item("noidung").ToString
 
                 Try
-                    ' If the amount cannot be converted to words, b6 keeps its template content
-                    ' and the voucher is still saved.
-                    xlsSheet.Range("b6").Value2 = ENumberToWord(ds.Tables(0).Rows(iRow).Item("sotien").ToString, "VND")
+                    ' The words are in the currency written to b4, VND when there is none. If the
+                    ' amount cannot be converted to words, b6 keeps its template content and the
+                    ' voucher is still saved.
+                    xlsSheet.Range("b6").Value2 = ENumberToWord(ds.Tables(0).Rows(iRow).Item("sotien").ToString, IIf(ds.Tables(0).Rows(iRow).Item("currency").ToString = "", "VND", ds.Tables(0).Rows(iRow).Item("currency").ToString))
                 Catch ex As Exception
                 End Try
 
