@@ -37,10 +37,10 @@ Partial Public Class frmPhieuchi
         If cboKhachhang.Text = "" Then
             Exit Sub
         End If
-        ' An empty rate is replaced with 1 and written back into the box, so USD prices are then
-        ' added unconverted. The rate is parsed only when a matching USD slot is reached, so an
-        ' unparsable rate throws only in that case.
-        If txtTigia.Text = "" Then txtTigia.Text = 1
+        ' An empty rate is replaced with the USD rate of the voucher date (the CURRENCY table) and
+        ' written back into the box. The rate is parsed only when a matching USD slot is reached,
+        ' so an unparsable rate throws only in that case.
+        If txtTigia.Text = "" Then txtTigia.Text = Module_CSCL.tigia("USD", dtpDate.Value.ToString)
         If loaiCus = 1 Then
             Dim sqlinbound As String
             ' Only records with continued=1 are read, and only the first returned row is used.
