@@ -25,10 +25,10 @@ Partial Public Class frmPhieuthu
             ' that matches loaiCus.
             If BillOBID = "" And billIBID = "" And logisticsID = "" Then Exit Sub
             If cboKhachhang.Text = "" Then Exit Sub
-            ' A blank rate becomes 1 and is written back into the box, so USD lines then add their
-            ' USD price unconverted. A zero rate is kept, and every USD line then adds 0.
+            ' A blank rate becomes the USD rate of the receipt date (the CURRENCY table) and is
+            ' written back into the box. A zero rate is kept, and every USD line then adds 0.
             If txtTigia.Text = "" Then
-                txtTigia.Text = 1
+                txtTigia.Text = Module_CSCL.tigia("USD", dtpDate.Value.ToString)
             End If
             ' loaiCus picks the source table: 1 inbound, 3 outbound, 4 logistics. The three blocks
             ' are separate Ifs, but only one can match a given value. Any other value adds
