@@ -293,13 +293,14 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
-    Public Sub InboundDebitNoteInOriginalCurrencyCountsThePackagesOfEveryContainer()
+    Public Sub InboundDebitNoteInOriginalCurrencyCountsThePackagesOfEveryContainerAndTotalsTwoCurrenciesInVnd()
         Dim u = Unique()
         Dim f = OpenInbound(u)
         Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
         ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
         Dim cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
         ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'VND', '1', '500000', '500000', '1', '0', 500000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
         ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
         ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
@@ -316,30 +317,7 @@ Public Class InboundLogisticsTests
                                                  End Function)
         Assert.Equal("", String.Join("|", Messages))
         Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
-    End Sub
-
-    <Fact>
-    Public Sub InboundDebitNoteInOriginalCurrencyTotalsLinesOfTwoCurrenciesInVnd()
-        Dim u = Unique()
-        Dim f = OpenInbound(u)
-        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
-        ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
-        Dim cus = Guid.NewGuid
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
-        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
-        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'VND', '1', '500000', '500000', '1', '0', 500000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
-        Click(f.DebitToolStripMenuItem)
-        f.cboCusDebitIn.SelectedIndex = 0
-        f.CHKUSd.Checked = True
-        Dim text As String = Nothing
-        Messages.Clear()
-        Answer(Sub() f.Button10.PerformClick(), Function(r As Form)
-                                                     If Not TypeOf r Is frmReportDebitNguyente Then Return False
-                                                     text = PrintToFile(r.Controls.Find("CrystalReportViewer1", True).Single(), "ReportDebitnguyente")
-                                                     r.Close()
-                                                     Return True
-                                                 End Function)
-        Assert.Equal("", String.Join("|", Messages))
+        ' Lines in USD and VND are totalled in VND, from their VND amounts.
         Assert.Matches("(?m)^txtDUETO: .*:  VND 5,500,000\.00\r?$", text)
     End Sub
 

@@ -309,27 +309,10 @@ Public Class PlatformTests
     End Sub
 
     <Fact>
-    Public Sub PaymentApprovalALVARAWritesTheAmountInWordsInTheVouchersCurrency()
+    Public Sub PaymentApprovalALVARASavesIntoTheALVARAFolderWithTheAmountInWordsInTheVouchersCurrency()
         Dim u = Unique()
         Assert.True(Login())
         ExecParams("INSERT INTO phieuchi (phieuchiid, sophieuchi, noidung, currency, sotien, tigia, ngay, continued) VALUES (@p0, @p1, 'Chi tam ung', 'USD', 150, 23000, '2031-03-04', 1)",
-                   Guid.NewGuid, "PC" & u)
-        Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
-        Answer(Sub() f.RefreshToolStripMenuItem.PerformClick())
-        SelectRow(f.dgdTaxInvoice, "Sophieuchi", "PC" & u)
-        Answer(Sub() f.ALVARAToolStripMenuItem.PerformClick())
-        Dim print = Application.OpenForms.OfType(Of FrmPhieutamungALVARA)().Last()
-        Dim sheet = FirstSheet(Saved(Sub() print.Button1.PerformClick()).Single())
-        Assert.Equal({"USD", "One hundred fifty US dollars"}, {sheet.Range("e10").Value, sheet.Range("f11").Value})
-        print.Close()
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub PaymentApprovalALVARASavesIntoTheALVARAFolder()
-        Dim u = Unique()
-        Assert.True(Login())
-        ExecParams("INSERT INTO phieuchi (phieuchiid, sophieuchi, noidung, currency, sotien, tigia, ngay, continued) VALUES (@p0, @p1, 'Chi tam ung', 'VND', 3000000, 1, '2031-03-04', 1)",
                    Guid.NewGuid, "PC" & u)
         Dim f = OpenByMenu(Of frmPhieuchi)("PhiếuChiToolStripMenuItem")
         Answer(Sub() f.RefreshToolStripMenuItem.PerformClick())
@@ -341,6 +324,8 @@ Public Class PlatformTests
         Dim file = files.Single()
         Assert.StartsWith(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "ALVARA", "PaymentApproval-"), file)
         Assert.Equal("PC" & u, FirstSheet(file).Range("a10").Value)
+        ' The amount in words is in the voucher's currency.
+        Assert.Equal({"USD", "One hundred fifty US dollars"}, {FirstSheet(file).Range("e10").Value, FirstSheet(file).Range("f11").Value})
         Assert.True(IO.File.Exists(Path.ChangeExtension(file, ".pdf")))
         print.Close()
         f.Close()
