@@ -58,10 +58,6 @@ Partial Public Class frmContainerOutBoundNotify
             QueryVessel()
             RefreshBookingEDI(mContainerOutboundNotifyId)
 
-            ' Inside this block the cells are assigned without ToString. A DBNull cell therefore
-            ' throws, and the empty catch skips every later field in the block. Those boxes keep
-            ' the previous booking's text. Reordering these lines changes which fields survive a
-            ' null.
             Try
                 Try
                     txtBKcarrier.Text = dgdContianerOutboundNotify.Item("bkcarrier", index).Value.ToString
@@ -69,18 +65,18 @@ Partial Public Class frmContainerOutBoundNotify
 
                 End Try
 
-                txtmbl.Text = dgdContianerOutboundNotify.Item("mbl", index).Value()
-                txthbl.Text = dgdContianerOutboundNotify.Item("hbl", index).Value()
-                txtconnvsl.Text = dgdContianerOutboundNotify.Item("connvsl", index).Value()
-                txtvoy.Text = dgdContianerOutboundNotify.Item("voy", index).Value()
-                txtetdTS.Text = dgdContianerOutboundNotify.Item("etdts", index).Value()
-                txttypec.Text = dgdContianerOutboundNotify.Item("type_", index).Value()
+                txtmbl.Text = dgdContianerOutboundNotify.Item("mbl", index).Value.ToString
+                txthbl.Text = dgdContianerOutboundNotify.Item("hbl", index).Value.ToString
+                txtconnvsl.Text = dgdContianerOutboundNotify.Item("connvsl", index).Value.ToString
+                txtvoy.Text = dgdContianerOutboundNotify.Item("voy", index).Value.ToString
+                txtetdTS.Text = dgdContianerOutboundNotify.Item("etdts", index).Value.ToString
+                txttypec.Text = dgdContianerOutboundNotify.Item("type_", index).Value.ToString
 
-                txtshipper.Text = dgdContianerOutboundNotify.Item("shipper", index).Value()
-                txtConsignee.Text = dgdContianerOutboundNotify.Item("consignee", index).Value()
-                txtnotify.Text = dgdContianerOutboundNotify.Item("notify", index).Value()
-                txtsr.Text = dgdContianerOutboundNotify.Item("sr", index).Value()
-                txtbr.Text = dgdContianerOutboundNotify.Item("br", index).Value()
+                txtshipper.Text = dgdContianerOutboundNotify.Item("shipper", index).Value.ToString
+                txtConsignee.Text = dgdContianerOutboundNotify.Item("consignee", index).Value.ToString
+                txtnotify.Text = dgdContianerOutboundNotify.Item("notify", index).Value.ToString
+                txtsr.Text = dgdContianerOutboundNotify.Item("sr", index).Value.ToString
+                txtbr.Text = dgdContianerOutboundNotify.Item("br", index).Value.ToString
             Catch ex As Exception
 
             End Try
@@ -128,22 +124,20 @@ Partial Public Class frmContainerOutBoundNotify
             txtCold.Text = dgdContianerOutboundNotify.Item("Cold", index).Value.ToString
             txtVentilation.Text = dgdContianerOutboundNotify.Item("Ventilation", index).Value.ToString
             txtSpencialEquipment.Text = dgdContianerOutboundNotify.Item("SpecialEquipment", index).Value.ToString
-            ' These six lines rely on late-bound conversion of the cell to Boolean. A DBNull or
-            ' non-Boolean text cell throws and ends the whole load here.
-            chkLoCalcargo.Checked = dgdContianerOutboundNotify.Item("LocalCargo", index).Value
-            chkEmptyMoving.Checked = dgdContianerOutboundNotify.Item("EmptyMoving", index).Value
-            chkTranSiteCargo.Checked = dgdContianerOutboundNotify.Item("TransiteCargo", index).Value
-            chkSlotExchange.Checked = dgdContianerOutboundNotify.Item("SlotExchange", index).Value
-            chkFOBCargo.Checked = dgdContianerOutboundNotify.Item("FOBCargo", index).Value
-            chkSOC.Checked = dgdContianerOutboundNotify.Item("SOC", index).Value
+            ' A null flag leaves its box unticked. Other text goes through CBool, so text that is
+            ' not a Boolean still throws and ends the whole load here.
+            chkLoCalcargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("LocalCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("LocalCargo", index).Value)
+            chkEmptyMoving.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("EmptyMoving", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("EmptyMoving", index).Value)
+            chkTranSiteCargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("TransiteCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("TransiteCargo", index).Value)
+            chkSlotExchange.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("SlotExchange", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("SlotExchange", index).Value)
+            chkFOBCargo.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("FOBCargo", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("FOBCargo", index).Value)
+            chkSOC.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("SOC", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("SOC", index).Value)
             txtMWMP.Text = dgdContianerOutboundNotify.Item("MaxWMainPort", index).Value.ToString
             txtMWL.Text = dgdContianerOutboundNotify.Item("MaxWLocal", index).Value.ToString
             cboEmptyContainerPlace.Text = dgdContianerOutboundNotify.Item("EmptyContainerPlace", index).Value.ToString
             txtPackingWay.Text = dgdContianerOutboundNotify.Item("PackingWay", index).Value.ToString
             txtCustomsLiquidate.Text = dgdContianerOutboundNotify.Item("CustomsLiquiDate", index).Value.ToString
-            ' Unlike its neighbours this has no ToString, so a DBNull cell throws here and ends
-            ' the load.
-            txtReturnPlace.Text = dgdContianerOutboundNotify.Item("FullReturnContainerPlace", index).Value
+            txtReturnPlace.Text = dgdContianerOutboundNotify.Item("FullReturnContainerPlace", index).Value.ToString
             DTPNgayCapCont.Text = dgdContianerOutboundNotify.Item("NgayCapCont", index).Value.ToString
             txtgio1.Text = dgdContianerOutboundNotify.Item("gio1", index).Value.ToString
             txtgio2.Text = dgdContianerOutboundNotify.Item("gio2", index).Value.ToString
@@ -191,9 +185,10 @@ Partial Public Class frmContainerOutBoundNotify
             DateTimePicker8.Text = dgdContianerOutboundNotify.Item("BD", index).Value.ToString
             ' When the cell holds a Boolean, True becomes -1 in glockorder through VB's conversion
             ' rules, not 1. False becomes 0. When the cell holds a number, any non-zero value
-            ' ticks chkCheckOrder. glockorder then keeps that number as it stands.
-            chkCheckOrder.Checked = dgdContianerOutboundNotify.Item("lockorder", index).Value
-            glockorder = dgdContianerOutboundNotify.Item("lockorder", index).Value
+            ' ticks chkCheckOrder. glockorder then keeps that number as it stands. A null cell
+            ' leaves the box unticked and glockorder 0.
+            chkCheckOrder.Checked = Not IsDBNull(dgdContianerOutboundNotify.Item("lockorder", index).Value) AndAlso CBool(dgdContianerOutboundNotify.Item("lockorder", index).Value)
+            glockorder = IIf(IsDBNull(dgdContianerOutboundNotify.Item("lockorder", index).Value), 0, dgdContianerOutboundNotify.Item("lockorder", index).Value)
             dtpLeavingDate.Text = dgdContianerOutboundNotify.Item("ETD", index).Value.ToString
             dtpETA.Text = dgdContianerOutboundNotify.Item("ETA", index).Value.ToString
             txtPreVoyNo.Text = dgdContianerOutboundNotify.Item("voyno", index).Value.ToString

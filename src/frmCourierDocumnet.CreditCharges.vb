@@ -168,12 +168,13 @@ Partial Public Class frmCourierDocumnet
     End Sub
 
     ''' <summary>
-    ''' The debit surcharge is based on TextBox1 alone. The total uses whatever txtVATdebit
-    ''' currently holds, because VAT is not recomputed here.
+    ''' The debit surcharge is based on TextBox1 alone. VAT is recomputed on the new surcharge
+    ''' before the total.
     ''' </summary>
     Private Sub txtphanTramPhuphiDebit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiDebit.Leave
         Try
             txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
+            txtPhanTramVATDebit_Leave(sender, e)
             Try
                 txtAmountdebit.Text = FormatNumber(CDbl(TextBox1.Text) + CDbl(txtPhiAdmin.Text) + CDbl(txtVATdebit.Text) + CDbl(txtphuphiDebit.Text), 2)
 
@@ -189,6 +190,7 @@ Partial Public Class frmCourierDocumnet
     Private Sub txtphanTramPhuphiDebit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiDebit.TextChanged
         Try
             txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
+            txtPhanTramVATDebit_TextChanged(sender, e)
             Try
                 txtAmountdebit.Text = FormatNumber(CDbl(TextBox1.Text) + CDbl(txtPhiAdmin.Text) + CDbl(txtVATdebit.Text) + CDbl(txtphuphiDebit.Text), 2)
 
@@ -274,9 +276,9 @@ Partial Public Class frmCourierDocumnet
 
     Private Sub txtphanTramPhuphiCredit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtphanTramPhuphiCredit.Leave
         Try
-            ' Only the surcharge and total are refreshed here, so txtVATcredit still reflects the
-            ' earlier surcharge until the VAT rate field is left.
+            ' The surcharge, then VAT on the new surcharge, then the total are refreshed here.
             txtphuphiCredit.Text = FormatNumber(CDbl(txtCuocphicredit.Text) * CDbl(txtphanTramPhuphiCredit.Text), 2)
+            txtPhanTramVATCredit_Leave(sender, e)
             Try
                 txtAmountcredit.Text = FormatNumber(CDbl(txtCuocphicredit.Text) + CDbl(txtVATcredit.Text) + CDbl(txtphuphiCredit.Text), 2)
 

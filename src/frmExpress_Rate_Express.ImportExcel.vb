@@ -73,8 +73,8 @@ Partial Public Class frmExpress_Rate_Express
          Dim recno As Integer
          Dim priced As Double = 0
          Dim myDataSet As New DataSet
-         ' Holds the zone id between lookups and is replaced only when a zone row is found.
-         Dim ls_zoneid As String = "{00000000-0000-0000-0000-000000000000}"
+         ' Holds the zone id of the last lookup, or this empty id when no zone row was found.
+         Dim ls_zoneid As String = "00000000-0000-0000-0000-000000000000"
          Dim ls_name As String
          Dim tempsql As String
          Dim ls_code As String
@@ -190,9 +190,11 @@ Partial Public Class frmExpress_Rate_Express
                   ' the first matching zone row is used.
                   SQl = "select * from express_zone where code='" + xlscolumn(i - 1).ToString + "' and pwd='" + cboPwD.Text.Replace("'", "''") + "'  "
                   myDataSet = ReadDataSet(SQl)
-                  ' With no matching zone, ls_zoneid keeps the id found by an earlier lookup.
+                  ' With no matching zone, ls_zoneid is the empty id, not an earlier column's zone.
                   If myDataSet.Tables(0).Rows.Count > 0 Then
                      ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                  Else
+                     ls_zoneid = "00000000-0000-0000-0000-000000000000"
                   End If
                   ' Checked writes a cost row under txtCode and then a selling row under
                   ' TXTCodegiaBan. Unchecked writes only the selling row.
@@ -473,6 +475,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -682,17 +686,19 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
                         strsql1 = strsql1 & "FROM express_rate "
                         SQl = strsql1
-                        ' P2 to P9 look up an existing row by code, zone, weight and doc before
-                        ' writing. Re-importing a matching row therefore updates it in place
-                        ' instead of appending.
+                        ' P2 to P9 look up an existing row by code, zone, weight and doc (with or
+                        ' without its "-end" tag) before writing. Re-importing a matching row
+                        ' therefore updates it in place instead of appending.
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P2' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P2','P2-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            ' With no match a new row is appended with a fresh id. With a match,
@@ -735,7 +741,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P2'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P2','P2-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -802,7 +808,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P2'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P2','P2-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -891,6 +897,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -898,7 +906,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P3' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P3','P3-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -936,7 +944,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P3'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P3','P3-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1001,7 +1009,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P3'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P3','P3-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1090,6 +1098,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1097,7 +1107,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P4' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P4','P4-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1135,7 +1145,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P4'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P4','P4-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1194,7 +1204,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P4'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P4','P4-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1268,6 +1278,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1275,7 +1287,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P5' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P5','P5-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1313,7 +1325,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P5'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P5','P5-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1369,7 +1381,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P5'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P5','P5-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1443,6 +1455,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1450,7 +1464,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P6' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P6','P6-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1488,7 +1502,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P6'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P6','P6-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1545,7 +1559,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P6'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P6','P6-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1620,6 +1634,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         ' Only this lookup uses top 1, so it fetches at most one match. Like the
@@ -1629,7 +1645,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P7' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P7','P7-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1667,7 +1683,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P7'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P7','P7-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1724,7 +1740,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P7'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P7','P7-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1798,6 +1814,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1805,7 +1823,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P8' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P8','P8-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1843,7 +1861,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P8'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P8','P8-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1900,7 +1918,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P8'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P8','P8-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -1975,6 +1993,8 @@ Partial Public Class frmExpress_Rate_Express
                      myDataSet = ReadDataSet(SQl)
                      If myDataSet.Tables(0).Rows.Count > 0 Then
                         ls_zoneid = myDataSet.Tables(0).Rows(0)("id").ToString
+                     Else
+                        ls_zoneid = "00000000-0000-0000-0000-000000000000"
                      End If
                      If chkCostSell.Checked = True Then
                         strsql1 = "SELECT * "
@@ -1982,7 +2002,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & txtCode.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "' AND doc='P9' "
+                        SQl = SQl + "' and weight ='" & recno & "' AND doc IN ('P9','P9-end') "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -2020,7 +2040,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P9'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P9','P9-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then
@@ -2077,7 +2097,7 @@ Partial Public Class frmExpress_Rate_Express
                         SQl = strsql1
                         SQl = SQl + "WHERE code = '" & TXTCodegiaBan.Text.Replace("'", "''")
                         SQl = SQl + "' and zoneid='" & ls_zoneid
-                        SQl = SQl + "' and weight ='" & recno & "'  AND doc='P9'  "
+                        SQl = SQl + "' and weight ='" & recno & "'  AND doc IN ('P9','P9-end')  "
                         RS.Open(SQl, strconn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, 1)
                         With RS
                            If .EOF Then

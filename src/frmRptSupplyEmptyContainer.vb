@@ -66,7 +66,7 @@ L0:
 
         ' With SQL Server's default null handling, a NULL Voyno makes the whole Vessel value NULL.
         ' A vessel "SEA STAR" with voyage "045N" gives "SEA STAR 045N".
-        Dim strItemSQL As String = "Select Vessel.Vessel +' '+ Voyno as Vessel,ETD  "
+        Dim strItemSQL As String = "Select Vessel.Vessel +' '+ SailingSchedule.Voyno as Vessel,SailingSchedule.ETD  "
         strItemSQL &= " from ((ContainerOutboundNotify inner join SailingSchedule On SailingSchedule.SailingScheduleID=ContainerOutboundNotify.SailingScheduleID) "
         strItemSQL &= " Inner Join Vessel on Vessel.Vessel_ID=SailingSchedule.Vessel_ID ) "
         strItemSQL &= " Where ContainerOutboundNotify.ContainerOutboundNotifyID=@BookingID "
@@ -90,8 +90,10 @@ L0:
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        Dim strErr As String = Err.Description
         If oConn IsNot Nothing Then oConn.Close()
-
+        Me.Cursor = Cursors.Default
+        DisplayMessage(True, strErr, "", vbExclamation)
     End Sub
     ''' <summary>
     ''' Strips the midnight time text that a DateTime's string form carries under a 12-hour culture.

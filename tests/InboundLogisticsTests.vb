@@ -293,13 +293,14 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
-    Public Sub InboundDebitNoteInOriginalCurrencyCountsThePackagesOfEveryContainer()
+    Public Sub InboundDebitNoteInOriginalCurrencyCountsThePackagesOfEveryContainerAndTotalsTwoCurrenciesInVnd()
         Dim u = Unique()
         Dim f = OpenInbound(u)
         Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
         ExecParams("UPDATE inbound SET closefile = 1 WHERE blib_id = @p0", id)
         Dim cus = Guid.NewGuid
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "CUS " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'USD', '1', '200', '200', '25000', '0', 5000000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
         ExecParams("INSERT INTO inboundfreight (inboundfreightid, inboundid, customerid, currency, quantity, unitprice, pricetruocthue, tigia, taxprice, price, debitcredit, os, paycheck) VALUES (@p0, @p1, @p2, 'VND', '1', '500000', '500000', '1', '0', 500000, 'Debit', 0, 0)", Guid.NewGuid, id, cus)
         ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C1', 10, 1000)", id)
         ExecParams("INSERT INTO containerrepair (inboundid, containerno, sokien, sokg) VALUES (@p0, 'C2', NULL, 200)", id)
@@ -316,6 +317,8 @@ Public Class InboundLogisticsTests
                                                  End Function)
         Assert.Equal("", String.Join("|", Messages))
         Assert.Matches("(?m)^txtamount: No\. Of Pkgs : 10\r?$", text)
+        ' Lines in USD and VND are totalled in VND, from their VND amounts.
+        Assert.Matches("(?m)^txtDUETO: .*:  VND 5,500,000\.00\r?$", text)
     End Sub
 
     ''' <summary>Inbound shipment R+u (bill H+u) arriving on day: a USD debit, a VND debit and a USD credit line of customer CUS u.</summary>
@@ -472,6 +475,89 @@ Public Class InboundLogisticsTests
         Assert.DoesNotContain("not a valid value", Click(f.Button1))
         Assert.Equal(40.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND r.weight = 1.5 AND r.price <> 0 AND z.pwd = 'PW" & u & "'")))
         IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub EconomyRatesImportStoresNoColumnUnderAnotherColumnsZone()
+        Dim u = Unique()
+        ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
+        ' The tariff has zones A and C; column C (zone B) has no zone row.
+        ExecParams("INSERT INTO express_zone (id, code, pwd) VALUES (@p0, 'A', @p1)", Guid.NewGuid, "PW" & u)
+        ExecParams("INSERT INTO express_zone (id, code, pwd) VALUES (@p0, 'C', @p1)", Guid.NewGuid, "PW" & u)
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        Dim wb = xl.Workbooks.Add()
+        Dim ws = wb.Worksheets(1)
+        ws.Name = "Sheet1"
+        ws.Cells(2, 1).Value = 0.5 : ws.Cells(2, 2).Value = 10 : ws.Cells(2, 3).Value = 20 : ws.Cells(2, 4).Value = 30
+        wb.SaveAs(path)
+        xl.Quit()
+        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
+        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
+        f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "2"
+        Assert.Contains("Import Complete.!", Click(f.Button1))
+        ' One cost row each for zones A and C (columns B and D); none for the other columns.
+        Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND z.pwd = 'PW" & u & "'")))
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub EconomyRatesPerUnitBlockImportedTwiceKeepsOneRowPerWeight()
+        Dim u = Unique()
+        ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
+        ExecParams("INSERT INTO express_zone (id, code, pwd) VALUES (@p0, 'A', @p1)", Guid.NewGuid, "PW" & u)
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
+        Dim xl As New Microsoft.Office.Interop.Excel.Application
+        Dim wb = xl.Workbooks.Add()
+        Dim ws = wb.Worksheets(1)
+        ws.Name = "Sheet1"
+        ws.Cells(2, 1).Value = 0.5 : ws.Cells(2, 2).Value = 10
+        wb.SaveAs(path)
+        xl.Quit()
+        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
+        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
+        f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "2"
+        ' Per. 2: weights 1 and 2 priced from sheet row 2; weight 2 is the block's last ("P2-end").
+        f.chk2.Checked = True : f.txtRowPer2.Text = "1" : f.txtRowPerEnd2.Text = "2" : f.txtdongexcel2.Text = "2"
+        Assert.Contains("Import Complete.!", Click(f.Button1))
+        Assert.Contains("Import Complete.!", Click(f.Button1))
+        Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND r.doc LIKE 'P2%' AND z.pwd = 'PW" & u & "'")))
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub CourierFeeStatementConvertsAUsdDocumentToVnd()
+        Dim u = Unique()
+        Dim cus = Guid.NewGuid
+        ExecParams("INSERT INTO customer (customer_id, company, Customer_Code, continued) VALUES (@p0, @p1, @p2, 1)", cus, "Cus " & u, "C" & u)
+        ExecParams("INSERT INTO courierdocument (courierid, ngayps, khachhangid, hawb, cuocdebit, phuphidebit, vatphantramdebit, cur, checkprint, continued, approve, editable, [close]) VALUES (@p0, '01/05/2026', @p1, @p2, 100, 10, 0.1, 'USD', 1, 1, 0, 1, 0)", Guid.NewGuid, cus, "CH" & u)
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        f.cbokhachhangDebit.Text = "Cus " & u : f.TextBox2.Text = "01/01/2026" : f.TextBox3.Text = "01/31/2026" : f.chkBangke.Checked = True
+        Dim text As String = Nothing
+        Answer(Sub() f.Button12.PerformClick(), Function(w As Form)
+                                                    If Not TypeOf w Is frmPrintBangkeCourier Then Return False
+                                                    text = PrintToFile(w.Controls.Find("CrystalReportViewer1", True).Single(), "ReportbangkeCourier")
+                                                    w.Close()
+                                                    Return True
+                                                End Function)
+        Dim rate = tigia("USD", "")
+        Assert.Contains("st1: " & FormatNumber(100 * rate, 0), text)
+        Assert.Contains("a1: " & FormatNumber(110 * rate, 0), text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CourierDebitSurchargeChangeRecomputesVatAndTotal()
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        Click(f.AddToolStripMenuItem)
+        f.chkManualDebit.Checked = True
+        f.TextBox1.Text = "100" : f.txtphanTramPhuphiDebit.Text = "0.1" : f.txtphanTramPhiAdmin.Text = "0" : f.txtPhanTramVATDebit.Text = "0.1"
+        Assert.Equal("121.00", f.txtAmountdebit.Text)
+        ' The user types a new surcharge rate and leaves the field.
+        f.txtphanTramPhuphiDebit.Text = "0.2"
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtphanTramPhuphiDebit, {EventArgs.Empty})
+        Assert.Equal("20.00|12.00|132.00", f.txtphuphiDebit.Text & "|" & f.txtVATdebit.Text & "|" & f.txtAmountdebit.Text)
+        f.Close()
     End Sub
 
     <Fact>

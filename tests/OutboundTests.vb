@@ -591,6 +591,23 @@ Public Class OutboundTests
     End Sub
 
     <Fact>
+    Public Sub ZirconBillPrintsASlotAfterAnEmptyFirstSlot()
+        Dim u = Unique()
+        ExecParams("INSERT INTO outbound (blob_id, hblhawb, mblmawb, shipper, continued, pkgs, containerno2, seal2, sokien2) " &
+                   "VALUES (@p0, @p1, @p2, @p3, 1, 'CTNS', 'CN2', 'SL2', 10)", Guid.NewGuid.ToString, "HB" & u, "MB" & u, "Ship " & u)
+        For Each old In Application.OpenForms.OfType(Of frmBillZircon)().ToList()
+            old.Close()
+        Next
+        Ask("frmBillZircon", "HB" & u)
+        Assert.Empty(Messages)
+        Dim text = ViewerText(Application.OpenForms.OfType(Of frmBillZircon)().Single())
+        ' Container slot 1 is empty: slot 2 prints on the first line, and the total counts it.
+        Assert.Matches("containerno1: CN2 +SL2", text)
+        Assert.Contains("totalp: 10.00 CTNS", text)
+        Application.OpenForms.OfType(Of frmBillZircon)().Single().Close()
+    End Sub
+
+    <Fact>
     Public Sub JobProfitPrintsDepartureByTheLoadingPortAndCountsEveryContainer()
         Dim u = Unique(), ob = Guid.NewGuid.ToString, cus = Customer(u)
         ExecParams("INSERT INTO outbound (blob_id, ref, hblhawb, POL, POD, sailingdate, eta, continued) VALUES (@p0, @p1, @p2, 'HOCHIMINH', 'ROTTERDAM', '12/20/2026', '01/10/2027', 1)", ob, "R" & u, "HB" & u)
@@ -871,6 +888,39 @@ Public Class OutboundTests
         SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", b)
         Click(f.smnuEdit)
         Assert.Equal("", f.txtplaceofreceipt.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
+
+    ''' <summary>Edit on a booking with no master bill after one with bills: its house bill shows, not the bills of the booking before.</summary>
+    <Fact>
+    Public Sub EditOfABookingWithNoMasterBillShowsItsOwnHouseBill()
+        Dim u = Unique(), cus = Customer(u), a = Booking(u, cus), b = Booking(u & "B", cus)
+        ExecParams("UPDATE ContainerOutboundNotify SET mbl = 'MBL-A', hbl = 'HBL-A' WHERE ContainerOutBoundNotifyId = @p0", a)
+        ExecParams("UPDATE ContainerOutboundNotify SET hbl = 'HBL-B' WHERE ContainerOutBoundNotifyId = @p0", b)
+        Dim f = OpenBookingOn(a)
+        Click(f.smnuEdit)
+        Assert.Equal("HBL-A", f.txthbl.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        SelectRow(f.dgdContianerOutboundNotify, "ContainerOutBoundNotifyId", b)
+        Click(f.smnuEdit)
+        Assert.Equal("", f.txtmbl.Text)
+        Assert.Equal("HBL-B", f.txthbl.Text)
+        Answer(Sub() f.cmdCancel.PerformClick())
+        f.Close()
+    End Sub
+
+    ''' <summary>Edit on a booking whose cargo flags were never set: the boxes are unticked and the fields after them load.</summary>
+    <Fact>
+    Public Sub EditOfABookingWithNoCargoFlagsLoadsTheFieldsAfterThem()
+        Dim u = Unique(), bk = Booking(u, Customer(u))
+        ExecParams("UPDATE ContainerOutboundNotify SET MaxWMainPort = '25', ContactUs = 'Ms Lan', cont1 = 'TGHU1234567' WHERE ContainerOutBoundNotifyId = @p0", bk)
+        Dim f = OpenBookingOn(bk)
+        Click(f.smnuEdit)
+        Assert.False(f.chkSOC.Checked)
+        Assert.Equal("25", f.txtMWMP.Text)
+        Assert.Equal("Ms Lan", f.txtContactUs.Text)
+        Assert.Equal("TGHU1234567", f.txtc1.Text)
         Answer(Sub() f.cmdCancel.PerformClick())
         f.Close()
     End Sub

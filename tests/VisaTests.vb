@@ -135,6 +135,21 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    ''' <summary>Edit of a person whose requested-from date is empty still fills the fields after that date.</summary>
+    <Fact>
+    Public Sub EditOfAPersonWithNoRequestedDateFillsTheFieldsAfterIt()
+        Dim u = Unique(), cv = Guid.NewGuid
+        ExecParams("INSERT INTO visa_congvan (congvanid, socongvan, continued, Approve) VALUES (@p0, @p1, 1, 0)", cv, "CV-" & u)
+        ExecParams("INSERT INTO visa_chitietcongvan (chitietcongvanid, congvanid, hovaten, nghenghiep, tinhtrang, continued, Approve) VALUES (@p0, @p1, @p2, 'Engineer', 'Waiting', 1, 0)", Guid.NewGuid, cv, "ONE " & u)
+        Dim f = Open(Of frmCongvan)(Main.ThêmKháchVàoCôngVănToolStripMenuItem)
+        f.cboCongvan.Text = "CV-" & u
+        Answer(Sub() f.Button1.PerformClick())
+        SelectRow(f.DataGridView1, "hovaten", "ONE " & u)
+        Assert.Equal("", Click(f.EditToolStripMenuItem))
+        Assert.Equal({"Engineer", "Waiting"}, {f.txtnghenghiep.Text, f.txttinhtrang.Text})
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub SaveOfAPersonWithACompanyNotInTheListSaysItFailed()
         Dim u = Unique()
@@ -433,5 +448,31 @@ Public Class VisaTests
         Click(f.cmdOK)
         Assert.Equal("||", Scalar("SELECT ISNULL(donViGuiKhach, '') + '|' + ISNULL(ghichu, '') + '|' + ISNULL(trangthai, '') FROM visa_congvan WHERE socongvan = 'CV2-" & u & "'"))
         f.Close()
+    End Sub
+
+    ''' <summary>Edit on a service with no booking date: the dates that could not be read, and so not changed, are reported.</summary>
+    <Fact>
+    Public Sub EditOfAServiceWithNoBookingDateSaysTheDatesWereNotRead()
+        Dim u = Unique(), job = NewJob(u)
+        ExecParams("UPDATE visa_serviceclient SET ngaybooking = NULL WHERE ServiceClientID = @p0", job)
+        Dim o = EditJob(u)
+        Assert.Contains("Date", Assert.Single(Messages))
+        Answer(Sub() o.cmdCancel.PerformClick())
+        o.Close()
+    End Sub
+
+    ''' <summary>Save of an applicant typed in, not one of the client's persons: the failed save is reported and nothing is written.</summary>
+    <Fact>
+    Public Sub SaveOfAnApplicantNotInTheListSaysItFailed()
+        Dim u = Unique(), job = NewJob(u)
+        Dim o = EditJob(u)
+        Click(o.AddToolStripMenuItem6)
+        o.txtsocv.Text = "CV-" & u
+        o.cbohovaten.Text = "NOT LISTED " & u
+        Answer(Sub() GetType(frmOutbound).GetMethod("Button3_Click_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o.cmdOkVisa, EventArgs.Empty}))
+        Assert.NotEmpty(Messages)
+        Assert.Equal(0, CInt(ScalarParams("SELECT COUNT(*) FROM visa_visa WHERE ServiceClientID = @p0", job)))
+        Answer(Sub() o.cmdCancel.PerformClick())
+        o.Close()
     End Sub
 End Class
