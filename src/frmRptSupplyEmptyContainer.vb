@@ -357,7 +357,7 @@ L0:
 
                 Dim noihabai As TextObject
                 noihabai = CType(oReport.ReportDefinition.ReportObjects("NoiHaBai"), TextObject)
-                noihabai.Text = oTable.Rows(0).Item("CustomsLiquiDate").ToString
+                noihabai.Text = oTable.Rows(0).Item("FullReturnContainerPlace").ToString
 
                 ' The booking note builds its closing line from Gio2, AMPM2 and DateClosing2. The
                 ' request uses Gio1, AMPM1 and DateClosing1.

@@ -243,6 +243,24 @@ Public Class BookingReportTests
         n.Close()
     End Sub
 
+    ''' <summary>The booking note of a booking given its return place and customs clearance prints the place as the drop-off place.</summary>
+    <Fact>
+    Public Sub SupplyPrintShowsTheReturnPlaceAsDropOffPlace()
+        Dim u = Unique()
+        Assert.True(Login())
+        AddBookings(u)
+        Scalar("UPDATE ContainerOutboundNotify SET FullReturnContainerPlace = 'Place " & u & "', CustomsLiquiDate = 'Clearance " & u & "' WHERE BookingNo = 'B1" & u & "'")
+        Dim n = OpenBooking(u)
+        n.dgdContianerOutboundNotify.Rows(0).Selected = True
+        Dim f = Open(Of frmRptSupplyEmptyContainer)(n.smnuSupply)
+        Dim text = Function(name As String) CType(CType(f.CrystalReportViewer1.ReportSource, ReportDocument).ReportDefinition.ReportObjects(name), TextObject).Text
+        f.chkrequest.Checked = False
+        Assert.Equal("", Click(f.cmdrefesh))
+        Assert.Equal({"Place " & u, "Clearance " & u}, {text("NoiHaBai"), text("YeuCauHaRong")})
+        f.Close()
+        n.Close()
+    End Sub
+
     ''' <summary>Supply Container Order whose booking can't be read (here the login is refused) shows the error, not only a blank order.</summary>
     <Fact>
     Public Sub SupplyContainerOrderShowsWhyItsBookingWasNotRead()
