@@ -746,7 +746,7 @@ L0:
 
                 Dim noihabai As TextObject
                 noihabai = CType(oReport.ReportDefinition.ReportObjects("NoiHaBai"), TextObject)
-                noihabai.Text = oTable.Rows(0).Item("CustomsLiquiDate").ToString
+                noihabai.Text = oTable.Rows(0).Item("FullReturnContainerPlace").ToString
 
                 Dim thoihanhabai As TextObject
                 thoihanhabai = CType(oReport.ReportDefinition.ReportObjects("ThoiHanHaBai"), TextObject)

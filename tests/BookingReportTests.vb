@@ -243,7 +243,7 @@ Public Class BookingReportTests
         n.Close()
     End Sub
 
-    ''' <summary>The booking note of a booking given its return place and customs clearance prints the place as the drop-off place.</summary>
+    ''' <summary>The booking request and the booking note of a booking given its return place and customs clearance print the place as the drop-off place.</summary>
     <Fact>
     Public Sub SupplyPrintShowsTheReturnPlaceAsDropOffPlace()
         Dim u = Unique()
@@ -254,6 +254,7 @@ Public Class BookingReportTests
         n.dgdContianerOutboundNotify.Rows(0).Selected = True
         Dim f = Open(Of frmRptSupplyEmptyContainer)(n.smnuSupply)
         Dim text = Function(name As String) CType(CType(f.CrystalReportViewer1.ReportSource, ReportDocument).ReportDefinition.ReportObjects(name), TextObject).Text
+        Assert.Equal({"Place " & u, "Clearance " & u}, {text("NoiHaBai"), text("YeuCauHaRong")})
         f.chkrequest.Checked = False
         Assert.Equal("", Click(f.cmdrefesh))
         Assert.Equal({"Place " & u, "Clearance " & u}, {text("NoiHaBai"), text("YeuCauHaRong")})
