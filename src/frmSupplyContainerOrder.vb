@@ -137,7 +137,7 @@ ErrorHandler:
                 Dim NoiHaBai As TextObject = rpt.ReportDefinition.ReportObjects.Item("YeuCauHaRong")
                 NoiHaBai.Text = oTable.Rows(0).Item("CustomsLiquiDate").ToString
                 Dim NgayHaBai As TextObject = rpt.ReportDefinition.ReportObjects.Item("NoiHaBai")
-                NgayHaBai.Text = oTable.Rows(0).Item("CustomsLiquiDate").ToString
+                NgayHaBai.Text = oTable.Rows(0).Item("FullReturnContainerPlace").ToString
                 Dim ThoiHanHaBai As TextObject = rpt.ReportDefinition.ReportObjects.Item("ThoiHanHaBai")
                 Dim sDeclaration As String = oTable.Rows(0).Item("ClosingTime").ToString
                 Dim s() As String = Split(sDeclaration, vbCr)

@@ -294,6 +294,21 @@ Public Class BookingReportTests
         f.Close()
     End Sub
 
+    ''' <summary>Supply Container Order of a booking given its return place and customs clearance prints the place as the drop-off place.</summary>
+    <Fact>
+    Public Sub SupplyContainerOrderShowsTheReturnPlaceAsDropOffPlace()
+        Dim u = Unique()
+        Assert.True(Login())
+        AddBookings(u)
+        Scalar("UPDATE ContainerOutboundNotify SET FullReturnContainerPlace = 'Place " & u & "', CustomsLiquiDate = 'Clearance " & u & "' WHERE BookingNo = 'B1" & u & "'")
+        gBookingID = Scalar("SELECT ContainerOutBoundNotifyId FROM ContainerOutboundNotify WHERE BookingNo = 'B1" & u & "'").ToString
+        Dim f = Open(Of frmSupplyContainerOrder)(MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder"))
+        Assert.Equal("", String.Join("|", Messages))
+        Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
+        Assert.Equal({"Place " & u, "Clearance " & u}, {"NoiHaBai", "YeuCauHaRong"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
+        f.Close()
+    End Sub
+
     ''' <summary>Booking Waiting lists a cancelled booking; after Restore, closing it requeries the booking list on that booking, not on none ("No data.").</summary>
     <Fact>
     Public Sub BookingWaitingRestoresABooking()
