@@ -449,7 +449,7 @@ ErrorHandle:
                 chkpaycredit.Enabled = True
                 txtinvoicecredit.Enabled = True
                 txtinvoicenocredit.Enabled = True
-                txtunitdebit.Enabled = True
+                txtunitcredit.Enabled = True
 
 
             Else

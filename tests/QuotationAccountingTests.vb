@@ -114,6 +114,23 @@ Public Class QuotationAccountingTests
         f.Close()
     End Sub
 
+    ''' <summary>Add on the Credit tab opens the Credit unit box and leaves the cancelled Debit entry's unit box locked.</summary>
+    <Fact>
+    Public Sub QuotationCreditLineAddLeavesTheDebitUnitLocked()
+        Dim q = Quotation()
+        Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
+        SearchAll(f.smnuSearch)
+        SelectRow(f.dgdPort, "quotationID", q)
+        Click(f.smnuEdit)
+        f.TabControl1.SelectedTab = f.TabPage2
+        Click(f.cmdcancel_debit)
+        f.TabControl1.SelectedTab = f.TabPage3
+        Assert.Equal("", Click(f.AddToolStripMenuItem1))
+        Assert.True(f.txtunitcredit.Enabled)
+        Assert.False(f.txtunitdebit.Enabled)
+        Answer(Sub() f.Close())
+    End Sub
+
     ''' <summary>Quotation Logistics: a Debit line that can't be saved (no unit price, so no amount) tells the user so.</summary>
     <Fact>
     Public Sub QuotationLogisticsDebitLineThatFailsToSaveShowsTheError()
