@@ -183,7 +183,7 @@ ErrorHandler:
 
         ' Both the row's Editable flag and the Approve right are required. On refusal the grid is
         ' still requeried at the same index, so the selection stays put.
-        If Not dgdNhanvien.Item("Editable", Index).Value Or Not UserRightForm.UserRight("frmveltevannhanvien", "Approve") Then
+        If Not dgdNhanvien.Item("Editable", Index).Value Or Not UserRightForm.UserRight("frmDALNOREL_BookingSea", "Approve") Then
             DisplayMessage(True, "Sorry, the proccess requires an access rigth to carry out.", "", MsgBoxStyle.Exclamation)
             QueryNhanvien("", 1, Index)
             Exit Sub
@@ -191,7 +191,7 @@ ErrorHandler:
         ' The lookup also requires continued=1, so a discontinued record is never toggled even if
         ' it still shows in the grid. Quotes in the ID are doubled for the SQL literal, e.g. a'b
         ' becomes a''b.
-        Dim szsql As String = "Select * from veltevannhanvien where Id= '" & dgdNhanvien.Item("ID", Index).Value.ToString.Replace("'", "''") & "' and continued=1 "
+        Dim szsql As String = "Select * from DALNOREL_BookingSea where Id= '" & dgdNhanvien.Item("ID", Index).Value.ToString.Replace("'", "''") & "' and continued=1 "
         rsOfficeList.Open(szsql, CALTEZAEnv.CALTEZAConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, CommandTypeEnum.adCmdText)
         Dim ApproveValue As Boolean
         ' Approve is flipped rather than set, so running this on an approved record clears its

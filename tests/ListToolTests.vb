@@ -99,6 +99,22 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Approve on a listed request flips the Approve flag of that request in DALNOREL_BookingSea, under the screen's own Approve right.</summary>
+    <Fact>
+    Public Sub BookingSeaApproveFlipsTheRequestsApproval()
+        Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea")
+        Dim po = "PO" & Unique()
+        Click(f.smnuAdd)
+        f.txtShipper.Text = "SAIGON EXPORT CO" : f.txtPONumber.Text = po
+        Click(f.cmdOK)
+        SelectRow(f.dgdNhanvien, "PONUMBER", po)
+        Messages.Clear()
+        Answer(Sub() f.ApproveOffice())
+        Assert.Empty(Messages)
+        Assert.True(CBool(Scalar("SELECT Approve FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po & "'")))
+        f.Close()
+    End Sub
+
     ''' <summary>A user given Edit and Delete on the screen (frmDALNOREL_BookingSea), and on no other, edits and removes a request.</summary>
     <Fact>
     Public Sub BookingSeaEditAndDeleteTakeTheUsersRightsOnTheScreen()
