@@ -204,6 +204,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
+        CloseRecordset(rsOfficeList)
     End Sub
 
     Public Sub DeleteRow(ByVal index As Integer)

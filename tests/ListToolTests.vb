@@ -115,6 +115,28 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Approve on a request withdrawn meanwhile (still listed) says it failed, and Delete of another request still works after it.</summary>
+    <Fact>
+    Public Sub BookingSeaFailedApproveLeavesDeleteWorking()
+        Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea")
+        Dim po = "PO" & Unique(), po2 = "PO" & Unique()
+        Click(f.smnuAdd)
+        f.txtShipper.Text = "SAIGON EXPORT CO" : f.txtPONumber.Text = po
+        Click(f.cmdOK)
+        Click(f.smnuAdd)
+        f.txtShipper.Text = "HANOI SHOES" : f.txtPONumber.Text = po2
+        Click(f.cmdOK)
+        ExecParams("UPDATE DALNOREL_BookingSea SET continued = 0 WHERE PONUMBER = @p0", po)
+        SelectRow(f.dgdNhanvien, "PONUMBER", po)
+        Messages.Clear()
+        Answer(Sub() f.ApproveOffice())
+        Assert.NotEmpty(Messages)
+        SelectRow(f.dgdNhanvien, "PONUMBER", po2)
+        Confirm(f.smnuDelete)
+        Assert.False(CBool(Scalar("SELECT continued FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po2 & "'")))
+        f.Close()
+    End Sub
+
     ''' <summary>A user given Edit and Delete on the screen (frmDALNOREL_BookingSea), and on no other, edits and removes a request.</summary>
     <Fact>
     Public Sub BookingSeaEditAndDeleteTakeTheUsersRightsOnTheScreen()
