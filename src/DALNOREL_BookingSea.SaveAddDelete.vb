@@ -260,6 +260,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         DisplayMessage(True, msgErr(Me, Err.Description, ""), "", MsgBoxStyle.Exclamation)
+        CloseRecordset(rsOfficeList)
     End Sub
 
     Public Sub smnuDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smnuDelete.Click
