@@ -32,7 +32,8 @@ CREATE TABLE billoflading_house (
   air_to3 nvarchar(255), BL_ClauseID uniqueidentifier, bl_id uniqueidentifier, blh_no nvarchar(255),
   cargo_gross_cube nvarchar(255), cargo_gross_weight float, Consignee nvarchar(max), Container_type nvarchar(255),
   ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, mf_filing_type nvarchar(255),
-  Notify nvarchar(max), NVOCC_MASTER_BL_NO nvarchar(255), ServiceContract nvarchar(255), shipper nvarchar(max))
+  Notify nvarchar(max), Notify2_ID uniqueidentifier, Notify3_ID uniqueidentifier, NVOCC_MASTER_BL_NO nvarchar(255),
+  ServiceContract nvarchar(255), shipper nvarchar(max))
 GO
 CREATE TABLE billofladingib (
   blib_id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agencyname nvarchar(255), bl_type nvarchar(255),

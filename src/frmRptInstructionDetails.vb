@@ -980,17 +980,17 @@ L0:
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     ''' <summary>
-    ''' Replaces the contents of dt with the Notify column for the current bill. An error is shown
-    ''' as a message and leaves dt cleared. The connection and adapter are closed and disposed in
-    ''' all cases.
+    ''' Replaces the contents of dt with the notify party that the BillOfLading_House column named
+    ''' by NotifyID points to, for the current bill. An error is shown as a message and leaves dt
+    ''' cleared. The connection and adapter are closed and disposed in all cases.
     ''' </summary>
     Public Sub QueryNotify(ByRef dt As DataTable, ByVal NotifyID As String)
         Dim sSQL As String
         Dim oConnectionSQL As SqlClient.SqlConnection
         Dim oCommandSQL As SqlClient.SqlCommand
         Dim daDataAdapter As SqlClient.SqlDataAdapter
-        sSQL = " Select Notify "
-        sSQL += " From (BillOfLading_house ) "
+        sSQL = " Select Top 1 Notify.Notify_1 ,Notify.Notify_2, Notify.Notify_3,Notify.Notify_4,Notify.Notify_5,Notify.Notify_6,Notify.Remarks as NotifyRemarks "
+        sSQL += " From (BillOfLading_house LEFT JOIN Notify On BillOfLading_House.[" & Replace(NotifyID, "]", "]]") & "]=Notify.Notify_ID) "
         sSQL += " Where BillofLading_house.Continued=1 And BLH_ID=@BLH_ID And Notify.Notify_ID <>'{00000000-0000-0000-0000-000000000000}'"
         oConnectionSQL = New SqlClient.SqlConnection(strconnDG)
         oCommandSQL = New SqlClient.SqlCommand(sSQL, oConnectionSQL)

@@ -570,6 +570,23 @@ Public Class OutboundTests
         Next
     End Sub
 
+    ''' <summary>Instruction (Details) reads the notify party that a house bill's second notify column points to.</summary>
+    <Fact>
+    Public Sub InstructionDetailsReadsTheBillsSecondNotifyParty()
+        Dim u = Unique(), notify = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO Notify (Notify_Id, Notify_Code, notify_1, remarks, continued) VALUES (@p0, @p1, @p2, 'By air', 1)", notify, "N" & u, "Second " & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Notify2_ID, continued) VALUES (@p0, @p1, @p2, @p3, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u, notify)
+        Ask("frmRptInstructionDetails", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptInstructionDetails)().Single()
+        Dim dt As New DataTable
+        Messages.Clear()
+        Answer(Sub() f.QueryNotify(dt, "Notify2_ID"))
+        Assert.Empty(Messages)
+        Assert.Equal("Second " & u, dt.Rows.Cast(Of DataRow).Single()("Notify_1").ToString)
+        Assert.Equal("By air", dt.Rows(0)("NotifyRemarks").ToString)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub ShipmentBillPrintShowsTheShipmentsOwnFields()
         Dim u = Unique()
