@@ -288,6 +288,8 @@ Public Class frmRptInstructionAMS
         'Notify Attach
         Dim dtNotify As New System.Data.DataTable
         Dim dtNotify1 As New System.Data.DataTable
+        QueryNotify(dtNotify, "Notify2_ID")
+        QueryNotify(dtNotify1, "Notify3_ID")
 
         ' Description of goods Attach
         description_1 = oRpt.ReportDefinition.ReportObjects("Description1")
@@ -484,7 +486,7 @@ Public Class frmRptInstructionAMS
             tsContainerNoAttach_ = oRpt.ReportDefinition.ReportObjects("AttachContainer")
             ' The attach layout is applied when containers overflow the 13 slots or Print Attach
             ' List is checked. Which attach content is written then depends on cboAttach.
-            If GetCntRow > 0 Or chkPrintAttachList.Checked Or dtNotify.Rows.Count > 0 Or dtNotify.Rows.Count > 0 Then
+            If GetCntRow > 0 Or chkPrintAttachList.Checked Or dtNotify.Rows.Count > 0 Or dtNotify1.Rows.Count > 0 Then
                 ' ALL moves the container list, amounts, weights, measurements and description to
                 ' the attach area. It then blanks the matching main-page slots.
                 If cboAttach.Text = "ALL" And chkPrintAttachList.Checked Then
