@@ -278,6 +278,8 @@ Public Class frmRptLORLALIX
         ' Simulate Report Source - End
         ' -----------------------------------------------------------------------------------------
         Dim tblNotify2, tblNotify3 As New DataTable
+        QueryNotify(tblNotify2, "Notify2_ID")
+        QueryNotify(tblNotify3, "Notify3_ID")
         Dim oFieldDescriptiponAttach As CrystalDecisions.CrystalReports.Engine.TextObject
         oFieldDescriptiponAttach = oRpt.ReportDefinition.ReportObjects("Description1")
         Dim Desc As String = ""
@@ -527,7 +529,7 @@ Public Class frmRptLORLALIX
             ' The attach layouts are used only when chkPrintAttachList is checked and cboAttach
             ' matches a branch. With more than 13 rows and the box unchecked, only the first 13
             ' containers appear in the slots, but the totals still cover every row.
-            If intLineMark > 0 Or chkPrintAttachList.Checked Or tblNotify2.Rows.Count > 0 Or tblNotify2.Rows.Count > 0 Then
+            If intLineMark > 0 Or chkPrintAttachList.Checked Or tblNotify2.Rows.Count > 0 Or tblNotify3.Rows.Count > 0 Then
                 ' ALL moves all container, package, gross and measurement detail into the
                 ' attach-list fields, then blanks the numbered slots and the description and marks
                 ' fields on the main page.
