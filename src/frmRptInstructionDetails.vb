@@ -345,6 +345,8 @@ Public Class frmRptInstructionDetails
         Dim strSeparateAttachMarks() As String
         Dim txtAttachNotify1_As, txtAttachNotify11_ As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim DAAttachNotify1_, DAAttachNotify2_ As New DataTable
+        QueryNotify(DAAttachNotify1_, "Notify2_ID")
+        QueryNotify(DAAttachNotify2_, "Notify3_ID")
         Dim txtAttachNotify2_, txtAttachNotify3_, txtAttachNotify4_, txtAttachNotify5_ As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txtAttachNotify11 As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -575,8 +577,8 @@ Public Class frmRptInstructionDetails
             AttachContainer = rptDocument.ReportDefinition.ReportObjects("AttachContainer")
 
             ' The attach list is entered when there are more than 13 containers or when the
-            ' checkbox is ticked. Both Notify tables are new, locally created tables.
-            If iTemp > 0 Or chkPrintAttachList.Checked = True Or DAAttachNotify1_.Rows.Count > 0 Or DAAttachNotify1_.Rows.Count > 0 Then
+            ' checkbox is ticked, or when the bill has a second or third notify party.
+            If iTemp > 0 Or chkPrintAttachList.Checked = True Or DAAttachNotify1_.Rows.Count > 0 Or DAAttachNotify2_.Rows.Count > 0 Then
                 ' "ALL" moves containers, amounts, weights, measurements and description into the
                 ' attach section and blanks the matching main-page fields. The other choices move
                 ' only one part.
