@@ -262,6 +262,8 @@ Public Class frmRptCargoManifest
         Dim oTableSecondNotify, oTableThirdNotify As DataTable
         oTableSecondNotify = New DataTable
         oTableThirdNotify = New DataTable
+        QueryNotify(oTableSecondNotify, "Notify2_ID")
+        QueryNotify(oTableThirdNotify, "Notify3_ID")
 
         Dim TextDescription As CrystalDecisions.CrystalReports.Engine.TextObject
         TextDescription = oRpt.ReportDefinition.ReportObjects("Description1")
@@ -475,7 +477,7 @@ Public Class frmRptCargoManifest
             AttachCont = oRpt.ReportDefinition.ReportObjects("AttachContainer")
             ' More than 13 detail rows (iTemp > 0) forces the attach path even when the attach box
             ' is unchecked. With the box unchecked, the ALL branch then moves every container.
-            If iTemp > 0 Or chkPrintAttachList.Checked = True Or oTableSecondNotify.Rows.Count > 0 Or oTableSecondNotify.Rows.Count > 0 Then
+            If iTemp > 0 Or chkPrintAttachList.Checked = True Or oTableSecondNotify.Rows.Count > 0 Or oTableThirdNotify.Rows.Count > 0 Then
                 ' These comparisons are case-sensitive. The designer's default text "All" matches
                 ' none of them, so no attach branch runs for it while the box is checked.
                 If (cboAttach.Text = "ALL" And chkPrintAttachList.Checked = True) Or (iTemp > 0 And chkPrintAttachList.Checked = False) Then
