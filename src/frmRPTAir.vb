@@ -380,6 +380,8 @@ Public Class frmRPTAir
             txtTotalContainer.Text = ""
             Dim arrAttach As New DataTable
             Dim arrAttachNotify3 As New DataTable
+            QueryNotify(arrAttach, "Notify2_ID")
+            QueryNotify(arrAttachNotify3, "Notify3_ID")
 
             txtChargeableWeight = rpt.ReportDefinition.ReportObjects("txtChargeableWeight")
             ' This is the first Rows(0) read of the house bill that runs for every bill type. If
@@ -587,11 +589,12 @@ Public Class frmRPTAir
                 txtCY_CFS.Text = oTableBillOfLading_House.Rows(0).Item("BL_CY_CFS_ITEM").ToString
 
                 txtAttachContainer = rpt.ReportDefinition.ReportObjects("AttachContainer")
-                ' This is true when there are more rows than the 13 slots, or when the attach list
-                ' is ticked. Every inner branch also needs chkPrintAttachList ticked, and that box
-                ' is hidden in the designer. With more than 13 rows and the box unticked, nothing
-                ' here changes, and rows past 13 appear only in the totals.
-                If NumberofCargoRemaind > 0 Or chkPrintAttachList.Checked = True Or arrAttach.Rows.Count > 0 Or arrAttach.Rows.Count > 0 Then 'if print continued 
+                ' This is true when there are more rows than the 13 slots, when the attach list
+                ' is ticked, or when the bill has a second or third notify party. Every inner branch
+                ' also needs chkPrintAttachList ticked, and that box is hidden in the designer. With
+                ' more than 13 rows and the box unticked, nothing here changes, and rows past 13
+                ' appear only in the totals.
+                If NumberofCargoRemaind > 0 Or chkPrintAttachList.Checked = True Or arrAttach.Rows.Count > 0 Or arrAttachNotify3.Rows.Count > 0 Then 'if print continued 
                     If cboAttach.Text = "ALL" And chkPrintAttachList.Checked = True Then
 
 

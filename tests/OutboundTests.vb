@@ -595,7 +595,7 @@ Public Class OutboundTests
         ExecParams("INSERT INTO Notify (Notify_Id, Notify_Code, notify_1, continued) VALUES (@p0, @p1, @p2, 1)", third, "N3" & u, "Third " & u)
         ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Notify2_ID, Notify3_ID, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1)", bill, "HB" & u, "Ship " & u, second, third)
         ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '100', 2, 1)", bill)
-        For Each name In {"frmRptInstructionAMS", "frmRptLORLALIX", "frmRptInstructionDetails", "frmRptCargoManifest"}
+        For Each name In {"frmRptInstructionAMS", "frmRptLORLALIX", "frmRptInstructionDetails", "frmRptCargoManifest", "frmRPTAir"}
             Ask(name, "HB" & u)
             Dim f = Application.OpenForms.Cast(Of Form).Single(Function(k) k.GetType.Name = name)
             CType(f.Controls.Find("chkPrintAttachList", True).Single(), CheckBox).Checked = True
