@@ -826,7 +826,7 @@ Err:
             txtPhi = ReportDocument1.ReportDefinition.ReportObjects("txtphi")
             Dim strphi As String = ""
             Dim dstphi As New DataSet
-            Dim sqlphi As String = " select * from inboundfreight " & _
+            Dim sqlphi As String = " select * from inboundfreight left join charge on inboundfreight.itemid=charge.charge_id " & _
             " where inboundid=@InboundID and debitcredit='Debit'"
             Using ocnnPhi As New SqlClient.SqlConnection(strconnDG)
                 Using ocmmPhi As New SqlClient.SqlCommand(sqlphi, ocnnPhi)
@@ -841,7 +841,12 @@ Err:
 
             Dim dstDong As New DataSet
             Dim intIndex As Integer = 1
-            For Each ItemString As String In Strings.Split(strphi, vbCr)
+            ' One line per debit charge: its name, then its currency and amount before tax.
+            Dim strRows As String = ""
+            For Each rowPhi As DataRow In dstphi.Tables(0).Rows
+                strRows = strRows & IIf(strRows = "", "", vbCr) & rowPhi("charge").ToString & ": " & rowPhi("currency").ToString & " " & rowPhi("pricetruocthue").ToString
+            Next
+            For Each ItemString As String In Strings.Split(strRows, vbCr)
                 strphi = strphi & ItemString.Replace(vbLf, "")
                 For k As Integer = ItemString.Length To txtPhi.Width \ 10
                     strphi = strphi & " "

@@ -256,6 +256,17 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundCoverSheetListsTheDebitChargesInItsFeeBox()
+        Dim u = Unique(), charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, @p1, 'THC', 1)", charge, "Handling " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, 'USD', '200', 'Debit')", id, charge)
+        Dim text = PrintModal(Of frmPrintInboundCoversheet)(f.CoverSheetToolStripMenuItem, "ReportInboundCoversheet")
+        Assert.Matches("(?m)^txtphi: Handling " & u & ": USD 200 *\r?$", text)
+    End Sub
+
+    <Fact>
     Public Sub LogisticsJobProfitPrintsTheHouseBillAndCountsEveryContainer()
         Dim u = Unique()
         Dim f = OpenLogistics(u)
