@@ -300,11 +300,15 @@ Partial Public Class frmCourierDocumnet
                 ' FormatNumber adds group separators (1000 becomes "1,000.00"). Later steps parse
                 ' these texts back with CDbl in the current culture.
                 txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
+            Catch ex As Exception
+                txtphuphiDebit.Text = 0
+            End Try
+            ' An empty or non-numeric commission rate gives a commission of 0, as the other
+            ' figures do, so no earlier commission feeds the profit.
+            Try
                 txtcom.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txttilecom.Text), 2)
             Catch ex As Exception
-                ' Only the surcharge is reset here. If the commission line throws, txtcom keeps
-                ' its previous value and that value feeds the profit.
-                txtphuphiDebit.Text = 0
+                txtcom.Text = 0
             End Try
 
             ' The admin fee rate is always set to 0 here, so the admin fee always comes out 0.

@@ -572,6 +572,27 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub CourierSellingRateOfACustomerWithNoCommissionRateGivesNoCommission()
+        Dim u = Unique()
+        ExecParams("INSERT INTO customer (customer_id, company, tilecom, continued) VALUES (@p0, @p1, '0.05', 1)", Guid.NewGuid, "ComA " & u)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "ComB " & u)
+        ExecParams("INSERT INTO customer (customer_id, company, phuphicourier, continued) VALUES (@p0, @p1, 0.1, 1)", Guid.NewGuid, "Sup " & u)
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        Click(f.AddToolStripMenuItem)
+        f.RadioButton2.Checked = True
+        f.cboPricedebit.Text = "1000-Z1-S" & u : f.txtfixPrice.Text = "1000" : f.txtCuocphicredit.Text = "700"
+        f.txtnhacungcap.Text = "Sup " & u : f.cbokhachhang.Text = "ComA " & u
+        Assert.Equal("", Click(f.Button5))
+        Assert.Equal("50.00|250.00", f.txtcom.Text & "|" & f.txtprofit.Text)
+        ' The document is moved to a customer who has no commission rate.
+        f.cbokhachhang.Text = "ComB " & u
+        Assert.Equal("", Click(f.Button5))
+        Assert.Equal(0.0, CDbl(f.txtcom.Text))
+        Assert.Equal(300.0, CDbl(f.txtprofit.Text))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub EconomyRatesImportLeavesTheUsersOwnExcelRunning()
         Dim u = Unique()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
