@@ -91,13 +91,17 @@ Partial Public Class frmCourierDocumnet
                     End Try
                 End If
 
-                ' One Try covers both lines. If the surcharge fails, txtcom is not updated and
-                ' keeps its previous text.
+                ' The surcharge and the commission each have their own Try, so an empty or
+                ' non-numeric rate gives 0 and no earlier commission feeds the profit.
                 Try
                     txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
-                    txtcom.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txttilecom.Text), 2)
                 Catch ex As Exception
                     txtphuphiDebit.Text = 0
+                End Try
+                Try
+                    txtcom.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txttilecom.Text), 2)
+                Catch ex As Exception
+                    txtcom.Text = 0
                 End Try
                 ' The rate is forced to zero, so the admin fee is always 0.00 here.
                 txtphanTramPhiAdmin.Text = 0
@@ -190,9 +194,13 @@ Partial Public Class frmCourierDocumnet
 
                 Try
                     txtphuphiDebit.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txtphanTramPhuphiDebit.Text), 2)
-                    txtcom.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txttilecom.Text), 2)
                 Catch ex As Exception
                     txtphuphiDebit.Text = 0
+                End Try
+                Try
+                    txtcom.Text = FormatNumber(CDbl(TextBox1.Text) * CDbl(txttilecom.Text), 2)
+                Catch ex As Exception
+                    txtcom.Text = 0
                 End Try
                 txtphanTramPhiAdmin.Text = 0
                 Try
