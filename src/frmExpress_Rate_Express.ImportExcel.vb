@@ -305,33 +305,43 @@ Partial Public Class frmExpress_Rate_Express
                            ' converted for every row even after an earlier band matched. Example:
                            ' weight 2.5, txtFrom 0, txtTo 5, txtpercent 1.1 and a cell of 200 give
                            ' priced 220.
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
                         Catch
-                           ' Any conversion failure in the band checks lands here and resets
-                           ' priced to 0. That includes an empty band box, an empty range box or
-                           ' an empty weight cell, and it discards a price an earlier band already
-                           ' set. Every band box must therefore hold a number, even for bands the
-                           ' row cannot fall into.
+                           ' Each band after AE has its own empty Catch, so a band with an empty
+                           ' or unreadable box is skipped and an earlier band's price is kept. Only
+                           ' a failure in the AE band lands here and resets priced to 0.
                            priced = 0
                         End Try
                         Try
@@ -392,27 +402,39 @@ Partial Public Class frmExpress_Rate_Express
 
                            ' Same band order as the checked branch: the first band that yields a
                            ' non-zero price wins.
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
                         Catch
                            priced = 0
                         End Try
