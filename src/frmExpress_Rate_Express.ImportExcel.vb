@@ -632,31 +632,42 @@ Partial Public Class frmExpress_Rate_Express
                            Catch ex As Exception
                               .Fields("weight").Value = CDbl("0")
                            End Try
-                           ' This branch has no per-band Try blocks. One unreadable band box sends
-                           ' control to the Catch below and stores 0, even when an earlier band
-                           ' matched.
+                           ' Each band has its own empty Catch, as in the branch above, so a band
+                           ' with an unreadable box is skipped and an earlier band's price is kept.
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -781,29 +792,41 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              ' Bands 3 to 5 again. A failure in any of them drops to the Catch
-                              ' below and stores 0.
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              ' Bands 3 to 5 again, each with its own empty Catch, so a band with
+                              ' an unreadable box is skipped and an earlier band's price is kept.
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -847,27 +870,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -984,27 +1019,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -1048,27 +1095,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
