@@ -1401,7 +1401,7 @@ L0:
         txtsayusd.text = Convert.VNumberToWord(tongcong, "VND")
         'ngay
         Dim strReceipt() As String
-        strReceipt = Split(strReportPath, Chr(13), -1)
+        strReceipt = Split(txtphi.Text, Chr(13), -1)
         Dim k As Integer
         Dim strReceipt1 As String
         For k = 0 To strReceipt.Length - 1
