@@ -851,6 +851,10 @@ L0:
         Dim tongdong, tongusd, tyle As Double
         Dim currencytyle As String
         tongdong = 0 : tongusd = 0 : tyle = 0 : currencytyle = ""
+        ' tyleVND adds up the other-currency charges in VND; manyCur is set when they are in more
+        ' than one currency.
+        Dim tyleVND As Double = 0
+        Dim manyCur As Boolean = False
         Dim dscharge As New DataSet
         Dim strcharge As String
         ' i is the report slot and only advances when a charge qualifies, so qualifying charges
@@ -913,7 +917,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit1").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit1").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
 
@@ -963,7 +969,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit2").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit2").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
 
@@ -1015,7 +1023,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit3").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit3").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
 
@@ -1066,7 +1076,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit4").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit4").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
 
@@ -1118,7 +1130,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit5").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit5").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
 
@@ -1170,7 +1184,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit6").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit6").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
 
@@ -1222,7 +1238,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit7").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit7").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
 
@@ -1274,7 +1292,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit8").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit8").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
 
@@ -1326,7 +1346,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit9").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit9").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
 
@@ -1377,7 +1399,9 @@ L0:
                     If dscost.Tables(0).Rows(0)("currencyDebit10").ToString = "VND" Then
                         tongdong = tongdong + dscost.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
                     Else
+                        If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
+                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit10").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
 
@@ -1386,6 +1410,12 @@ L0:
                 i = i + 1
             End If
 
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            tyle = tyleVND
+            currencytyle = "VND"
         End If
         Dim txtsayusd As Object
         txtsayusd = myReport.ReportDefinition.ReportObjects("txtsayusd")
