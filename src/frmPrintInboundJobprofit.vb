@@ -852,6 +852,10 @@ L0:
         thanhtienUSD = 0
         thanhtienkhac = 0
         Dim loaitiennhap As String = ""
+        ' khacVND adds up the other-currency slots in VND; manyCur is set when they are in more
+        ' than one currency.
+        Dim khacVND As Double = 0
+        Dim manyCur As Boolean = False
         Dim ds1 As New DataSet
         Dim a As Integer
         a = 1
@@ -915,10 +919,13 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit1").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit1").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         ' loaitiennhap ends as the code of the last qualifying slot whose currency
                         ' is neither USD nor VND. That one code labels the whole thanhtienkhac sum
-                        ' and picks its rate further down.
+                        ' and picks its rate further down, unless the slots are in more than one
+                        ' such currency: the sum is then khacVND, labelled VND.
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
                 End If
@@ -968,7 +975,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit2").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit2").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
 
@@ -1018,7 +1027,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit3").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit3").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
 
@@ -1068,7 +1079,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit4").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit4").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
 
@@ -1118,7 +1131,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit5").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit5").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
 
@@ -1168,7 +1183,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit6").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit6").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
 
@@ -1218,7 +1235,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit7").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit7").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
 
@@ -1268,7 +1287,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit8").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit8").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
 
@@ -1318,7 +1339,9 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit9").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit9").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
 
@@ -1368,13 +1391,21 @@ L0:
                     If ds.Tables(0).Rows(0)("currencyDebit10").ToString = "VND" Then
                         tongthanhtienVND = tongthanhtienVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString)
                     Else
+                        If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString)
+                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit10").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If
                 'tang so item
                 a = a + 1
             End If
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            thanhtienkhac = khacVND
+            loaitiennhap = "VND"
         End If
 
         Dim txtsayusd, txtsayVND As TextObject
