@@ -713,6 +713,10 @@ PROC_ERR:
         tongcongusd = 0
         tonggoc = 0
         Dim currencynotidetify As String = ""
+        ' gocVND adds up the other-currency slots in VND; manyCur is set when they are in more
+        ' than one currency.
+        Dim gocVND As Double = 0
+        Dim manyCur As Boolean = False
         Dim ds1 As New DataSet
         Dim sqlstr1 As String
         Dim i As Integer = 1
@@ -750,14 +754,17 @@ PROC_ERR:
                 ' the sailing date. Example: 100 USD at 25,000 gives 2,500,000.00.
                 TXTpricevnd.text = FormatNumber(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString * tigia(ds.Tables(0).Rows(0)("CurrencyDebit1").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString), 2)
                 ' USD and VND go into their own totals. Every other currency adds into tonggoc,
-                ' which is labelled with the currency of the last such slot.
+                ' which is labelled with the currency of the last such slot; slots in more than
+                ' one such currency are totalled in VND further down.
                 If ds.Tables(0).Rows(0)("currencyDebit1").ToString = "USD" Then
                     tongcongusd = tongcongusd + ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
                 Else
                     If ds.Tables(0).Rows(0)("currencyDebit1").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit1").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
                 End If
@@ -792,7 +799,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit2").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit2").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
                 End If
@@ -827,7 +836,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit3").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit3").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
                 End If
@@ -862,7 +873,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit4").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit4").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
                 End If
@@ -897,7 +910,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit5").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit5").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
                 End If
@@ -932,7 +947,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit6").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit6").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
                 End If
@@ -967,7 +984,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit7").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit7").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
                 End If
@@ -1002,7 +1021,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit8").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit8").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
                 End If
@@ -1037,7 +1058,9 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit9").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit9").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
                 End If
@@ -1072,13 +1095,21 @@ PROC_ERR:
                     If ds.Tables(0).Rows(0)("currencyDebit10").ToString = "VND" Then
                         tongcongvnd = tongcongvnd + ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
                     Else
+                        If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
+                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit10").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If
                 i = i + 1
             End If
 
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            tonggoc = gocVND
+            currencynotidetify = "VND"
         End If
         Dim txtsayusd As Object = oReport.ReportDefinition.ReportObjects("txtsayusd")
         Dim txtsayvnd As Object = oReport.ReportDefinition.ReportObjects("txtsayVND")
