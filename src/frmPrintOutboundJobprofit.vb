@@ -870,6 +870,10 @@ ErrorHandler:
         USDdu = 0
         Dim ngoaite As Double = 0
         tgcy = ""
+        ' ngoaiteVND adds up the other-currency slots in VND; manyCur is set when they are in more
+        ' than one currency.
+        Dim ngoaiteVND As Double = 0
+        Dim manyCur As Boolean = False
         Dim ds As New DataSet
         Dim j As Integer = 1
         ' The debit note has ten charge slots, stored as column groups on the outbound row. A slot
@@ -911,14 +915,16 @@ ErrorHandler:
                 cout.Text = FormatNumber(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString() * tigia(dsdebit.Tables(0).Rows(0).Item("CurrencyDebit1").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString()), 2)
                 ' Each slot amount goes into one of three buckets. Exactly "USD" and exactly "VND"
                 ' have their own totals. Every other code shares ngoaite, and tgcy keeps the last
-                ' such code seen. The totals below therefore show one code for that third bucket.
+                ' such code seen; slots in more than one such code are totalled in VND further down.
                 If dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString() = "USD" Then
                     USDdu = USDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()
                 Else
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString()
                     End If
                 End If
@@ -954,7 +960,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString()
                     End If
                 End If
@@ -990,7 +998,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString()
                     End If
                 End If
@@ -1027,7 +1037,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString()
                     End If
                 End If
@@ -1063,7 +1075,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString()
                     End If
                 End If
@@ -1099,7 +1113,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString()
                     End If
                 End If
@@ -1135,7 +1151,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString()
                     End If
                 End If
@@ -1171,7 +1189,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString()
                     End If
                 End If
@@ -1207,7 +1227,9 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString()
                     End If
                 End If
@@ -1243,12 +1265,20 @@ ErrorHandler:
                     If dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString() = "VND" Then
                         VNDdu = VNDdu + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString()
                     Else
+                        If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString()
+                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString()
                     End If
                 End If
                 j = j + 1
             End If
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            ngoaite = ngoaiteVND
+            tgcy = "VND"
         End If
 
         Dim tmpsayiten As Object
