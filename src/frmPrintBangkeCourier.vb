@@ -808,6 +808,10 @@ L0:
         Dim tonggoc As Double = 0
         Dim tongphinuocngoai As Double = 0
         Dim dvtphinuocngoai As String = ""
+        ' phinuocngoaiVND adds up the other-currency slots in VND; manyCur is set when they are in
+        ' more than one currency.
+        Dim phinuocngoaiVND As Double = 0
+        Dim manyCur As Boolean = False
         Dim dsPhi As New DataSet
         Dim k As Integer = 1
         ' There are ten debit slots on the outbound row. A slot is printed only when its quantity
@@ -858,14 +862,17 @@ L0:
 
                 ' Amounts are bucketed by currency code: USD into tonggoc, VND into tongphi, and
                 ' any other code into tongphinuocngoai. dvtphinuocngoai keeps the code of the last
-                ' slot that reached the third bucket, and that code labels the whole third sum.
+                ' slot that reached the third bucket, and that code labels the whole third sum; slots
+                ' in more than one such code are totalled in VND further down.
                 If dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString = "USD" Then
                     tonggoc = tonggoc + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
                 Else
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
                 End If
@@ -914,7 +921,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
                 End If
@@ -960,7 +969,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
                 End If
@@ -1008,7 +1019,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
                 End If
@@ -1056,7 +1069,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
                 End If
@@ -1104,7 +1119,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
                 End If
@@ -1152,7 +1169,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
                 End If
@@ -1200,7 +1219,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
                 End If
@@ -1247,7 +1268,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
                 End If
@@ -1296,7 +1319,9 @@ L0:
                     If dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString = "VND" Then
                         tongphi = tongphi + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
                     Else
+                        If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If
@@ -1306,6 +1331,12 @@ L0:
 
             End If
 
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            tongphinuocngoai = phinuocngoaiVND
+            dvtphinuocngoai = "VND"
         End If
 
         Dim txtsayusd As Object = d.ReportDefinition.ReportObjects("txtsayusd")
