@@ -987,6 +987,10 @@ ErrHandler:
         requestKHAC = 0
         Dim dvgt As String
         dvgt = ""
+        ' khacVND adds up the other-currency slots in VND; manyCur is set when they are in more
+        ' than one currency.
+        Dim khacVND As Double = 0
+        Dim manyCur As Boolean = False
 
         Dim dscharge As New DataSet
         Dim strcharge As String
@@ -1036,11 +1040,13 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
 
                     ' Every currency other than USD and VND is summed into requestKHAC, and dvgt
-                    ' keeps the last such currency. 10 EUR in slot 2 and 5 JPY in slot 5 give
-                    ' requestKHAC = 15, labelled JPY.
+                    ' keeps the last such currency. 10 EUR in slot 2 and 5 JPY in slot 5 are
+                    ' totalled in VND further down, from their VND amounts, labelled VND.
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString
                 End If
                 START = START + 1
@@ -1078,7 +1084,9 @@ ErrHandler:
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString
                 Else
 
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString
                 End If
                 START = START + 1
@@ -1116,7 +1124,9 @@ ErrHandler:
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString
                 Else
 
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString
                 End If
                 START = START + 1
@@ -1153,7 +1163,9 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString
                 End If
                 START = START + 1
@@ -1192,7 +1204,9 @@ ErrHandler:
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString
                 Else
 
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString
                 End If
                 START = START + 1
@@ -1230,7 +1244,9 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString
                 End If
                 START = START + 1
@@ -1268,7 +1284,9 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString
                 End If
                 START = START + 1
@@ -1306,7 +1324,9 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString
                 End If
                 START = START + 1
@@ -1344,7 +1364,9 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString
                 End If
                 START = START + 1
@@ -1381,11 +1403,19 @@ ErrHandler:
                 ElseIf dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString = "VND" Then
                     requestVND = requestVND + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString
                 Else
+                    If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString
+                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString
                 End If
                 START = START + 1
             End If
+        End If
+        ' Amounts in different other currencies are not added together: their total is then the
+        ' sum of their VND amounts, labelled VND.
+        If manyCur Then
+            requestKHAC = khacVND
+            dvgt = "VND"
         End If
         Dim txtsayusd = crReportDocument.ReportDefinition.ReportObjects.Item("txtsayusd")
         Dim txtsayvnd = crReportDocument.ReportDefinition.ReportObjects.Item("txtsayVND")
