@@ -297,6 +297,10 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                     ' throws, which is what skips blanks. Cells "100", "" and "50.5" sum to 150.5.
                     Try
                         T1 = T1 + CDbl(dgData4("PricetruocthuedebitIB", n).Value)
+                        ' The balance keeps each currency apart: USD lines go to the USD total and
+                        ' VND lines to the VND total. A line in any other currency goes to neither.
+                        If UCase(dgData4("CurrencyDebitIB", n).Value & "") = "USD" Then TongDebitUSDIB = TongDebitUSDIB + CDbl(dgData4("PricetruocthuedebitIB", n).Value)
+                        If UCase(dgData4("CurrencyDebitIB", n).Value & "") = "VND" Then TongDebitVNDIB = TongDebitVNDIB + CDbl(dgData4("PricetruocthuedebitIB", n).Value)
                     Catch ex As Exception
                     End Try
                     Try
@@ -311,10 +315,8 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 dgData4("PricetruocthuedebitIB", soluong).Value = FormatNumber(T1, 2)
                 dgData4("taxpricedebitIB", soluong).Value = FormatNumber(T2, 2)
                 dgData4("pricedebitIB", soluong).Value = FormatNumber(T3, 2)
-                ' T1 is kept as the raw Double for the balance, while the cell above only holds
-                ' the two-decimal text. It adds the pre-tax amount of every listed line, whatever
-                ' its currency field says.
-                TongDebitUSDIB = T1
+                ' The total row adds the pre-tax amount of every listed line, whatever its
+                ' currency field says. The balance takes the per-currency sums made in the loop.
 
             Else
                 ' With no shipments in range the grid is emptied, and the debit total keeps its
@@ -503,6 +505,8 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 For n = 0 To dgData6.Rows.Count - 3
                     Try
                         T4 = T4 + CDbl(dgData6("Pricetruocthuecredit2IB", n).Value)
+                        If UCase(dgData6("Currencycredit2IB", n).Value & "") = "USD" Then TongCreditUSDIB = TongCreditUSDIB + CDbl(dgData6("Pricetruocthuecredit2IB", n).Value)
+                        If UCase(dgData6("Currencycredit2IB", n).Value & "") = "VND" Then TongCreditVNDIB = TongCreditVNDIB + CDbl(dgData6("Pricetruocthuecredit2IB", n).Value)
                     Catch ex As Exception
                     End Try
                     Try
@@ -517,8 +521,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 dgData6("Pricetruocthuecredit2IB", soluong).Value = FormatNumber(T4, 2)
                 dgData6("taxpricecredit2IB", soluong).Value = FormatNumber(T5, 2)
                 dgData6("pricecredit2IB", soluong).Value = FormatNumber(T6, 2)
-                ' This is the pre-tax credit total, kept unformatted for the balance.
-                TongCreditUSDIB = T4
+                ' The balance takes the per-currency credit sums made in the loop, as for debits.
 
             Else
                 dgData6.Rows.Clear()
@@ -528,8 +531,7 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
             ' 1200.5 - 200 gives "1,000.50", with grouping following the current regional
             ' settings. A pass that found no shipments leaves its total at the 0 set at the top.
             txtsum2USD.Text = FormatNumber(TongDebitUSDIB - TongCreditUSDIB, 2)
-            ' Within this method the VND totals are only ever reset to 0, so this box shows 0.00
-            ' after a run.
+            ' The VND balance is the VND pre-tax debit total minus the VND pre-tax credit total.
             txtsum2VND.Text = FormatNumber(TongDebitVNDIB - TongCreditVNDIB, 2)
 
         Catch ex As Exception
