@@ -331,6 +331,10 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                         ' CDbl throws on an empty or non-numeric cell, and the catch skips it.
                         ' Blank amounts therefore count as zero instead of stopping the sum.
                         TongDNCT = TongDNCT + CDbl(dgData.Item("Pricetruocthuedebit", i).Value)
+                        ' The balance keeps each currency apart: USD slots go to the USD total and
+                        ' VND slots to the VND total. A slot in any other currency goes to neither.
+                        If UCase(dgData.Item("CurrencyDebit", i).Value & "") = "USD" Then TongDebitUSDOB = TongDebitUSDOB + CDbl(dgData.Item("Pricetruocthuedebit", i).Value)
+                        If UCase(dgData.Item("CurrencyDebit", i).Value & "") = "VND" Then TongDebitVNDOB = TongDebitVNDOB + CDbl(dgData.Item("Pricetruocthuedebit", i).Value)
                     Catch ex As Exception
 
                     End Try
@@ -349,9 +353,8 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 dgData.Item("Pricetruocthuedebit", rowT).Value = FormatNumber(TongDNCT, 2)
                 dgData.Item("taxpricedebit", rowT).Value = FormatNumber(TongDNCTVAT, 2)
                 dgData.Item("pricedebit", rowT).Value = FormatNumber(TotalTongDNCT, 2)
-                ' Only the Pricetruocthuedebit sum feeds this total. Slots of every CurrencyDebit
-                ' value are added together.
-                TongDebitUSDOB = TongDNCT
+                ' The total row adds the slots of every CurrencyDebit value together. The balance
+                ' takes the per-currency sums made in the loop.
 
             Else
                 dgData.Rows.Clear()
@@ -568,6 +571,8 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 For i = 0 To dgData2.Rows.Count - 3
                     Try
                         TongDNCT = TongDNCT + CDbl(dgData2.Item("Pricetruocthuecredit2", i).Value)
+                        If UCase(dgData2.Item("Currencycredit2", i).Value & "") = "USD" Then TongCreditUSDOB = TongCreditUSDOB + CDbl(dgData2.Item("Pricetruocthuecredit2", i).Value)
+                        If UCase(dgData2.Item("Currencycredit2", i).Value & "") = "VND" Then TongCreditVNDOB = TongCreditVNDOB + CDbl(dgData2.Item("Pricetruocthuecredit2", i).Value)
                     Catch ex As Exception
 
                     End Try
@@ -587,17 +592,15 @@ Partial Public Class frmBaocaoDebitCreditStatementLog
                 dgData2.Item("Pricetruocthuecredit2", rowT).Value = FormatNumber(TongDNCT, 2)
                 dgData2.Item("taxpricecredit2", rowT).Value = FormatNumber(TongDNCTVAT, 2)
                 dgData2.Item("pricecredit2", rowT).Value = FormatNumber(TotalTongDNCT, 2)
-                ' Only the Pricetruocthuecredit2 sum feeds the credit total, across all
-                ' currencies.
-                TongCreditUSDOB = TongDNCT
+                ' The balance takes the per-currency credit sums made in the loop, as for debits.
 
             Else
                 dgData2.Rows.Clear()
             End If
 
-            ' The debit total minus the credit total. For example, 1,200.50 − 300.25 shows 900.25.
+            ' The USD debit total minus the USD credit total. For example, 1,200.50 − 300.25 shows 900.25.
             txtsum1USD.Text = FormatNumber(TongDebitUSDOB - TongCreditUSDOB, 2)
-            ' This method never assigns the VND totals after resetting them.
+            ' The VND balance is the VND debit total minus the VND credit total.
             txtsum1VND.Text = FormatNumber(TongDebitVNDOB - TongCreditVNDOB, 2)
 
 

@@ -279,6 +279,21 @@ Public Class VisaTests
         f.Close()
     End Sub
 
+    ''' <summary>Statement Log keeps the USD and VND balances of a logistics file with charges in both apart.</summary>
+    <Fact>
+    Public Sub StatementLogLogisticsBalanceKeepsUsdAndVndApart()
+        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 8, 12)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDDebit1, QuantityDebit1, currencyDebit1, Pricetruocthuedebit1, tigiadebit1, CustomerIDDebit2, QuantityDebit2, currencyDebit2, Pricetruocthuedebit2, tigiadebit2, CustomerIDcredit1, Quantitycredit1, Currencycredit1, Pricetruocthuecredit1, tigiacredit1, CustomerIDcredit2, Quantitycredit2, Currencycredit2, Pricetruocthuecredit2, tigiacredit2) " &
+                   "VALUES (@p0, @p1, @p2, 1, @p3, 1, 'VND', 3000000, 1, @p3, 1, 'USD', 40, 24000, @p3, 1, 'VND', 1000000, 1, @p3, 1, 'USD', 10, 24000)", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
+        Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
+        f.chkFromTo.Checked = True
+        f.dtpFrom.Value = day : f.dtpto.Value = day
+        Assert.Equal("", Click(f.Button2))
+        Assert.Equal({"30.00", "2,000,000.00"}, {f.txtsum1USD.Text, f.txtsum1VND.Text})
+        f.Close()
+    End Sub
+
     ''' <summary>Processing > Report > Lợi nhuận, 1.Search from first to last (section: the pass to run); the refs it lists.</summary>
     Private Shared Function ProfitRefs(first As Date, last As Date, Optional section As String = "chkoutbound") As String()
         Dim f = Open(Of frmBaocaoloinhuan)(Main.LợiNhuậnToolStripMenuItem)
