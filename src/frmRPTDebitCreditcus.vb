@@ -154,7 +154,7 @@ ErrorHandler:
         ' first.
         sSql = sSql & " from handlingOutbound   " & _
               " where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit<>0 and pricecredit=0 " & _
-              "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' order by currency,pricedebit desc "
+              "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' order by currency,pricedebit desc "
 
         oCmd = New SqlClient.SqlCommand(sSql, oCnn)
         oDa = New SqlClient.SqlDataAdapter(oCmd)
@@ -433,7 +433,7 @@ ErrorHandler:
             If gIndebit1 = "" Then
 
                 sSql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit<>0 and pricecredit=0 " & _
-                    "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' group by currency,show "
+                    "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' group by currency,show "
             Else
                 sSql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit<>0 and pricecredit=0 " & _
                        "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' and charge_code='" & Replace(gIndebit1, "'", "''") & "' group by currency,show "
@@ -502,7 +502,7 @@ ErrorHandler:
 
             ' Only the show column of this result is read below.
             sSql = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit=0 and pricedebit<>0 " & _
-                   "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' group by currency,show "
+                   "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' group by currency,show "
 
             dsPAX = ReadDataSet(sSql)
             ' The voyage, port and file fields are filled only when the house bill was found.
