@@ -187,7 +187,7 @@ ErrorHandler:
         sSql = "select * "
         sSql = sSql & " from handlingOutbound   " & _
               " where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit<>0 and pricecredit=0 " & _
-              "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' and charge_code= '" & Replace(gIndebit1, "'", "''") & "' order by currency,pricedebit desc "
+              "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' and charge_code= '" & Replace(gIndebit1, "'", "''") & "' order by currency,pricedebit desc "
 
         oCmd = New SqlClient.SqlCommand(sSql, oCnn)
         oDa = New SqlClient.SqlDataAdapter(oCmd)
@@ -436,7 +436,7 @@ ErrorHandler:
                     "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' group by currency,show "
             Else
                 sSql = "select sum (pricedebit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInDebit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit<>0 and pricecredit=0 " & _
-                       "and agencyname like N'%" & Replace(gCusIdInDebit, "'", "''") & "%' and charge_code='" & Replace(gIndebit1, "'", "''") & "' group by currency,show "
+                       "and agencyname = N'" & Replace(gCusIdInDebit, "'", "''") & "' and charge_code='" & Replace(gIndebit1, "'", "''") & "' group by currency,show "
 
             End If
 

@@ -78,7 +78,7 @@ Public Class OutboundTests
         ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, bk)
         ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
         ' Another agency whose name holds this customer's name has a charge on the same bill; it is not on this customer's note.
-        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, 'THC', 50, 0, 'USD', 1, 1)", bill, "Cus " & u & " Logistics")
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, 'OF', 50, 0, 'USD', 1, 1)", bill, "Cus " & u & " Logistics")
         Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
         Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
         f.cboLOT.Text = "BK" & u
@@ -92,6 +92,12 @@ Public Class OutboundTests
                                                   End Function)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("DBNull"))
         Assert.Contains("MESSRS: Cus " & u, text)
+        Assert.Contains("txtsumsale: 300.00 (USD)" & vbLf, text.Replace(vbCr, ""))
+        text = ""
+        Answer(Sub() f.cmdOKDebit1.PerformClick(), Function(d)
+                                                       If TypeOf d Is frmRPTDebitCreditcus Then text = ViewerText(d) : d.Close()
+                                                       Return text <> ""
+                                                   End Function)
         Assert.Contains("txtsumsale: 300.00 (USD)" & vbLf, text.Replace(vbCr, ""))
         f.Close()
     End Sub
