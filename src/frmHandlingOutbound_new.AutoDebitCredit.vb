@@ -74,9 +74,9 @@ Partial Public Class frmHandlingOutbound_new
                         ' Note number is prefix, month without padding, then the bill count. For
                         ' example, month 7 with 152 bills gives "CNOUT7152".
                         .Fields("no").Value = "CNOUT" & CDate(uniqueidentifier.Getdate).Month.ToString + sott
-                        ' Date is stored as day-month-year text without zero padding. For example,
-                        ' day 5 of month 7 gives "5-7-" followed by the year.
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        ' The server's date, without its time, is stored as a date, so the datetime
+                        ' column takes it whatever the regional date order.
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         ' Each charge row becomes a pair of notes. The credit note goes to
                         ' customeridCredit with the buy prices and notebuy, and the debit note
                         ' below goes to customeridDebit with the sale prices and notesale.
@@ -121,7 +121,7 @@ Partial Public Class frmHandlingOutbound_new
                         .Fields("handlingoutboundid").Value = uniqueidentifier.NewId
                         .Fields("bl_id").Value = "{" & blid & "}"
                         .Fields("no").Value = "DNOUT" & CDate(uniqueidentifier.Getdate).Month.ToString + sott
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         .Fields("customerid").Value = "{" & dt1.Tables(0).Rows(idex).Item("customeridDebit").ToString & "}"
                         .Fields("unit").Value = dt1.Tables(0).Rows(idex).Item("container_type").ToString
                         .Fields("agencyname").Value = dt1.Tables(0).Rows(idex).Item("notesale").ToString
@@ -164,7 +164,7 @@ Partial Public Class frmHandlingOutbound_new
                     .Fields("handlingoutboundid").Value = uniqueidentifier.NewId
                     .Fields("bl_id").Value = "{" & blid & "}"
                     .Fields("no").Value = "CNOUT" & CDate(uniqueidentifier.Getdate).Month.ToString + sott
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & dt1.Tables(0).Rows(i).Item("customeridCredit").ToString & "}"
                     .Fields("unit").Value = dt1.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = dt1.Tables(0).Rows(i).Item("notebuy").ToString
@@ -199,7 +199,7 @@ Partial Public Class frmHandlingOutbound_new
                     .Fields("handlingoutboundid").Value = uniqueidentifier.NewId
                     .Fields("bl_id").Value = "{" & blid & "}"
                     .Fields("no").Value = "DNOUT" & CDate(uniqueidentifier.Getdate).Month.ToString + sott
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & dt1.Tables(0).Rows(i).Item("customeridDebit").ToString & "}"
                     .Fields("unit").Value = dt1.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = dt1.Tables(0).Rows(i).Item("notesale").ToString

@@ -238,6 +238,27 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
+    ''' <summary>Freight Charges Outbound's Auto posts the notes of two bills, on any day of the month, dated that day.</summary>
+    <Fact>
+    Public Sub HandlingFeeAutoDatesTheNotesAndNumbersEachBillApart()
+        Dim u = Unique(), cus = Customer(u)
+        For Each b In {"HB" & u, "HC" & u}
+            Dim bill = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", bill, b)
+            ExecParams("INSERT INTO freight_charge_ob (blh_id, items, currency, quantity, CustomerIDcredit, pricebuytruocthue, taxpricebuy, pricebuy, notebuy, CustomerIDdebit, pricebantruocthue, taxpriceban, priceban, noteban, continued) " &
+                       "VALUES (@p0, 'OF', 'USD', 1, @p1, 80, 0, 80, @p2, @p1, 100, 0, 100, @p2, 1)", bill, cus, "Cus " & u)
+        Next
+        Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+        For Each b In {"HB" & u, "HC" & u}
+            Answer(Sub() f.smnuAdd.PerformClick())
+            Pick(f.cbobillmaster, b)
+            Answer(Sub() f.cmdAuto.PerformClick())
+        Next
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        Assert.Equal({today, today}, {"HB" & u, "HC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        f.Close()
+    End Sub
+
     ''' <summary>A user given the rights of Freight &amp; Charges (Outbound), and of no other screen, adds a line on Freight Charges Outbound.</summary>
     <Fact>
     Public Sub HandlingFeeAddTakesTheOutboundRights()
