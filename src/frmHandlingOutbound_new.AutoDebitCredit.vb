@@ -12,9 +12,10 @@ Partial Public Class frmHandlingOutbound_new
         Dim valueSql As String
 
         dsxuat = New DataSet
-        ' Row count of all house bills, not just active ones. It is read once, so every credit and
-        ' debit note written in this run gets the same suffix in its number.
-        Dim sqlsotp As String = "select count(*)as stt from billoflading_house "
+        ' Row count of all note lines, deleted ones included. It is read once, so every credit and
+        ' debit note written in this run gets the same suffix in its number; each run adds lines,
+        ' so the next run, for this bill or another, gets a higher one.
+        Dim sqlsotp As String = "select count(*)as stt from handlingoutbound "
         dsxuat = ReadDataSet(sqlsotp)
         Dim sott As String = dsxuat.Tables(0).Rows(0).Item("stt").ToString
 
@@ -71,8 +72,8 @@ Partial Public Class frmHandlingOutbound_new
                         ' Braces wrap the id text into the GUID literal form used for the id
                         ' columns.
                         .Fields("bl_id").Value = "{" & blid & "}"
-                        ' Note number is prefix, month without padding, then the bill count. For
-                        ' example, month 7 with 152 bills gives "CNOUT7152".
+                        ' Note number is prefix, month without padding, then the line count. For
+                        ' example, month 7 with 152 note lines gives "CNOUT7152".
                         .Fields("no").Value = "CNOUT" & CDate(uniqueidentifier.Getdate).Month.ToString + sott
                         ' The server's date, without its time, is stored as a date, so the datetime
                         ' column takes it whatever the regional date order.

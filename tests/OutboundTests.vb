@@ -238,7 +238,7 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
-    ''' <summary>Freight Charges Outbound's Auto posts the notes of two bills, on any day of the month, dated that day.</summary>
+    ''' <summary>Freight Charges Outbound's Auto posts the notes of two bills, on any day of the month, dated that day and, with no house bill added between, under different numbers.</summary>
     <Fact>
     Public Sub HandlingFeeAutoDatesTheNotesAndNumbersEachBillApart()
         Dim u = Unique(), cus = Customer(u)
@@ -256,6 +256,9 @@ Public Class OutboundTests
         Next
         Dim today = CDate(Scalar("SELECT GETDATE()")).Date
         Assert.Equal({today, today}, {"HB" & u, "HC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        Dim nos = {"HB" & u, "HC" & u}.Select(Function(b) ScalarParams("SELECT h.[no] FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0 AND h.pricedebit <> 0", b).ToString).ToArray
+        Assert.StartsWith("DNOUT", nos(0))
+        Assert.NotEqual(nos(0), nos(1))
         f.Close()
     End Sub
 
