@@ -246,7 +246,7 @@ ErrorHandler:
                     Me.chkpaycredit.Enabled = True
                     Me.txtinvoicecredit.Enabled = True
                     Me.txtinvoicenocredit.Enabled = True
-                    Me.txtunitdebit.Enabled = True
+                    Me.txtunitcredit.Enabled = True
                 Else
                     DisplayMessage(True, IIf(gLang = "E", "Sorry, the proccess requires an access rigth to carry out.",
                     "Bạn cần được cấp quyền."), "", MsgBoxStyle.Exclamation)

@@ -116,8 +116,9 @@ Public Class QuotationAccountingTests
 
     ''' <summary>Add on the Credit tab opens the Credit unit box and leaves the cancelled Debit entry's unit box locked.</summary>
     <Fact>
-    Public Sub QuotationCreditLineAddLeavesTheDebitUnitLocked()
+    Public Sub QuotationCreditLineAddAndEditLeaveTheDebitUnitLocked()
         Dim q = Quotation()
+        ExecParams("INSERT INTO outboundfreight (outboundfreightid, quotationid, customerid, currency, containertype, unitprice, quantity, debitcredit) VALUES (@p0, @p1, @p2, 'USD', '20DC', '90', '1', 'Credit')", Guid.NewGuid.ToString, q, Cus)
         Dim f = OpenByMenu(Of frmQuotation)("OutboundToolStripMenuItem2")
         SearchAll(f.smnuSearch)
         SelectRow(f.dgdPort, "quotationID", q)
@@ -126,6 +127,12 @@ Public Class QuotationAccountingTests
         Click(f.cmdcancel_debit)
         f.TabControl1.SelectedTab = f.TabPage3
         Assert.Equal("", Click(f.AddToolStripMenuItem1))
+        Assert.True(f.txtunitcredit.Enabled)
+        Assert.False(f.txtunitdebit.Enabled)
+        ' Editing a credit line unlocks the credit unit box, not the debit one.
+        Click(f.cmdcancel_credit)
+        f.dgdCreditGrid.CurrentCell = f.dgdCreditGrid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Assert.Equal("", Click(f.EditToolStripMenuItem1))
         Assert.True(f.txtunitcredit.Enabled)
         Assert.False(f.txtunitdebit.Enabled)
         Answer(Sub() f.Close())
