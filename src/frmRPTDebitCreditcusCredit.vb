@@ -129,11 +129,11 @@ Err:
         If frmHandlingOutbound.chkALL.Checked = True Then
             sqlFreight = "select * "
             sqlFreight += " from handlingOutbound   "
-            sqlFreight += " where mf_filing_type='" & Replace(_filing, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit=0 and pricecredit<>0 and agencyname like N'%" & Replace(gCusIdInCredit, "'", "''") & "%' order by currency,pricecredit desc "
+            sqlFreight += " where mf_filing_type='" & Replace(_filing, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit=0 and pricecredit<>0 and agencyname = N'" & Replace(gCusIdInCredit, "'", "''") & "' order by currency,pricecredit desc "
         Else
             sqlFreight = "select * "
             sqlFreight += " from handlingOutbound   "
-            sqlFreight += " where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit=0 and pricecredit<>0 and agencyname like N'%" & Replace(gCusIdInCredit, "'", "''") & "%' order by currency,pricecredit desc"
+            sqlFreight += " where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricedebit=0 and pricecredit<>0 and agencyname = N'" & Replace(gCusIdInCredit, "'", "''") & "' order by currency,pricecredit desc"
         End If
 
         cmd = New SqlCommand(sqlFreight, cnnFreight)
@@ -315,9 +315,9 @@ Err:
         ' rows. With chkALL checked it covers every house bill of this filing type; otherwise only
         ' this bill.
         If frmHandlingOutbound.chkALL.Checked = True Then
-            SqlTongso = "select sum (pricecredit) as Sum, currency from handlingOutbound where mf_filing_type='" & Replace(filing, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCredit, "'", "''") & "%' group by currency "
+            SqlTongso = "select sum (pricecredit) as Sum, currency from handlingOutbound where mf_filing_type='" & Replace(filing, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname = N'" & Replace(gCusIdInCredit, "'", "''") & "' group by currency "
         Else
-            SqlTongso = "select sum (pricecredit) as Sum, currency from handlingOutbound where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCredit, "'", "''") & "%' group by currency "
+            SqlTongso = "select sum (pricecredit) as Sum, currency from handlingOutbound where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname = N'" & Replace(gCusIdInCredit, "'", "''") & "' group by currency "
         End If
 
         Dim txtsayusd As TextObject
@@ -371,7 +371,7 @@ Err:
 
         ' Grouped by show as well as currency, and always limited to this bill, whatever chkALL
         ' says.
-        SqlTongso = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname like N'%" & Replace(gCusIdInCredit, "'", "''") & "%' group by currency,show "
+        SqlTongso = "select sum (pricecredit) as Sum, currency,show from handlingOutbound where bl_id='" & Replace(gBillInCredit, "'", "''") & "' and checkprint=1 and continued=1 and pricecredit<>0 and pricedebit=0 and agencyname = N'" & Replace(gCusIdInCredit, "'", "''") & "' group by currency,show "
         DSchondongtien = ReadDataSet(SqlTongso)
         ' Bill, vessel, port and file fields are set only when QueryBill found the house bill.
         ' Otherwise they keep the report's design text.

@@ -167,6 +167,8 @@ Public Class OutboundTests
         Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
         f.txtPriceDebitTruocthue.Text = "0" : f.txtPrice.Text = "0" : f.txtpricecredit.Text = "80" : f.chkprint.Checked = True
         Answer(Sub() f.cmdOK.PerformClick())
+        ' Another agency whose name holds this customer's name has a credit on the same bill; it is not on this customer's note.
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, charge_code, pricedebit, pricecredit, currency, checkprint, continued) SELECT blh_id, @p1, @p2, 0, 50, 'USD', 1, 1 FROM billoflading_house WHERE blh_no = @p0", "HB" & u, "Cus " & u & " Logistics", "F" & u)
         SelectRow(f.dgdPort, "BL_No", "HB" & u)
         Answer(Sub() f.CreditToolStripMenuItem.PerformClick())
         Dim text As String = ""
@@ -176,6 +178,7 @@ Public Class OutboundTests
                                                    End Function)
         Assert.Empty(Messages)
         Assert.Contains("MESSRS: Cus " & u, text)
+        Assert.Contains("txtsumsale: 80.00 (USD)" & vbLf, text.Replace(vbCr, ""))
         f.Close()
     End Sub
 
