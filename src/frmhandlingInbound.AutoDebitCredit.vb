@@ -79,9 +79,9 @@ Partial Public Class frmhandlingInbound
                         ' same number, and the matching debit notes differ only by the DNIN
                         ' prefix.
                         .Fields("no").Value = "CNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                        ' Day and month are unpadded, so day 5 of month 3 is stored as 5-3-
-                        ' followed by the year.
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        ' The server's date, without its time, is stored as a date, so the datetime
+                        ' column takes it whatever the regional date order.
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridCredit").ToString & "}"
                         .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                         .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notebuy").ToString
@@ -116,7 +116,7 @@ Partial Public Class frmhandlingInbound
                         .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                         .Fields("blib_id").Value = "{" & blib_id & "}"
                         .Fields("no").Value = "DNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridDebit").ToString & "}"
                         .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                         .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notesale").ToString
@@ -161,7 +161,7 @@ Partial Public Class frmhandlingInbound
                     .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                     .Fields("blib_id").Value = "{" & blib_id & "}"
                     .Fields("no").Value = "CNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridCredit").ToString & "}"
                     .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notebuy").ToString
@@ -194,7 +194,7 @@ Partial Public Class frmhandlingInbound
                     .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                     .Fields("blib_id").Value = "{" & blib_id & "}"
                     .Fields("no").Value = "DNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridDebit").ToString & "}"
                     .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notesale").ToString

@@ -730,6 +730,27 @@ Public Class InboundLogisticsTests
         Answer(Sub() f.Close())
     End Sub
 
+    ''' <summary>Freight &amp; Charges (Inbound)'s Auto posts the notes of two bills, on any day of the month, dated that day.</summary>
+    <Fact>
+    Public Sub InboundChargeAutoDatesTheNotesAndNumbersEachBillApart()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString
+        For Each b In {"NB" & u, "NC" & u}
+            Dim bill = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO billofladingib (blib_id, blib_no, hbl, continued) VALUES (@p0, @p1, @p1, 1)", bill, b)
+            ExecParams("INSERT INTO freight_charge_ib (blib_id, items, currency, quantity, CustomerIDcredit, pricebuytruocthue, taxpricebuy, pricebuy, notebuy, CustomerIDdebit, pricebantruocthue, taxpriceban, priceban, noteban, continued) " &
+                       "VALUES (@p0, 'THC', 'USD', 1, @p1, 80, 0, 80, @p2, @p1, 100, 0, 100, @p2, 1)", bill, cus, "Agent " & u)
+        Next
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        For Each b In {"NB" & u, "NC" & u}
+            Click(f.smnuAdd)
+            f.cbobillmaster.SelectedIndex = f.cbobillmaster.FindString(b)
+            Answer(Sub() f.cmdAuto.PerformClick())
+        Next
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        Assert.Equal({today, today}, {"NB" & u, "NC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlinginbound h INNER JOIN billofladingib b ON b.blib_id = h.blib_id WHERE b.blib_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        Answer(Sub() f.Close())
+    End Sub
+
     <Fact>
     Public Sub InboundChargeWithNoApproveOrEditableFlagOpensForEditIsApprovedAndIsDeleted()
         Dim u = Unique()
