@@ -17,11 +17,12 @@ Partial Public Class frmhandlingInbound
         Dim check_update As Boolean
         Dim so As Integer
         Dim sql_Count_So As String = ""
-        sql_Count_So = "select count(*)as stt from billofladingib "
+        sql_Count_So = "select count(*)as stt from handlinginbound "
         ds_blibno = ReadDataSet(sql_Count_So)
         Dim str_So As String = ""
-        ' Taken once before the loops, so adding notes during this click does not change the
-        ' number used for later charges.
+        ' Row count of all note lines, deleted ones included. Taken once before the loops, so
+        ' adding notes during this click does not change the number used for later charges; each
+        ' click adds lines, so the next click, for this bill or another, gets a higher one.
         str_So = ds_blibno.Tables(0).Rows(0).Item("stt").ToString
         'kt hop le cua du lieu vao
         If cbobillmaster.Text = "" Then
@@ -74,8 +75,8 @@ Partial Public Class frmhandlingInbound
                         .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                         .Fields("blib_id").Value = "{" & blib_id & "}"
                         ' Number is "CNIN" plus the unpadded current month plus the row count of
-                        ' billofladingib taken when the click began. For example, month 3 with 125
-                        ' bills gives CNIN3125. Every charge row written in one click gets the
+                        ' handlinginbound taken when the click began. For example, month 3 with 125
+                        ' note lines gives CNIN3125. Every charge row written in one click gets the
                         ' same number, and the matching debit notes differ only by the DNIN
                         ' prefix.
                         .Fields("no").Value = "CNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So

@@ -730,7 +730,7 @@ Public Class InboundLogisticsTests
         Answer(Sub() f.Close())
     End Sub
 
-    ''' <summary>Freight &amp; Charges (Inbound)'s Auto posts the notes of two bills, on any day of the month, dated that day.</summary>
+    ''' <summary>Freight &amp; Charges (Inbound)'s Auto posts the notes of two bills, on any day of the month, dated that day and, with no bill added between, under different numbers.</summary>
     <Fact>
     Public Sub InboundChargeAutoDatesTheNotesAndNumbersEachBillApart()
         Dim u = Unique(), cus = Guid.NewGuid.ToString
@@ -748,6 +748,9 @@ Public Class InboundLogisticsTests
         Next
         Dim today = CDate(Scalar("SELECT GETDATE()")).Date
         Assert.Equal({today, today}, {"NB" & u, "NC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlinginbound h INNER JOIN billofladingib b ON b.blib_id = h.blib_id WHERE b.blib_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        Dim nos = {"NB" & u, "NC" & u}.Select(Function(b) ScalarParams("SELECT h.[no] FROM handlinginbound h INNER JOIN billofladingib b ON b.blib_id = h.blib_id WHERE b.blib_no = @p0 AND h.pricedebit <> 0", b).ToString).ToArray
+        Assert.StartsWith("DNIN", nos(0))
+        Assert.NotEqual(nos(0), nos(1))
         Answer(Sub() f.Close())
     End Sub
 
