@@ -430,7 +430,7 @@ CREATE TABLE FormList (
 GO
 CREATE TABLE Freight_Charge_IB (
   blib_id uniqueidentifier, Container_type nvarchar(255), continued bit DEFAULT 1, currency nvarchar(10),
-  CustomerIDcredit float, CustomerIDdebit float, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
+  CustomerIDcredit uniqueidentifier, CustomerIDdebit uniqueidentifier, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
   priceban float, pricebantruocthue float, pricebuy float, pricebuytruocthue float, quantity float,
   remarks nvarchar(max), remarkscredit float, tax float, taxpriceban float, taxpricebuy float,
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
@@ -443,7 +443,7 @@ CREATE TABLE Freight_Charge_Master (
 GO
 CREATE TABLE freight_charge_ob (
   blh_id uniqueidentifier, Container_type nvarchar(255), continued bit DEFAULT 1, currency nvarchar(10),
-  CustomerIDcredit float, CustomerIDdebit float, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
+  CustomerIDcredit uniqueidentifier, CustomerIDdebit uniqueidentifier, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
   priceban float, pricebantruocthue float, pricebuy float, pricebuytruocthue float, quantity float,
   remarks nvarchar(max), remarkscredit float, tax float, taxpriceban float, taxpricebuy float,
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
