@@ -489,7 +489,7 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
-    Public Sub EconomyRatesImportStoresNoColumnUnderAnotherColumnsZone()
+    Public Sub EconomyRatesImportStoresNoColumnUnderAnotherColumnsZoneAndPricesTheSellingRowPastAnEmptyBand()
         Dim u = Unique()
         ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
         ' The tariff has zones A and C; column C (zone B) has no zone row.
@@ -506,32 +506,12 @@ Public Class InboundLogisticsTests
         Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
         f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
         f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "2"
-        Assert.Contains("Import Complete.!", Click(f.Button1))
-        ' One cost row each for zones A and C (columns B and D); none for the other columns.
-        Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND z.pwd = 'PW" & u & "'")))
-        IO.File.Delete(path)
-    End Sub
-
-    <Fact>
-    Public Sub EconomyRatesImportPricesTheSellingRowWhenAnUnusedBandIsEmpty()
-        Dim u = Unique()
-        ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
-        ExecParams("INSERT INTO express_zone (id, code, pwd) VALUES (@p0, 'A', @p1)", Guid.NewGuid, "PW" & u)
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rates" & u & ".xlsx")
-        Dim xl As New Microsoft.Office.Interop.Excel.Application
-        Dim wb = xl.Workbooks.Add()
-        Dim ws = wb.Worksheets(1)
-        ws.Name = "Sheet1"
-        ws.Cells(2, 1).Value = 0.5 : ws.Cells(2, 2).Value = 10
-        wb.SaveAs(path)
-        xl.Quit()
-        Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
-        f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
-        f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "2"
-        ' Weight 0.5 falls in the first band (0.5 to 5, times 1.1); the last band is not used.
+        ' Weight 0.5 falls in the first selling band (0.5 to 5, times 1.1); the empty last band is not used.
         f.txtFrom.Text = "0.5" : f.txtto.Text = "5" : f.txtpercent.Text = "1.1" : f.txtto2.Text = ""
         Assert.Contains("Import Complete.!", Click(f.Button1))
-        Assert.Equal(11.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'S" & u & "' AND z.pwd = 'PW" & u & "'")))
+        Assert.Equal(11.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'S" & u & "' AND z.code = 'A' AND z.pwd = 'PW" & u & "'")))
+        ' One cost row each for zones A and C (columns B and D); none for the other columns.
+        Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND z.pwd = 'PW" & u & "'")))
         IO.File.Delete(path)
     End Sub
 
