@@ -264,33 +264,22 @@ Public Class VisaTests
         f.Close()
     End Sub
 
-    ''' <summary>Statement Log's inbound pass keeps the USD and VND balances apart on a shipment with charges in both.</summary>
+    ''' <summary>Statement Log keeps the USD and VND balances of a logistics file, and its inbound pass those of a shipment, with charges in both apart.</summary>
     <Fact>
-    Public Sub StatementLogInboundBalanceKeepsUsdAndVndApart()
-        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 8, 11)
+    Public Sub StatementLogLogisticsAndInboundBalancesKeepUsdAndVndApart()
+        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 8, 12)
         ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
+        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDDebit1, QuantityDebit1, currencyDebit1, Pricetruocthuedebit1, tigiadebit1, CustomerIDDebit2, QuantityDebit2, currencyDebit2, Pricetruocthuedebit2, tigiadebit2, CustomerIDcredit1, Quantitycredit1, Currencycredit1, Pricetruocthuecredit1, tigiacredit1, CustomerIDcredit2, Quantitycredit2, Currencycredit2, Pricetruocthuecredit2, tigiacredit2) " &
+                   "VALUES (@p0, @p1, @p2, 1, @p3, 1, 'VND', 3000000, 1, @p3, 1, 'USD', 40, 24000, @p3, 1, 'VND', 1000000, 1, @p3, 1, 'USD', 10, 24000)", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
         ExecParams("INSERT INTO inbound (blib_id, ref, mbl, hbl, eta, continued, CustomerIDDebit1, QuantityDebit1, currencyDebit1, Pricetruocthuedebit1, tigiadebit1, CustomerIDDebit2, QuantityDebit2, currencyDebit2, Pricetruocthuedebit2, tigiadebit2, CustomerIDcredit1, quantityCredit1, Currencycredit1, Pricetruocthuecredit1, CustomerIDcredit2, quantityCredit2, Currencycredit2, Pricetruocthuecredit2) " &
                    "VALUES (@p0, @p1, 'M', 'H', @p2, 1, @p3, 1, 'VND', 3000000, 1, @p3, 1, 'USD', 40, 24000, @p3, 1, 'VND', 1000000, @p3, 1, 'USD', 10)", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
         Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
         f.chkFromTo.Checked = True
         f.dtpFrom.Value = day : f.dtpto.Value = day
-        Answer(Sub() f.inbound())
-        Assert.Equal({"30.00", "2,000,000.00"}, {f.txtsum2USD.Text, f.txtsum2VND.Text})
-        f.Close()
-    End Sub
-
-    ''' <summary>Statement Log keeps the USD and VND balances of a logistics file with charges in both apart.</summary>
-    <Fact>
-    Public Sub StatementLogLogisticsBalanceKeepsUsdAndVndApart()
-        Dim u = Unique(), cus = Guid.NewGuid, day = New Date(2100 + New Random().Next(5000), 8, 12)
-        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", cus, "Visa client " & u)
-        ExecParams("INSERT INTO logistics (blob_id, ref, sailingdate, continued, CustomerIDDebit1, QuantityDebit1, currencyDebit1, Pricetruocthuedebit1, tigiadebit1, CustomerIDDebit2, QuantityDebit2, currencyDebit2, Pricetruocthuedebit2, tigiadebit2, CustomerIDcredit1, Quantitycredit1, Currencycredit1, Pricetruocthuecredit1, tigiacredit1, CustomerIDcredit2, Quantitycredit2, Currencycredit2, Pricetruocthuecredit2, tigiacredit2) " &
-                   "VALUES (@p0, @p1, @p2, 1, @p3, 1, 'VND', 3000000, 1, @p3, 1, 'USD', 40, 24000, @p3, 1, 'VND', 1000000, 1, @p3, 1, 'USD', 10, 24000)", Guid.NewGuid, "R" & u, day.ToString("MM/dd/yyyy"), cus)
-        Dim f = Open(Of frmBaocaoDebitCreditStatementLog)(MenuItem(Main.MainMenu1.Items, "frmBaocaoDebitCreditStatementLog"))
-        f.chkFromTo.Checked = True
-        f.dtpFrom.Value = day : f.dtpto.Value = day
         Assert.Equal("", Click(f.Button2))
         Assert.Equal({"30.00", "2,000,000.00"}, {f.txtsum1USD.Text, f.txtsum1VND.Text})
+        Answer(Sub() f.inbound())
+        Assert.Equal({"30.00", "2,000,000.00"}, {f.txtsum2USD.Text, f.txtsum2VND.Text})
         f.Close()
     End Sub
 
