@@ -280,23 +280,9 @@ Public Class BookingReportTests
         Assert.Equal(2, Messages.Where(Function(m) m.Contains("Login failed")).Count)
     End Sub
 
-    ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank.</summary>
+    ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank; the return place prints as the drop-off place.</summary>
     <Fact>
-    Public Sub SupplyContainerOrderShowsTheVesselOfItsSchedule()
-        Dim u = Unique()
-        Assert.True(Login())
-        AddBookings(u)
-        gBookingID = Scalar("SELECT ContainerOutBoundNotifyId FROM ContainerOutboundNotify WHERE BookingNo = 'B1" & u & "'").ToString
-        Dim f = Open(Of frmSupplyContainerOrder)(MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder"))
-        Assert.Equal("", String.Join("|", Messages))
-        Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
-        Assert.Equal({"V" & u & " - F" & u, "", ""}, {"XuatTrenTau", "DiNgay", "NgayHetHan"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
-        f.Close()
-    End Sub
-
-    ''' <summary>Supply Container Order of a booking given its return place and customs clearance prints the place as the drop-off place.</summary>
-    <Fact>
-    Public Sub SupplyContainerOrderShowsTheReturnPlaceAsDropOffPlace()
+    Public Sub SupplyContainerOrderShowsTheVesselOfItsScheduleAndTheReturnPlaceAsDropOffPlace()
         Dim u = Unique()
         Assert.True(Login())
         AddBookings(u)
@@ -305,7 +291,7 @@ Public Class BookingReportTests
         Dim f = Open(Of frmSupplyContainerOrder)(MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder"))
         Assert.Equal("", String.Join("|", Messages))
         Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
-        Assert.Equal({"Place " & u, "Clearance " & u}, {"NoiHaBai", "YeuCauHaRong"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
+        Assert.Equal({"V" & u & " - F" & u, "", "", "Place " & u, "Clearance " & u}, {"XuatTrenTau", "DiNgay", "NgayHetHan", "NoiHaBai", "YeuCauHaRong"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
         f.Close()
     End Sub
 
