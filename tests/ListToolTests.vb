@@ -99,25 +99,10 @@ Public Class ListToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Approve on a listed request flips the Approve flag of that request in DALNOREL_BookingSea, under the screen's own Approve right.</summary>
+    ''' <summary>Approve on a listed request flips the Approve flag of that request in DALNOREL_BookingSea, under the screen's own Approve right;
+    ''' on a request withdrawn meanwhile (still listed) it says it failed, and Delete of another request still works after it.</summary>
     <Fact>
-    Public Sub BookingSeaApproveFlipsTheRequestsApproval()
-        Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea")
-        Dim po = "PO" & Unique()
-        Click(f.smnuAdd)
-        f.txtShipper.Text = "SAIGON EXPORT CO" : f.txtPONumber.Text = po
-        Click(f.cmdOK)
-        SelectRow(f.dgdNhanvien, "PONUMBER", po)
-        Messages.Clear()
-        Answer(Sub() f.ApproveOffice())
-        Assert.Empty(Messages)
-        Assert.True(CBool(Scalar("SELECT Approve FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po & "'")))
-        f.Close()
-    End Sub
-
-    ''' <summary>Approve on a request withdrawn meanwhile (still listed) says it failed, and Delete of another request still works after it.</summary>
-    <Fact>
-    Public Sub BookingSeaFailedApproveLeavesDeleteWorking()
+    Public Sub BookingSeaApproveFlipsTheRequestsApprovalAndAFailedApproveLeavesDeleteWorking()
         Dim f = OpenByMenu(Of DALNOREL_BookingSea)("frmDALNOREL_BookingSea")
         Dim po = "PO" & Unique(), po2 = "PO" & Unique()
         Click(f.smnuAdd)
@@ -126,6 +111,11 @@ Public Class ListToolTests
         Click(f.smnuAdd)
         f.txtShipper.Text = "HANOI SHOES" : f.txtPONumber.Text = po2
         Click(f.cmdOK)
+        SelectRow(f.dgdNhanvien, "PONUMBER", po)
+        Messages.Clear()
+        Answer(Sub() f.ApproveOffice())
+        Assert.Empty(Messages)
+        Assert.True(CBool(Scalar("SELECT Approve FROM DALNOREL_BookingSea WHERE PONUMBER = '" & po & "'")))
         ExecParams("UPDATE DALNOREL_BookingSea SET continued = 0 WHERE PONUMBER = @p0", po)
         SelectRow(f.dgdNhanvien, "PONUMBER", po)
         Messages.Clear()
