@@ -32,7 +32,8 @@ CREATE TABLE billoflading_house (
   air_to3 nvarchar(255), BL_ClauseID uniqueidentifier, bl_id uniqueidentifier, blh_no nvarchar(255),
   cargo_gross_cube nvarchar(255), cargo_gross_weight float, Consignee nvarchar(max), Container_type nvarchar(255),
   ContainerOutBoundNotifyId uniqueidentifier, continued bit DEFAULT 1, mf_filing_type nvarchar(255),
-  Notify nvarchar(max), NVOCC_MASTER_BL_NO nvarchar(255), ServiceContract nvarchar(255), shipper nvarchar(max))
+  Notify nvarchar(max), Notify2_ID uniqueidentifier, Notify3_ID uniqueidentifier, NVOCC_MASTER_BL_NO nvarchar(255),
+  ServiceContract nvarchar(255), shipper nvarchar(max))
 GO
 CREATE TABLE billofladingib (
   blib_id uniqueidentifier NOT NULL PRIMARY KEY DEFAULT (NEWID()), agencyname nvarchar(255), bl_type nvarchar(255),
@@ -429,7 +430,7 @@ CREATE TABLE FormList (
 GO
 CREATE TABLE Freight_Charge_IB (
   blib_id uniqueidentifier, Container_type nvarchar(255), continued bit DEFAULT 1, currency nvarchar(10),
-  CustomerIDcredit float, CustomerIDdebit float, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
+  CustomerIDcredit uniqueidentifier, CustomerIDdebit uniqueidentifier, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
   priceban float, pricebantruocthue float, pricebuy float, pricebuytruocthue float, quantity float,
   remarks nvarchar(max), remarkscredit float, tax float, taxpriceban float, taxpricebuy float,
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))
@@ -442,7 +443,7 @@ CREATE TABLE Freight_Charge_Master (
 GO
 CREATE TABLE freight_charge_ob (
   blh_id uniqueidentifier, Container_type nvarchar(255), continued bit DEFAULT 1, currency nvarchar(10),
-  CustomerIDcredit float, CustomerIDdebit float, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
+  CustomerIDcredit uniqueidentifier, CustomerIDdebit uniqueidentifier, items nvarchar(255), noteban nvarchar(max), notebuy nvarchar(max),
   priceban float, pricebantruocthue float, pricebuy float, pricebuytruocthue float, quantity float,
   remarks nvarchar(max), remarkscredit float, tax float, taxpriceban float, taxpricebuy float,
   updatetime datetime DEFAULT (GETDATE()), userid nvarchar(128) DEFAULT (USER_NAME()))

@@ -305,33 +305,43 @@ Partial Public Class frmExpress_Rate_Express
                            ' converted for every row even after an earlier band matched. Example:
                            ' weight 2.5, txtFrom 0, txtTo 5, txtpercent 1.1 and a cell of 200 give
                            ' priced 220.
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
                         Catch
-                           ' Any conversion failure in the band checks lands here and resets
-                           ' priced to 0. That includes an empty band box, an empty range box or
-                           ' an empty weight cell, and it discards a price an earlier band already
-                           ' set. Every band box must therefore hold a number, even for bands the
-                           ' row cannot fall into.
+                           ' Each band after AE has its own empty Catch, so a band with an empty
+                           ' or unreadable box is skipped and an earlier band's price is kept. Only
+                           ' a failure in the AE band lands here and resets priced to 0.
                            priced = 0
                         End Try
                         Try
@@ -392,27 +402,39 @@ Partial Public Class frmExpress_Rate_Express
 
                            ' Same band order as the checked branch: the first band that yields a
                            ' non-zero price wins.
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
-                           If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
-                              Try
-                                 priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
-                              Catch
-                                 priced = 0
-                              End Try
-                           End If
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtFrom.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtTo.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom1.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto1.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent1.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
+                           Try
+                              If CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) >= CDbl(txtfrom2.Text) And CDbl(xlWorkSheet.Range(xlscolumn(0) & recno).Value.ToString()) <= CDbl(txtto2.Text) And priced = "0" Then
+                                 Try
+                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & recno).Value.ToString()) * CDbl(txtpercent2.Text)
+                                 Catch
+                                    priced = 0
+                                 End Try
+                              End If
+                           Catch
+
+                           End Try
                         Catch
                            priced = 0
                         End Try
@@ -610,31 +632,42 @@ Partial Public Class frmExpress_Rate_Express
                            Catch ex As Exception
                               .Fields("weight").Value = CDbl("0")
                            End Try
-                           ' This branch has no per-band Try blocks. One unreadable band box sends
-                           ' control to the Catch below and stores 0, even when an earlier band
-                           ' matched.
+                           ' Each band has its own empty Catch, as in the branch above, so a band
+                           ' with an unreadable box is skipped and an earlier band's price is kept.
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -759,29 +792,41 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              ' Bands 3 to 5 again. A failure in any of them drops to the Catch
-                              ' below and stores 0.
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              ' Bands 3 to 5 again, each with its own empty Catch, so a band with
+                              ' an unreadable box is skipped and an earlier band's price is kept.
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -825,27 +870,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -962,27 +1019,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try
@@ -1026,27 +1095,39 @@ Partial Public Class frmExpress_Rate_Express
                               .Fields("weight").Value = CDbl("0")
                            End Try
                            Try
-                              If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
-                              If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
-                                 Try
-                                    priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
-                                 Catch
-                                    priced = 0
-                                 End Try
-                              End If
+                              Try
+                                 If recno >= CDbl(txtfrom3.Text) And recno <= CDbl(txtto3.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent3.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom4.Text) And recno <= CDbl(txtto4.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent4.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
+                              Try
+                                 If recno >= CDbl(txtfrom5.Text) And recno <= CDbl(txtto5.Text) Then
+                                    Try
+                                       priced = CDbl(xlWorkSheet.Range(xlscolumn(i) & DCE).Value.ToString()) * CDbl(txtpercent5.Text)
+                                    Catch
+                                       priced = 0
+                                    End Try
+                                 End If
+                              Catch
+
+                              End Try
                            Catch
                               priced = 0
                            End Try

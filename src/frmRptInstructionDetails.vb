@@ -345,6 +345,8 @@ Public Class frmRptInstructionDetails
         Dim strSeparateAttachMarks() As String
         Dim txtAttachNotify1_As, txtAttachNotify11_ As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim DAAttachNotify1_, DAAttachNotify2_ As New DataTable
+        QueryNotify(DAAttachNotify1_, "Notify2_ID")
+        QueryNotify(DAAttachNotify2_, "Notify3_ID")
         Dim txtAttachNotify2_, txtAttachNotify3_, txtAttachNotify4_, txtAttachNotify5_ As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txtAttachNotify11 As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -575,8 +577,8 @@ Public Class frmRptInstructionDetails
             AttachContainer = rptDocument.ReportDefinition.ReportObjects("AttachContainer")
 
             ' The attach list is entered when there are more than 13 containers or when the
-            ' checkbox is ticked. Both Notify tables are new, locally created tables.
-            If iTemp > 0 Or chkPrintAttachList.Checked = True Or DAAttachNotify1_.Rows.Count > 0 Or DAAttachNotify1_.Rows.Count > 0 Then
+            ' checkbox is ticked, or when the bill has a second or third notify party.
+            If iTemp > 0 Or chkPrintAttachList.Checked = True Or DAAttachNotify1_.Rows.Count > 0 Or DAAttachNotify2_.Rows.Count > 0 Then
                 ' "ALL" moves containers, amounts, weights, measurements and description into the
                 ' attach section and blanks the matching main-page fields. The other choices move
                 ' only one part.
@@ -980,17 +982,17 @@ L0:
         MsgBox(msgErr(Me, Err.Description))
     End Sub
     ''' <summary>
-    ''' Replaces the contents of dt with the Notify column for the current bill. An error is shown
-    ''' as a message and leaves dt cleared. The connection and adapter are closed and disposed in
-    ''' all cases.
+    ''' Replaces the contents of dt with the notify party that the BillOfLading_House column named
+    ''' by NotifyID points to, for the current bill. An error is shown as a message and leaves dt
+    ''' cleared. The connection and adapter are closed and disposed in all cases.
     ''' </summary>
     Public Sub QueryNotify(ByRef dt As DataTable, ByVal NotifyID As String)
         Dim sSQL As String
         Dim oConnectionSQL As SqlClient.SqlConnection
         Dim oCommandSQL As SqlClient.SqlCommand
         Dim daDataAdapter As SqlClient.SqlDataAdapter
-        sSQL = " Select Notify "
-        sSQL += " From (BillOfLading_house ) "
+        sSQL = " Select Top 1 Notify.Notify_1 ,Notify.Notify_2, Notify.Notify_3,Notify.Notify_4,Notify.Notify_5,Notify.Notify_6,Notify.Remarks as NotifyRemarks "
+        sSQL += " From (BillOfLading_house LEFT JOIN Notify On BillOfLading_House.[" & Replace(NotifyID, "]", "]]") & "]=Notify.Notify_ID) "
         sSQL += " Where BillofLading_house.Continued=1 And BLH_ID=@BLH_ID And Notify.Notify_ID <>'{00000000-0000-0000-0000-000000000000}'"
         oConnectionSQL = New SqlClient.SqlConnection(strconnDG)
         oCommandSQL = New SqlClient.SqlCommand(sSQL, oConnectionSQL)

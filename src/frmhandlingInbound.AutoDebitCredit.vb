@@ -17,11 +17,12 @@ Partial Public Class frmhandlingInbound
         Dim check_update As Boolean
         Dim so As Integer
         Dim sql_Count_So As String = ""
-        sql_Count_So = "select count(*)as stt from billofladingib "
+        sql_Count_So = "select count(*)as stt from handlinginbound "
         ds_blibno = ReadDataSet(sql_Count_So)
         Dim str_So As String = ""
-        ' Taken once before the loops, so adding notes during this click does not change the
-        ' number used for later charges.
+        ' Row count of all note lines, deleted ones included. Taken once before the loops, so
+        ' adding notes during this click does not change the number used for later charges; each
+        ' click adds lines, so the next click, for this bill or another, gets a higher one.
         str_So = ds_blibno.Tables(0).Rows(0).Item("stt").ToString
         'kt hop le cua du lieu vao
         If cbobillmaster.Text = "" Then
@@ -74,14 +75,14 @@ Partial Public Class frmhandlingInbound
                         .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                         .Fields("blib_id").Value = "{" & blib_id & "}"
                         ' Number is "CNIN" plus the unpadded current month plus the row count of
-                        ' billofladingib taken when the click began. For example, month 3 with 125
-                        ' bills gives CNIN3125. Every charge row written in one click gets the
+                        ' handlinginbound taken when the click began. For example, month 3 with 125
+                        ' note lines gives CNIN3125. Every charge row written in one click gets the
                         ' same number, and the matching debit notes differ only by the DNIN
                         ' prefix.
                         .Fields("no").Value = "CNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                        ' Day and month are unpadded, so day 5 of month 3 is stored as 5-3-
-                        ' followed by the year.
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        ' The server's date, without its time, is stored as a date, so the datetime
+                        ' column takes it whatever the regional date order.
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridCredit").ToString & "}"
                         .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                         .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notebuy").ToString
@@ -116,7 +117,7 @@ Partial Public Class frmhandlingInbound
                         .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                         .Fields("blib_id").Value = "{" & blib_id & "}"
                         .Fields("no").Value = "DNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                        .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                         .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridDebit").ToString & "}"
                         .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                         .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notesale").ToString
@@ -161,7 +162,7 @@ Partial Public Class frmhandlingInbound
                     .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                     .Fields("blib_id").Value = "{" & blib_id & "}"
                     .Fields("no").Value = "CNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridCredit").ToString & "}"
                     .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notebuy").ToString
@@ -194,7 +195,7 @@ Partial Public Class frmhandlingInbound
                     .Fields("handlinginboundid").Value = uniqueidentifier.NewId
                     .Fields("blib_id").Value = "{" & blib_id & "}"
                     .Fields("no").Value = "DNIN" & CDate(uniqueidentifier.Getdate).Month.ToString & str_So
-                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Day.ToString & "-" & CDate(uniqueidentifier.Getdate).Month.ToString & "-" & CDate(uniqueidentifier.Getdate).Year.ToString
+                    .Fields("ngay").Value = CDate(uniqueidentifier.Getdate).Date
                     .Fields("customerid").Value = "{" & ds_clearing.Tables(0).Rows(i).Item("customeridDebit").ToString & "}"
                     .Fields("unit").Value = ds_clearing.Tables(0).Rows(i).Item("container_type").ToString
                     .Fields("agencyname").Value = ds_clearing.Tables(0).Rows(i).Item("notesale").ToString

@@ -243,6 +243,25 @@ Public Class BookingReportTests
         n.Close()
     End Sub
 
+    ''' <summary>The booking request and the booking note of a booking given its return place and customs clearance print the place as the drop-off place.</summary>
+    <Fact>
+    Public Sub SupplyPrintShowsTheReturnPlaceAsDropOffPlace()
+        Dim u = Unique()
+        Assert.True(Login())
+        AddBookings(u)
+        Scalar("UPDATE ContainerOutboundNotify SET FullReturnContainerPlace = 'Place " & u & "', CustomsLiquiDate = 'Clearance " & u & "' WHERE BookingNo = 'B1" & u & "'")
+        Dim n = OpenBooking(u)
+        n.dgdContianerOutboundNotify.Rows(0).Selected = True
+        Dim f = Open(Of frmRptSupplyEmptyContainer)(n.smnuSupply)
+        Dim text = Function(name As String) CType(CType(f.CrystalReportViewer1.ReportSource, ReportDocument).ReportDefinition.ReportObjects(name), TextObject).Text
+        Assert.Equal({"Place " & u, "Clearance " & u}, {text("NoiHaBai"), text("YeuCauHaRong")})
+        f.chkrequest.Checked = False
+        Assert.Equal("", Click(f.cmdrefesh))
+        Assert.Equal({"Place " & u, "Clearance " & u}, {text("NoiHaBai"), text("YeuCauHaRong")})
+        f.Close()
+        n.Close()
+    End Sub
+
     ''' <summary>Supply Container Order whose booking can't be read (here the login is refused) shows the error, not only a blank order.</summary>
     <Fact>
     Public Sub SupplyContainerOrderShowsWhyItsBookingWasNotRead()
@@ -261,17 +280,18 @@ Public Class BookingReportTests
         Assert.Equal(2, Messages.Where(Function(m) m.Contains("Login failed")).Count)
     End Sub
 
-    ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank.</summary>
+    ''' <summary>Supply Container Order of a booking with a sailing schedule shows its vessel and voyage; the ETD and close time not yet given are blank; the return place prints as the drop-off place.</summary>
     <Fact>
-    Public Sub SupplyContainerOrderShowsTheVesselOfItsSchedule()
+    Public Sub SupplyContainerOrderShowsTheVesselOfItsScheduleAndTheReturnPlaceAsDropOffPlace()
         Dim u = Unique()
         Assert.True(Login())
         AddBookings(u)
+        Scalar("UPDATE ContainerOutboundNotify SET FullReturnContainerPlace = 'Place " & u & "', CustomsLiquiDate = 'Clearance " & u & "' WHERE BookingNo = 'B1" & u & "'")
         gBookingID = Scalar("SELECT ContainerOutBoundNotifyId FROM ContainerOutboundNotify WHERE BookingNo = 'B1" & u & "'").ToString
         Dim f = Open(Of frmSupplyContainerOrder)(MenuItem(New frmMain().MainMenu1.Items, "frmSupplyContainerOrder"))
         Assert.Equal("", String.Join("|", Messages))
         Dim r = CType(f.CrystalReportViewer1.ReportSource, ReportDocument)
-        Assert.Equal({"V" & u & " - F" & u, "", ""}, {"XuatTrenTau", "DiNgay", "NgayHetHan"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
+        Assert.Equal({"V" & u & " - F" & u, "", "", "Place " & u, "Clearance " & u}, {"XuatTrenTau", "DiNgay", "NgayHetHan", "NoiHaBai", "YeuCauHaRong"}.Select(Function(n) CType(r.ReportDefinition.ReportObjects(n), TextObject).Text))
         f.Close()
     End Sub
 

@@ -256,6 +256,17 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
+    Public Sub InboundCoverSheetListsTheDebitChargesInItsFeeBox()
+        Dim u = Unique(), charge = Guid.NewGuid
+        Dim f = OpenInbound(u)
+        Dim id = f.dgdHBL.CurrentRow.Cells("BLIB_ID").Value.ToString
+        ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, @p1, 'THC', 1)", charge, "Handling " & u)
+        ExecParams("INSERT INTO inboundfreight (inboundid, itemid, currency, pricetruocthue, debitcredit) VALUES (@p0, @p1, 'USD', '200', 'Debit')", id, charge)
+        Dim text = PrintModal(Of frmPrintInboundCoversheet)(f.CoverSheetToolStripMenuItem, "ReportInboundCoversheet")
+        Assert.Matches("(?m)^txtphi: Handling " & u & ": USD 200 *\r?$", text)
+    End Sub
+
+    <Fact>
     Public Sub LogisticsJobProfitPrintsTheHouseBillAndCountsEveryContainer()
         Dim u = Unique()
         Dim f = OpenLogistics(u)
@@ -478,7 +489,7 @@ Public Class InboundLogisticsTests
     End Sub
 
     <Fact>
-    Public Sub EconomyRatesImportStoresNoColumnUnderAnotherColumnsZone()
+    Public Sub EconomyRatesImportStoresNoColumnUnderAnotherColumnsZoneAndPricesTheSellingRowPastAnEmptyBand()
         Dim u = Unique()
         ExecParams("INSERT INTO shippingline (shippinglineid, shippingline, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "PW" & u)
         ' The tariff has zones A and C; column C (zone B) has no zone row.
@@ -495,7 +506,10 @@ Public Class InboundLogisticsTests
         Dim f = Open(Of frmExpress_Rate_Express)(Main.ImportRatesToolStripMenuItem)
         f.txtFileName.Text = path : f.txtSheetName.Text = "Sheet1" : f.cboPwD.Text = "PW" & u : f.cboCurr.Text = "USD"
         f.txtCode.Text = "C" & u : f.TXTCodegiaBan.Text = "S" & u : f.txtDRow.Text = "2" : f.txtDRowEnd.Text = "2"
+        ' Weight 0.5 falls in the first selling band (0.5 to 5, times 1.1); the empty last band is not used.
+        f.txtFrom.Text = "0.5" : f.txtto.Text = "5" : f.txtpercent.Text = "1.1" : f.txtto2.Text = ""
         Assert.Contains("Import Complete.!", Click(f.Button1))
+        Assert.Equal(11.0, CDbl(Scalar("SELECT r.price FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'S" & u & "' AND z.code = 'A' AND z.pwd = 'PW" & u & "'")))
         ' One cost row each for zones A and C (columns B and D); none for the other columns.
         Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM express_rate r JOIN express_zone z ON r.zoneid = z.id WHERE r.code = 'C" & u & "' AND z.pwd = 'PW" & u & "'")))
         IO.File.Delete(path)
@@ -557,6 +571,27 @@ Public Class InboundLogisticsTests
         f.txtphanTramPhuphiDebit.Text = "0.2"
         GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtphanTramPhuphiDebit, {EventArgs.Empty})
         Assert.Equal("20.00|12.00|132.00", f.txtphuphiDebit.Text & "|" & f.txtVATdebit.Text & "|" & f.txtAmountdebit.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CourierSellingRateOfACustomerWithNoCommissionRateGivesNoCommission()
+        Dim u = Unique()
+        ExecParams("INSERT INTO customer (customer_id, company, tilecom, continued) VALUES (@p0, @p1, '0.05', 1)", Guid.NewGuid, "ComA " & u)
+        ExecParams("INSERT INTO customer (customer_id, company, continued) VALUES (@p0, @p1, 1)", Guid.NewGuid, "ComB " & u)
+        ExecParams("INSERT INTO customer (customer_id, company, phuphicourier, continued) VALUES (@p0, @p1, 0.1, 1)", Guid.NewGuid, "Sup " & u)
+        Dim f = Open(Of frmCourierDocumnet)(Main.DocumentToolStripMenuItem3)
+        Click(f.AddToolStripMenuItem)
+        f.RadioButton2.Checked = True
+        f.cboPricedebit.Text = "1000-Z1-S" & u : f.txtfixPrice.Text = "1000" : f.txtCuocphicredit.Text = "700"
+        f.txtnhacungcap.Text = "Sup " & u : f.cbokhachhang.Text = "ComA " & u
+        Assert.Equal("", Click(f.Button5))
+        Assert.Equal("50.00|250.00", f.txtcom.Text & "|" & f.txtprofit.Text)
+        ' The document is moved to a customer who has no commission rate.
+        f.cbokhachhang.Text = "ComB " & u
+        Assert.Equal("", Click(f.Button5))
+        Assert.Equal(0.0, CDbl(f.txtcom.Text))
+        Assert.Equal(300.0, CDbl(f.txtprofit.Text))
         f.Close()
     End Sub
 
@@ -672,6 +707,30 @@ Public Class InboundLogisticsTests
         f.txtQuantity.Text = "2" : f.txtTaxPriceCredit.Text = "0" : f.txtPriceCreditTruocThue.Text = "100"
         f.txtTaxPriceCredit.Text = "10"
         Assert.Equal("220.00", f.txtpricecredit.Text)
+        Answer(Sub() f.Close())
+    End Sub
+
+    ''' <summary>Freight &amp; Charges (Inbound)'s Auto posts the notes of two bills, on any day of the month, dated that day and, with no bill added between, under different numbers.</summary>
+    <Fact>
+    Public Sub InboundChargeAutoDatesTheNotesAndNumbersEachBillApart()
+        Dim u = Unique(), cus = Guid.NewGuid.ToString
+        For Each b In {"NB" & u, "NC" & u}
+            Dim bill = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO billofladingib (blib_id, blib_no, hbl, continued) VALUES (@p0, @p1, @p1, 1)", bill, b)
+            ExecParams("INSERT INTO freight_charge_ib (blib_id, items, currency, quantity, CustomerIDcredit, pricebuytruocthue, taxpricebuy, pricebuy, notebuy, CustomerIDdebit, pricebantruocthue, taxpriceban, priceban, noteban, continued) " &
+                       "VALUES (@p0, 'THC', 'USD', 1, @p1, 80, 0, 80, @p2, @p1, 100, 0, 100, @p2, 1)", bill, cus, "Agent " & u)
+        Next
+        Dim f = Open(Of frmhandlingInbound)(Main.HandlingFeeToolStripMenuItem1)
+        For Each b In {"NB" & u, "NC" & u}
+            Click(f.smnuAdd)
+            f.cbobillmaster.SelectedIndex = f.cbobillmaster.FindString(b)
+            Answer(Sub() f.cmdAuto.PerformClick())
+        Next
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        Assert.Equal({today, today}, {"NB" & u, "NC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlinginbound h INNER JOIN billofladingib b ON b.blib_id = h.blib_id WHERE b.blib_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        Dim nos = {"NB" & u, "NC" & u}.Select(Function(b) ScalarParams("SELECT h.[no] FROM handlinginbound h INNER JOIN billofladingib b ON b.blib_id = h.blib_id WHERE b.blib_no = @p0 AND h.pricedebit <> 0", b).ToString).ToArray
+        Assert.StartsWith("DNIN", nos(0))
+        Assert.NotEqual(nos(0), nos(1))
         Answer(Sub() f.Close())
     End Sub
 

@@ -77,6 +77,8 @@ Public Class OutboundTests
         Dim bk = Booking(u, cus)
         ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, ContainerOutBoundNotifyId, continued) VALUES (@p0, @p1, @p2, 1)", bill, "HB" & u, bk)
         ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, customerid, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, @p2, 'OF', 300, 0, 'USD', 1, 1)", bill, "Cus " & u, cus)
+        ' Another agency whose name holds this customer's name has a charge on the same bill; it is not on this customer's note.
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, charge_code, pricedebit, pricecredit, currency, checkprint, continued) VALUES (@p0, @p1, 'OF', 50, 0, 'USD', 1, 1)", bill, "Cus " & u & " Logistics")
         Dim f = Open(Of frmHandlingOutbound)("frmHandlingOutbound")
         Answer(Sub() f.FindLOTToolStripMenuItem.PerformClick())
         f.cboLOT.Text = "BK" & u
@@ -90,6 +92,13 @@ Public Class OutboundTests
                                                   End Function)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("DBNull"))
         Assert.Contains("MESSRS: Cus " & u, text)
+        Assert.Contains("txtsumsale: 300.00 (USD)" & vbLf, text.Replace(vbCr, ""))
+        text = ""
+        Answer(Sub() f.cmdOKDebit1.PerformClick(), Function(d)
+                                                       If TypeOf d Is frmRPTDebitCreditcus Then text = ViewerText(d) : d.Close()
+                                                       Return text <> ""
+                                                   End Function)
+        Assert.Contains("txtsumsale: 300.00 (USD)" & vbLf, text.Replace(vbCr, ""))
         f.Close()
     End Sub
 
@@ -158,6 +167,8 @@ Public Class OutboundTests
         Pick(f.cbobillmaster, "HB" & u) : Pick(f.cboagencyname, "Cus " & u) : Pick(f.cbocharge, "F" & u)
         f.txtPriceDebitTruocthue.Text = "0" : f.txtPrice.Text = "0" : f.txtpricecredit.Text = "80" : f.chkprint.Checked = True
         Answer(Sub() f.cmdOK.PerformClick())
+        ' Another agency whose name holds this customer's name has a credit on the same bill; it is not on this customer's note.
+        ExecParams("INSERT INTO handlingoutbound (bl_id, agencyname, charge_code, pricedebit, pricecredit, currency, checkprint, continued) SELECT blh_id, @p1, @p2, 0, 50, 'USD', 1, 1 FROM billoflading_house WHERE blh_no = @p0", "HB" & u, "Cus " & u & " Logistics", "F" & u)
         SelectRow(f.dgdPort, "BL_No", "HB" & u)
         Answer(Sub() f.CreditToolStripMenuItem.PerformClick())
         Dim text As String = ""
@@ -167,6 +178,7 @@ Public Class OutboundTests
                                                    End Function)
         Assert.Empty(Messages)
         Assert.Contains("MESSRS: Cus " & u, text)
+        Assert.Contains("txtsumsale: 80.00 (USD)" & vbLf, text.Replace(vbCr, ""))
         f.Close()
     End Sub
 
@@ -226,6 +238,30 @@ Public Class OutboundTests
         Assert.Equal("0.00", f.txtPrice.Text)
         Answer(Sub() f.cmdOK.PerformClick())
         Assert.Equal(80.0, CDbl(ScalarParams("SELECT h.pricecredit FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0", "HB" & u)))
+        f.Close()
+    End Sub
+
+    ''' <summary>Freight Charges Outbound's Auto posts the notes of two bills, on any day of the month, dated that day and, with no house bill added between, under different numbers.</summary>
+    <Fact>
+    Public Sub HandlingFeeAutoDatesTheNotesAndNumbersEachBillApart()
+        Dim u = Unique(), cus = Customer(u)
+        For Each b In {"HB" & u, "HC" & u}
+            Dim bill = Guid.NewGuid.ToString
+            ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, continued) VALUES (@p0, @p1, 1)", bill, b)
+            ExecParams("INSERT INTO freight_charge_ob (blh_id, items, currency, quantity, CustomerIDcredit, pricebuytruocthue, taxpricebuy, pricebuy, notebuy, CustomerIDdebit, pricebantruocthue, taxpriceban, priceban, noteban, continued) " &
+                       "VALUES (@p0, 'OF', 'USD', 1, @p1, 80, 0, 80, @p2, @p1, 100, 0, 100, @p2, 1)", bill, cus, "Cus " & u)
+        Next
+        Dim f = Open(Of frmHandlingOutbound_new)("HandlingFeeToolStripMenuItem")
+        For Each b In {"HB" & u, "HC" & u}
+            Answer(Sub() f.smnuAdd.PerformClick())
+            Pick(f.cbobillmaster, b)
+            Answer(Sub() f.cmdAuto.PerformClick())
+        Next
+        Dim today = CDate(Scalar("SELECT GETDATE()")).Date
+        Assert.Equal({today, today}, {"HB" & u, "HC" & u}.Select(Function(b) CDate(ScalarParams("SELECT h.ngay FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0 AND h.pricedebit <> 0", b)).Date).ToArray)
+        Dim nos = {"HB" & u, "HC" & u}.Select(Function(b) ScalarParams("SELECT h.[no] FROM handlingoutbound h INNER JOIN billoflading_house b ON b.blh_id = h.bl_id WHERE b.blh_no = @p0 AND h.pricedebit <> 0", b).ToString).ToArray
+        Assert.StartsWith("DNOUT", nos(0))
+        Assert.NotEqual(nos(0), nos(1))
         f.Close()
     End Sub
 
@@ -567,6 +603,44 @@ Public Class OutboundTests
             Ask(name, "HB" & u)
             Assert.Equal(name & ": ", name & ": " & String.Join("|", Messages))
             Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType.Name = name).Close()
+        Next
+    End Sub
+
+    ''' <summary>Instruction (Details) reads the notify party that a house bill's second notify column points to.</summary>
+    <Fact>
+    Public Sub InstructionDetailsReadsTheBillsSecondNotifyParty()
+        Dim u = Unique(), notify = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO Notify (Notify_Id, Notify_Code, notify_1, remarks, continued) VALUES (@p0, @p1, @p2, 'By air', 1)", notify, "N" & u, "Second " & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Notify2_ID, continued) VALUES (@p0, @p1, @p2, @p3, 1)", Guid.NewGuid.ToString, "HB" & u, "Ship " & u, notify)
+        Ask("frmRptInstructionDetails", "HB" & u)
+        Dim f = Application.OpenForms.OfType(Of frmRptInstructionDetails)().Single()
+        Dim dt As New DataTable
+        Messages.Clear()
+        Answer(Sub() f.QueryNotify(dt, "Notify2_ID"))
+        Assert.Empty(Messages)
+        Assert.Equal("Second " & u, dt.Rows.Cast(Of DataRow).Single()("Notify_1").ToString)
+        Assert.Equal("By air", dt.Rows(0)("NotifyRemarks").ToString)
+        f.Close()
+    End Sub
+
+    ''' <summary>Instruction prints with the ALL attach list show a house bill's second and third notify parties.</summary>
+    <Fact>
+    Public Sub InstructionPrintsAttachTheBillsSecondAndThirdNotifyParties()
+        Dim u = Unique(), bill = Guid.NewGuid.ToString, second = Guid.NewGuid.ToString, third = Guid.NewGuid.ToString
+        ExecParams("INSERT INTO Notify (Notify_Id, Notify_Code, notify_1, continued) VALUES (@p0, @p1, @p2, 1)", second, "N2" & u, "Second " & u)
+        ExecParams("INSERT INTO Notify (Notify_Id, Notify_Code, notify_1, continued) VALUES (@p0, @p1, @p2, 1)", third, "N3" & u, "Third " & u)
+        ExecParams("INSERT INTO billoflading_house (blh_id, blh_no, shipper, Notify2_ID, Notify3_ID, continued) VALUES (@p0, @p1, @p2, @p3, @p4, 1)", bill, "HB" & u, "Ship " & u, second, third)
+        ExecParams("INSERT INTO cargo_house (blh_id, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '100', 2, 1)", bill)
+        For Each name In {"frmRptInstructionAMS", "frmRptLORLALIX", "frmRptInstructionDetails", "frmRptCargoManifest", "frmRPTAir"}
+            Ask(name, "HB" & u)
+            Dim f = Application.OpenForms.Cast(Of Form).Single(Function(k) k.GetType.Name = name)
+            CType(f.Controls.Find("chkPrintAttachList", True).Single(), CheckBox).Checked = True
+            CType(f.Controls.Find("cboAttach", True).Single(), ComboBox).Text = "ALL"
+            Answer(Sub() CType(f.Controls.Find("cmdrefresh", True).Single(), Button).PerformClick())
+            Dim text = ViewerText(f)
+            Assert.Matches("AttachNotify2_1: Second " & u, text)
+            Assert.Matches("AttachNotify3_1: Third " & u, text)
+            f.Close()
         Next
     End Sub
 
