@@ -872,7 +872,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit1.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
                 End If
@@ -923,7 +923,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit2.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
                 End If
@@ -971,7 +971,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit3.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
                 End If
@@ -1021,7 +1021,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit4.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
                 End If
@@ -1071,7 +1071,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit5.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
                 End If
@@ -1121,7 +1121,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit6.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
                 End If
@@ -1171,7 +1171,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit7.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
                 End If
@@ -1221,7 +1221,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit8.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
                 End If
@@ -1270,7 +1270,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit9.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
                 End If
@@ -1321,7 +1321,7 @@ L0:
                     Else
                         If dvtphinuocngoai <> "" And dvtphinuocngoai <> dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tongphinuocngoai = tongphinuocngoai + dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
-                        phinuocngoaiVND = phinuocngoaiVND + CDbl(dsOutbound.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString, dsOutbound.Tables(0).Rows(0)("sailingdate").ToString)
+                        phinuocngoaiVND = phinuocngoaiVND + CDbl(txtpricevndDebit10.Text)
                         dvtphinuocngoai = dsOutbound.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If

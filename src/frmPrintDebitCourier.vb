@@ -764,7 +764,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit1").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
                 End If
@@ -801,7 +801,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit2").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
                 End If
@@ -838,7 +838,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit3").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
                 End If
@@ -875,7 +875,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit4").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
                 End If
@@ -912,7 +912,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit5").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
                 End If
@@ -949,7 +949,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit6").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
                 End If
@@ -986,7 +986,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit7").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
                 End If
@@ -1023,7 +1023,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit8").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
                 End If
@@ -1060,7 +1060,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit9").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
                 End If
@@ -1097,7 +1097,7 @@ PROC_ERR:
                     Else
                         If currencynotidetify <> "" And currencynotidetify <> ds.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tonggoc = tonggoc + ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
-                        gocVND = gocVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit10").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        gocVND = gocVND + CDbl(TXTpricevnd.Text)
                         currencynotidetify = ds.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If

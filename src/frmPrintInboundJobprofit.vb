@@ -921,7 +921,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit1").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         ' loaitiennhap ends as the code of the last qualifying slot whose currency
                         ' is neither USD nor VND. That one code labels the whole thanhtienkhac sum
                         ' and picks its rate further down, unless the slots are in more than one
@@ -977,7 +977,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit2").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
 
@@ -1029,7 +1029,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit3").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
 
@@ -1081,7 +1081,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit4").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
 
@@ -1133,7 +1133,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit5").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
 
@@ -1185,7 +1185,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit6").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
 
@@ -1237,7 +1237,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit7").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
 
@@ -1289,7 +1289,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit8").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
 
@@ -1341,7 +1341,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit9").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
 
@@ -1393,7 +1393,7 @@ L0:
                     Else
                         If loaitiennhap <> "" And loaitiennhap <> ds.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         thanhtienkhac = thanhtienkhac + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString)
-                        khacVND = khacVND + CDbl(ds.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(ds.Tables(0).Rows(0)("currencyDebit10").ToString, ds.Tables(0).Rows(0)("sailingdate").ToString)
+                        khacVND = khacVND + CDbl(txtVND.Text)
                         loaitiennhap = ds.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
                 End If

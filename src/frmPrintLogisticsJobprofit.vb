@@ -919,7 +919,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit1").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit1").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit1").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit1").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit1").ToString
                     End If
 
@@ -971,7 +971,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit2").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit2").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit2").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit2").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit2").ToString
                     End If
 
@@ -1025,7 +1025,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit3").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit3").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit3").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit3").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit3").ToString
                     End If
 
@@ -1078,7 +1078,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit4").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit4").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit4").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit4").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit4").ToString
                     End If
 
@@ -1132,7 +1132,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit5").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit5").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit5").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit5").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit5").ToString
                     End If
 
@@ -1186,7 +1186,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit6").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit6").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit6").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit6").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit6").ToString
                     End If
 
@@ -1240,7 +1240,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit7").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit7").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit7").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit7").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit7").ToString
                     End If
 
@@ -1294,7 +1294,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit8").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit8").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit8").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit8").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit8").ToString
                     End If
 
@@ -1348,7 +1348,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit9").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit9").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit9").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit9").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit9").ToString
                     End If
 
@@ -1401,7 +1401,7 @@ L0:
                     Else
                         If currencytyle <> "" And currencytyle <> dscost.Tables(0).Rows(0)("currencyDebit10").ToString Then manyCur = True
                         tyle = tyle + dscost.Tables(0).Rows(0)("pricetruocthueDebit10").ToString
-                        tyleVND = tyleVND + CDbl(dscost.Tables(0).Rows(0)("pricetruocthueDebit10").ToString) * tigia(dscost.Tables(0).Rows(0)("currencyDebit10").ToString, dscost.Tables(0).Rows(0)("sailingdate").ToString)
+                        tyleVND = tyleVND + CDbl(txtitempricevnd.Text)
                         currencytyle = dscost.Tables(0).Rows(0)("currencyDebit10").ToString
                     End If
 

@@ -924,7 +924,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit1").ToString()
                     End If
                 End If
@@ -962,7 +962,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit2").ToString()
                     End If
                 End If
@@ -1000,7 +1000,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit3").ToString()
                     End If
                 End If
@@ -1039,7 +1039,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit4").ToString()
                     End If
                 End If
@@ -1077,7 +1077,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit5").ToString()
                     End If
                 End If
@@ -1115,7 +1115,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit6").ToString()
                     End If
                 End If
@@ -1153,7 +1153,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit7").ToString()
                     End If
                 End If
@@ -1191,7 +1191,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit8").ToString()
                     End If
                 End If
@@ -1229,7 +1229,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit9").ToString()
                     End If
                 End If
@@ -1267,7 +1267,7 @@ ErrorHandler:
                     Else
                         If tgcy <> "" And tgcy <> dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString() Then manyCur = True
                         ngoaite = ngoaite + dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString()
-                        ngoaiteVND = ngoaiteVND + CDbl(dsdebit.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString()) * tigia(dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString(), dsdebit.Tables(0).Rows(0).Item("sailingdate").ToString())
+                        ngoaiteVND = ngoaiteVND + CDbl(cout.Text)
                         tgcy = dsdebit.Tables(0).Rows(0).Item("currencyDebit10").ToString()
                     End If
                 End If

@@ -1042,7 +1042,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit1").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit1").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
 
                     ' Every currency other than USD and VND is summed into requestKHAC, and dvgt
                     ' keeps the last such currency. 10 EUR in slot 2 and 5 JPY in slot 5 are
@@ -1086,7 +1086,7 @@ ErrHandler:
 
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit2").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit2").ToString
                 End If
                 START = START + 1
@@ -1126,7 +1126,7 @@ ErrHandler:
 
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit3").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit3").ToString
                 End If
                 START = START + 1
@@ -1165,7 +1165,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit4").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit4").ToString
                 End If
                 START = START + 1
@@ -1206,7 +1206,7 @@ ErrHandler:
 
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit5").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit5").ToString
                 End If
                 START = START + 1
@@ -1246,7 +1246,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit6").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit6").ToString
                 End If
                 START = START + 1
@@ -1286,7 +1286,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit7").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit7").ToString
                 End If
                 START = START + 1
@@ -1326,7 +1326,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit8").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit8").ToString
                 End If
                 START = START + 1
@@ -1366,7 +1366,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit9").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit9").ToString
                 End If
                 START = START + 1
@@ -1405,7 +1405,7 @@ ErrHandler:
                 Else
                     If dvgt <> "" And dvgt <> dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString Then manyCur = True
                     requestKHAC = requestKHAC + dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString
-                    khacVND = khacVND + CDbl(dsOutbound.Tables(0).Rows(0).Item("pricetruocthueDebit10").ToString) * tigia(dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString, dsOutbound.Tables(0).Rows(0).Item("sailingdate").ToString)
+                    khacVND = khacVND + CDbl(pricevnd.Text)
                     dvgt = dsOutbound.Tables(0).Rows(0).Item("currencyDebit10").ToString
                 End If
                 START = START + 1
