@@ -531,9 +531,11 @@ ErrorHandler:
 
             Dim SailingDate As TextObject
             SailingDate = crReportDocument.ReportDefinition.ReportObjects("SailingDate")
-            ' FormatDateTime converts the text to a date. An empty load_date raises an error,
-            ' which ends loading through errorHandler.
-            SailingDate.Text = FormatDateTime(oTableBillOfLading.Rows(0)("SailingDate").ToString, DateFormat.ShortDate)
+            ' An empty load_date leaves the field's designed text unchanged instead of failing in
+            ' FormatDateTime.
+            If oTableBillOfLading.Rows(0)("SailingDate").ToString <> "" Then
+                SailingDate.Text = FormatDateTime(oTableBillOfLading.Rows(0)("SailingDate").ToString, DateFormat.ShortDate)
+            End If
 
             Dim Clause As TextObject
             Clause = crReportDocument.ReportDefinition.ReportObjects("Clause")

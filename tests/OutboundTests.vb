@@ -536,9 +536,9 @@ Public Class OutboundTests
 
     ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds.</summary>
     <Fact>
-    Public Sub ManifestOutboundPrintsEachOfSixteenCharges()
+    Public Sub ManifestOutboundPrintsEachOfSixteenChargesOfABillWithNoLoadDate()
         Dim u = Unique(), bill = Guid.NewGuid.ToString
-        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", bill, "MB" & u)
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, Load_Date, continued) VALUES (@p0, @p1, NULL, 1)", bill, "MB" & u)
         For n = 1 To 16
             Dim charge = Guid.NewGuid.ToString
             ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "C" & n & "-" & u)
