@@ -1025,6 +1025,9 @@ ErrorHandler:
                 ' The trailing spaces in each attachment column control how far apart the
                 ' per-container entries sit.
                 AttachStringMeas = AttachStringMeas & FormatString(oTableCargoInfo.Rows(i_int)("CTN_CARGO_MEASUREMENT")) & "                                "
+                fAmount += FormatString(oTableCargoInfo.Rows(i_int)("Amount"))
+                fGross += FormatString(oTableCargoInfo.Rows(i_int)("Gross"))
+                fMeas += FormatString(oTableCargoInfo.Rows(i_int)("CTN_CARGO_MEASUREMENT"))
 
             Next
             AttachContainer.Text = AttachStringContainer
@@ -1123,8 +1126,7 @@ ErrorHandler:
             End If
         End If
 
-        ' fMeas, fAmount and fGross are summed only in the page branch. After the attachment
-        ' branch they are still 0.
+        ' fMeas, fAmount and fGross sum every cargo row, in the page or the attachment branch.
         Dim TOTALCBM As TextObject
         TOTALCBM = crReportDocument.ReportDefinition.ReportObjects("TOTALCBM")
         TOTALCBM.Text = FormatNumber(fMeas, 2)

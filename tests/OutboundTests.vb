@@ -534,7 +534,8 @@ Public Class OutboundTests
         f.Close()
     End Sub
 
-    ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds.</summary>
+    ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds,
+    ''' and the totals of its containers, which go to the attached list.</summary>
     <Fact>
     Public Sub ManifestOutboundPrintsEachOfSixteenChargesOfABillWithNoLoadDate()
         Dim u = Unique(), bill = Guid.NewGuid.ToString
@@ -543,6 +544,9 @@ Public Class OutboundTests
             Dim charge = Guid.NewGuid.ToString
             ExecParams("INSERT INTO charge (charge_id, charge, charge_code, continued) VALUES (@p0, 'Freight', @p1, 1)", charge, "C" & n & "-" & u)
             ExecParams("INSERT INTO Freight_Charge_Master (bl_id, charge_id, currency, quantity, Amount, PrePaid_Collect, continued) VALUES (@p0, @p1, 'USD', 1, 10, 'COLLECT', 1)", bill, charge)
+        Next
+        For n = 1 To 2
+            ExecParams("INSERT INTO Cargo (BL_ID, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '1000', 20, 1)", bill)
         Next
         For Each old In Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().ToList()
             old.Close()
@@ -553,6 +557,7 @@ Public Class OutboundTests
         For n = 1 To 16
             Assert.Contains("C" & n & "-" & u, text)
         Next
+        Assert.Contains("TotalGW: 2,000", text)
         f.Close()
     End Sub
 
