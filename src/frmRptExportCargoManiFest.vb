@@ -1074,7 +1074,7 @@ ErrorHandler:
 
                 Dim Kg As TextObject
                 Kg = crReportDocument.ReportDefinition.ReportObjects("Kg" & i_no_k + 1)
-                Kg.Text = FormatNumber(oTableCargoInfo.Rows(i_no_k)("Amount"), 2)
+                Kg.Text = FormatNumber(FormatString(oTableCargoInfo.Rows(i_no_k)("Amount")), 2)
                 fAmount += FormatNumber(Kg.Text)
 
                 Dim Kind As TextObject
@@ -1083,7 +1083,7 @@ ErrorHandler:
 
                 Dim Gross As TextObject
                 Gross = crReportDocument.ReportDefinition.ReportObjects("Gross" & i_no_k + 1)
-                Gross.Text = FormatNumber(oTableCargoInfo.Rows(i_no_k)("Gross"), 2)
+                Gross.Text = FormatNumber(FormatString(oTableCargoInfo.Rows(i_no_k)("Gross")), 2)
                 fGross += FormatNumber(Gross.Text)
 
                 Dim ReceiDate As TextObject

@@ -535,10 +535,10 @@ Public Class OutboundTests
     End Sub
 
     ''' <summary>Report Manifest Outbound prints all the charges of a master bill with 16 of them, one more than the page holds,
-    ''' and the totals of its containers, which go to the attached list.</summary>
+    ''' and the totals of its containers, which go to the attached list; a container on the page may have no gross yet.</summary>
     <Fact>
     Public Sub ManifestOutboundPrintsEachOfSixteenChargesOfABillWithNoLoadDate()
-        Dim u = Unique(), bill = Guid.NewGuid.ToString
+        Dim u = Unique(), bill = Guid.NewGuid.ToString, paged = Guid.NewGuid.ToString
         ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, Load_Date, continued) VALUES (@p0, @p1, NULL, 1)", bill, "MB" & u)
         For n = 1 To 16
             Dim charge = Guid.NewGuid.ToString
@@ -548,6 +548,8 @@ Public Class OutboundTests
         For n = 1 To 2
             ExecParams("INSERT INTO Cargo (BL_ID, Amount, Kind, Gross, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 10, 'CTNS', '1000', 20, 1)", bill)
         Next
+        ExecParams("INSERT INTO BillOfLading (bl_id, BL_NO, continued) VALUES (@p0, @p1, 1)", paged, "MC" & u)
+        ExecParams("INSERT INTO Cargo (BL_ID, Kind, CTN_CARGO_MEASUREMENT, continued) VALUES (@p0, 'CTNS', 20, 1)", paged)
         For Each old In Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().ToList()
             old.Close()
         Next
@@ -558,6 +560,12 @@ Public Class OutboundTests
             Assert.Contains("C" & n & "-" & u, text)
         Next
         Assert.Contains("TotalGW: 2,000", text)
+        f.Close()
+        Messages.Clear()
+        Ask("frmRptExportCargoManiFest", "MC" & u)
+        Assert.Empty(Messages)
+        f = Application.OpenForms.OfType(Of frmRptExportCargoManiFest)().Single()
+        Assert.Contains("Gross1: 0.00", ViewerText(f))
         f.Close()
     End Sub
 
