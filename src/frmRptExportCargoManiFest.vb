@@ -531,9 +531,11 @@ ErrorHandler:
 
             Dim SailingDate As TextObject
             SailingDate = crReportDocument.ReportDefinition.ReportObjects("SailingDate")
-            ' FormatDateTime converts the text to a date. An empty load_date raises an error,
-            ' which ends loading through errorHandler.
-            SailingDate.Text = FormatDateTime(oTableBillOfLading.Rows(0)("SailingDate").ToString, DateFormat.ShortDate)
+            ' An empty load_date leaves the field's designed text unchanged instead of failing in
+            ' FormatDateTime.
+            If oTableBillOfLading.Rows(0)("SailingDate").ToString <> "" Then
+                SailingDate.Text = FormatDateTime(oTableBillOfLading.Rows(0)("SailingDate").ToString, DateFormat.ShortDate)
+            End If
 
             Dim Clause As TextObject
             Clause = crReportDocument.ReportDefinition.ReportObjects("Clause")
@@ -1023,6 +1025,9 @@ ErrorHandler:
                 ' The trailing spaces in each attachment column control how far apart the
                 ' per-container entries sit.
                 AttachStringMeas = AttachStringMeas & FormatString(oTableCargoInfo.Rows(i_int)("CTN_CARGO_MEASUREMENT")) & "                                "
+                fAmount += FormatString(oTableCargoInfo.Rows(i_int)("Amount"))
+                fGross += FormatString(oTableCargoInfo.Rows(i_int)("Gross"))
+                fMeas += FormatString(oTableCargoInfo.Rows(i_int)("CTN_CARGO_MEASUREMENT"))
 
             Next
             AttachContainer.Text = AttachStringContainer
@@ -1069,7 +1074,7 @@ ErrorHandler:
 
                 Dim Kg As TextObject
                 Kg = crReportDocument.ReportDefinition.ReportObjects("Kg" & i_no_k + 1)
-                Kg.Text = FormatNumber(oTableCargoInfo.Rows(i_no_k)("Amount"), 2)
+                Kg.Text = FormatNumber(FormatString(oTableCargoInfo.Rows(i_no_k)("Amount")), 2)
                 fAmount += FormatNumber(Kg.Text)
 
                 Dim Kind As TextObject
@@ -1078,7 +1083,7 @@ ErrorHandler:
 
                 Dim Gross As TextObject
                 Gross = crReportDocument.ReportDefinition.ReportObjects("Gross" & i_no_k + 1)
-                Gross.Text = FormatNumber(oTableCargoInfo.Rows(i_no_k)("Gross"), 2)
+                Gross.Text = FormatNumber(FormatString(oTableCargoInfo.Rows(i_no_k)("Gross")), 2)
                 fGross += FormatNumber(Gross.Text)
 
                 Dim ReceiDate As TextObject
@@ -1121,8 +1126,7 @@ ErrorHandler:
             End If
         End If
 
-        ' fMeas, fAmount and fGross are summed only in the page branch. After the attachment
-        ' branch they are still 0.
+        ' fMeas, fAmount and fGross sum every cargo row, in the page or the attachment branch.
         Dim TOTALCBM As TextObject
         TOTALCBM = crReportDocument.ReportDefinition.ReportObjects("TOTALCBM")
         TOTALCBM.Text = FormatNumber(fMeas, 2)
